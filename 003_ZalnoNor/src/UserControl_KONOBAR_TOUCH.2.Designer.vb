@@ -1,0 +1,56 @@
+Partial Class UserControl_KONOBAR_TOUCH
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents btn_list_UNOS_SIFRE As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_list_UNOS_ARTIKLA As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_list_BRISI_SVE_STAVKE As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_list_BRISI_STAVKU As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_main_POVRATAK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_main_IZBORNIK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_main_ZAKLJUCAK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_main_CUSTOM_2 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_main_AKCIJE As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_main_ZAKLJUCAK_OPCIJE As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_main_NARUDZBA As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_list_NAPOMENA_NARUDZBA As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_main_NARUDZBA_OPCIJE As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_main_CUSTOM_1 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_list_POPUST_NA_STAVKU As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_list_CIJENA_STAVKE As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents panelultra_main_FULL As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents panelultra_back_MAIN As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents lbl_table As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_kon As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_Time As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_date As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_table_static As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_Kon_Static As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_popust As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_ObjectName As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_ObjectType As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_BluePOS_server_activity As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_napomena As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_pdv_static As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_pnp_static As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_iznos_bez_popusta_static As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_discount_stat As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_TotalPrice As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_Price_BezPopusta As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_PNP_total As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_discount As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_PDV_total As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_pred_racun As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_nefiskal_racuni_info As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents picbox_logo As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents lbl_bottom_right_2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_fiskalizacija_settings As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_nap_uredaj_settings As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_certifikat_settings As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_nap_posl_prostor_settings As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_bottom_right_1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents panel_SUB_VIEW_1_GRID_MAIN As System.Windows.Forms.Panel
+    Friend WithEvents panel_SRC_TOTAL_LABELS_FULL As System.Windows.Forms.Panel
+    Friend WithEvents panel_SRC_BUTTONS_REST_A_2 As System.Windows.Forms.Panel
+    Friend WithEvents panel_SUB_VIEW_1_TOTAL_LABELS As System.Windows.Forms.Panel
+    Friend WithEvents panel_SUB_VIEW_1_TOUCH_ARTIKLI As System.Windows.Forms.Panel
+End Class

@@ -1,0 +1,55 @@
+Partial Class UserControl_LOGIN
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents ultra_panel_back As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents ultra_panel_down_1 As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents lbl_nefiskal_racuni_info As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_popust As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_version As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_plavo2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_time As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_BluePOS_server_activity As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_plavo1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ultra_panel_fisk_info As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents lbl_sustav_pdv As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_certifikat_settings As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_nap_posl_prostor_settings As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_nap_uredaj_settings As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_fiskalizacija_settings As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ultra_panel_up_1 As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents btn_master As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents picbox_logo As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents lbl_ObjectType As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_ObjectName As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ultra_panel_center As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents ultra_panel_Login As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents TextBox_password As System.Windows.Forms.TextBox
+    Friend WithEvents picbox_keys As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents btn_key_2 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lbl_stat1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents btn_key_DEL As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_clear As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_key_0 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_key_7 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_key_3 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_exit As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_key_1 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_key_8 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_key_4 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_key_ENTER As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_key_RIGHT As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_key_6 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_key_5 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_key_LEFT As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_key_BACKSPACE As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btn_key_9 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ultra_panel_down_2 As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents lbl_message_ping As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_licence_expire As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ultra_panel_up_2 As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents lbl_message_dugovanje As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TimerTyping As System.Windows.Forms.Timer
+    Friend WithEvents btn_exit_pc As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lbl_nefiskal_napojnice_info As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lbl_nefiskal_eracuni_info As Infragistics.Win.Misc.UltraLabel
+End Class

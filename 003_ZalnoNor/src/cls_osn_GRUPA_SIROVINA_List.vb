@@ -1,0 +1,10 @@
+''' <summary>
+''' Holds a table and its view; nothing here fills them.
+''' </summary>
+Public Class cls_osn_GRUPA_SIROVINA_List
+
+    Public Lista_DTable As DataTable
+    Public Lista_DView As DataView
+
+
+End Class

@@ -1,0 +1,11 @@
+Imports System.Data.SqlClient
+
+<Serializable()>
+Public Class cls_settings_ext_sust_solvevo
+
+    Public v_Lozinka As String
+
+    Public Sub New()
+    End Sub
+
+End Class

@@ -1,0 +1,504 @@
+'''<summary>
+'''Represents a strongly typed in-memory cache of data.
+'''</summary>
+<Global.System.Serializable(),  _
+ Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ Global.System.ComponentModel.ToolboxItem(true),  _
+ Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
+ Global.System.Xml.Serialization.XmlRootAttribute("ds_izvj_fin_PoVrstamaPlacanja"),  _
+ Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet")>  _
+Partial Public Class ds_izvj_fin_PoVrstamaPlacanja
+    Inherits Global.System.Data.DataSet
+    
+    Private tabledt_izvj_fin_Detaljno_rek_poreza_TOTAL As dt_izvj_fin_Detaljno_rek_poreza_TOTALDataTable
+    
+    Private tabledt_izvj_fin_rek_poreza_DETALJNO As dt_izvj_fin_rek_poreza_DETALJNODataTable
+    
+    Private tabledt_izvj_fin_Detaljno_nacini_placanja As dt_izvj_fin_Detaljno_nacini_placanjaDataTable
+    
+    Private tabledt_izvj_fin_Detaljno_nacini_placanja_sys As dt_izvj_fin_Detaljno_nacini_placanja_sysDataTable
+    
+    Private tabledt_izvj_fin_DetaljnoDet_nacini_placanja As dt_izvj_fin_DetaljnoDet_nacini_placanjaDataTable
+    
+    Private tabledt_izvj_fin_Main_nacini_placanja As dt_izvj_fin_Main_nacini_placanjaDataTable
+    
+    Private tabledt_rekap_poreza_ukupno As dt_rekap_poreza_ukupnoDataTable
+    
+    Private _schemaSerializationMode As Global.System.Data.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Sub New()
+        MyBase.New
+        Me.BeginInit
+        Me.InitClass
+        Dim schemaChangedHandler As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.SchemaChanged
+        AddHandler MyBase.Tables.CollectionChanged, schemaChangedHandler
+        AddHandler MyBase.Relations.CollectionChanged, schemaChangedHandler
+        Me.EndInit
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+        MyBase.New(info, context, false)
+        If (Me.IsBinarySerialized(info, context) = true) Then
+            Me.InitVars(false)
+            Dim schemaChangedHandler1 As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.SchemaChanged
+            AddHandler Me.Tables.CollectionChanged, schemaChangedHandler1
+            AddHandler Me.Relations.CollectionChanged, schemaChangedHandler1
+            Return
+        End If
+        Dim strSchema As String = CType(info.GetValue("XmlSchema", GetType(String)),String)
+        If (Me.DetermineSchemaSerializationMode(info, context) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
+            Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
+            ds.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
+            If (Not (ds.Tables("dt_izvj_fin_Detaljno_rek_poreza_TOTAL")) Is Nothing) Then
+                MyBase.Tables.Add(New dt_izvj_fin_Detaljno_rek_poreza_TOTALDataTable(ds.Tables("dt_izvj_fin_Detaljno_rek_poreza_TOTAL")))
+            End If
+            If (Not (ds.Tables("dt_izvj_fin_rek_poreza_DETALJNO")) Is Nothing) Then
+                MyBase.Tables.Add(New dt_izvj_fin_rek_poreza_DETALJNODataTable(ds.Tables("dt_izvj_fin_rek_poreza_DETALJNO")))
+            End If
+            If (Not (ds.Tables("dt_izvj_fin_Detaljno_nacini_placanja")) Is Nothing) Then
+                MyBase.Tables.Add(New dt_izvj_fin_Detaljno_nacini_placanjaDataTable(ds.Tables("dt_izvj_fin_Detaljno_nacini_placanja")))
+            End If
+            If (Not (ds.Tables("dt_izvj_fin_Detaljno_nacini_placanja_sys")) Is Nothing) Then
+                MyBase.Tables.Add(New dt_izvj_fin_Detaljno_nacini_placanja_sysDataTable(ds.Tables("dt_izvj_fin_Detaljno_nacini_placanja_sys")))
+            End If
+            If (Not (ds.Tables("dt_izvj_fin_DetaljnoDet_nacini_placanja")) Is Nothing) Then
+                MyBase.Tables.Add(New dt_izvj_fin_DetaljnoDet_nacini_placanjaDataTable(ds.Tables("dt_izvj_fin_DetaljnoDet_nacini_placanja")))
+            End If
+            If (Not (ds.Tables("dt_izvj_fin_Main_nacini_placanja")) Is Nothing) Then
+                MyBase.Tables.Add(New dt_izvj_fin_Main_nacini_placanjaDataTable(ds.Tables("dt_izvj_fin_Main_nacini_placanja")))
+            End If
+            If (Not (ds.Tables("dt_rekap_poreza_ukupno")) Is Nothing) Then
+                MyBase.Tables.Add(New dt_rekap_poreza_ukupnoDataTable(ds.Tables("dt_rekap_poreza_ukupno")))
+            End If
+            Me.DataSetName = ds.DataSetName
+            Me.Prefix = ds.Prefix
+            Me.Namespace = ds.Namespace
+            Me.Locale = ds.Locale
+            Me.CaseSensitive = ds.CaseSensitive
+            Me.EnforceConstraints = ds.EnforceConstraints
+            Me.Merge(ds, false, Global.System.Data.MissingSchemaAction.Add)
+            Me.InitVars
+        Else
+            Me.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
+        End If
+        Me.GetSerializationData(info, context)
+        Dim schemaChangedHandler As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.SchemaChanged
+        AddHandler MyBase.Tables.CollectionChanged, schemaChangedHandler
+        AddHandler Me.Relations.CollectionChanged, schemaChangedHandler
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property dt_izvj_fin_Detaljno_rek_poreza_TOTAL() As dt_izvj_fin_Detaljno_rek_poreza_TOTALDataTable
+        Get
+            Return Me.tabledt_izvj_fin_Detaljno_rek_poreza_TOTAL
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property dt_izvj_fin_rek_poreza_DETALJNO() As dt_izvj_fin_rek_poreza_DETALJNODataTable
+        Get
+            Return Me.tabledt_izvj_fin_rek_poreza_DETALJNO
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property dt_izvj_fin_Detaljno_nacini_placanja() As dt_izvj_fin_Detaljno_nacini_placanjaDataTable
+        Get
+            Return Me.tabledt_izvj_fin_Detaljno_nacini_placanja
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property dt_izvj_fin_Detaljno_nacini_placanja_sys() As dt_izvj_fin_Detaljno_nacini_placanja_sysDataTable
+        Get
+            Return Me.tabledt_izvj_fin_Detaljno_nacini_placanja_sys
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property dt_izvj_fin_DetaljnoDet_nacini_placanja() As dt_izvj_fin_DetaljnoDet_nacini_placanjaDataTable
+        Get
+            Return Me.tabledt_izvj_fin_DetaljnoDet_nacini_placanja
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property dt_izvj_fin_Main_nacini_placanja() As dt_izvj_fin_Main_nacini_placanjaDataTable
+        Get
+            Return Me.tabledt_izvj_fin_Main_nacini_placanja
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property dt_rekap_poreza_ukupno() As dt_rekap_poreza_ukupnoDataTable
+        Get
+            Return Me.tabledt_rekap_poreza_ukupno
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.BrowsableAttribute(true),  _
+     Global.System.ComponentModel.DesignerSerializationVisibilityAttribute(Global.System.ComponentModel.DesignerSerializationVisibility.Visible)>  _
+    Public Overrides Property SchemaSerializationMode() As Global.System.Data.SchemaSerializationMode
+        Get
+            Return Me._schemaSerializationMode
+        End Get
+        Set
+            Me._schemaSerializationMode = value
+        End Set
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.DesignerSerializationVisibilityAttribute(Global.System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
+    Public Shadows ReadOnly Property Tables() As Global.System.Data.DataTableCollection
+        Get
+            Return MyBase.Tables
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.DesignerSerializationVisibilityAttribute(Global.System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
+    Public Shadows ReadOnly Property Relations() As Global.System.Data.DataRelationCollection
+        Get
+            Return MyBase.Relations
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Sub InitializeDerivedDataSet()
+        Me.BeginInit
+        Me.InitClass
+        Me.EndInit
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Overrides Function Clone() As Global.System.Data.DataSet
+        Dim cln As ds_izvj_fin_PoVrstamaPlacanja = CType(MyBase.Clone,ds_izvj_fin_PoVrstamaPlacanja)
+        cln.InitVars
+        cln.SchemaSerializationMode = Me.SchemaSerializationMode
+        Return cln
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Function ShouldSerializeTables() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Function ShouldSerializeRelations() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Sub ReadXmlSerializable(ByVal reader As Global.System.Xml.XmlReader)
+        If (Me.DetermineSchemaSerializationMode(reader) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
+            Me.Reset
+            Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
+            ds.ReadXml(reader)
+            If (Not (ds.Tables("dt_izvj_fin_Detaljno_rek_poreza_TOTAL")) Is Nothing) Then
+                MyBase.Tables.Add(New dt_izvj_fin_Detaljno_rek_poreza_TOTALDataTable(ds.Tables("dt_izvj_fin_Detaljno_rek_poreza_TOTAL")))
+            End If
+            If (Not (ds.Tables("dt_izvj_fin_rek_poreza_DETALJNO")) Is Nothing) Then
+                MyBase.Tables.Add(New dt_izvj_fin_rek_poreza_DETALJNODataTable(ds.Tables("dt_izvj_fin_rek_poreza_DETALJNO")))
+            End If
+            If (Not (ds.Tables("dt_izvj_fin_Detaljno_nacini_placanja")) Is Nothing) Then
+                MyBase.Tables.Add(New dt_izvj_fin_Detaljno_nacini_placanjaDataTable(ds.Tables("dt_izvj_fin_Detaljno_nacini_placanja")))
+            End If
+            If (Not (ds.Tables("dt_izvj_fin_Detaljno_nacini_placanja_sys")) Is Nothing) Then
+                MyBase.Tables.Add(New dt_izvj_fin_Detaljno_nacini_placanja_sysDataTable(ds.Tables("dt_izvj_fin_Detaljno_nacini_placanja_sys")))
+            End If
+            If (Not (ds.Tables("dt_izvj_fin_DetaljnoDet_nacini_placanja")) Is Nothing) Then
+                MyBase.Tables.Add(New dt_izvj_fin_DetaljnoDet_nacini_placanjaDataTable(ds.Tables("dt_izvj_fin_DetaljnoDet_nacini_placanja")))
+            End If
+            If (Not (ds.Tables("dt_izvj_fin_Main_nacini_placanja")) Is Nothing) Then
+                MyBase.Tables.Add(New dt_izvj_fin_Main_nacini_placanjaDataTable(ds.Tables("dt_izvj_fin_Main_nacini_placanja")))
+            End If
+            If (Not (ds.Tables("dt_rekap_poreza_ukupno")) Is Nothing) Then
+                MyBase.Tables.Add(New dt_rekap_poreza_ukupnoDataTable(ds.Tables("dt_rekap_poreza_ukupno")))
+            End If
+            Me.DataSetName = ds.DataSetName
+            Me.Prefix = ds.Prefix
+            Me.Namespace = ds.Namespace
+            Me.Locale = ds.Locale
+            Me.CaseSensitive = ds.CaseSensitive
+            Me.EnforceConstraints = ds.EnforceConstraints
+            Me.Merge(ds, false, Global.System.Data.MissingSchemaAction.Add)
+            Me.InitVars
+        Else
+            Me.ReadXml(reader)
+            Me.InitVars
+        End If
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Overrides Function GetSchemaSerializable() As Global.System.Xml.Schema.XmlSchema
+        Dim stream As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+        Me.WriteXmlSchema(New Global.System.Xml.XmlTextWriter(stream, Nothing))
+        stream.Position = 0
+        Return Global.System.Xml.Schema.XmlSchema.Read(New Global.System.Xml.XmlTextReader(stream), Nothing)
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Friend Overloads Sub InitVars()
+        Me.InitVars(true)
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Friend Overloads Sub InitVars(ByVal initTable As Boolean)
+        Me.tabledt_izvj_fin_Detaljno_rek_poreza_TOTAL = CType(MyBase.Tables("dt_izvj_fin_Detaljno_rek_poreza_TOTAL"),dt_izvj_fin_Detaljno_rek_poreza_TOTALDataTable)
+        If (initTable = true) Then
+            If (Not (Me.tabledt_izvj_fin_Detaljno_rek_poreza_TOTAL) Is Nothing) Then
+                Me.tabledt_izvj_fin_Detaljno_rek_poreza_TOTAL.InitVars
+            End If
+        End If
+        Me.tabledt_izvj_fin_rek_poreza_DETALJNO = CType(MyBase.Tables("dt_izvj_fin_rek_poreza_DETALJNO"),dt_izvj_fin_rek_poreza_DETALJNODataTable)
+        If (initTable = true) Then
+            If (Not (Me.tabledt_izvj_fin_rek_poreza_DETALJNO) Is Nothing) Then
+                Me.tabledt_izvj_fin_rek_poreza_DETALJNO.InitVars
+            End If
+        End If
+        Me.tabledt_izvj_fin_Detaljno_nacini_placanja = CType(MyBase.Tables("dt_izvj_fin_Detaljno_nacini_placanja"),dt_izvj_fin_Detaljno_nacini_placanjaDataTable)
+        If (initTable = true) Then
+            If (Not (Me.tabledt_izvj_fin_Detaljno_nacini_placanja) Is Nothing) Then
+                Me.tabledt_izvj_fin_Detaljno_nacini_placanja.InitVars
+            End If
+        End If
+        Me.tabledt_izvj_fin_Detaljno_nacini_placanja_sys = CType(MyBase.Tables("dt_izvj_fin_Detaljno_nacini_placanja_sys"),dt_izvj_fin_Detaljno_nacini_placanja_sysDataTable)
+        If (initTable = true) Then
+            If (Not (Me.tabledt_izvj_fin_Detaljno_nacini_placanja_sys) Is Nothing) Then
+                Me.tabledt_izvj_fin_Detaljno_nacini_placanja_sys.InitVars
+            End If
+        End If
+        Me.tabledt_izvj_fin_DetaljnoDet_nacini_placanja = CType(MyBase.Tables("dt_izvj_fin_DetaljnoDet_nacini_placanja"),dt_izvj_fin_DetaljnoDet_nacini_placanjaDataTable)
+        If (initTable = true) Then
+            If (Not (Me.tabledt_izvj_fin_DetaljnoDet_nacini_placanja) Is Nothing) Then
+                Me.tabledt_izvj_fin_DetaljnoDet_nacini_placanja.InitVars
+            End If
+        End If
+        Me.tabledt_izvj_fin_Main_nacini_placanja = CType(MyBase.Tables("dt_izvj_fin_Main_nacini_placanja"),dt_izvj_fin_Main_nacini_placanjaDataTable)
+        If (initTable = true) Then
+            If (Not (Me.tabledt_izvj_fin_Main_nacini_placanja) Is Nothing) Then
+                Me.tabledt_izvj_fin_Main_nacini_placanja.InitVars
+            End If
+        End If
+        Me.tabledt_rekap_poreza_ukupno = CType(MyBase.Tables("dt_rekap_poreza_ukupno"),dt_rekap_poreza_ukupnoDataTable)
+        If (initTable = true) Then
+            If (Not (Me.tabledt_rekap_poreza_ukupno) Is Nothing) Then
+                Me.tabledt_rekap_poreza_ukupno.InitVars
+            End If
+        End If
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Sub InitClass()
+        Me.DataSetName = "ds_izvj_fin_PoVrstamaPlacanja"
+        Me.Prefix = ""
+        Me.Namespace = "http://tempuri.org/ds_izvj_fin_PoVrstamaPlacanja.xsd"
+        Me.EnforceConstraints = true
+        Me.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
+        Me.tabledt_izvj_fin_Detaljno_rek_poreza_TOTAL = New dt_izvj_fin_Detaljno_rek_poreza_TOTALDataTable()
+        MyBase.Tables.Add(Me.tabledt_izvj_fin_Detaljno_rek_poreza_TOTAL)
+        Me.tabledt_izvj_fin_rek_poreza_DETALJNO = New dt_izvj_fin_rek_poreza_DETALJNODataTable()
+        MyBase.Tables.Add(Me.tabledt_izvj_fin_rek_poreza_DETALJNO)
+        Me.tabledt_izvj_fin_Detaljno_nacini_placanja = New dt_izvj_fin_Detaljno_nacini_placanjaDataTable()
+        MyBase.Tables.Add(Me.tabledt_izvj_fin_Detaljno_nacini_placanja)
+        Me.tabledt_izvj_fin_Detaljno_nacini_placanja_sys = New dt_izvj_fin_Detaljno_nacini_placanja_sysDataTable()
+        MyBase.Tables.Add(Me.tabledt_izvj_fin_Detaljno_nacini_placanja_sys)
+        Me.tabledt_izvj_fin_DetaljnoDet_nacini_placanja = New dt_izvj_fin_DetaljnoDet_nacini_placanjaDataTable()
+        MyBase.Tables.Add(Me.tabledt_izvj_fin_DetaljnoDet_nacini_placanja)
+        Me.tabledt_izvj_fin_Main_nacini_placanja = New dt_izvj_fin_Main_nacini_placanjaDataTable()
+        MyBase.Tables.Add(Me.tabledt_izvj_fin_Main_nacini_placanja)
+        Me.tabledt_rekap_poreza_ukupno = New dt_rekap_poreza_ukupnoDataTable()
+        MyBase.Tables.Add(Me.tabledt_rekap_poreza_ukupno)
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function ShouldSerializedt_izvj_fin_Detaljno_rek_poreza_TOTAL() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function ShouldSerializedt_izvj_fin_rek_poreza_DETALJNO() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function ShouldSerializedt_izvj_fin_Detaljno_nacini_placanja() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function ShouldSerializedt_izvj_fin_Detaljno_nacini_placanja_sys() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function ShouldSerializedt_izvj_fin_DetaljnoDet_nacini_placanja() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function ShouldSerializedt_izvj_fin_Main_nacini_placanja() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Function ShouldSerializedt_rekap_poreza_ukupno() As Boolean
+        Return false
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Sub SchemaChanged(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CollectionChangeEventArgs)
+        If (e.Action = Global.System.ComponentModel.CollectionChangeAction.Remove) Then
+            Me.InitVars
+        End If
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Shared Function GetTypedDataSetSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+        Dim ds As ds_izvj_fin_PoVrstamaPlacanja = New ds_izvj_fin_PoVrstamaPlacanja()
+        Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
+        Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
+        Dim any As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+        any.Namespace = ds.Namespace
+        sequence.Items.Add(any)
+        type.Particle = sequence
+        Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
+        If xs.Contains(dsSchema.TargetNamespace) Then
+            Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+            Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+            Try 
+                Dim schema As Global.System.Xml.Schema.XmlSchema = Nothing
+                dsSchema.Write(s1)
+                Dim schemas As Global.System.Collections.IEnumerator = xs.Schemas(dsSchema.TargetNamespace).GetEnumerator
+                Do While schemas.MoveNext
+                    schema = CType(schemas.Current,Global.System.Xml.Schema.XmlSchema)
+                    s2.SetLength(0)
+                    schema.Write(s2)
+                    If (s1.Length = s2.Length) Then
+                        s1.Position = 0
+                        s2.Position = 0
+                        
+                        Do While ((s1.Position <> s1.Length)  _
+                                    AndAlso (s1.ReadByte = s2.ReadByte))
+                            
+                            
+                        Loop
+                        If (s1.Position = s1.Length) Then
+                            Return type
+                        End If
+                    End If
+                    
+                Loop
+            Finally
+                If (Not (s1) Is Nothing) Then
+                    s1.Close
+                End If
+                If (Not (s2) Is Nothing) Then
+                    s2.Close
+                End If
+            End Try
+        End If
+        xs.Add(dsSchema)
+        Return type
+    End Function
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public Class dt_izvj_fin_Detaljno_rek_poreza_TOTALDataTable
+        Inherits Global.System.Data.TypedTableBase(Of dt_izvj_fin_Detaljno_rek_poreza_TOTALRow)
+        
+        Private columnTOTAL As Global.System.Data.DataColumn
+        
+        Private columnOSNOVICA As Global.System.Data.DataColumn
+        
+        Private columnPDV As Global.System.Data.DataColumn
+        
+        Private columnPNP As Global.System.Data.DataColumn
+        
+        Private columngpdv_name As Global.System.Data.DataColumn
+        
+        Private columngpdv_postotak As Global.System.Data.DataColumn
+        
+        Private columngpnp_name As Global.System.Data.DataColumn
+        
+        Private columngpnp_postotak As Global.System.Data.DataColumn
+        
+        Private columngpdv_id_fk As Global.System.Data.DataColumn
+        
+        Private columngpnp_id_fk As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "dt_izvj_fin_Detaljno_rek_poreza_TOTAL"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event dt_izvj_fin_Detaljno_rek_poreza_TOTALRowChanging As dt_izvj_fin_Detaljno_rek_poreza_TOTALRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event dt_izvj_fin_Detaljno_rek_poreza_TOTALRowChanged As dt_izvj_fin_Detaljno_rek_poreza_TOTALRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event dt_izvj_fin_Detaljno_rek_poreza_TOTALRowDeleting As dt_izvj_fin_Detaljno_rek_poreza_TOTALRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event dt_izvj_fin_Detaljno_rek_poreza_TOTALRowDeleted As dt_izvj_fin_Detaljno_rek_poreza_TOTALRowChangeEventHandler
+        
+    End Class
+    
+End Class

@@ -1,0 +1,2 @@
+Partial Class ds_osn_Artikli_list
+End Class

@@ -1,0 +1,4 @@
+Partial Class frm_Osnovno_ARTIKLI_Item
+    Inherits System.Windows.Forms.Form
+
+End Class

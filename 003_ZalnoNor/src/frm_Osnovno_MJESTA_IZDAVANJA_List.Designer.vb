@@ -1,0 +1,345 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_Osnovno_MJESTA_IZDAVANJA_List
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim Appearance17 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance18 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance19 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance20 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim ScrollBarLook23 As Infragistics.Win.UltraWinScrollBar.ScrollBarLook = New Infragistics.Win.UltraWinScrollBar.ScrollBarLook()
+        Dim Appearance21 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance36 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_Osnovno_MJESTA_IZDAVANJA_List))
+        Dim Appearance22 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance23 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance24 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance25 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance26 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance27 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance28 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance29 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance30 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance31 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance32 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance33 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance34 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance35 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance37 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Me.PanelMain = New System.Windows.Forms.Panel()
+        Me.UltraGrid_Main = New Infragistics.Win.UltraWinGrid.UltraGrid()
+        Me.UltraButton_page_up = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_up = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_down = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_page_down = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Cancel = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Brisi = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Izmjena = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Upis = New Infragistics.Win.Misc.UltraButton()
+        Me.lab_F_options_2 = New System.Windows.Forms.Label()
+        Me.lab_F_options_1 = New System.Windows.Forms.Label()
+        Me.lbl_headline = New System.Windows.Forms.Label()
+        Me.PanelMain.SuspendLayout()
+        CType(Me.UltraGrid_Main, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'PanelMain
+        '
+        Me.PanelMain.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PanelMain.Controls.Add(Me.UltraGrid_Main)
+        Me.PanelMain.Controls.Add(Me.UltraButton_page_up)
+        Me.PanelMain.Controls.Add(Me.UltraButton_up)
+        Me.PanelMain.Controls.Add(Me.UltraButton_down)
+        Me.PanelMain.Controls.Add(Me.UltraButton_page_down)
+        Me.PanelMain.Location = New System.Drawing.Point(0, 61)
+        Me.PanelMain.Name = "PanelMain"
+        Me.PanelMain.Size = New System.Drawing.Size(741, 460)
+        Me.PanelMain.TabIndex = 0
+        '
+        'UltraGrid_Main
+        '
+        Me.UltraGrid_Main.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance17.BackColor = System.Drawing.Color.Black
+        Me.UltraGrid_Main.DisplayLayout.Appearance = Appearance17
+        Me.UltraGrid_Main.DisplayLayout.AutoFitStyle = Infragistics.Win.UltraWinGrid.AutoFitStyle.ResizeAllColumns
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowColMoving = Infragistics.Win.UltraWinGrid.AllowColMoving.NotAllowed
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowColSizing = Infragistics.Win.UltraWinGrid.AllowColSizing.None
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowColSwapping = Infragistics.Win.UltraWinGrid.AllowColSwapping.NotAllowed
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.[False]
+        Appearance18.BackColor = System.Drawing.Color.Transparent
+        Me.UltraGrid_Main.DisplayLayout.Override.CardAreaAppearance = Appearance18
+        Me.UltraGrid_Main.DisplayLayout.Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.RowSelect
+        Appearance19.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance19.FontData.BoldAsString = "True"
+        Appearance19.ThemedElementAlpha = Infragistics.Win.Alpha.UseAlphaLevel
+        Me.UltraGrid_Main.DisplayLayout.Override.HeaderAppearance = Appearance19
+        Me.UltraGrid_Main.DisplayLayout.Override.RowSelectors = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraGrid_Main.DisplayLayout.Override.RowSizing = Infragistics.Win.UltraWinGrid.RowSizing.Fixed
+        Appearance20.BackGradientStyle = Infragistics.Win.GradientStyle.Rectangular
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectedRowAppearance = Appearance20
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeCell = Infragistics.Win.UltraWinGrid.SelectType.None
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeCol = Infragistics.Win.UltraWinGrid.SelectType.None
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeRow = Infragistics.Win.UltraWinGrid.SelectType.[Single]
+        Appearance21.BackColor = System.Drawing.Color.Black
+        ScrollBarLook23.Appearance = Appearance21
+        Me.UltraGrid_Main.DisplayLayout.ScrollBarLook = ScrollBarLook23
+        Me.UltraGrid_Main.DisplayLayout.ScrollBounds = Infragistics.Win.UltraWinGrid.ScrollBounds.ScrollToFill
+        Me.UltraGrid_Main.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraGrid_Main.Location = New System.Drawing.Point(0, 0)
+        Me.UltraGrid_Main.Name = "UltraGrid_Main"
+        Me.UltraGrid_Main.Size = New System.Drawing.Size(643, 418)
+        Me.UltraGrid_Main.TabIndex = 0
+        Me.UltraGrid_Main.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_page_up
+        '
+        Me.UltraButton_page_up.AcceptsFocus = False
+        Me.UltraButton_page_up.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance36.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance36.ForeColor = System.Drawing.Color.Gray
+        Appearance36.Image = CType(resources.GetObject("Appearance6.Image"), Object)
+        Appearance36.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance36.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_page_up.Appearance = Appearance36
+        Me.UltraButton_page_up.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_page_up.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_page_up.Location = New System.Drawing.Point(649, 0)
+        Me.UltraButton_page_up.Name = "UltraButton_page_up"
+        Appearance22.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_page_up.PressedAppearance = Appearance22
+        Me.UltraButton_page_up.ShowOutline = False
+        Me.UltraButton_page_up.Size = New System.Drawing.Size(84, 100)
+        Me.UltraButton_page_up.TabIndex = 1
+        Me.UltraButton_page_up.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_up
+        '
+        Me.UltraButton_up.AcceptsFocus = False
+        Me.UltraButton_up.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance23.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance23.ForeColor = System.Drawing.Color.Gray
+        Appearance23.Image = CType(resources.GetObject("Appearance8.Image"), Object)
+        Appearance23.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance23.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_up.Appearance = Appearance23
+        Me.UltraButton_up.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_up.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_up.Location = New System.Drawing.Point(649, 106)
+        Me.UltraButton_up.Name = "UltraButton_up"
+        Appearance24.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_up.PressedAppearance = Appearance24
+        Me.UltraButton_up.ShowOutline = False
+        Me.UltraButton_up.Size = New System.Drawing.Size(84, 100)
+        Me.UltraButton_up.TabIndex = 2
+        Me.UltraButton_up.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_down
+        '
+        Me.UltraButton_down.AcceptsFocus = False
+        Me.UltraButton_down.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance25.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance25.ForeColor = System.Drawing.Color.Gray
+        Appearance25.Image = CType(resources.GetObject("Appearance10.Image"), Object)
+        Appearance25.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance25.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_down.Appearance = Appearance25
+        Me.UltraButton_down.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_down.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_down.Location = New System.Drawing.Point(649, 212)
+        Me.UltraButton_down.Name = "UltraButton_down"
+        Appearance26.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_down.PressedAppearance = Appearance26
+        Me.UltraButton_down.ShowOutline = False
+        Me.UltraButton_down.Size = New System.Drawing.Size(84, 100)
+        Me.UltraButton_down.TabIndex = 3
+        Me.UltraButton_down.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_page_down
+        '
+        Me.UltraButton_page_down.AcceptsFocus = False
+        Me.UltraButton_page_down.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance27.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance27.ForeColor = System.Drawing.Color.Gray
+        Appearance27.Image = CType(resources.GetObject("Appearance12.Image"), Object)
+        Appearance27.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance27.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_page_down.Appearance = Appearance27
+        Me.UltraButton_page_down.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_page_down.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_page_down.Location = New System.Drawing.Point(649, 318)
+        Me.UltraButton_page_down.Name = "UltraButton_page_down"
+        Appearance28.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_page_down.PressedAppearance = Appearance28
+        Me.UltraButton_page_down.ShowOutline = False
+        Me.UltraButton_page_down.Size = New System.Drawing.Size(84, 100)
+        Me.UltraButton_page_down.TabIndex = 4
+        Me.UltraButton_page_down.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_Cancel
+        '
+        Me.UltraButton_Cancel.AcceptsFocus = False
+        Appearance34.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance34.Image = CType(resources.GetObject("Appearance20.Image"), Object)
+        Appearance34.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance34.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_Cancel.Appearance = Appearance34
+        Me.UltraButton_Cancel.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_Cancel.ImageSize = New System.Drawing.Size(48, 48)
+        Me.UltraButton_Cancel.Location = New System.Drawing.Point(583, 497)
+        Me.UltraButton_Cancel.Margin = New System.Windows.Forms.Padding(5)
+        Me.UltraButton_Cancel.Name = "UltraButton_Cancel"
+        Appearance35.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Cancel.PressedAppearance = Appearance35
+        Me.UltraButton_Cancel.Size = New System.Drawing.Size(150, 72)
+        Me.UltraButton_Cancel.TabIndex = 6
+        Me.UltraButton_Cancel.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_Brisi
+        '
+        Me.UltraButton_Brisi.AcceptsFocus = False
+        Appearance37.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Brisi.Appearance = Appearance37
+        Me.UltraButton_Brisi.Location = New System.Drawing.Point(428, 497)
+        Me.UltraButton_Brisi.Name = "UltraButton_Brisi"
+        Appearance29.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Brisi.PressedAppearance = Appearance29
+        Me.UltraButton_Brisi.Size = New System.Drawing.Size(150, 72)
+        Me.UltraButton_Brisi.TabIndex = 5
+        Me.UltraButton_Brisi.Text = "xBrisanje"
+        Me.UltraButton_Brisi.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_Izmjena
+        '
+        Me.UltraButton_Izmjena.AcceptsFocus = False
+        Appearance30.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Izmjena.Appearance = Appearance30
+        Me.UltraButton_Izmjena.Location = New System.Drawing.Point(272, 497)
+        Me.UltraButton_Izmjena.Name = "UltraButton_Izmjena"
+        Appearance31.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Izmjena.PressedAppearance = Appearance31
+        Me.UltraButton_Izmjena.Size = New System.Drawing.Size(150, 72)
+        Me.UltraButton_Izmjena.TabIndex = 4
+        Me.UltraButton_Izmjena.Text = "xIzmjena"
+        Me.UltraButton_Izmjena.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_Upis
+        '
+        Me.UltraButton_Upis.AcceptsFocus = False
+        Appearance32.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Upis.Appearance = Appearance32
+        Me.UltraButton_Upis.Location = New System.Drawing.Point(116, 497)
+        Me.UltraButton_Upis.Name = "UltraButton_Upis"
+        Appearance33.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Upis.PressedAppearance = Appearance33
+        Me.UltraButton_Upis.Size = New System.Drawing.Size(150, 72)
+        Me.UltraButton_Upis.TabIndex = 3
+        Me.UltraButton_Upis.Text = "xUpis"
+        Me.UltraButton_Upis.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'lab_F_options_2
+        '
+        Me.lab_F_options_2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lab_F_options_2.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lab_F_options_2.ForeColor = System.Drawing.Color.Gold
+        Me.lab_F_options_2.Location = New System.Drawing.Point(0, 549)
+        Me.lab_F_options_2.Name = "lab_F_options_2"
+        Me.lab_F_options_2.Size = New System.Drawing.Size(739, 26)
+        Me.lab_F_options_2.TabIndex = 1
+        Me.lab_F_options_2.Text = "xxx F8 - Brisi   ENTER - Pregled podataka"
+        Me.lab_F_options_2.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'lab_F_options_1
+        '
+        Me.lab_F_options_1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lab_F_options_1.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lab_F_options_1.ForeColor = System.Drawing.Color.Gold
+        Me.lab_F_options_1.Location = New System.Drawing.Point(0, 523)
+        Me.lab_F_options_1.Name = "lab_F_options_1"
+        Me.lab_F_options_1.Size = New System.Drawing.Size(739, 26)
+        Me.lab_F_options_1.TabIndex = 2
+        Me.lab_F_options_1.Text = "xxx F2 - Redoslijed    f3 - Notmativ"
+        Me.lab_F_options_1.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'lbl_headline
+        '
+        Me.lbl_headline.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_headline.Font = New System.Drawing.Font("Tahoma", 27.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_headline.ForeColor = System.Drawing.Color.Khaki
+        Me.lbl_headline.Location = New System.Drawing.Point(2, 2)
+        Me.lbl_headline.Name = "lbl_headline"
+        Me.lbl_headline.Size = New System.Drawing.Size(738, 57)
+        Me.lbl_headline.TabIndex = 8
+        Me.lbl_headline.Text = "x MJESTA IZDAVANJA"
+        Me.lbl_headline.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'frm_Osnovno_MJESTA_IZDAVANJA_List
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(10.0!, 23.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.Black
+        Me.ClientSize = New System.Drawing.Size(740, 575)
+        Me.Controls.Add(Me.lbl_headline)
+        Me.Controls.Add(Me.UltraButton_Cancel)
+        Me.Controls.Add(Me.UltraButton_Brisi)
+        Me.Controls.Add(Me.UltraButton_Izmjena)
+        Me.Controls.Add(Me.UltraButton_Upis)
+        Me.Controls.Add(Me.lab_F_options_2)
+        Me.Controls.Add(Me.lab_F_options_1)
+        Me.Controls.Add(Me.PanelMain)
+        Me.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ForeColor = System.Drawing.Color.White
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.Margin = New System.Windows.Forms.Padding(5)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frm_Osnovno_MJESTA_IZDAVANJA_List"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "frm_Osnovno_MJESTA_IZDAVANJA_List"
+        Me.PanelMain.ResumeLayout(False)
+        CType(Me.UltraGrid_Main, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents PanelMain As System.Windows.Forms.Panel
+    Private WithEvents UltraGrid_Main As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UltraButton_page_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_down As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_page_down As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Cancel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Brisi As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Izmjena As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Upis As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lab_F_options_2 As System.Windows.Forms.Label
+    Friend WithEvents lab_F_options_1 As System.Windows.Forms.Label
+    Private WithEvents lbl_headline As System.Windows.Forms.Label
+End Class

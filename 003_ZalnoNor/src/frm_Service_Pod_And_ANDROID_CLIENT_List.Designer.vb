@@ -1,0 +1,360 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_Service_Pod_And_ANDROID_CLIENT_List
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_Service_Pod_And_ANDROID_CLIENT_List))
+        Dim Appearance2 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance3 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance4 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance5 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance6 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance7 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance8 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance9 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance10 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance11 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance12 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance13 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance14 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance15 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance16 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance17 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance18 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance19 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim ScrollBarLook1 As Infragistics.Win.UltraWinScrollBar.ScrollBarLook = New Infragistics.Win.UltraWinScrollBar.ScrollBarLook()
+        Dim Appearance20 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Me.UltraButton_Cancel = New Infragistics.Win.Misc.UltraButton()
+        Me.lbl_main = New System.Windows.Forms.Label()
+        Me.UltraButton_IZMJENA_KORISNIKA = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_BRISI_KORISNIKA = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_UPIS_KORISNIKA = New Infragistics.Win.Misc.UltraButton()
+        Me.lab_F_options_2 = New System.Windows.Forms.Label()
+        Me.PanelMain = New System.Windows.Forms.Panel()
+        Me.UltraButton_page_up = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_up = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_down = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_page_down = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraGrid_Main = New Infragistics.Win.UltraWinGrid.UltraGrid()
+        Me.lab_F_options_1 = New System.Windows.Forms.Label()
+        Me.lbl_description = New System.Windows.Forms.Label()
+        Me.PanelMain.SuspendLayout()
+        CType(Me.UltraGrid_Main, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'UltraButton_Cancel
+        '
+        Me.UltraButton_Cancel.AcceptsFocus = False
+        Me.UltraButton_Cancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance1.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance1.FontData.BoldAsString = "True"
+        Appearance1.ForeColor = System.Drawing.Color.White
+        Appearance1.Image = CType(resources.GetObject("Appearance20.Image"), Object)
+        Appearance1.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance1.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_Cancel.Appearance = Appearance1
+        Me.UltraButton_Cancel.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_Cancel.ImageSize = New System.Drawing.Size(48, 48)
+        Me.UltraButton_Cancel.Location = New System.Drawing.Point(777, 567)
+        Me.UltraButton_Cancel.Margin = New System.Windows.Forms.Padding(5)
+        Me.UltraButton_Cancel.Name = "UltraButton_Cancel"
+        Appearance2.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Cancel.PressedAppearance = Appearance2
+        Me.UltraButton_Cancel.Size = New System.Drawing.Size(180, 72)
+        Me.UltraButton_Cancel.TabIndex = 8
+        Me.UltraButton_Cancel.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'lbl_main
+        '
+        Me.lbl_main.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_main.Font = New System.Drawing.Font("Tahoma", 21.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_main.ForeColor = System.Drawing.Color.Khaki
+        Me.lbl_main.Location = New System.Drawing.Point(27, 2)
+        Me.lbl_main.Name = "lbl_main"
+        Me.lbl_main.Size = New System.Drawing.Size(898, 48)
+        Me.lbl_main.TabIndex = 0
+        Me.lbl_main.Text = "x LISTA ANDROID KLIJENATA"
+        Me.lbl_main.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'UltraButton_IZMJENA_KORISNIKA
+        '
+        Me.UltraButton_IZMJENA_KORISNIKA.AcceptsFocus = False
+        Me.UltraButton_IZMJENA_KORISNIKA.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance3.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_IZMJENA_KORISNIKA.Appearance = Appearance3
+        Me.UltraButton_IZMJENA_KORISNIKA.Location = New System.Drawing.Point(405, 567)
+        Me.UltraButton_IZMJENA_KORISNIKA.Name = "UltraButton_IZMJENA_KORISNIKA"
+        Appearance4.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_IZMJENA_KORISNIKA.PressedAppearance = Appearance4
+        Me.UltraButton_IZMJENA_KORISNIKA.Size = New System.Drawing.Size(180, 72)
+        Me.UltraButton_IZMJENA_KORISNIKA.TabIndex = 6
+        Me.UltraButton_IZMJENA_KORISNIKA.Text = "x Izmjena korisnika"
+        Me.UltraButton_IZMJENA_KORISNIKA.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_BRISI_KORISNIKA
+        '
+        Me.UltraButton_BRISI_KORISNIKA.AcceptsFocus = False
+        Me.UltraButton_BRISI_KORISNIKA.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance5.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_BRISI_KORISNIKA.Appearance = Appearance5
+        Me.UltraButton_BRISI_KORISNIKA.Location = New System.Drawing.Point(591, 567)
+        Me.UltraButton_BRISI_KORISNIKA.Name = "UltraButton_BRISI_KORISNIKA"
+        Appearance6.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_BRISI_KORISNIKA.PressedAppearance = Appearance6
+        Me.UltraButton_BRISI_KORISNIKA.Size = New System.Drawing.Size(180, 72)
+        Me.UltraButton_BRISI_KORISNIKA.TabIndex = 7
+        Me.UltraButton_BRISI_KORISNIKA.Text = "x Brisi korisnika"
+        Me.UltraButton_BRISI_KORISNIKA.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_UPIS_KORISNIKA
+        '
+        Me.UltraButton_UPIS_KORISNIKA.AcceptsFocus = False
+        Me.UltraButton_UPIS_KORISNIKA.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance7.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_UPIS_KORISNIKA.Appearance = Appearance7
+        Me.UltraButton_UPIS_KORISNIKA.Location = New System.Drawing.Point(219, 567)
+        Me.UltraButton_UPIS_KORISNIKA.Name = "UltraButton_UPIS_KORISNIKA"
+        Appearance8.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_UPIS_KORISNIKA.PressedAppearance = Appearance8
+        Me.UltraButton_UPIS_KORISNIKA.Size = New System.Drawing.Size(180, 72)
+        Me.UltraButton_UPIS_KORISNIKA.TabIndex = 5
+        Me.UltraButton_UPIS_KORISNIKA.Text = "x Upis korisnika"
+        Me.UltraButton_UPIS_KORISNIKA.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'lab_F_options_2
+        '
+        Me.lab_F_options_2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lab_F_options_2.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lab_F_options_2.ForeColor = System.Drawing.Color.Gold
+        Me.lab_F_options_2.Location = New System.Drawing.Point(0, 622)
+        Me.lab_F_options_2.Name = "lab_F_options_2"
+        Me.lab_F_options_2.Size = New System.Drawing.Size(963, 26)
+        Me.lab_F_options_2.TabIndex = 4
+        Me.lab_F_options_2.Text = "xxx F8 - Brisi   ENTER - Pregled podataka"
+        Me.lab_F_options_2.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'PanelMain
+        '
+        Me.PanelMain.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PanelMain.Controls.Add(Me.UltraButton_page_up)
+        Me.PanelMain.Controls.Add(Me.UltraButton_up)
+        Me.PanelMain.Controls.Add(Me.UltraButton_down)
+        Me.PanelMain.Controls.Add(Me.UltraButton_page_down)
+        Me.PanelMain.Controls.Add(Me.UltraGrid_Main)
+        Me.PanelMain.Location = New System.Drawing.Point(2, 88)
+        Me.PanelMain.Name = "PanelMain"
+        Me.PanelMain.Size = New System.Drawing.Size(962, 505)
+        Me.PanelMain.TabIndex = 2
+        '
+        'UltraButton_page_up
+        '
+        Me.UltraButton_page_up.AcceptsFocus = False
+        Me.UltraButton_page_up.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance9.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance9.ForeColor = System.Drawing.Color.Gray
+        Appearance9.Image = CType(resources.GetObject("Appearance3.Image"), Object)
+        Appearance9.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance9.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_page_up.Appearance = Appearance9
+        Me.UltraButton_page_up.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_page_up.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_page_up.Location = New System.Drawing.Point(871, 2)
+        Me.UltraButton_page_up.Name = "UltraButton_page_up"
+        Appearance10.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_page_up.PressedAppearance = Appearance10
+        Me.UltraButton_page_up.ShowOutline = False
+        Me.UltraButton_page_up.Size = New System.Drawing.Size(84, 112)
+        Me.UltraButton_page_up.TabIndex = 1
+        Me.UltraButton_page_up.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_up
+        '
+        Me.UltraButton_up.AcceptsFocus = False
+        Me.UltraButton_up.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance11.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance11.ForeColor = System.Drawing.Color.Gray
+        Appearance11.Image = CType(resources.GetObject("Appearance5.Image"), Object)
+        Appearance11.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance11.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_up.Appearance = Appearance11
+        Me.UltraButton_up.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_up.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_up.Location = New System.Drawing.Point(871, 120)
+        Me.UltraButton_up.Name = "UltraButton_up"
+        Appearance12.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_up.PressedAppearance = Appearance12
+        Me.UltraButton_up.ShowOutline = False
+        Me.UltraButton_up.Size = New System.Drawing.Size(84, 112)
+        Me.UltraButton_up.TabIndex = 2
+        Me.UltraButton_up.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_down
+        '
+        Me.UltraButton_down.AcceptsFocus = False
+        Me.UltraButton_down.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance13.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance13.ForeColor = System.Drawing.Color.Gray
+        Appearance13.Image = CType(resources.GetObject("Appearance7.Image"), Object)
+        Appearance13.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance13.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_down.Appearance = Appearance13
+        Me.UltraButton_down.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_down.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_down.Location = New System.Drawing.Point(871, 238)
+        Me.UltraButton_down.Name = "UltraButton_down"
+        Appearance14.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_down.PressedAppearance = Appearance14
+        Me.UltraButton_down.ShowOutline = False
+        Me.UltraButton_down.Size = New System.Drawing.Size(84, 112)
+        Me.UltraButton_down.TabIndex = 3
+        Me.UltraButton_down.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_page_down
+        '
+        Me.UltraButton_page_down.AcceptsFocus = False
+        Me.UltraButton_page_down.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance15.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance15.ForeColor = System.Drawing.Color.Gray
+        Appearance15.Image = CType(resources.GetObject("Appearance9.Image"), Object)
+        Appearance15.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance15.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_page_down.Appearance = Appearance15
+        Me.UltraButton_page_down.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_page_down.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_page_down.Location = New System.Drawing.Point(871, 356)
+        Me.UltraButton_page_down.Name = "UltraButton_page_down"
+        Appearance16.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_page_down.PressedAppearance = Appearance16
+        Me.UltraButton_page_down.ShowOutline = False
+        Me.UltraButton_page_down.Size = New System.Drawing.Size(84, 112)
+        Me.UltraButton_page_down.TabIndex = 4
+        Me.UltraButton_page_down.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraGrid_Main
+        '
+        Me.UltraGrid_Main.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance17.BackColor = System.Drawing.Color.Black
+        Me.UltraGrid_Main.DisplayLayout.Appearance = Appearance17
+        Me.UltraGrid_Main.DisplayLayout.AutoFitStyle = Infragistics.Win.UltraWinGrid.AutoFitStyle.ResizeAllColumns
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowColMoving = Infragistics.Win.UltraWinGrid.AllowColMoving.NotAllowed
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowColSizing = Infragistics.Win.UltraWinGrid.AllowColSizing.None
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowColSwapping = Infragistics.Win.UltraWinGrid.AllowColSwapping.NotAllowed
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.[False]
+        Appearance18.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance18.ThemedElementAlpha = Infragistics.Win.Alpha.Transparent
+        Me.UltraGrid_Main.DisplayLayout.Override.HeaderAppearance = Appearance18
+        Me.UltraGrid_Main.DisplayLayout.Override.RowSelectors = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraGrid_Main.DisplayLayout.Override.RowSizing = Infragistics.Win.UltraWinGrid.RowSizing.Fixed
+        Appearance19.BackGradientStyle = Infragistics.Win.GradientStyle.Rectangular
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectedRowAppearance = Appearance19
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeCell = Infragistics.Win.UltraWinGrid.SelectType.None
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeCol = Infragistics.Win.UltraWinGrid.SelectType.None
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeRow = Infragistics.Win.UltraWinGrid.SelectType.Single
+        Appearance20.BackColor = System.Drawing.Color.Black
+        ScrollBarLook1.Appearance = Appearance20
+        Me.UltraGrid_Main.DisplayLayout.ScrollBarLook = ScrollBarLook1
+        Me.UltraGrid_Main.DisplayLayout.ScrollBounds = Infragistics.Win.UltraWinGrid.ScrollBounds.ScrollToFill
+        Me.UltraGrid_Main.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraGrid_Main.Location = New System.Drawing.Point(0, 0)
+        Me.UltraGrid_Main.Name = "UltraGrid_Main"
+        Me.UltraGrid_Main.Size = New System.Drawing.Size(862, 471)
+        Me.UltraGrid_Main.TabIndex = 0
+        Me.UltraGrid_Main.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'lab_F_options_1
+        '
+        Me.lab_F_options_1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lab_F_options_1.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lab_F_options_1.ForeColor = System.Drawing.Color.Gold
+        Me.lab_F_options_1.Location = New System.Drawing.Point(0, 596)
+        Me.lab_F_options_1.Name = "lab_F_options_1"
+        Me.lab_F_options_1.Size = New System.Drawing.Size(963, 26)
+        Me.lab_F_options_1.TabIndex = 3
+        Me.lab_F_options_1.Text = "xF5 - Upis grupe    F6 - Izmjena grupe    F8 - Briši grupu"
+        Me.lab_F_options_1.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'lbl_description
+        '
+        Me.lbl_description.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_description.Font = New System.Drawing.Font("Tahoma", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_description.ForeColor = System.Drawing.Color.Khaki
+        Me.lbl_description.Location = New System.Drawing.Point(27, 51)
+        Me.lbl_description.Name = "lbl_description"
+        Me.lbl_description.Size = New System.Drawing.Size(898, 34)
+        Me.lbl_description.TabIndex = 1
+        Me.lbl_description.Text = "x Lista registriranih android korisnika kojima je dozvoljen pristup ZalnoNor mob" & _
+            "ile serveru."
+        Me.lbl_description.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'frm_Service_Pod_And_ANDROID_CLIENT_List
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(10.0!, 23.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.Black
+        Me.ClientSize = New System.Drawing.Size(964, 648)
+        Me.Controls.Add(Me.lbl_description)
+        Me.Controls.Add(Me.UltraButton_Cancel)
+        Me.Controls.Add(Me.lbl_main)
+        Me.Controls.Add(Me.UltraButton_IZMJENA_KORISNIKA)
+        Me.Controls.Add(Me.UltraButton_BRISI_KORISNIKA)
+        Me.Controls.Add(Me.UltraButton_UPIS_KORISNIKA)
+        Me.Controls.Add(Me.lab_F_options_2)
+        Me.Controls.Add(Me.PanelMain)
+        Me.Controls.Add(Me.lab_F_options_1)
+        Me.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ForeColor = System.Drawing.Color.White
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.Margin = New System.Windows.Forms.Padding(5)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frm_Service_Pod_And_ANDROID_CLIENT_List"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "frm_Service_Pod_And_ANDROID_CLIENT_List"
+        Me.PanelMain.ResumeLayout(False)
+        CType(Me.UltraGrid_Main, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents UltraButton_Cancel As Infragistics.Win.Misc.UltraButton
+    Private WithEvents lbl_main As System.Windows.Forms.Label
+    Friend WithEvents UltraButton_IZMJENA_KORISNIKA As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_BRISI_KORISNIKA As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_UPIS_KORISNIKA As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lab_F_options_2 As System.Windows.Forms.Label
+    Friend WithEvents PanelMain As System.Windows.Forms.Panel
+    Friend WithEvents UltraButton_page_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_down As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_page_down As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraGrid_Main As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents lab_F_options_1 As System.Windows.Forms.Label
+    Private WithEvents lbl_description As System.Windows.Forms.Label
+End Class

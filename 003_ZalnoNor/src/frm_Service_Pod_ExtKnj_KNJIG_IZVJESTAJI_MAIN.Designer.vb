@@ -1,0 +1,368 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_Service_Pod_ExtKnj_KNJIG_IZVJESTAJI_MAIN
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim Appearance15 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance16 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance17 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance18 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance14 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_Service_Pod_ExtKnj_KNJIG_IZVJESTAJI_MAIN))
+        Dim Appearance19 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance20 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance21 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance2 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance3 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance4 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance5 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance6 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance7 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance8 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance9 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance10 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance11 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance12 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim ScrollBarLook1 As Infragistics.Win.UltraWinScrollBar.ScrollBarLook = New Infragistics.Win.UltraWinScrollBar.ScrollBarLook()
+        Dim Appearance13 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Me.UltraButton_Generiranje_Izvjestaja = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Izmjeni_Postavku = New Infragistics.Win.Misc.UltraButton()
+        Me.lbl_description = New System.Windows.Forms.Label()
+        Me.UltraButton_Cancel = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Slanje_Emaila = New Infragistics.Win.Misc.UltraButton()
+        Me.lbl_main = New System.Windows.Forms.Label()
+        Me.lbl_F_options_1 = New System.Windows.Forms.Label()
+        Me.lbl_F_options_2 = New System.Windows.Forms.Label()
+        Me.PanelMain = New System.Windows.Forms.Panel()
+        Me.UltraButton_page_up = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_up = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_page_down = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_down = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraGrid_Main = New Infragistics.Win.UltraWinGrid.UltraGrid()
+        Me.PanelMain.SuspendLayout()
+        CType(Me.UltraGrid_Main, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'UltraButton_Generiranje_Izvjestaja
+        '
+        Me.UltraButton_Generiranje_Izvjestaja.AcceptsFocus = False
+        Me.UltraButton_Generiranje_Izvjestaja.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance15.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Generiranje_Izvjestaja.Appearance = Appearance15
+        Me.UltraButton_Generiranje_Izvjestaja.Location = New System.Drawing.Point(184, 590)
+        Me.UltraButton_Generiranje_Izvjestaja.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.UltraButton_Generiranje_Izvjestaja.Name = "UltraButton_Generiranje_Izvjestaja"
+        Appearance16.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Generiranje_Izvjestaja.PressedAppearance = Appearance16
+        Me.UltraButton_Generiranje_Izvjestaja.Size = New System.Drawing.Size(170, 72)
+        Me.UltraButton_Generiranje_Izvjestaja.TabIndex = 6
+        Me.UltraButton_Generiranje_Izvjestaja.Text = "x Generiranje izvjestaja"
+        Me.UltraButton_Generiranje_Izvjestaja.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_Izmjeni_Postavku
+        '
+        Me.UltraButton_Izmjeni_Postavku.AcceptsFocus = False
+        Me.UltraButton_Izmjeni_Postavku.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance17.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Izmjeni_Postavku.Appearance = Appearance17
+        Me.UltraButton_Izmjeni_Postavku.Location = New System.Drawing.Point(8, 590)
+        Me.UltraButton_Izmjeni_Postavku.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.UltraButton_Izmjeni_Postavku.Name = "UltraButton_Izmjeni_Postavku"
+        Appearance18.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Izmjeni_Postavku.PressedAppearance = Appearance18
+        Me.UltraButton_Izmjeni_Postavku.Size = New System.Drawing.Size(170, 72)
+        Me.UltraButton_Izmjeni_Postavku.TabIndex = 5
+        Me.UltraButton_Izmjeni_Postavku.Text = "xIzmjeni postavku"
+        Me.UltraButton_Izmjeni_Postavku.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'lbl_description
+        '
+        Me.lbl_description.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_description.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_description.ForeColor = System.Drawing.Color.LightSteelBlue
+        Me.lbl_description.Location = New System.Drawing.Point(11, 58)
+        Me.lbl_description.Name = "lbl_description"
+        Me.lbl_description.Size = New System.Drawing.Size(695, 46)
+        Me.lbl_description.TabIndex = 1
+        Me.lbl_description.Text = "Blue POS pruza opciju slanje Email-a knjigovodstvu na nacin da se u prilogu poruk" & _
+    "e nalaze izvjesca koje definira korisnik."
+        Me.lbl_description.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'UltraButton_Cancel
+        '
+        Me.UltraButton_Cancel.AcceptsFocus = False
+        Me.UltraButton_Cancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance14.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance14.FontData.BoldAsString = "True"
+        Appearance14.Image = CType(resources.GetObject("Appearance14.Image"), Object)
+        Appearance14.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance14.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_Cancel.Appearance = Appearance14
+        Me.UltraButton_Cancel.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_Cancel.ImageSize = New System.Drawing.Size(48, 48)
+        Me.UltraButton_Cancel.Location = New System.Drawing.Point(536, 590)
+        Me.UltraButton_Cancel.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.UltraButton_Cancel.Name = "UltraButton_Cancel"
+        Appearance19.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Cancel.PressedAppearance = Appearance19
+        Me.UltraButton_Cancel.Size = New System.Drawing.Size(170, 72)
+        Me.UltraButton_Cancel.TabIndex = 8
+        Me.UltraButton_Cancel.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_Slanje_Emaila
+        '
+        Me.UltraButton_Slanje_Emaila.AcceptsFocus = False
+        Me.UltraButton_Slanje_Emaila.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance20.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Slanje_Emaila.Appearance = Appearance20
+        Me.UltraButton_Slanje_Emaila.Location = New System.Drawing.Point(360, 590)
+        Me.UltraButton_Slanje_Emaila.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.UltraButton_Slanje_Emaila.Name = "UltraButton_Slanje_Emaila"
+        Appearance21.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Slanje_Emaila.PressedAppearance = Appearance21
+        Me.UltraButton_Slanje_Emaila.Size = New System.Drawing.Size(170, 72)
+        Me.UltraButton_Slanje_Emaila.TabIndex = 7
+        Me.UltraButton_Slanje_Emaila.Text = "xSlanje Email-a"
+        Me.UltraButton_Slanje_Emaila.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'lbl_main
+        '
+        Me.lbl_main.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_main.Font = New System.Drawing.Font("Tahoma", 26.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_main.ForeColor = System.Drawing.Color.LightSteelBlue
+        Me.lbl_main.Location = New System.Drawing.Point(11, 2)
+        Me.lbl_main.Name = "lbl_main"
+        Me.lbl_main.Size = New System.Drawing.Size(695, 55)
+        Me.lbl_main.TabIndex = 0
+        Me.lbl_main.Text = "x IZVJESTAJI ZA KNJIGOVODSTVO"
+        Me.lbl_main.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lbl_F_options_1
+        '
+        Me.lbl_F_options_1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_F_options_1.ForeColor = System.Drawing.Color.Gold
+        Me.lbl_F_options_1.Location = New System.Drawing.Point(-1, 616)
+        Me.lbl_F_options_1.Name = "lbl_F_options_1"
+        Me.lbl_F_options_1.Size = New System.Drawing.Size(716, 26)
+        Me.lbl_F_options_1.TabIndex = 4
+        Me.lbl_F_options_1.Text = "x F4-Lokacija izvještaja    F9-Slanje Emaila    ENTER-Izmjena postavke    ESC-Izlaz"
+        Me.lbl_F_options_1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lbl_F_options_2
+        '
+        Me.lbl_F_options_2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_F_options_2.ForeColor = System.Drawing.Color.Gold
+        Me.lbl_F_options_2.Location = New System.Drawing.Point(-1, 642)
+        Me.lbl_F_options_2.Name = "lbl_F_options_2"
+        Me.lbl_F_options_2.Size = New System.Drawing.Size(716, 26)
+        Me.lbl_F_options_2.TabIndex = 3
+        Me.lbl_F_options_2.Text = "x F4-Lokacija izvještaja    F9-Slanje Emaila    ENTER-Izmjena postavke    ESC-Izlaz"
+        Me.lbl_F_options_2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'PanelMain
+        '
+        Me.PanelMain.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PanelMain.Controls.Add(Me.UltraButton_page_up)
+        Me.PanelMain.Controls.Add(Me.UltraButton_up)
+        Me.PanelMain.Controls.Add(Me.UltraButton_page_down)
+        Me.PanelMain.Controls.Add(Me.UltraButton_down)
+        Me.PanelMain.Controls.Add(Me.UltraGrid_Main)
+        Me.PanelMain.Location = New System.Drawing.Point(-1, 107)
+        Me.PanelMain.Name = "PanelMain"
+        Me.PanelMain.Size = New System.Drawing.Size(716, 502)
+        Me.PanelMain.TabIndex = 2
+        '
+        'UltraButton_page_up
+        '
+        Me.UltraButton_page_up.AcceptsFocus = False
+        Me.UltraButton_page_up.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance1.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance1.ForeColor = System.Drawing.Color.Gray
+        Appearance1.Image = CType(resources.GetObject("Appearance1.Image"), Object)
+        Appearance1.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance1.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_page_up.Appearance = Appearance1
+        Me.UltraButton_page_up.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_page_up.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_page_up.Location = New System.Drawing.Point(623, 0)
+        Me.UltraButton_page_up.Name = "UltraButton_page_up"
+        Appearance2.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_page_up.PressedAppearance = Appearance2
+        Me.UltraButton_page_up.ShowOutline = False
+        Me.UltraButton_page_up.Size = New System.Drawing.Size(84, 106)
+        Me.UltraButton_page_up.TabIndex = 1
+        Me.UltraButton_page_up.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_up
+        '
+        Me.UltraButton_up.AcceptsFocus = False
+        Me.UltraButton_up.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance3.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance3.ForeColor = System.Drawing.Color.Gray
+        Appearance3.Image = CType(resources.GetObject("Appearance3.Image"), Object)
+        Appearance3.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance3.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_up.Appearance = Appearance3
+        Me.UltraButton_up.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_up.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_up.Location = New System.Drawing.Point(623, 112)
+        Me.UltraButton_up.Name = "UltraButton_up"
+        Appearance4.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_up.PressedAppearance = Appearance4
+        Me.UltraButton_up.ShowOutline = False
+        Me.UltraButton_up.Size = New System.Drawing.Size(84, 106)
+        Me.UltraButton_up.TabIndex = 2
+        Me.UltraButton_up.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_page_down
+        '
+        Me.UltraButton_page_down.AcceptsFocus = False
+        Me.UltraButton_page_down.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance5.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance5.ForeColor = System.Drawing.Color.Gray
+        Appearance5.Image = CType(resources.GetObject("Appearance5.Image"), Object)
+        Appearance5.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance5.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_page_down.Appearance = Appearance5
+        Me.UltraButton_page_down.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_page_down.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_page_down.Location = New System.Drawing.Point(623, 336)
+        Me.UltraButton_page_down.Name = "UltraButton_page_down"
+        Appearance6.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_page_down.PressedAppearance = Appearance6
+        Me.UltraButton_page_down.ShowOutline = False
+        Me.UltraButton_page_down.Size = New System.Drawing.Size(84, 106)
+        Me.UltraButton_page_down.TabIndex = 4
+        Me.UltraButton_page_down.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_down
+        '
+        Me.UltraButton_down.AcceptsFocus = False
+        Me.UltraButton_down.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance7.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance7.ForeColor = System.Drawing.Color.Gray
+        Appearance7.Image = CType(resources.GetObject("Appearance7.Image"), Object)
+        Appearance7.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance7.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_down.Appearance = Appearance7
+        Me.UltraButton_down.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_down.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_down.Location = New System.Drawing.Point(623, 224)
+        Me.UltraButton_down.Name = "UltraButton_down"
+        Appearance8.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_down.PressedAppearance = Appearance8
+        Me.UltraButton_down.ShowOutline = False
+        Me.UltraButton_down.Size = New System.Drawing.Size(84, 106)
+        Me.UltraButton_down.TabIndex = 3
+        Me.UltraButton_down.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraGrid_Main
+        '
+        Me.UltraGrid_Main.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance9.BackColor = System.Drawing.Color.Black
+        Me.UltraGrid_Main.DisplayLayout.Appearance = Appearance9
+        Me.UltraGrid_Main.DisplayLayout.AutoFitStyle = Infragistics.Win.UltraWinGrid.AutoFitStyle.ResizeAllColumns
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowColMoving = Infragistics.Win.UltraWinGrid.AllowColMoving.NotAllowed
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowColSizing = Infragistics.Win.UltraWinGrid.AllowColSizing.None
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowColSwapping = Infragistics.Win.UltraWinGrid.AllowColSwapping.NotAllowed
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.[False]
+        Appearance10.BackColor = System.Drawing.Color.Transparent
+        Me.UltraGrid_Main.DisplayLayout.Override.CardAreaAppearance = Appearance10
+        Me.UltraGrid_Main.DisplayLayout.Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.RowSelect
+        Appearance11.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance11.FontData.BoldAsString = "True"
+        Appearance11.FontData.SizeInPoints = 9.0!
+        Appearance11.ThemedElementAlpha = Infragistics.Win.Alpha.Transparent
+        Me.UltraGrid_Main.DisplayLayout.Override.HeaderAppearance = Appearance11
+        Me.UltraGrid_Main.DisplayLayout.Override.RowSelectors = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraGrid_Main.DisplayLayout.Override.RowSizing = Infragistics.Win.UltraWinGrid.RowSizing.Fixed
+        Appearance12.BackGradientStyle = Infragistics.Win.GradientStyle.Rectangular
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectedRowAppearance = Appearance12
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeCell = Infragistics.Win.UltraWinGrid.SelectType.None
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeCol = Infragistics.Win.UltraWinGrid.SelectType.None
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeRow = Infragistics.Win.UltraWinGrid.SelectType.Single
+        Appearance13.BackColor = System.Drawing.Color.Black
+        ScrollBarLook1.Appearance = Appearance13
+        Me.UltraGrid_Main.DisplayLayout.ScrollBarLook = ScrollBarLook1
+        Me.UltraGrid_Main.DisplayLayout.ScrollBounds = Infragistics.Win.UltraWinGrid.ScrollBounds.ScrollToLastItem
+        Me.UltraGrid_Main.Location = New System.Drawing.Point(0, 0)
+        Me.UltraGrid_Main.Name = "UltraGrid_Main"
+        Me.UltraGrid_Main.Size = New System.Drawing.Size(616, 475)
+        Me.UltraGrid_Main.TabIndex = 0
+        Me.UltraGrid_Main.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'frm_Service_Pod_ExtKnj_KNJIG_IZVJESTAJI_MAIN
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(10.0!, 23.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.Black
+        Me.ClientSize = New System.Drawing.Size(714, 671)
+        Me.Controls.Add(Me.UltraButton_Generiranje_Izvjestaja)
+        Me.Controls.Add(Me.UltraButton_Izmjeni_Postavku)
+        Me.Controls.Add(Me.lbl_description)
+        Me.Controls.Add(Me.UltraButton_Cancel)
+        Me.Controls.Add(Me.UltraButton_Slanje_Emaila)
+        Me.Controls.Add(Me.lbl_main)
+        Me.Controls.Add(Me.lbl_F_options_1)
+        Me.Controls.Add(Me.lbl_F_options_2)
+        Me.Controls.Add(Me.PanelMain)
+        Me.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ForeColor = System.Drawing.Color.White
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.Margin = New System.Windows.Forms.Padding(5)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frm_Service_Pod_ExtKnj_KNJIG_IZVJESTAJI_MAIN"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "frm_Service_Pod_ExtKnj_KNJIG_IZVJESTAJI_MAIN"
+        Me.PanelMain.ResumeLayout(False)
+        CType(Me.UltraGrid_Main, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents UltraButton_Generiranje_Izvjestaja As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Izmjeni_Postavku As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lbl_description As System.Windows.Forms.Label
+    Friend WithEvents UltraButton_Cancel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Slanje_Emaila As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lbl_main As System.Windows.Forms.Label
+    Friend WithEvents lbl_F_options_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_F_options_2 As System.Windows.Forms.Label
+    Friend WithEvents PanelMain As System.Windows.Forms.Panel
+    Friend WithEvents UltraButton_page_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_page_down As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_down As Infragistics.Win.Misc.UltraButton
+    Private WithEvents UltraGrid_Main As Infragistics.Win.UltraWinGrid.UltraGrid
+End Class

@@ -1,0 +1,325 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_Service_Pod_Ispis_OPCIJE
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_Service_Pod_Ispis_OPCIJE))
+        Dim Appearance2 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance3 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance4 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance5 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance6 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance7 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance8 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance9 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance10 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance11 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance12 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance13 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance14 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance15 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance16 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim ScrollBarLook1 As Infragistics.Win.UltraWinScrollBar.ScrollBarLook = New Infragistics.Win.UltraWinScrollBar.ScrollBarLook
+        Dim Appearance17 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Me.UltraButton_Cancel = New Infragistics.Win.Misc.UltraButton
+        Me.UltraButton_Izmjena = New Infragistics.Win.Misc.UltraButton
+        Me.lbl_F_options = New System.Windows.Forms.Label
+        Me.lbl_description = New System.Windows.Forms.Label
+        Me.PanelMain = New System.Windows.Forms.Panel
+        Me.UltraButton_page_up = New Infragistics.Win.Misc.UltraButton
+        Me.UltraButton_up = New Infragistics.Win.Misc.UltraButton
+        Me.UltraButton_page_down = New Infragistics.Win.Misc.UltraButton
+        Me.UltraButton_down = New Infragistics.Win.Misc.UltraButton
+        Me.UltraGrid_Main = New Infragistics.Win.UltraWinGrid.UltraGrid
+        Me.lbl_headline = New System.Windows.Forms.Label
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox
+        Me.PanelMain.SuspendLayout()
+        CType(Me.UltraGrid_Main, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'UltraButton_Cancel
+        '
+        Me.UltraButton_Cancel.AcceptsFocus = False
+        Me.UltraButton_Cancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance1.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance1.FontData.BoldAsString = "True"
+        Appearance1.Image = CType(resources.GetObject("Appearance1.Image"), Object)
+        Appearance1.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance1.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_Cancel.Appearance = Appearance1
+        Me.UltraButton_Cancel.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_Cancel.ImageSize = New System.Drawing.Size(48, 48)
+        Me.UltraButton_Cancel.Location = New System.Drawing.Point(577, 576)
+        Me.UltraButton_Cancel.Margin = New System.Windows.Forms.Padding(5)
+        Me.UltraButton_Cancel.Name = "UltraButton_Cancel"
+        Appearance2.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Cancel.PressedAppearance = Appearance2
+        Me.UltraButton_Cancel.Size = New System.Drawing.Size(300, 72)
+        Me.UltraButton_Cancel.TabIndex = 5
+        Me.UltraButton_Cancel.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_Izmjena
+        '
+        Me.UltraButton_Izmjena.AcceptsFocus = False
+        Me.UltraButton_Izmjena.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance3.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Izmjena.Appearance = Appearance3
+        Me.UltraButton_Izmjena.Location = New System.Drawing.Point(269, 576)
+        Me.UltraButton_Izmjena.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.UltraButton_Izmjena.Name = "UltraButton_Izmjena"
+        Appearance4.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Izmjena.PressedAppearance = Appearance4
+        Me.UltraButton_Izmjena.Size = New System.Drawing.Size(300, 72)
+        Me.UltraButton_Izmjena.TabIndex = 4
+        Me.UltraButton_Izmjena.Text = "xIzmjeni"
+        Me.UltraButton_Izmjena.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'lbl_F_options
+        '
+        Me.lbl_F_options.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_F_options.ForeColor = System.Drawing.Color.Gold
+        Me.lbl_F_options.Location = New System.Drawing.Point(0, 627)
+        Me.lbl_F_options.Name = "lbl_F_options"
+        Me.lbl_F_options.Size = New System.Drawing.Size(887, 27)
+        Me.lbl_F_options.TabIndex = 3
+        Me.lbl_F_options.Text = "x ENTER - Nastavak    ESC - Izlaz"
+        Me.lbl_F_options.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lbl_description
+        '
+        Me.lbl_description.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_description.ForeColor = System.Drawing.Color.LightSteelBlue
+        Me.lbl_description.Location = New System.Drawing.Point(7, 54)
+        Me.lbl_description.Name = "lbl_description"
+        Me.lbl_description.Size = New System.Drawing.Size(739, 80)
+        Me.lbl_description.TabIndex = 1
+        Me.lbl_description.Text = "x ZalnoNor nudi mogucnost definiranja ispisa izvještaja po vlastitoj želji na nac" & _
+            "in da se odredene informacije ukljuce ili iskljuce iz prikaza."
+        Me.lbl_description.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'PanelMain
+        '
+        Me.PanelMain.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PanelMain.Controls.Add(Me.UltraButton_page_up)
+        Me.PanelMain.Controls.Add(Me.UltraButton_up)
+        Me.PanelMain.Controls.Add(Me.UltraButton_page_down)
+        Me.PanelMain.Controls.Add(Me.UltraButton_down)
+        Me.PanelMain.Controls.Add(Me.UltraGrid_Main)
+        Me.PanelMain.Location = New System.Drawing.Point(0, 137)
+        Me.PanelMain.Name = "PanelMain"
+        Me.PanelMain.Size = New System.Drawing.Size(887, 487)
+        Me.PanelMain.TabIndex = 2
+        '
+        'UltraButton_page_up
+        '
+        Me.UltraButton_page_up.AcceptsFocus = False
+        Me.UltraButton_page_up.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance5.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance5.ForeColor = System.Drawing.Color.Gray
+        Appearance5.Image = CType(resources.GetObject("Appearance5.Image"), Object)
+        Appearance5.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance5.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_page_up.Appearance = Appearance5
+        Me.UltraButton_page_up.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_page_up.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_page_up.Location = New System.Drawing.Point(793, 0)
+        Me.UltraButton_page_up.Name = "UltraButton_page_up"
+        Appearance6.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_page_up.PressedAppearance = Appearance6
+        Me.UltraButton_page_up.ShowOutline = False
+        Me.UltraButton_page_up.Size = New System.Drawing.Size(84, 102)
+        Me.UltraButton_page_up.TabIndex = 1
+        Me.UltraButton_page_up.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_up
+        '
+        Me.UltraButton_up.AcceptsFocus = False
+        Me.UltraButton_up.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance7.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance7.ForeColor = System.Drawing.Color.Gray
+        Appearance7.Image = CType(resources.GetObject("Appearance7.Image"), Object)
+        Appearance7.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance7.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_up.Appearance = Appearance7
+        Me.UltraButton_up.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_up.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_up.Location = New System.Drawing.Point(793, 107)
+        Me.UltraButton_up.Name = "UltraButton_up"
+        Appearance8.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_up.PressedAppearance = Appearance8
+        Me.UltraButton_up.ShowOutline = False
+        Me.UltraButton_up.Size = New System.Drawing.Size(84, 102)
+        Me.UltraButton_up.TabIndex = 2
+        Me.UltraButton_up.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_page_down
+        '
+        Me.UltraButton_page_down.AcceptsFocus = False
+        Me.UltraButton_page_down.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance9.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance9.ForeColor = System.Drawing.Color.Gray
+        Appearance9.Image = CType(resources.GetObject("Appearance9.Image"), Object)
+        Appearance9.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance9.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_page_down.Appearance = Appearance9
+        Me.UltraButton_page_down.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_page_down.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_page_down.Location = New System.Drawing.Point(793, 323)
+        Me.UltraButton_page_down.Name = "UltraButton_page_down"
+        Appearance10.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_page_down.PressedAppearance = Appearance10
+        Me.UltraButton_page_down.ShowOutline = False
+        Me.UltraButton_page_down.Size = New System.Drawing.Size(84, 102)
+        Me.UltraButton_page_down.TabIndex = 4
+        Me.UltraButton_page_down.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_down
+        '
+        Me.UltraButton_down.AcceptsFocus = False
+        Me.UltraButton_down.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance11.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance11.ForeColor = System.Drawing.Color.Gray
+        Appearance11.Image = CType(resources.GetObject("Appearance11.Image"), Object)
+        Appearance11.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance11.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_down.Appearance = Appearance11
+        Me.UltraButton_down.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_down.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_down.Location = New System.Drawing.Point(793, 215)
+        Me.UltraButton_down.Name = "UltraButton_down"
+        Appearance12.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_down.PressedAppearance = Appearance12
+        Me.UltraButton_down.ShowOutline = False
+        Me.UltraButton_down.Size = New System.Drawing.Size(84, 102)
+        Me.UltraButton_down.TabIndex = 3
+        Me.UltraButton_down.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraGrid_Main
+        '
+        Me.UltraGrid_Main.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance13.BackColor = System.Drawing.Color.Black
+        Me.UltraGrid_Main.DisplayLayout.Appearance = Appearance13
+        Me.UltraGrid_Main.DisplayLayout.AutoFitStyle = Infragistics.Win.UltraWinGrid.AutoFitStyle.ResizeAllColumns
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowColMoving = Infragistics.Win.UltraWinGrid.AllowColMoving.NotAllowed
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowColSizing = Infragistics.Win.UltraWinGrid.AllowColSizing.None
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowColSwapping = Infragistics.Win.UltraWinGrid.AllowColSwapping.NotAllowed
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.[False]
+        Appearance14.BackColor = System.Drawing.Color.Transparent
+        Me.UltraGrid_Main.DisplayLayout.Override.CardAreaAppearance = Appearance14
+        Me.UltraGrid_Main.DisplayLayout.Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.RowSelect
+        Appearance15.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance15.FontData.BoldAsString = "True"
+        Appearance15.FontData.SizeInPoints = 9.0!
+        Appearance15.ThemedElementAlpha = Infragistics.Win.Alpha.Transparent
+        Me.UltraGrid_Main.DisplayLayout.Override.HeaderAppearance = Appearance15
+        Me.UltraGrid_Main.DisplayLayout.Override.RowSelectors = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraGrid_Main.DisplayLayout.Override.RowSizing = Infragistics.Win.UltraWinGrid.RowSizing.Fixed
+        Appearance16.BackGradientStyle = Infragistics.Win.GradientStyle.Rectangular
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectedRowAppearance = Appearance16
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeCell = Infragistics.Win.UltraWinGrid.SelectType.None
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeCol = Infragistics.Win.UltraWinGrid.SelectType.None
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeRow = Infragistics.Win.UltraWinGrid.SelectType.Single
+        Appearance17.BackColor = System.Drawing.Color.Black
+        ScrollBarLook1.Appearance = Appearance17
+        Me.UltraGrid_Main.DisplayLayout.ScrollBarLook = ScrollBarLook1
+        Me.UltraGrid_Main.DisplayLayout.ScrollBounds = Infragistics.Win.UltraWinGrid.ScrollBounds.ScrollToFill
+        Me.UltraGrid_Main.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraGrid_Main.Location = New System.Drawing.Point(0, 0)
+        Me.UltraGrid_Main.Name = "UltraGrid_Main"
+        Me.UltraGrid_Main.Size = New System.Drawing.Size(786, 429)
+        Me.UltraGrid_Main.TabIndex = 0
+        Me.UltraGrid_Main.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'lbl_headline
+        '
+        Me.lbl_headline.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_headline.Font = New System.Drawing.Font("Tahoma", 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_headline.ForeColor = System.Drawing.Color.DarkKhaki
+        Me.lbl_headline.Location = New System.Drawing.Point(7, 3)
+        Me.lbl_headline.Name = "lbl_headline"
+        Me.lbl_headline.Size = New System.Drawing.Size(739, 50)
+        Me.lbl_headline.TabIndex = 0
+        Me.lbl_headline.Text = "x RAZNE OPCIJE ISPISA"
+        Me.lbl_headline.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(752, 4)
+        Me.PictureBox1.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(128, 128)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox1.TabIndex = 44
+        Me.PictureBox1.TabStop = False
+        '
+        'frm_Service_Pod_Ispis_OPCIJE
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(10.0!, 23.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.Black
+        Me.ClientSize = New System.Drawing.Size(884, 655)
+        Me.Controls.Add(Me.lbl_headline)
+        Me.Controls.Add(Me.UltraButton_Cancel)
+        Me.Controls.Add(Me.UltraButton_Izmjena)
+        Me.Controls.Add(Me.lbl_F_options)
+        Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.lbl_description)
+        Me.Controls.Add(Me.PanelMain)
+        Me.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ForeColor = System.Drawing.Color.White
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.Margin = New System.Windows.Forms.Padding(5)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frm_Service_Pod_Ispis_OPCIJE"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "frm_Service_Pod_Ispis_OPCIJE"
+        Me.PanelMain.ResumeLayout(False)
+        CType(Me.UltraGrid_Main, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents UltraButton_Cancel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Izmjena As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lbl_F_options As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents lbl_description As System.Windows.Forms.Label
+    Friend WithEvents PanelMain As System.Windows.Forms.Panel
+    Friend WithEvents UltraButton_page_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_page_down As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_down As Infragistics.Win.Misc.UltraButton
+    Private WithEvents UltraGrid_Main As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents lbl_headline As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,454 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_Service_Pod_Rada_SUPERADMIN_Aktivnost
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim Appearance14 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_Service_Pod_Rada_SUPERADMIN_Aktivnost))
+        Dim Appearance15 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance16 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance2 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance3 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance4 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance5 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance6 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance7 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance8 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance9 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance10 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance11 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance12 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance13 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim ScrollBarLook2 As Infragistics.Win.UltraWinScrollBar.ScrollBarLook = New Infragistics.Win.UltraWinScrollBar.ScrollBarLook()
+        Dim Appearance17 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance18 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance19 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance20 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance22 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance21 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance23 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Me.UltraButton_Cancel = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Izmjena = New Infragistics.Win.Misc.UltraButton()
+        Me.PanelMain = New System.Windows.Forms.Panel()
+        Me.UltraButton_page_up = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_up = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_page_down = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_down = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraGrid_Main = New Infragistics.Win.UltraWinGrid.UltraGrid()
+        Me.lbl_F_options_2 = New System.Windows.Forms.Label()
+        Me.UltraButton_Pracenje_DA_NE = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Pristup_DA_NE = New Infragistics.Win.Misc.UltraButton()
+        Me.UltraButton_Brisanje_DA_NE = New Infragistics.Win.Misc.UltraButton()
+        Me.lbl_F_options_1 = New System.Windows.Forms.Label()
+        Me.lbl_Pracenje_DA_NE = New System.Windows.Forms.Label()
+        Me.lbl_stat_1 = New System.Windows.Forms.Label()
+        Me.lbl_headline = New System.Windows.Forms.Label()
+        Me.lbl_Pristup_DA_NE = New System.Windows.Forms.Label()
+        Me.lbl_stat_2 = New System.Windows.Forms.Label()
+        Me.lbl_Brisanje_DA_NE = New System.Windows.Forms.Label()
+        Me.lbl_stat_3 = New System.Windows.Forms.Label()
+        Me.PanelMain.SuspendLayout()
+        CType(Me.UltraGrid_Main, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'UltraButton_Cancel
+        '
+        Me.UltraButton_Cancel.AcceptsFocus = False
+        Me.UltraButton_Cancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance14.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance14.FontData.BoldAsString = "True"
+        Appearance14.Image = CType(resources.GetObject("Appearance14.Image"), Object)
+        Appearance14.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance14.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_Cancel.Appearance = Appearance14
+        Me.UltraButton_Cancel.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_Cancel.ImageSize = New System.Drawing.Size(48, 48)
+        Me.UltraButton_Cancel.Location = New System.Drawing.Point(716, 545)
+        Me.UltraButton_Cancel.Margin = New System.Windows.Forms.Padding(5)
+        Me.UltraButton_Cancel.Name = "UltraButton_Cancel"
+        Appearance15.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Cancel.PressedAppearance = Appearance15
+        Me.UltraButton_Cancel.Size = New System.Drawing.Size(159, 72)
+        Me.UltraButton_Cancel.TabIndex = 14
+        Me.UltraButton_Cancel.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_Izmjena
+        '
+        Me.UltraButton_Izmjena.AcceptsFocus = False
+        Me.UltraButton_Izmjena.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance16.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Izmjena.Appearance = Appearance16
+        Me.UltraButton_Izmjena.Location = New System.Drawing.Point(538, 545)
+        Me.UltraButton_Izmjena.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.UltraButton_Izmjena.Name = "UltraButton_Izmjena"
+        Appearance1.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Izmjena.PressedAppearance = Appearance1
+        Me.UltraButton_Izmjena.Size = New System.Drawing.Size(170, 72)
+        Me.UltraButton_Izmjena.TabIndex = 13
+        Me.UltraButton_Izmjena.Text = "xIzmjeni"
+        Me.UltraButton_Izmjena.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'PanelMain
+        '
+        Me.PanelMain.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or (System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right)), System.Windows.Forms.AnchorStyles)
+        Me.PanelMain.Controls.Add(Me.UltraButton_page_up)
+        Me.PanelMain.Controls.Add(Me.UltraButton_up)
+        Me.PanelMain.Controls.Add(Me.UltraButton_page_down)
+        Me.PanelMain.Controls.Add(Me.UltraButton_down)
+        Me.PanelMain.Controls.Add(Me.UltraGrid_Main)
+        Me.PanelMain.Location = New System.Drawing.Point(0, 116)
+        Me.PanelMain.Name = "PanelMain"
+        Me.PanelMain.Size = New System.Drawing.Size(885, 448)
+        Me.PanelMain.TabIndex = 7
+        '
+        'UltraButton_page_up
+        '
+        Me.UltraButton_page_up.AcceptsFocus = False
+        Me.UltraButton_page_up.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance2.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance2.ForeColor = System.Drawing.Color.Gray
+        Appearance2.Image = CType(resources.GetObject("Appearance1.Image"), Object)
+        Appearance2.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance2.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_page_up.Appearance = Appearance2
+        Me.UltraButton_page_up.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_page_up.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_page_up.Location = New System.Drawing.Point(791, 0)
+        Me.UltraButton_page_up.Name = "UltraButton_page_up"
+        Appearance3.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_page_up.PressedAppearance = Appearance3
+        Me.UltraButton_page_up.ShowOutline = False
+        Me.UltraButton_page_up.Size = New System.Drawing.Size(84, 100)
+        Me.UltraButton_page_up.TabIndex = 1
+        Me.UltraButton_page_up.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_up
+        '
+        Me.UltraButton_up.AcceptsFocus = False
+        Me.UltraButton_up.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance4.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance4.ForeColor = System.Drawing.Color.Gray
+        Appearance4.Image = CType(resources.GetObject("Appearance3.Image"), Object)
+        Appearance4.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance4.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_up.Appearance = Appearance4
+        Me.UltraButton_up.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_up.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_up.Location = New System.Drawing.Point(791, 106)
+        Me.UltraButton_up.Name = "UltraButton_up"
+        Appearance5.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_up.PressedAppearance = Appearance5
+        Me.UltraButton_up.ShowOutline = False
+        Me.UltraButton_up.Size = New System.Drawing.Size(84, 100)
+        Me.UltraButton_up.TabIndex = 2
+        Me.UltraButton_up.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_page_down
+        '
+        Me.UltraButton_page_down.AcceptsFocus = False
+        Me.UltraButton_page_down.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance6.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance6.ForeColor = System.Drawing.Color.Gray
+        Appearance6.Image = CType(resources.GetObject("Appearance5.Image"), Object)
+        Appearance6.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance6.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_page_down.Appearance = Appearance6
+        Me.UltraButton_page_down.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_page_down.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_page_down.Location = New System.Drawing.Point(791, 318)
+        Me.UltraButton_page_down.Name = "UltraButton_page_down"
+        Appearance7.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_page_down.PressedAppearance = Appearance7
+        Me.UltraButton_page_down.ShowOutline = False
+        Me.UltraButton_page_down.Size = New System.Drawing.Size(84, 100)
+        Me.UltraButton_page_down.TabIndex = 4
+        Me.UltraButton_page_down.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_down
+        '
+        Me.UltraButton_down.AcceptsFocus = False
+        Me.UltraButton_down.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance8.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance8.ForeColor = System.Drawing.Color.Gray
+        Appearance8.Image = CType(resources.GetObject("Appearance7.Image"), Object)
+        Appearance8.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance8.ImageVAlign = Infragistics.Win.VAlign.Middle
+        Me.UltraButton_down.Appearance = Appearance8
+        Me.UltraButton_down.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_down.ImageSize = New System.Drawing.Size(32, 32)
+        Me.UltraButton_down.Location = New System.Drawing.Point(791, 212)
+        Me.UltraButton_down.Name = "UltraButton_down"
+        Appearance9.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_down.PressedAppearance = Appearance9
+        Me.UltraButton_down.ShowOutline = False
+        Me.UltraButton_down.Size = New System.Drawing.Size(84, 100)
+        Me.UltraButton_down.TabIndex = 3
+        Me.UltraButton_down.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraGrid_Main
+        '
+        Appearance10.BackColor = System.Drawing.Color.Black
+        Me.UltraGrid_Main.DisplayLayout.Appearance = Appearance10
+        Me.UltraGrid_Main.DisplayLayout.AutoFitStyle = Infragistics.Win.UltraWinGrid.AutoFitStyle.ResizeAllColumns
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowColMoving = Infragistics.Win.UltraWinGrid.AllowColMoving.NotAllowed
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowColSizing = Infragistics.Win.UltraWinGrid.AllowColSizing.None
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowColSwapping = Infragistics.Win.UltraWinGrid.AllowColSwapping.NotAllowed
+        Me.UltraGrid_Main.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.[False]
+        Appearance11.BackColor = System.Drawing.Color.Transparent
+        Me.UltraGrid_Main.DisplayLayout.Override.CardAreaAppearance = Appearance11
+        Me.UltraGrid_Main.DisplayLayout.Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.RowSelect
+        Appearance12.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance12.FontData.BoldAsString = "True"
+        Appearance12.FontData.SizeInPoints = 9.0!
+        Appearance12.ThemedElementAlpha = Infragistics.Win.Alpha.Transparent
+        Me.UltraGrid_Main.DisplayLayout.Override.HeaderAppearance = Appearance12
+        Me.UltraGrid_Main.DisplayLayout.Override.RowSelectors = Infragistics.Win.DefaultableBoolean.[False]
+        Me.UltraGrid_Main.DisplayLayout.Override.RowSizing = Infragistics.Win.UltraWinGrid.RowSizing.Fixed
+        Appearance13.BackGradientStyle = Infragistics.Win.GradientStyle.Circular
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectedRowAppearance = Appearance13
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeCell = Infragistics.Win.UltraWinGrid.SelectType.None
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeCol = Infragistics.Win.UltraWinGrid.SelectType.None
+        Me.UltraGrid_Main.DisplayLayout.Override.SelectTypeRow = Infragistics.Win.UltraWinGrid.SelectType.Single
+        Appearance17.BackColor = System.Drawing.Color.Black
+        ScrollBarLook2.Appearance = Appearance17
+        Me.UltraGrid_Main.DisplayLayout.ScrollBarLook = ScrollBarLook2
+        Me.UltraGrid_Main.DisplayLayout.ScrollBounds = Infragistics.Win.UltraWinGrid.ScrollBounds.ScrollToFill
+        Me.UltraGrid_Main.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraGrid_Main.Location = New System.Drawing.Point(0, 0)
+        Me.UltraGrid_Main.Name = "UltraGrid_Main"
+        Me.UltraGrid_Main.Size = New System.Drawing.Size(782, 418)
+        Me.UltraGrid_Main.TabIndex = 0
+        Me.UltraGrid_Main.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'lbl_F_options_2
+        '
+        Me.lbl_F_options_2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_F_options_2.ForeColor = System.Drawing.Color.Gold
+        Me.lbl_F_options_2.Location = New System.Drawing.Point(0, 601)
+        Me.lbl_F_options_2.Name = "lbl_F_options_2"
+        Me.lbl_F_options_2.Size = New System.Drawing.Size(883, 26)
+        Me.lbl_F_options_2.TabIndex = 8
+        Me.lbl_F_options_2.Text = "xENTER - Nastavak    ESC - Izlaz"
+        Me.lbl_F_options_2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'UltraButton_Pracenje_DA_NE
+        '
+        Me.UltraButton_Pracenje_DA_NE.AcceptsFocus = False
+        Me.UltraButton_Pracenje_DA_NE.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance18.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Pracenje_DA_NE.Appearance = Appearance18
+        Me.UltraButton_Pracenje_DA_NE.Font = New System.Drawing.Font("Tahoma", 12.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_Pracenje_DA_NE.Location = New System.Drawing.Point(362, 545)
+        Me.UltraButton_Pracenje_DA_NE.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.UltraButton_Pracenje_DA_NE.Name = "UltraButton_Pracenje_DA_NE"
+        Appearance19.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Pracenje_DA_NE.PressedAppearance = Appearance19
+        Me.UltraButton_Pracenje_DA_NE.Size = New System.Drawing.Size(170, 72)
+        Me.UltraButton_Pracenje_DA_NE.TabIndex = 12
+        Me.UltraButton_Pracenje_DA_NE.Text = "xPracenje aktivnosti konobara"
+        Me.UltraButton_Pracenje_DA_NE.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_Pristup_DA_NE
+        '
+        Me.UltraButton_Pristup_DA_NE.AcceptsFocus = False
+        Me.UltraButton_Pristup_DA_NE.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance20.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Pristup_DA_NE.Appearance = Appearance20
+        Me.UltraButton_Pristup_DA_NE.Font = New System.Drawing.Font("Tahoma", 12.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_Pristup_DA_NE.Location = New System.Drawing.Point(186, 545)
+        Me.UltraButton_Pristup_DA_NE.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.UltraButton_Pristup_DA_NE.Name = "UltraButton_Pristup_DA_NE"
+        Appearance22.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Pristup_DA_NE.PressedAppearance = Appearance22
+        Me.UltraButton_Pristup_DA_NE.Size = New System.Drawing.Size(170, 72)
+        Me.UltraButton_Pristup_DA_NE.TabIndex = 11
+        Me.UltraButton_Pristup_DA_NE.Text = "xPristup aktivnosti konobara"
+        Me.UltraButton_Pristup_DA_NE.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'UltraButton_Brisanje_DA_NE
+        '
+        Me.UltraButton_Brisanje_DA_NE.AcceptsFocus = False
+        Me.UltraButton_Brisanje_DA_NE.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance21.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Brisanje_DA_NE.Appearance = Appearance21
+        Me.UltraButton_Brisanje_DA_NE.Font = New System.Drawing.Font("Tahoma", 12.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.UltraButton_Brisanje_DA_NE.Location = New System.Drawing.Point(10, 545)
+        Me.UltraButton_Brisanje_DA_NE.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.UltraButton_Brisanje_DA_NE.Name = "UltraButton_Brisanje_DA_NE"
+        Appearance23.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Me.UltraButton_Brisanje_DA_NE.PressedAppearance = Appearance23
+        Me.UltraButton_Brisanje_DA_NE.Size = New System.Drawing.Size(170, 72)
+        Me.UltraButton_Brisanje_DA_NE.TabIndex = 10
+        Me.UltraButton_Brisanje_DA_NE.Text = "xBrisanje aktivnosti konobara"
+        Me.UltraButton_Brisanje_DA_NE.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'lbl_F_options_1
+        '
+        Me.lbl_F_options_1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_F_options_1.ForeColor = System.Drawing.Color.Gold
+        Me.lbl_F_options_1.Location = New System.Drawing.Point(0, 575)
+        Me.lbl_F_options_1.Name = "lbl_F_options_1"
+        Me.lbl_F_options_1.Size = New System.Drawing.Size(883, 26)
+        Me.lbl_F_options_1.TabIndex = 9
+        Me.lbl_F_options_1.Text = "xENTER - Nastavak    ESC - Izlaz"
+        Me.lbl_F_options_1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lbl_Pracenje_DA_NE
+        '
+        Me.lbl_Pracenje_DA_NE.AutoEllipsis = True
+        Me.lbl_Pracenje_DA_NE.Font = New System.Drawing.Font("Tahoma", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_Pracenje_DA_NE.ForeColor = System.Drawing.Color.SpringGreen
+        Me.lbl_Pracenje_DA_NE.Location = New System.Drawing.Point(293, 51)
+        Me.lbl_Pracenje_DA_NE.Name = "lbl_Pracenje_DA_NE"
+        Me.lbl_Pracenje_DA_NE.Size = New System.Drawing.Size(92, 30)
+        Me.lbl_Pracenje_DA_NE.TabIndex = 2
+        Me.lbl_Pracenje_DA_NE.Text = "x DA"
+        Me.lbl_Pracenje_DA_NE.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lbl_stat_1
+        '
+        Me.lbl_stat_1.ForeColor = System.Drawing.Color.Khaki
+        Me.lbl_stat_1.Location = New System.Drawing.Point(12, 51)
+        Me.lbl_stat_1.Name = "lbl_stat_1"
+        Me.lbl_stat_1.Size = New System.Drawing.Size(280, 30)
+        Me.lbl_stat_1.TabIndex = 1
+        Me.lbl_stat_1.Text = "x Pracenje aktivnosti konobara:"
+        Me.lbl_stat_1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lbl_headline
+        '
+        Me.lbl_headline.Font = New System.Drawing.Font("Tahoma", 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_headline.ForeColor = System.Drawing.Color.Khaki
+        Me.lbl_headline.Location = New System.Drawing.Point(3, 2)
+        Me.lbl_headline.Name = "lbl_headline"
+        Me.lbl_headline.Size = New System.Drawing.Size(880, 48)
+        Me.lbl_headline.TabIndex = 0
+        Me.lbl_headline.Text = "xPOSTAVKE PRACENJA AKTIVNOSTI KONOBARA"
+        Me.lbl_headline.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lbl_Pristup_DA_NE
+        '
+        Me.lbl_Pristup_DA_NE.AutoEllipsis = True
+        Me.lbl_Pristup_DA_NE.Font = New System.Drawing.Font("Tahoma", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_Pristup_DA_NE.ForeColor = System.Drawing.Color.SpringGreen
+        Me.lbl_Pristup_DA_NE.Location = New System.Drawing.Point(709, 52)
+        Me.lbl_Pristup_DA_NE.Name = "lbl_Pristup_DA_NE"
+        Me.lbl_Pristup_DA_NE.Size = New System.Drawing.Size(92, 30)
+        Me.lbl_Pristup_DA_NE.TabIndex = 5
+        Me.lbl_Pristup_DA_NE.Text = "x DA"
+        Me.lbl_Pristup_DA_NE.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lbl_stat_2
+        '
+        Me.lbl_stat_2.ForeColor = System.Drawing.Color.Khaki
+        Me.lbl_stat_2.Location = New System.Drawing.Point(428, 52)
+        Me.lbl_stat_2.Name = "lbl_stat_2"
+        Me.lbl_stat_2.Size = New System.Drawing.Size(280, 30)
+        Me.lbl_stat_2.TabIndex = 3
+        Me.lbl_stat_2.Text = "x Pristup aktivnosti konobara:"
+        Me.lbl_stat_2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lbl_Brisanje_DA_NE
+        '
+        Me.lbl_Brisanje_DA_NE.AutoEllipsis = True
+        Me.lbl_Brisanje_DA_NE.Font = New System.Drawing.Font("Tahoma", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_Brisanje_DA_NE.ForeColor = System.Drawing.Color.SpringGreen
+        Me.lbl_Brisanje_DA_NE.Location = New System.Drawing.Point(709, 83)
+        Me.lbl_Brisanje_DA_NE.Name = "lbl_Brisanje_DA_NE"
+        Me.lbl_Brisanje_DA_NE.Size = New System.Drawing.Size(92, 30)
+        Me.lbl_Brisanje_DA_NE.TabIndex = 6
+        Me.lbl_Brisanje_DA_NE.Text = "x DA"
+        Me.lbl_Brisanje_DA_NE.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'lbl_stat_3
+        '
+        Me.lbl_stat_3.ForeColor = System.Drawing.Color.Khaki
+        Me.lbl_stat_3.Location = New System.Drawing.Point(428, 83)
+        Me.lbl_stat_3.Name = "lbl_stat_3"
+        Me.lbl_stat_3.Size = New System.Drawing.Size(280, 30)
+        Me.lbl_stat_3.TabIndex = 4
+        Me.lbl_stat_3.Text = "x Brisanje aktivnosti konobara:"
+        Me.lbl_stat_3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'frm_Service_Pod_Rada_SUPERADMIN_Aktivnost
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(10.0!, 23.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.Black
+        Me.ClientSize = New System.Drawing.Size(884, 628)
+        Me.Controls.Add(Me.lbl_Brisanje_DA_NE)
+        Me.Controls.Add(Me.lbl_stat_3)
+        Me.Controls.Add(Me.lbl_Pristup_DA_NE)
+        Me.Controls.Add(Me.lbl_stat_2)
+        Me.Controls.Add(Me.lbl_headline)
+        Me.Controls.Add(Me.lbl_Pracenje_DA_NE)
+        Me.Controls.Add(Me.lbl_stat_1)
+        Me.Controls.Add(Me.UltraButton_Brisanje_DA_NE)
+        Me.Controls.Add(Me.UltraButton_Pristup_DA_NE)
+        Me.Controls.Add(Me.UltraButton_Pracenje_DA_NE)
+        Me.Controls.Add(Me.UltraButton_Cancel)
+        Me.Controls.Add(Me.UltraButton_Izmjena)
+        Me.Controls.Add(Me.PanelMain)
+        Me.Controls.Add(Me.lbl_F_options_2)
+        Me.Controls.Add(Me.lbl_F_options_1)
+        Me.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ForeColor = System.Drawing.Color.White
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.Margin = New System.Windows.Forms.Padding(5)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frm_Service_Pod_Rada_SUPERADMIN_Aktivnost"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "frm_Service_Pod_Rada_SUPERADMIN_Aktivnost"
+        Me.PanelMain.ResumeLayout(False)
+        CType(Me.UltraGrid_Main, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents UltraButton_Cancel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Izmjena As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents PanelMain As System.Windows.Forms.Panel
+    Friend WithEvents UltraButton_page_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_page_down As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_down As Infragistics.Win.Misc.UltraButton
+    Private WithEvents UltraGrid_Main As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents lbl_F_options_2 As System.Windows.Forms.Label
+    Friend WithEvents UltraButton_Pracenje_DA_NE As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Pristup_DA_NE As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Brisanje_DA_NE As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lbl_F_options_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Pracenje_DA_NE As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_headline As System.Windows.Forms.Label
+    Friend WithEvents lbl_Pristup_DA_NE As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_Brisanje_DA_NE As System.Windows.Forms.Label
+    Friend WithEvents lbl_stat_3 As System.Windows.Forms.Label
+End Class

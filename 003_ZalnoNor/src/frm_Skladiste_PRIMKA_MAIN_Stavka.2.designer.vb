@@ -1,0 +1,56 @@
+Partial Class frm_Skladiste_PRIMKA_MAIN_Stavka
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblStat_1 As System.Windows.Forms.Label
+    Friend WithEvents lblStat_2 As System.Windows.Forms.Label
+    Friend WithEvents lblStat_6 As System.Windows.Forms.Label
+    Friend WithEvents lblStat_5 As System.Windows.Forms.Label
+    Friend WithEvents lblStat_9 As System.Windows.Forms.Label
+    Friend WithEvents lblStat_10 As System.Windows.Forms.Label
+    Friend WithEvents lblStat_7 As System.Windows.Forms.Label
+    Friend WithEvents lblStat_8 As System.Windows.Forms.Label
+    Friend WithEvents lblStat_13 As System.Windows.Forms.Label
+    Friend WithEvents lblStat_14 As System.Windows.Forms.Label
+    Friend WithEvents lblStat_15 As System.Windows.Forms.Label
+    Friend WithEvents txt_kupljena_kolicina As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_sir_naziv As System.Windows.Forms.Label
+    Friend WithEvents lbl_sir_JMJ As System.Windows.Forms.Label
+    Friend WithEvents txt_kup_pdv_grupa As System.Windows.Forms.TextBox
+    Friend WithEvents txt_kup_rabat_posto As System.Windows.Forms.TextBox
+    Friend WithEvents txt_tot_osnovica As System.Windows.Forms.TextBox
+    Friend WithEvents txt_tot_ukupno As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_kupljena_kolicina As System.Windows.Forms.Label
+    Friend WithEvents lbl_kup_pdv_grupa As System.Windows.Forms.Label
+    Friend WithEvents lbl_osnovna_nab_cijena As System.Windows.Forms.Label
+    Friend WithEvents lbl_tot_osnovica As System.Windows.Forms.Label
+    Friend WithEvents lbl_tot_pdv As System.Windows.Forms.Label
+    Friend WithEvents lbl_tot_ukupno As System.Windows.Forms.Label
+    Friend WithEvents lbl_kup_rabat_posto As System.Windows.Forms.Label
+    Friend WithEvents lbl_jed_cijena_netto As System.Windows.Forms.Label
+    Friend WithEvents lbl_kup_rabat_iznos As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_Sirovina As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox_Ukupno As System.Windows.Forms.GroupBox
+    Friend WithEvents lblStat_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_sir_kategorija As System.Windows.Forms.Label
+    Friend WithEvents lbl_kup_pdv_ID As System.Windows.Forms.Label
+    Friend WithEvents lbl_kup_pdv_postotak As System.Windows.Forms.Label
+    Friend WithEvents lbl_F_options_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_jed_cijena_bruto As System.Windows.Forms.Label
+    Friend WithEvents lblStat_12 As System.Windows.Forms.Label
+    Friend WithEvents lbl_jed_cijena_pdv As System.Windows.Forms.Label
+    Friend WithEvents lblStat_11 As System.Windows.Forms.Label
+    Friend WithEvents lbl_F_options_2 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_Nabava As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox_Rabat As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox_PDV_grupa As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox_JedCijene As System.Windows.Forms.GroupBox
+    Friend WithEvents lblStat_16 As System.Windows.Forms.Label
+    Friend WithEvents lbl_tot_rabat As System.Windows.Forms.Label
+    Friend WithEvents UltraButton_down As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_up As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Keyboard As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_Cancel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_OK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_PDV_Clear As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraButton_PDV_Select As Infragistics.Win.Misc.UltraButton
+End Class

@@ -1,0 +1,42 @@
+Imports System.IO
+Imports System.Runtime.Serialization.Formatters.Binary
+
+Public Module mod_filesystem
+
+    Function modFile_SaveObject_Serialized(ByVal in_object As Object, ByVal full_path As String) As Boolean
+        Dim binaryFormatter As New BinaryFormatter
+        Dim FS As New FileStream(full_path, FileMode.OpenOrCreate, FileAccess.Write)
+        binaryFormatter.Serialize(FS, in_object)
+        FS.Flush()
+        FS.Close()
+        binaryFormatter = Nothing
+        FS = Nothing
+        Return True
+    End Function
+
+    Function modFile_GetObject_Deserialized(ByVal full_path As String) As Object
+        Try
+            If modFile_FileExist(full_path) Then
+
+
+                Dim binaryFormatter As New BinaryFormatter
+                Dim FS As New FileStream(full_path, FileMode.Open, FileAccess.Read)
+                Dim ObjReturn As Object
+                ObjReturn = binaryFormatter.Deserialize(FS)
+                FS.Close()
+                FS = Nothing
+                binaryFormatter = Nothing
+                Return ObjReturn
+            End If
+            Return Nothing
+        Catch ex As Exception
+            Return Nothing
+        End Try
+    End Function
+
+    Function modFile_FileExist(ByVal file_path As String) As Boolean
+        Dim RetVal As Boolean = System.IO.File.Exists(file_path)
+        Return RetVal
+    End Function
+
+End Module

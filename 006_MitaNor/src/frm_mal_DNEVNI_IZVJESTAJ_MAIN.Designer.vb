@@ -1,0 +1,195 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_mal_DNEVNI_IZVJESTAJ_MAIN
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_mal_DNEVNI_IZVJESTAJ_MAIN))
+        Me.lbl_date = New System.Windows.Forms.Label()
+        Me.lbl_main = New System.Windows.Forms.Label()
+        Me.btn_EXIT = New System.Windows.Forms.Button()
+        Me.btn_Prebacivanje_Izvjestaja = New System.Windows.Forms.Button()
+        Me.txt_debug = New System.Windows.Forms.TextBox()
+        Me.DataGridView_Main = New System.Windows.Forms.DataGridView()
+        Me.lbl_stat_blagajna_info = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.lbl_ukupno = New System.Windows.Forms.Label()
+        CType(Me.DataGridView_Main, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'lbl_date
+        '
+        Me.lbl_date.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_date.Font = New System.Drawing.Font("Tahoma", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_date.ForeColor = System.Drawing.Color.DarkKhaki
+        Me.lbl_date.Location = New System.Drawing.Point(10, 74)
+        Me.lbl_date.Name = "lbl_date"
+        Me.lbl_date.Size = New System.Drawing.Size(966, 28)
+        Me.lbl_date.TabIndex = 21
+        Me.lbl_date.Text = "X 12.12.2012"
+        Me.lbl_date.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lbl_main
+        '
+        Me.lbl_main.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_main.Font = New System.Drawing.Font("Tahoma", 24.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_main.ForeColor = System.Drawing.Color.Gold
+        Me.lbl_main.Location = New System.Drawing.Point(11, 2)
+        Me.lbl_main.Name = "lbl_main"
+        Me.lbl_main.Size = New System.Drawing.Size(965, 42)
+        Me.lbl_main.TabIndex = 20
+        Me.lbl_main.Text = "DNEVNI IZVJEŠTAJ PRODANIH ARTIKALA"
+        Me.lbl_main.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'btn_EXIT
+        '
+        Me.btn_EXIT.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btn_EXIT.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.btn_EXIT.Location = New System.Drawing.Point(731, 587)
+        Me.btn_EXIT.Margin = New System.Windows.Forms.Padding(5)
+        Me.btn_EXIT.Name = "btn_EXIT"
+        Me.btn_EXIT.Size = New System.Drawing.Size(240, 83)
+        Me.btn_EXIT.TabIndex = 19
+        Me.btn_EXIT.Text = "IZLAZ (ESC)"
+        Me.btn_EXIT.UseVisualStyleBackColor = False
+        '
+        'btn_Prebacivanje_Izvjestaja
+        '
+        Me.btn_Prebacivanje_Izvjestaja.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btn_Prebacivanje_Izvjestaja.BackColor = System.Drawing.Color.DarkKhaki
+        Me.btn_Prebacivanje_Izvjestaja.ForeColor = System.Drawing.Color.Black
+        Me.btn_Prebacivanje_Izvjestaja.Location = New System.Drawing.Point(481, 587)
+        Me.btn_Prebacivanje_Izvjestaja.Margin = New System.Windows.Forms.Padding(5)
+        Me.btn_Prebacivanje_Izvjestaja.Name = "btn_Prebacivanje_Izvjestaja"
+        Me.btn_Prebacivanje_Izvjestaja.Size = New System.Drawing.Size(240, 83)
+        Me.btn_Prebacivanje_Izvjestaja.TabIndex = 18
+        Me.btn_Prebacivanje_Izvjestaja.Text = "PREBACIVANJE DNEVNOG IZVJEŠTAJA (F5)"
+        Me.btn_Prebacivanje_Izvjestaja.UseVisualStyleBackColor = False
+        '
+        'txt_debug
+        '
+        Me.txt_debug.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txt_debug.BackColor = System.Drawing.Color.FromArgb(CType(CType(16, Byte), Integer), CType(CType(16, Byte), Integer), CType(CType(16, Byte), Integer))
+        Me.txt_debug.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.txt_debug.Font = New System.Drawing.Font("Courier New", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.txt_debug.ForeColor = System.Drawing.Color.Khaki
+        Me.txt_debug.Location = New System.Drawing.Point(770, 108)
+        Me.txt_debug.Multiline = True
+        Me.txt_debug.Name = "txt_debug"
+        Me.txt_debug.ReadOnly = True
+        Me.txt_debug.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me.txt_debug.Size = New System.Drawing.Size(207, 467)
+        Me.txt_debug.TabIndex = 17
+        Me.txt_debug.Text = "Text is here"
+        Me.txt_debug.WordWrap = False
+        '
+        'DataGridView_Main
+        '
+        Me.DataGridView_Main.AllowUserToAddRows = False
+        Me.DataGridView_Main.AllowUserToResizeRows = False
+        Me.DataGridView_Main.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.DataGridView_Main.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGridView_Main.Location = New System.Drawing.Point(4, 108)
+        Me.DataGridView_Main.Margin = New System.Windows.Forms.Padding(5)
+        Me.DataGridView_Main.Name = "DataGridView_Main"
+        Me.DataGridView_Main.RowHeadersVisible = False
+        Me.DataGridView_Main.Size = New System.Drawing.Size(761, 418)
+        Me.DataGridView_Main.TabIndex = 16
+        '
+        'lbl_stat_blagajna_info
+        '
+        Me.lbl_stat_blagajna_info.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lbl_stat_blagajna_info.Font = New System.Drawing.Font("Tahoma", 16.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_stat_blagajna_info.ForeColor = System.Drawing.Color.DarkKhaki
+        Me.lbl_stat_blagajna_info.Location = New System.Drawing.Point(11, 45)
+        Me.lbl_stat_blagajna_info.Name = "lbl_stat_blagajna_info"
+        Me.lbl_stat_blagajna_info.Size = New System.Drawing.Size(965, 28)
+        Me.lbl_stat_blagajna_info.TabIndex = 22
+        Me.lbl_stat_blagajna_info.Text = "(MALOPRODAJNA BLAGAJNA)"
+        Me.lbl_stat_blagajna_info.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label1
+        '
+        Me.Label1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Label1.ForeColor = System.Drawing.Color.DarkKhaki
+        Me.Label1.Location = New System.Drawing.Point(399, 531)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(161, 44)
+        Me.Label1.TabIndex = 23
+        Me.Label1.Text = "Ukupno:"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'lbl_ukupno
+        '
+        Me.lbl_ukupno.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.lbl_ukupno.Font = New System.Drawing.Font("Tahoma", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.lbl_ukupno.ForeColor = System.Drawing.Color.White
+        Me.lbl_ukupno.Location = New System.Drawing.Point(568, 531)
+        Me.lbl_ukupno.Name = "lbl_ukupno"
+        Me.lbl_ukupno.Size = New System.Drawing.Size(196, 44)
+        Me.lbl_ukupno.TabIndex = 24
+        Me.lbl_ukupno.Text = "x 1.123,456"
+        Me.lbl_ukupno.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'frm_mal_DNEVNI_IZVJESTAJ_MAIN
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(10.0!, 23.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(32, Byte), Integer), CType(CType(32, Byte), Integer), CType(CType(32, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(980, 680)
+        Me.Controls.Add(Me.lbl_ukupno)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.lbl_stat_blagajna_info)
+        Me.Controls.Add(Me.lbl_date)
+        Me.Controls.Add(Me.lbl_main)
+        Me.Controls.Add(Me.btn_EXIT)
+        Me.Controls.Add(Me.btn_Prebacivanje_Izvjestaja)
+        Me.Controls.Add(Me.txt_debug)
+        Me.Controls.Add(Me.DataGridView_Main)
+        Me.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ForeColor = System.Drawing.Color.White
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.Margin = New System.Windows.Forms.Padding(5)
+        Me.MinimumSize = New System.Drawing.Size(980, 680)
+        Me.Name = "frm_mal_DNEVNI_IZVJESTAJ_MAIN"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Dnevni izvještaj prodanih artikala - Blue POS Maloprodaja"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        CType(Me.DataGridView_Main, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents lbl_date As System.Windows.Forms.Label
+    Friend WithEvents lbl_main As System.Windows.Forms.Label
+    Friend WithEvents btn_EXIT As System.Windows.Forms.Button
+    Friend WithEvents btn_Prebacivanje_Izvjestaja As System.Windows.Forms.Button
+    Friend WithEvents txt_debug As System.Windows.Forms.TextBox
+    Friend WithEvents DataGridView_Main As System.Windows.Forms.DataGridView
+    Friend WithEvents lbl_stat_blagajna_info As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_ukupno As System.Windows.Forms.Label
+End Class

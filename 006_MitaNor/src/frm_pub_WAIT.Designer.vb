@@ -1,0 +1,61 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_pub_WAIT
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_pub_WAIT))
+        Me.bw_main = New System.ComponentModel.BackgroundWorker()
+        Me.lbl_main = New System.Windows.Forms.Label()
+        Me.SuspendLayout()
+        '
+        'lbl_main
+        '
+        Me.lbl_main.Font = New System.Drawing.Font("Tahoma", 28.25!, System.Drawing.FontStyle.Bold)
+        Me.lbl_main.ForeColor = System.Drawing.Color.MediumSeaGreen
+        Me.lbl_main.Location = New System.Drawing.Point(4, 5)
+        Me.lbl_main.Name = "lbl_main"
+        Me.lbl_main.Size = New System.Drawing.Size(460, 118)
+        Me.lbl_main.TabIndex = 0
+        Me.lbl_main.Text = "AKCIJA U TIJEKU, PRIČEKAJTE..."
+        Me.lbl_main.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'frm_pub_WAIT
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(10.0!, 23.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.Black
+        Me.ClientSize = New System.Drawing.Size(468, 126)
+        Me.Controls.Add(Me.lbl_main)
+        Me.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ForeColor = System.Drawing.Color.White
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Margin = New System.Windows.Forms.Padding(5)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frm_pub_WAIT"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Akcija u tijeku, pričekajte..."
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents bw_main As System.ComponentModel.BackgroundWorker
+    Friend WithEvents lbl_main As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,22 @@
+Public Class frm_pub_SELECT_PERIOD
+    ''' <summary>
+    ''' Both stay DateTime.MinValue until assigned, so Cancel leaves them at that value.
+    ''' </summary>
+    Public selDate_START As DateTime
+    Public selDate_END As DateTime
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New()
+        InitializeComponent()
+        AddHandler btn_OK.Click, AddressOf btn_OK_Click
+    End Sub
+
+    Private Sub btn_CANCEL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_CANCEL.Click
+        Try
+            ' Closes a modal dialog, and ShowDialog then returns Cancel.
+            Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+End Class

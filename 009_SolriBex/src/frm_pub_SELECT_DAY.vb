@@ -1,0 +1,27 @@
+Public Class frm_pub_SELECT_DAY
+
+    ''' <summary>
+    ''' Defaults to Now, so it carries the current time of day.
+    ''' </summary>
+    Public selDate As Date = Now
+
+    Public Sub New()
+        InitializeComponent()
+        AddHandler btn_OK.Click, AddressOf btn_OK_Click
+    End Sub
+
+    Private Sub frm_pub_SELECT_DAY_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        Try
+            ' KeyPreview lets the form see Escape before the focused control.
+            If (e.KeyCode = Keys.Escape) Then
+                Me.DialogResult = Windows.Forms.DialogResult.Cancel
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Private Sub btn_CANCEL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_CANCEL.Click
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+    End Sub
+End Class

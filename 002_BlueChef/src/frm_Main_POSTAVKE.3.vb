@@ -33,18 +33,18 @@ Partial Public Class frm_Main_POSTAVKE
             vartmp.Cnfg_NARUDZBA_ITEM_FontSize_BTN_DETALJI = mod_convert_data_STRING_To_INTEGER(lbl_nar_item_botun_detalji.Text.Trim)
             ' Yes/No settings are stored in the labels as the str_CAP_DA or str_CAP_NE captions
             ' and converted back to Boolean here.
-            vartmp.Cnfg_NARUDZBA_ITEM_Prikaz_SAMO_NEDOVRSENE = mod_convert_data_STRING_To_BOOLEAN(lbl_nar_item_prikazi_samo_nedovrsene.Text.Trim)
+            vartmp.Cnfg_NARUDZBA_ITEM_Prikaz_SAMO_NEDOVRSENE = (lbl_nar_item_prikazi_samo_nedovrsene.Text.Trim = str_CAP_DA)
             vartmp.Cnfg_NARUDZBA_ITEM_Dimension_BTN_DETALJI_Heigth = mod_convert_data_STRING_To_INTEGER(lbl_nar_item_visina_botun_detalji.Text.Trim)
-            vartmp.Cnfg_NARUDZBA_ITEM_Is_Ised_ITEM_LINE = mod_convert_data_STRING_To_BOOLEAN(lbl_nar_item_linija_izmedju_stavki.Text.Trim)
-            vartmp.Cnfg_NARUDZBA_ITEM_Prikaz_PRVO_STAVKE_U_CEKANJU = mod_convert_data_STRING_To_BOOLEAN(lbl_nar_item_prvo_stavke_u_cekanju.Text.Trim)
+            vartmp.Cnfg_NARUDZBA_ITEM_Is_Ised_ITEM_LINE = (lbl_nar_item_linija_izmedju_stavki.Text.Trim = str_CAP_DA)
+            vartmp.Cnfg_NARUDZBA_ITEM_Prikaz_PRVO_STAVKE_U_CEKANJU = (lbl_nar_item_prvo_stavke_u_cekanju.Text.Trim = str_CAP_DA)
 
             vartmp.Cnfg_NARUDZBA_ALL_BROJ_KOLONA_EKRAN = mod_convert_data_STRING_To_INTEGER(lbl_nar_all_broj_kolona.Text)
             vartmp.Cnfg_NARUDZBA_ALL_RAZMAK = mod_convert_data_STRING_To_INTEGER(lbl_nar_all_razmak_narudzbi.Text.Trim)
             vartmp.Cnfg_NARUDZBA_ALL_SLIDE_INDEX = mod_convert_data_STRING_To_INTEGER(lbl_nar_all_slide_index.Text.Trim)
 
-            vartmp.Cnfg_NARUDZBA_All_JEDNA_NARUDZBA_PO_KOLONI = mod_convert_data_STRING_To_BOOLEAN(lbl_nar_all_jedna_po_koloni.Text.Trim)
+            vartmp.Cnfg_NARUDZBA_All_JEDNA_NARUDZBA_PO_KOLONI = (lbl_nar_all_jedna_po_koloni.Text.Trim = str_CAP_DA)
             vartmp.Cnfg_NARUDZBA_All_MAX_BROJ_PRIKAZANIH_NARUDZBI = mod_convert_data_STRING_To_INTEGER(lbl_nar_all_prikaz_max_br_nar.Text)
-            vartmp.Cnfg_NARUDZBA_All_PRIKAZ_SAMO_NEDOVRSENIH_NARUDZBI = mod_convert_data_STRING_To_BOOLEAN(lbl_nar_all_prikaz_samo_nedov_nar.Text.Trim)
+            vartmp.Cnfg_NARUDZBA_All_PRIKAZ_SAMO_NEDOVRSENIH_NARUDZBI = (lbl_nar_all_prikaz_samo_nedov_nar.Text.Trim = str_CAP_DA)
 
 
             vartmp.Cnfg_RAD_INTERVAL_AZURIRANJA_SEC = mod_convert_data_STRING_To_INTEGER(lbl_rad_interval_azuriranja.Text.Trim)

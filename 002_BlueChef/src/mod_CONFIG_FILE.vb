@@ -20,6 +20,7 @@ Public Module mod_CONFIG_FILE
 
     Public varConfig_SETTINGS As cls_POSTAVKE
     Public varConfig_LICENCE As cls_LICENCA
+    Public varConfig_LICENCE_WORK As New cls_LICENCE_WORK
 
 
     Sub Init_Config_LICENCE()

@@ -21,4 +21,21 @@ Public Module mod_ENUMS
     End Enum
 
 
+    ' Read by mod_INPUT (linked from 003_ZalnoNor); values as 003's mod_CONSTANTS holds them.
+    Enum Enum_PROGRAM_TYPE
+
+        PC = 1
+        TOUCH = 2
+
+    End Enum
+
+
+    Enum Enum_InsertNumber
+
+        NR_INTEGER = 1
+        NR_DOUBLE = 2
+
+    End Enum
+
+
 End Module

@@ -176,4 +176,139 @@ Public Module mod_GUI_FORMS
 
     End Sub
 
+    '=============================================================================================
+    ' MAIN FORM (frm__M_A_I_N): counters, clock, flow panel of the orders and the bottom buttons
+    '=============================================================================================
+    Public Sub SET_GUI_MAIN_LABEL_COUNT_UKUPNO(ByRef inlabel As Label)
+        Try
+            inlabel.ForeColor = Color.LightSteelBlue
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Public Sub SET_GUI_MAIN_LABEL_COUNT_GOTOVO(ByRef inlabel As Label)
+        Try
+            inlabel.ForeColor = Color.SpringGreen
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Public Sub SET_GUI_MAIN_LABEL_COUNT_CEKANJE(ByRef inlabel As Label)
+        Try
+            inlabel.ForeColor = Color.Gold
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The last update went through: its time shows in silver; after a failed one it turns red.
+    ''' </summary>
+    Public Sub SET_GUI_MAIN_LABEL_COUNT_AZURIRANO_OK(ByRef inlabel As Label)
+        Try
+            inlabel.ForeColor = Color.Silver
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Public Sub SET_GUI_MAIN_LABEL_COUNT_AZURIRANO_ERROR(ByRef inlabel As Label)
+        Try
+            inlabel.ForeColor = Color.Red
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Public Sub SET_GUI_MAIN_LABEL_DATE_TIME(ByRef inlabel As Label)
+        Try
+            inlabel.ForeColor = Color.White
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Public Sub SET_GUI_MAIN_LABEL_DORLAVIO(ByRef inlabel As Label)
+        Try
+            inlabel.ForeColor = Color.DimGray
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Public Sub SET_GUI_MAIN_PANEL_FLOW_LAYOUT(ByRef inPanel As FlowLayoutPanel)
+        Try
+            inPanel.BackColor = Color.Black
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Public Sub SET_GUI_MAIN_PANEL_BACKGROUND_FOR_FLOW_LAYOUT(ByRef inPanel As Panel)
+        Try
+            inPanel.BackColor = Color.FromArgb(24, 24, 24)
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Public Sub SET_GUI_MAIN_PANEL(ByRef inPanel As Panel)
+        Try
+            inPanel.BackColor = pub_color_Form_BackColor
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The bottom buttons of the main form take the look of the dialogs' buttons.
+    ''' </summary>
+    Public Sub SET_GUI_MAIN_ULTRA_BUTTONS(ByRef inButton As Infragistics.Win.Misc.UltraButton)
+        SET_GUI_FORM_ULTRA_BUTTON(inButton)
+    End Sub
+
+    '=============================================================================================
+    ' Yes/No settings show in labels as the str_CAP_DA / str_CAP_NE captions (frm_Main_POSTAVKE)
+    '=============================================================================================
+    Public Function mod_convert_data_BOOLEAN_To_STRING(ByVal inValue As Boolean) As String
+        If inValue Then
+            Return str_CAP_DA
+        Else
+            Return str_CAP_NE
+        End If
+    End Function
+
+    '=============================================================================================
+    ' The input forms linked from 003_ZalnoNor (frm_Input_*) style themselves through 003's skin
+    ' object and its SET_GUI_FORMS_* names; here they take this program's colours and subs.
+    '=============================================================================================
+    Public ObjSkin_FORMS As cls_skins_FORMS = Get_Skin_FORMS()
+
+    Private Function Get_Skin_FORMS() As cls_skins_FORMS
+        Dim skin As New cls_skins_FORMS
+        skin.Form_VK_BackColor = pub_color_Form_BackColor
+        skin.Btn_VK_Label_ForeColor = Color.Silver
+        skin.Btn_VK_TextBox_BackColor = Color.Black
+        skin.Btn_VK_TextBox_ForeColor = Color.White
+        skin.MsgBox_BackColor = pub_color_Form_BackColor
+        skin.MsgBox_Info_ForeColor = Color.White
+        skin.Btn_ForeColor = Color.Black
+        skin.Btn_BackColor_1 = Color.Gainsboro
+        skin.Btn_BackColor_2 = Color.DimGray
+        skin.Btn_ForeColorLostFocus = Color.Silver
+        skin.Btn_BackColorLostFocus_1 = Color.DimGray
+        skin.Btn_BackColorLostFocus_2 = Color.FromArgb(12, 12, 12)
+        Return skin
+    End Function
+
+    Public Sub SET_GUI_FORMS_ULTRA_BUTTON(ByRef inButton As Infragistics.Win.Misc.UltraButton)
+        SET_GUI_FORM_ULTRA_BUTTON(inButton)
+    End Sub
+
+    Public Sub SET_GUI_FORMS_ULTRA_BUTTON_KEYBOARD(ByRef inButton As Infragistics.Win.Misc.UltraButton)
+        SET_GUI_FORM_ULTRA_BUTTON_KEYBOARD(inButton)
+    End Sub
+
 End Module

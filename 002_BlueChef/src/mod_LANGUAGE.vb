@@ -171,4 +171,17 @@ Public Module mod_LANGUAGE
     ''' displays it.
     ''' </summary>
     Public var_frm_about_string_WARNING_TEXT As String = "Blue Chef program je u potpunosti kreirala tvrtka Primjer d.o.o. i polaže apsolutna prava na svaki njegov dio. Zabranjeno je razdvajanje, preprodaja ili korištenje bilo kojeg dijela ovog programa u bilo kakvu svrhu osim onu za koju je predviđena i koju je propisao proizvođač. Kršenje navedenih odredbi mogu prouzročiti kaznene sankcije u sudskom postupku i biti će procesuirane do maksimalne kazne koju omogućuje zakon Republike Hrvatske."
+
+    '=====================================================================================
+    ' Texts read by the input forms linked from 003_ZalnoNor (mod_INPUT, frm_Input_*)
+    '=====================================================================================
+    Public frm_keyboard_caption As String = "Virtualna tipkovnica"
+    Public frm_keyboard_num_Caption As String = "Virtualna tipkovnica"
+    Public frm_keyboard_CurVal As String = "Trenutna vrijednost:"
+    Public frm_keyboard_num_msgbox_Error_NotNumber As String = "Unesena vrijednost nije broj. Pokušajte ponovno!"
+    Public str_frm_DA_NE_Caption As String = "Odaberite jednu od opcija"
+    Public str_Btn_DA As String = "DA"
+    Public str_Btn_NE As String = "NE"
+    Public str_D As String = "D"
+    Public str_N As String = "N"
 End Module

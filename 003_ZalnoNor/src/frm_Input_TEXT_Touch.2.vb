@@ -20,7 +20,7 @@ Partial Public Class frm_Input_TEXT_Touch
 
         Catch ex As Exception
             ' Each method logs its own code, so the log shows which step failed.
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite("901030001" + vbNewLine + ex.ToString)
+            mod_log_ErrorFileWrite("901030001" + vbNewLine + ex.ToString)
         End Try
     End Sub
 
@@ -30,7 +30,7 @@ Partial Public Class frm_Input_TEXT_Touch
             ' before the first activation.
             Call frm_keyboard_Activated(Nothing, Nothing)
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite("901030002" + vbNewLine + ex.ToString)
+            mod_log_ErrorFileWrite("901030002" + vbNewLine + ex.ToString)
         End Try
     End Sub
     Private Sub frm_keyboard_Activated(sender As Object, e As EventArgs) Handles Me.Activated
@@ -44,7 +44,7 @@ Partial Public Class frm_Input_TEXT_Touch
 
             text_keyboard.Focus()
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite("901030003" + vbNewLine + ex.ToString)
+            mod_log_ErrorFileWrite("901030003" + vbNewLine + ex.ToString)
         End Try
     End Sub
 
@@ -52,7 +52,7 @@ Partial Public Class frm_Input_TEXT_Touch
         Try
             Me.Text = mod_LANGUAGE.frm_keyboard_caption
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite("901030004" + vbNewLine + ex.ToString)
+            mod_log_ErrorFileWrite("901030004" + vbNewLine + ex.ToString)
         End Try
     End Sub
 
@@ -66,7 +66,7 @@ Partial Public Class frm_Input_TEXT_Touch
             ' leaving the label and text already set.
             text_keyboard.MaxLength = MaxTextLength
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite("901030005" + vbNewLine + ex.ToString)
+            mod_log_ErrorFileWrite("901030005" + vbNewLine + ex.ToString)
         End Try
     End Sub
 

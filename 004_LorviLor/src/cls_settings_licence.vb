@@ -58,4 +58,12 @@ Public Class cls_settings_licence
     Public v_add_sezonski_rad As Boolean = False
     Public v_add_najam_programa_za_period As Boolean = False
 
+    ''' <summary>
+    ''' Program types a start puts in var_PROGRAM_TYPE_ENUM1 besides those of Enum_PROGRAM_TYPE: demo
+    ''' is the start's own demo path (no edition of the licence).
+    ''' </summary>
+    Public Enum enum_program_types
+        demo = 0
+    End Enum
+
 End Class

@@ -66,7 +66,7 @@ Public Class frm_Lanrera__WAIT_WITH_PROGRESS
         Try
 
             Me.Text = str_Lanrera_FrmWait_MESSAGE
-            Me.lbl_main.Text = str_Lanrera_FrmWait_UVOZ_PRIMKI_U_ZALNONOR_SUSTAV
+            Me.lbl_main.Text = str_Lanrera_FrmWait_UVOZ_PRIMKI_U_BLUEPOS_SUSTAV
             Me.lbl_stat_1.Text = str_Lanrera_LblStat_UKUPAN_BROJ_POSTOJECIH_RACUNA
             Me.lbl_stat_2.Text = str_Lanrera_LblStat_UKUPAN_BROJ_UNESENIH_RACUNA
             Me.lbl_stat_3.Text = str_Lanrera_LblStat_UKUPAN_BROJ_GRESAKA_U_OBRADI

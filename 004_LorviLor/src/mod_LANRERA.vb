@@ -510,3 +510,58 @@ Public Class cls_lanrera_SKLADISTA
 
 
 End Class
+''' <summary>
+''' The supplier's article list. An invoice import is handed it (Artikli_LANRERA_Obj) to match its
+''' lines against; no member of it is read by the import, so it holds no more than that.
+''' </summary>
+Public Class cls_lanrera_ARTIKLI
+
+    Sub New()
+    End Sub
+
+End Class
+''' <summary>
+''' The partner's delivery places, one row per place, all kept as text. Each row of "Rows" holds at
+''' least 10 values in column order.
+''' </summary>
+Public Class cls_lanrera_PARTNER_DOSTAVNA_MJESTA
+
+    Public Raw_JSON_Full As String
+
+    Public DTable_Artikli_DOSTAVNA_MJESTA As DataTable
+
+
+    Sub New()
+    End Sub
+
+
+    Public Sub FILL_ALL(in_Raw_JSON_Full As String)
+
+        Raw_JSON_Full = in_Raw_JSON_Full
+
+        DTable_Artikli_DOSTAVNA_MJESTA = New DataTable
+        DTable_Artikli_DOSTAVNA_MJESTA.Columns.Add("PARTNER", Type.GetType("System.String"))
+        DTable_Artikli_DOSTAVNA_MJESTA.Columns.Add("PRIMATELJ", Type.GetType("System.String"))
+        DTable_Artikli_DOSTAVNA_MJESTA.Columns.Add("NAZIV", Type.GetType("System.String"))
+        DTable_Artikli_DOSTAVNA_MJESTA.Columns.Add("ADRESA", Type.GetType("System.String"))
+        DTable_Artikli_DOSTAVNA_MJESTA.Columns.Add("POSTA", Type.GetType("System.String"))
+        DTable_Artikli_DOSTAVNA_MJESTA.Columns.Add("MJESTO", Type.GetType("System.String"))
+        DTable_Artikli_DOSTAVNA_MJESTA.Columns.Add("DJELATNOST", Type.GetType("System.String"))
+        DTable_Artikli_DOSTAVNA_MJESTA.Columns.Add("KOMERCIJALIST", Type.GetType("System.String"))
+        DTable_Artikli_DOSTAVNA_MJESTA.Columns.Add("PLATIOC", Type.GetType("System.String"))
+        DTable_Artikli_DOSTAVNA_MJESTA.Columns.Add("AUTORIZACIJA_OK", Type.GetType("System.String"))
+
+        Dim Json_Obj_PARENT As JObject = JObject.Parse(Raw_JSON_Full)
+        Dim Json_Obj_Rows As JArray = Json_Obj_PARENT.GetValue("Rows")
+
+        For I = 0 To Json_Obj_Rows.Count - 1
+
+            ' Read by position, as the other Lanrera lists are.
+            DTable_Artikli_DOSTAVNA_MJESTA.Rows.Add(mod_convert_data_Lanrera_STRING_To_STRING(Json_Obj_Rows(I).Item(0)), mod_convert_data_Lanrera_STRING_To_STRING(Json_Obj_Rows(I).Item(1)), mod_convert_data_Lanrera_STRING_To_STRING(Json_Obj_Rows(I).Item(2)), mod_convert_data_Lanrera_STRING_To_STRING(Json_Obj_Rows(I).Item(3)), mod_convert_data_Lanrera_STRING_To_STRING(Json_Obj_Rows(I).Item(4)), mod_convert_data_Lanrera_STRING_To_STRING(Json_Obj_Rows(I).Item(5)), mod_convert_data_Lanrera_STRING_To_STRING(Json_Obj_Rows(I).Item(6)), mod_convert_data_Lanrera_STRING_To_STRING(Json_Obj_Rows(I).Item(7)), mod_convert_data_Lanrera_STRING_To_STRING(Json_Obj_Rows(I).Item(8)), mod_convert_data_Lanrera_STRING_To_STRING(Json_Obj_Rows(I).Item(9)))
+
+        Next I
+
+    End Sub
+
+
+End Class

@@ -20,6 +20,7 @@ Public Module mod_enums
     Public Enum Enum_PROGRAM_TYPE
         PC = 1
         TOUCH = 2
+        XNO = 3
         KNJIGOVODSTVO = 4
     End Enum
 End Module

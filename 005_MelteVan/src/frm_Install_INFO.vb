@@ -160,7 +160,7 @@ Public Class frm_Install_INFO
                 ' The chosen folder gets the setup destination folder name added, so picking
                 ' C:\Apps installs into a subfolder of C:\Apps. If SetData_INSTALACIJA has not
                 ' run, CurObj_INSTALACIJA is Nothing and the error is shown in a message box.
-                Me.CurObj_INSTALACIJA.v_Registry_Program_PATH = IO.Path.Combine(Me.FolderBrowserDialog_Instalacija.SelectedPath, mod_variables.str_BluePOS_Setup_DESTINATION_ROOT_FOLDER)
+                Me.CurObj_INSTALACIJA.v_Registry_Program_PATH = IO.Path.Combine(Me.FolderBrowserDialog_Instalacija.SelectedPath, mod_variables.str_ZalnoNor_Setup_DESTINATION_ROOT_FOLDER)
                 Me.lbl_install_app_folder.Text = Me.CurObj_INSTALACIJA.v_Registry_Program_PATH
 
             End If

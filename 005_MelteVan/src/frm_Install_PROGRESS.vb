@@ -96,7 +96,7 @@ Public Class frm_Install_PROGRESS
     '***************************************************************************
 
     'file instalation path
-    Dim File_InstalationZipFile As String = app_directory & "\" & str_BluePOS_Setup_FOLDER_NAME & "\" & str_BluePOS_Setup_PACKAGE_NAME
+    Dim File_InstalationZipFile As String = app_directory & "\" & str_ZalnoNor_Setup_FOLDER_NAME & "\" & str_ZalnoNor_Setup_PACKAGE_NAME
 
     'output shorcut path
     Dim str_Desktop_Folder_DestinationFolder As String = My.Computer.FileSystem.SpecialDirectories.Desktop
@@ -141,7 +141,7 @@ Public Class frm_Install_PROGRESS
 
 
     'Create shorcut on desktop folder
-    mod_Filesystem_Create_SHORCUT_ON_DESKTOP(System.IO.Path.Combine(Me.CurObj.v_Registry_Program_PATH, str_BluePOS_Setup_LAUNCHER_EXE), str_Desktop_Folder_DestinationFolder, str_BluePOS_Setup_SHORCUT_NAME)
+    mod_Filesystem_Create_SHORCUT_ON_DESKTOP(System.IO.Path.Combine(Me.CurObj.v_Registry_Program_PATH, str_ZalnoNor_Setup_LAUNCHER_EXE), str_Desktop_Folder_DestinationFolder, str_ZalnoNor_Setup_SHORCUT_NAME)
 
 
     '***************************************************************************
@@ -199,7 +199,7 @@ Public Class frm_Install_PROGRESS
 
     'output shorcut path
     Dim str_Desktop_Folder_DestinationFolder As String = My.Computer.FileSystem.SpecialDirectories.Desktop
-    Dim obj_file_ShorcutPath As String = str_Desktop_Folder_DestinationFolder & "\" & str_BluePOS_Setup_SHORCUT_NAME & ".lnk"
+    Dim obj_file_ShorcutPath As String = str_Desktop_Folder_DestinationFolder & "\" & str_ZalnoNor_Setup_SHORCUT_NAME & ".lnk"
     If System.IO.File.Exists(obj_file_ShorcutPath) Then System.IO.File.Delete(obj_file_ShorcutPath)
 
     ''' PROGRESS VISUAL

@@ -8,7 +8,7 @@ Public Class frm_Install_STARTUP
         Try
             InitializeComponent()
             ' Replaces the designer placeholder text with the setup version.
-            lbl_verzija.Text = str_BluePOS_Setup_Version
+            lbl_verzija.Text = str_ZalnoNor_Setup_Version
 
         Catch ex As Exception
             ' An error is only shown here, and the form still opens.

@@ -4,6 +4,7 @@ Imports System.Security.AccessControl
 Module mod_filesystem
 
     Public Sub User_Rights_GRANT_FULL_CONTROL_EVERYONE(Folder As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then Exit Sub ' Windows ACLs: Mono refuses them on Unix, where the folder keeps its own file modes
         Dim Acl As DirectorySecurity = Directory.GetAccessControl(Folder)
         Dim identifier As System.Security.Principal.SecurityIdentifier = New System.Security.Principal.SecurityIdentifier(System.Security.Principal.WellKnownSidType.WorldSid, Nothing)
         Dim account As System.Security.Principal.NTAccount = TryCast(identifier.Translate(GetType(System.Security.Principal.NTAccount)), System.Security.Principal.NTAccount)
@@ -12,6 +13,7 @@ Module mod_filesystem
         Directory.SetAccessControl(Folder, Acl)
     End Sub
     Public Sub User_Rights_GRANT_FULL_CONTROL_CURRENT_USER(Folder As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then Exit Sub ' Windows ACLs: Mono refuses them on Unix, where the folder keeps its own file modes
         Dim account As String = System.Security.Principal.WindowsIdentity.GetCurrent().Name
         Dim ntAccount As System.Security.Principal.NTAccount = New System.Security.Principal.NTAccount(account)
         Dim Acl As DirectorySecurity = Directory.GetAccessControl(Folder)

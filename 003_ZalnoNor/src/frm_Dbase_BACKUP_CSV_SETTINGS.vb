@@ -426,7 +426,7 @@ Public Class frm_Dbase_BACKUP_CSV_SETTINGS
 
             ' Set before the progress form is built, so it must stay ahead of the constructor call
             ' below.
-            var_BackRest_Cur_ZalnoNor_TYPE = str_UGOSTITELJSTVO
+            var_BackRest_Cur_BluePOS_TYPE = str_UGOSTITELJSTVO
 
             Dim DBMain As New frm_Dbase_BACKUP_CSV_PROGRESS(Enum_DB_Wait_With_Progress.KALKULACIJA_ARTIKALA, "KREIRANJE ARHIVE ZALNONOR BAZE PODATAKA U TIJEKU...", var_Config_DBASE)
 

@@ -38,7 +38,7 @@ Public Class frm_Izvj_Fin_NAPOJNICE
 
             ' The toolbar setting decides whether the form gets a fixed border or stays
             ' borderless.
-            If mod_CONFIGURATION.varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If mod_CONFIGURATION.varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

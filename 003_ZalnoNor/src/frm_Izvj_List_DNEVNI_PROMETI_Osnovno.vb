@@ -167,7 +167,7 @@ Public Class frm_Izvj_List_DNEVNI_PROMETI_Osnovno
             Call SetAllStaticStrings()
             ' This overrides the borderless style set in the designer whenever the toolbar option
             ' is on.
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

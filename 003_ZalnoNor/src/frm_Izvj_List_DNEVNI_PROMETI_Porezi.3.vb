@@ -247,4 +247,63 @@ Partial Public Class frm_Izvj_List_DNEVNI_PROMETI_Porezi
         End Try
     End Sub
 
+    '#################################################################################################################################
+    'POWER POINT SCALING - BUTTONS TO PANEL WIDTH
+    '#################################################################################################################################
+    Private Sub Panel_Buttons_UpDown_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Panel_Buttons_UpDown.Resize
+        Try
+            Dim num_of_ROWS As Integer = 4
+            Dim visina_BUTTONA As Integer = (Me.Panel_Buttons_UpDown.Height - (num_of_ROWS - 1) * var_RazmakIzmedjuBotuna) / num_of_ROWS
+
+            Me.UltraButton_page_up.Height = visina_BUTTONA
+            Me.UltraButton_up.Height = visina_BUTTONA
+            Me.UltraButton_down.Height = visina_BUTTONA
+            Me.UltraButton_page_down.Height = visina_BUTTONA
+
+            Me.UltraButton_page_up.Location = New Point(Me.UltraButton_page_up.Location.X, 0)
+            Me.UltraButton_up.Location = New Point(Me.UltraButton_up.Location.X, visina_BUTTONA + var_RazmakIzmedjuBotuna)
+            Me.UltraButton_down.Location = New Point(Me.UltraButton_down.Location.X, 2 * visina_BUTTONA + 2 * var_RazmakIzmedjuBotuna)
+            Me.UltraButton_page_down.Location = New Point(Me.UltraButton_page_down.Location.X, 3 * visina_BUTTONA + 3 * var_RazmakIzmedjuBotuna)
+        Catch ex As Exception
+            mod_log_ErrorFileWrite("320910790" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub Panel_Bottom_Buttons_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Panel_Bottom_Buttons.Resize
+        Try
+            'GRAFS - 9 buttona u prvom redu
+            Dim sirina_PANELA As Integer = Me.Panel_Bottom_Buttons.Width
+            Dim btn_GRAF() As Infragistics.Win.Misc.UltraButton = {Me.UltraButton_Graf, Me.UltraButton_Graf_Text, Me.UltraButton_Graf_All, Me.UltraButton_Graf_Plus, Me.UltraButton_Graf_Minus, Me.UltraButton_Graf_LeftAll, Me.UltraButton_Graf_Left, Me.UltraButton_Graf_Right, Me.UltraButton_Graf_RightAll}
+            Dim sirina_BUTTONA_GRAF As Integer = (sirina_PANELA - (btn_GRAF.Length - 1) * var_RazmakIzmedjuBotuna) / btn_GRAF.Length
+            For i As Integer = 0 To btn_GRAF.Length - 1
+                btn_GRAF(i).Width = sirina_BUTTONA_GRAF
+                btn_GRAF(i).Location = New Point(i * (sirina_BUTTONA_GRAF + var_RazmakIzmedjuBotuna), btn_GRAF(i).Location.Y)
+            Next
+            Me.UltraButton_Graf_RightAll.Location = New Point(sirina_PANELA - sirina_BUTTONA_GRAF, Me.UltraButton_Graf_RightAll.Location.Y)
+
+            'LIST buttons - 6 buttona u drugom redu
+            Dim btn_LIST() As Infragistics.Win.Misc.UltraButton = {Me.UltraButton_PrikazZaglavlja, Me.UltraButton_CurItem, Me.UltraButton_Minus, Me.UltraButton_Plus, Me.UltraButton_Tisak, Me.UltraButton_Cancel}
+            Dim sirina_BUTTONA_LIST As Integer = (sirina_PANELA - (btn_LIST.Length - 1) * var_RazmakIzmedjuBotuna) / btn_LIST.Length
+            For i As Integer = 0 To btn_LIST.Length - 1
+                btn_LIST(i).Width = sirina_BUTTONA_LIST
+                btn_LIST(i).Location = New Point(i * (sirina_BUTTONA_LIST + var_RazmakIzmedjuBotuna), btn_LIST(i).Location.Y)
+            Next
+            Me.UltraButton_Cancel.Width = sirina_PANELA - Me.UltraButton_Cancel.Location.X
+        Catch ex As Exception
+            mod_log_ErrorFileWrite("320910791" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
+    '#################################################################################################################################
+    ' POWER POINT LIST SCROLLER ON SAME PAGE
+    '#################################################################################################################################
+    Private Sub UltraGrid_Main_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraGrid_Main.AfterRowActivate
+        Try
+            'SELEKTIRA ROW U LISTI - mora pamtiti zadnje mjesto
+            Me.UltraGrid_Main.ActiveRow.Selected = True
+        Catch ex As Exception
+            mod_log_ErrorFileWrite("320910792" & vbNewLine & ex.ToString)
+        End Try
+    End Sub
+
 End Class

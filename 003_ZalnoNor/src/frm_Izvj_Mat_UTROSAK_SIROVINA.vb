@@ -30,7 +30,7 @@ Public Class frm_Izvj_Mat_UTROSAK_SIROVINA
 
             ' This runs after InitializeComponent, so it replaces the border style set in the
             ' designer.
-            If mod_CONFIGURATION.varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS Then
+            If mod_CONFIGURATION.varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

@@ -22,7 +22,7 @@ Partial Public Class frm_Izvj_Rest_PRODAJA_ARTIKLA_PO_DANIMA
             Call DisplayGraphAndList()
 
             ' The border style is set only when all earlier steps succeed.
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

@@ -45,7 +45,7 @@ Public Class frm_Izvj_Rest_PRODAJA_PO_SATIMA
             Me.DisplayGraphAndList()
 
             ' POSTAVI FORMU SA NAVIGACIJOM
-            If mod_CONFIGURATION.varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS Then
+            If mod_CONFIGURATION.varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS Then
                 ' The toolbar setting overrides the designer's borderless style.
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else

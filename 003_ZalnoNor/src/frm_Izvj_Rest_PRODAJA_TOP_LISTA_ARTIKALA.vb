@@ -30,7 +30,7 @@ Public Class frm_Izvj_Rest_PRODAJA_TOP_LISTA_ARTIKALA
             DisplayGraphAndList()
             SetAllStaticStrings()
 
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

@@ -26,8 +26,8 @@ Partial Public Class frm_MAIN
                 If max_table_area_Y < YCurrentPosition Then max_table_area_Y = YCurrentPosition
             Next
 
-            max_table_area_X = max_table_area_X + varConfig_ZALNONOR_SERVER_SETTINGS.var_CONFIG_Client_Table_Space_Additional_X
-            max_table_area_Y = max_table_area_Y + varConfig_ZALNONOR_SERVER_SETTINGS.var_CONFIG_Client_Table_Space_Additional_Y
+            max_table_area_X = max_table_area_X + varConfig_BLUEPOS_SERVER_SETTINGS.var_CONFIG_Client_Table_Space_Additional_X
+            max_table_area_Y = max_table_area_Y + varConfig_BLUEPOS_SERVER_SETTINGS.var_CONFIG_Client_Table_Space_Additional_Y
         Catch ex As Exception
             mod_log_ErrorFileWrite("45322344422" & vbNewLine & ex.ToString)
         End Try
@@ -238,14 +238,8 @@ Partial Public Class frm_MAIN
         End Try
     End Function
 
-    Public Delegate Sub Del_DisconnectAll()
-    Public Delegate Sub Del_DisconnectClient(remoteIP As String, remotePort As String)
-    Public Delegate Sub Del_NewClientAdded(in_obj As Object)
-    Public Delegate Sub Del_STOPSERVER()
     Public Delegate Sub Del_StartNewRemoteOrderBlink(BlinkText As String)
     Public Delegate Sub Del_StartRemoteMessage(MessageText As String)
     Public Delegate Sub Del_UpdateClientList()
-    Public Delegate Sub Del_UpdateDebugTxt(message As String)
-    Public Delegate Sub Del_UpdateThreadList()
 
 End Class

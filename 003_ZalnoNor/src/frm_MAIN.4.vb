@@ -276,11 +276,11 @@ Partial Public Class frm_MAIN
                 Me.DebugWindow_InsertText("START SERVER LISTENING AT: " & Now & " - THREAD ID: " & Threading.Thread.CurrentThread.ManagedThreadId)
 
                 '------------------------------------------------------------ START Server
-                Dim serverAddress As IPAddress = IPAddress.Parse(varConfig_ZALNONOR_SERVER.var_ServerAddress)
+                Dim serverAddress As IPAddress = IPAddress.Parse(varConfig_BLUEPOS_SERVER.var_ServerAddress)
                 ' A malformed address, a non-numeric port, or a port outside 0 to 65535 throws
                 ' here. The inner Catch sends that to the error-stop path instead of the silent
                 ' outer Catch.
-                Me.tcpServer = New TcpListener(serverAddress, Integer.Parse(varConfig_ZALNONOR_SERVER.var_ServerPort))
+                Me.tcpServer = New TcpListener(serverAddress, Integer.Parse(varConfig_BLUEPOS_SERVER.var_ServerPort))
                 '------------------------------------------------------------
                 Me.tcpServer.Start()
 
@@ -330,8 +330,8 @@ Partial Public Class frm_MAIN
                 ' This binds the configured address and port and releases them at once. It returns
                 ' True only if Start succeeded. Exceptions inside MAIN_STOP_SERVER are swallowed
                 ' there, so they do not change the result.
-                Dim serverAddress As IPAddress = IPAddress.Parse(varConfig_ZALNONOR_SERVER.var_ServerAddress)
-                Me.tcpServer = New TcpListener(serverAddress, Integer.Parse(varConfig_ZALNONOR_SERVER.var_ServerPort))
+                Dim serverAddress As IPAddress = IPAddress.Parse(varConfig_BLUEPOS_SERVER.var_ServerAddress)
+                Me.tcpServer = New TcpListener(serverAddress, Integer.Parse(varConfig_BLUEPOS_SERVER.var_ServerPort))
                 '------------------------------------------------------------
                 Me.tcpServer.Start()
             Catch ex As Exception
@@ -558,8 +558,8 @@ Partial Public Class frm_MAIN
     Public Sub DebugWindow_InsertText_Delegate(in_message As String)
         Try
             ' The monitor window may not be open. Without it, debug text is dropped.
-            If Not memFrm_ZalnoNorserver Is Nothing Then
-                memFrm_ZalnoNorserver.InsertDebugText(in_message)
+            If Not memFrm_BluePOSserver Is Nothing Then
+                memFrm_BluePOSserver.InsertDebugText(in_message)
             End If
         Catch ex As Exception
             Call MOD_LOG_ERRORS.mod_log_ErrorFileWrite("402180413" + vbNewLine + ex.ToString)
@@ -597,7 +597,7 @@ Partial Public Class frm_MAIN
             currProgThreads = Process.GetCurrentProcess.Threads
             Me.v_ThreadsNr = currProgThreads.Count
             '------- set and RE DISPLAY
-            If Not memFrm_ZalnoNorserver Is Nothing Then memFrm_ZalnoNorserver.UpdateThreadsInfo(Me.v_ThreadsNr, Me.v_MainThreadID, Me.v_ServerThreadID)
+            If Not memFrm_BluePOSserver Is Nothing Then memFrm_BluePOSserver.UpdateThreadsInfo(Me.v_ThreadsNr, Me.v_MainThreadID, Me.v_ServerThreadID)
         Catch ex As Exception
             Call MOD_LOG_ERRORS.mod_log_ErrorFileWrite("402180415" + vbNewLine + ex.ToString)
         End Try
@@ -608,7 +608,7 @@ Partial Public Class frm_MAIN
         Try
             ' Display updates are skipped when the monitor window is not open. The server itself
             ' keeps running.
-            If Not memFrm_ZalnoNorserver Is Nothing Then memFrm_ZalnoNorserver.setDisplay_Server_DISCONNECTED()
+            If Not memFrm_BluePOSserver Is Nothing Then memFrm_BluePOSserver.setDisplay_Server_DISCONNECTED()
         Catch ex As Exception
             Call MOD_LOG_ERRORS.mod_log_ErrorFileWrite("402180416" + vbNewLine + ex.ToString)
         End Try
@@ -616,7 +616,7 @@ Partial Public Class frm_MAIN
     Public Sub setDisplay_Server_CONNECTED()
         Try
             '-------------------------------------------- servirati samo ako form postoji!
-            If Not memFrm_ZalnoNorserver Is Nothing Then memFrm_ZalnoNorserver.setDisplay_Server_CONNECTED()
+            If Not memFrm_BluePOSserver Is Nothing Then memFrm_BluePOSserver.setDisplay_Server_CONNECTED()
         Catch ex As Exception
             Call MOD_LOG_ERRORS.mod_log_ErrorFileWrite("402180417" + vbNewLine + ex.ToString)
         End Try

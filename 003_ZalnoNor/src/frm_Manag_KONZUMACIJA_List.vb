@@ -20,7 +20,7 @@ Public Class frm_Manag_KONZUMACIJA_List
             SetAllStaticStrings()
 
             ' The configuration decides whether the form shows a fixed border or none.
-            If (varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True) Then
+            If (varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True) Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

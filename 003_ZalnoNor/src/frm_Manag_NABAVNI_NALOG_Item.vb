@@ -25,7 +25,7 @@ Public Class frm_Manag_NABAVNI_NALOG_Item
             enum_FormMode = UseIndex
             Display_GUI()
             SetAllStaticStrings()
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

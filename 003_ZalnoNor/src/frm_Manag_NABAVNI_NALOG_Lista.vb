@@ -23,7 +23,7 @@ Public Class frm_Manag_NABAVNI_NALOG_Lista
 
             ' This config setting overrides the borderless style set in the designer; FixedSingle
             ' gives the form a frame.
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

@@ -35,7 +35,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Artikala_Razlika
             SetAllStaticStrings()
          
             ' This overrides the designer's borderless style at run time.
-            If mod_CONFIGURATION.varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If mod_CONFIGURATION.varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

@@ -24,7 +24,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Artikala_Razlika_Full
             Call Display_GUI()
             Call SetAllStaticStrings()
 
-            If (varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS) Then
+            If (varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS) Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

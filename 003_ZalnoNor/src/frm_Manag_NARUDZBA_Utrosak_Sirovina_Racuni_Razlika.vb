@@ -18,7 +18,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Sirovina_Racuni_Razlika
 
             ' This runs after Display_GUI, so the border style set here is the one that takes
             ' effect.
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

@@ -17,7 +17,7 @@ Public Class frm_Manag_PONUDA_Item
             Display_GUI()
             SetAllStaticStrings()
             ' This border setting overrides the borderless style set in the designer.
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

@@ -22,7 +22,7 @@ Public Class frm_Manag_RACUN_Dostava_Odabranih
             InitializeComponent()
             Display_GUI()
             ' Overrides the designer's border style according to the toolbar setting.
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

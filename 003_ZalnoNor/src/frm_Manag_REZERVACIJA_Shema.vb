@@ -57,7 +57,7 @@ Public Class frm_Manag_REZERVACIJA_Shema
             SetAllStaticStrings()
             ' With the toolbar option on, the form gets a fixed border with a caption. Otherwise
             ' it stays borderless, as in the designer.
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 FormBorderStyle = Windows.Forms.FormBorderStyle.None

@@ -26,7 +26,7 @@ Public Class frm_Osnovno_ARTIKLI_KPD_List
             Call SetAllStaticStrings()
 
             'Look of form
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None

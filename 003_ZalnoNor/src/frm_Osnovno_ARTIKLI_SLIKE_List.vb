@@ -49,7 +49,7 @@ Public Class frm_Osnovno_ARTIKLI_SLIKE_List
 
             Display_GUI()
 
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

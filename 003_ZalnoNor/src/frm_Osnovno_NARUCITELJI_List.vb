@@ -32,7 +32,7 @@ Public Class frm_Osnovno_NARUCITELJI_List
 
             ' This overrides the None border set in the designer, so the toolbar setting decides
             ' the final border style.
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

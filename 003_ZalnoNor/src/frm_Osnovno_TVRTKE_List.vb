@@ -30,7 +30,7 @@ Public Class frm_Osnovno_TVRTKE_List
                 lbl_search.Visible = False
             End If
 
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 ' The border follows configuration and overrides the borderless style set in the
                 ' designer.
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle

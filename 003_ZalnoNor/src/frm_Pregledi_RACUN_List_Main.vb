@@ -43,7 +43,7 @@ Public Class frm_Pregledi_RACUN_List_Main
 
             ' The toolbar setting overrides the designer's borderless style; with it on, the form
             ' gets a fixed single border.
-            If (mod_CONFIGURATION.varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True) Then
+            If (mod_CONFIGURATION.varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True) Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

@@ -28,7 +28,7 @@ Public Class frm_Pregledi_RACUN_List_Special
             SetAllStaticStrings()
             '3) FORM STYLE (normal or minimized)
             '-----------------------------------------------
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS Then
                 ' Toolbar mode gives a normal framed window; otherwise the form stays borderless
                 ' as in the designer.
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle

@@ -592,7 +592,7 @@ Public Class frm_Pub_SPLASHSCREEN_MAIN
 
 
         '----------- Check if program is already running
-        Dim AlreadyStarted As Boolean = mod_PUBLIC_FUNCTIONS.mod_public_Check_BluePOS_Process_AlreadyStarted()
+        Dim AlreadyStarted As Boolean = mod_PUBLIC_FUNCTIONS.mod_public_Check_ZalnoNor_Process_AlreadyStarted()
         ' A second running instance is allowed only with the multi-start setting. Otherwise a
         ' message is shown and this process ends.
         If AlreadyStarted Then

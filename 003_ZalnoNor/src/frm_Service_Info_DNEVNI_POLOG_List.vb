@@ -17,7 +17,7 @@ Public Class frm_Service_Info_DNEVNI_POLOG_List
 
             ' This is applied after InitializeComponent, so it overrides the designer's border
             ' style.
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS Then
                 Me.FormBorderStyle = FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = FormBorderStyle.None

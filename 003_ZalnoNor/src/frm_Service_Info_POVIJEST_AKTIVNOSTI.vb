@@ -19,7 +19,7 @@ Public Class frm_Service_Info_POVIJEST_AKTIVNOSTI
             ' from configuration.
             Display_GUI()
             SetAllStaticStrings()
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

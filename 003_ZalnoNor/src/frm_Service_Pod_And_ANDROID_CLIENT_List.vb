@@ -133,7 +133,7 @@ Public Class frm_Service_Pod_And_ANDROID_CLIENT_List
     ''' The description column is only derived text, so it is filled for every row before binding,
     ''' or loaded rows would show it empty. An empty table gives npos2 = -1, the loop does not run
     ''' and the count shows 0. The grid edits inObj.Var_DataTable itself. SaveCurrentConfig writes
-    ''' varConfig_ZALNONOR_SERVER_USERS, so changes reach the file only if that object holds this
+    ''' varConfig_BLUEPOS_SERVER_USERS, so changes reach the file only if that object holds this
     ''' same table.
     ''' </summary>
     Public Sub SetData(ByRef inObj As cls_settings_android_server_user_list)
@@ -419,7 +419,7 @@ Public Class frm_Service_Pod_And_ANDROID_CLIENT_List
     Public Sub SaveCurrentConfig()
         Try
 
-            Call modFile_SaveObject_Serialized(varConfig_ZALNONOR_SERVER_USERS, app_directory & "\" & str_CONFIG_FILE_NAME_zalnonor_server_users)
+            Call modFile_SaveObject_Serialized(varConfig_BLUEPOS_SERVER_USERS, app_directory & "\" & str_CONFIG_FILE_NAME_bluepos_server_users)
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("32087007" & vbNewLine & ex.ToString)

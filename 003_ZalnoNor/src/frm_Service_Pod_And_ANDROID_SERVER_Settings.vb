@@ -44,10 +44,10 @@ Public Class frm_Service_Pod_And_ANDROID_SERVER_Settings
         Try
             ' The boxes are filled from the global configuration; auto-start is shown as str_D or
             ' str_N.
-            txt_ServerAdress.Text = varConfig_ZALNONOR_SERVER.var_ServerAddress
-            txt_PortNumber.Text = varConfig_ZALNONOR_SERVER.var_ServerPort
+            txt_ServerAdress.Text = varConfig_BLUEPOS_SERVER.var_ServerAddress
+            txt_PortNumber.Text = varConfig_BLUEPOS_SERVER.var_ServerPort
 
-            If varConfig_ZALNONOR_SERVER.var_ServerAutoStart = True Then
+            If varConfig_BLUEPOS_SERVER.var_ServerAutoStart = True Then
                 txt_AutoStart.Text = str_D
             Else
                 txt_AutoStart.Text = str_N
@@ -86,8 +86,8 @@ Public Class frm_Service_Pod_And_ANDROID_SERVER_Settings
 
             ' The global is replaced before the file is written, so the running program uses the
             ' new values even if the write fails.
-            varConfig_ZALNONOR_SERVER = GetNewInsertedConfig()
-            modFile_SaveObject_Serialized(varConfig_ZALNONOR_SERVER, app_directory & "\" & str_CONFIG_FILE_NAME_zalnonor_server)
+            varConfig_BLUEPOS_SERVER = GetNewInsertedConfig()
+            modFile_SaveObject_Serialized(varConfig_BLUEPOS_SERVER, app_directory & "\" & str_CONFIG_FILE_NAME_bluepos_server)
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("45000507" & vbNewLine & ex.ToString)

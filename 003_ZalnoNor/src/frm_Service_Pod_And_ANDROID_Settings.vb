@@ -92,7 +92,7 @@ Public Class frm_Service_Pod_And_ANDROID_Settings
         Try
 
             'DTABLE
-            FillSettingsValues(mod_CONFIGURATION.varConfig_ZALNONOR_SERVER_SETTINGS)
+            FillSettingsValues(mod_CONFIGURATION.varConfig_BLUEPOS_SERVER_SETTINGS)
             'DVIEW
             Settings_DView = Settings_DTable.DefaultView
             'GRID
@@ -183,10 +183,10 @@ Public Class frm_Service_Pod_And_ANDROID_Settings
             Dim new_config As cls_settings_android_server_settings = GetNewConfigParams()
 
             'save to varbiable
-            mod_CONFIGURATION.varConfig_ZALNONOR_SERVER_SETTINGS = new_config
+            mod_CONFIGURATION.varConfig_BLUEPOS_SERVER_SETTINGS = new_config
 
             'save to file
-            mod_FILESYSTEM.modFile_SaveObject_Serialized(mod_CONFIGURATION.varConfig_ZALNONOR_SERVER_SETTINGS, (mod_STARTUP.app_directory & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_zalnonor_server_Settings))
+            mod_FILESYSTEM.modFile_SaveObject_Serialized(mod_CONFIGURATION.varConfig_BLUEPOS_SERVER_SETTINGS, (mod_STARTUP.app_directory & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_bluepos_server_Settings))
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("56087007" & vbNewLine & ex.ToString)
         End Try

@@ -385,7 +385,7 @@ Public Class frm_Service_Pod_ExtSus_BLUEPOS_List
 
             ' An empty settings object opens the item dialog for a new entry. It uses the same
             ' VIEW_EDIT mode as editing.
-            Dim frm As New frm_Service_Pod_ExtSus_BLUEPOS_Item(Enum_DialogMode.VIEW_EDIT)
+            Dim frm As New frm_Service_Pod_ExtSus_ZALNONOR_Item(Enum_DialogMode.VIEW_EDIT)
             frm.SetData(ObjDB)
             frm.ShowDialog()
             If frm.DialogResult = Windows.Forms.DialogResult.OK Then
@@ -421,7 +421,7 @@ Public Class frm_Service_Pod_ExtSus_BLUEPOS_List
         Try
             ' Nothing happens when no row is active.
             Dim CurRow As Infragistics.Win.UltraWinGrid.UltraGridRow
-            Dim frm As New frm_Service_Pod_ExtSus_BLUEPOS_Item(Enum_DialogMode.VIEW_EDIT)
+            Dim frm As New frm_Service_Pod_ExtSus_ZALNONOR_Item(Enum_DialogMode.VIEW_EDIT)
             If Not Me.UltraGrid_Main.ActiveRow Is Nothing Then
                 CurRow = Me.UltraGrid_Main.ActiveRow
 

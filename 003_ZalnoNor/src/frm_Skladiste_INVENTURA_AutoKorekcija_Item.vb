@@ -17,7 +17,7 @@ Public Class frm_Skladiste_INVENTURA_AutoKorekcija_Item
             SetAllStaticStrings()
             ' This runs after Display_GUI and overrides the borderless style set in the designer
             ' whenever the toolbar option is on.
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

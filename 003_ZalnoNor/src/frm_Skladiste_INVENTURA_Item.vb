@@ -57,7 +57,7 @@ Public Class frm_Skladiste_INVENTURA_Item
 
             ' The config flag overrides the border set in the designer. A fixed border shows the
             ' window toolbar; None keeps the form full screen with no frame.
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

@@ -23,7 +23,7 @@ Partial Public Class frm_Skladiste_IZDATNICA_Item
 
             ' With the toolbar option on, the form keeps a fixed border that cannot be resized.
             ' Otherwise it has no border.
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS Then
                 Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None

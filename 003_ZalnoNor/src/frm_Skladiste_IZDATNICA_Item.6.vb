@@ -263,7 +263,7 @@ Partial Public Class frm_Skladiste_IZDATNICA_Item
             Dim m_lista As New cls_osn__LIST
             ' The selection list shows the configured external databases through the table's
             ' default view.
-            m_lista.Lista_DTable = varConfig_EXTERNAL_ZALNONOR.var_DataTable
+            m_lista.Lista_DTable = varConfig_EXTERNAL_BLUEPOS.var_DataTable
             m_lista.Lista_DView = m_lista.Lista_DTable.DefaultView
 
             Dim m_form As New frm_Pub_LIST_SELECT_MEDIUM

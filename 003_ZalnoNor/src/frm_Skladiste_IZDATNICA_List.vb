@@ -29,7 +29,7 @@ Public Class frm_Skladiste_IZDATNICA_List
             ' Replaces the designer's "x ..." placeholder texts with the configured strings.
             SetAllStaticStrings()
 
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

@@ -34,7 +34,7 @@ Public Class frm_Skladiste_OTPIS_AutoKorekcija_Item
 
             ''---------------------------------------------------------------------------------------------------------------------------------------------------
             ' Set window style (if this is main ZalnoNor Toolbar form or not): 
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS Then
                 ' This overrides the border style set in the designer, so this check has the last
                 ' word on the window frame.
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle

@@ -37,7 +37,7 @@ Public Class frm_Skladiste_OTPIS_List
             Me.SetAllStaticStrings()
 
             ' The border style follows the configuration flag, not the designer setting of None.
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

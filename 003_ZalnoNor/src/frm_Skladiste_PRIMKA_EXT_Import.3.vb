@@ -1,7 +1,6 @@
 Partial Public Class frm_Skladiste_PRIMKA_EXT_Import
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents UltraButton_Uvoz_ZalnoNor As Infragistics.Win.Misc.UltraButton
 
 
 #Region "SET LANGUAGE"
@@ -42,7 +41,7 @@ Partial Public Class frm_Skladiste_PRIMKA_EXT_Import
             lbl_stat_25.Text = str_PT_BROJ_NEPOVEZANIH_SIROVINA
 
             ' Cancel has no caption assignment here, so it keeps the text set elsewhere.
-            UltraButton_Uvoz_ZalnoNor.Text = str_Btn_UVOZ_U_ZALNONOR
+            UltraButton_Uvoz_BluePOS.Text = str_Btn_UVOZ_U_ZALNONOR
             UltraButton_Povezi.Text = str_Btn_POVEZI
             lab_F_options.Text = frm_Primka_Ext_Import_Fopt
 
@@ -120,7 +119,7 @@ Partial Public Class frm_Skladiste_PRIMKA_EXT_Import
             SET_GUI_FORMS_ULTRA_BUTTON(UltraButton_down)
             SET_GUI_FORMS_ULTRA_BUTTON(UltraButton_page_down)
 
-            SET_GUI_FORMS_ULTRA_BUTTON(UltraButton_Uvoz_ZalnoNor)
+            SET_GUI_FORMS_ULTRA_BUTTON(UltraButton_Uvoz_BluePOS)
             SET_GUI_FORMS_ULTRA_BUTTON(UltraButton_Povezi)
             SET_GUI_FORMS_ULTRA_BUTTON(UltraButton_Cancel)
 
@@ -131,7 +130,7 @@ Partial Public Class frm_Skladiste_PRIMKA_EXT_Import
                 UltraGrid_Main.Dock = DockStyle.Fill
                 Panel_Buttons_UpDown.Visible = False
                 Panel_Bottom_Buttons.Visible = False
-                UltraButton_Uvoz_ZalnoNor.Visible = False ' Just hide all buttons
+                UltraButton_Uvoz_BluePOS.Visible = False ' Just hide all buttons
                 UltraButton_Povezi.Visible = False
                 UltraButton_Cancel.Visible = False
                 UltraButton_page_up.Visible = False
@@ -143,7 +142,7 @@ Partial Public Class frm_Skladiste_PRIMKA_EXT_Import
             Else
                 ' The button panels' visibility is not set in this branch, so they keep their
                 ' designer value.
-                UltraButton_Uvoz_ZalnoNor.Visible = True ' just show all buttons
+                UltraButton_Uvoz_BluePOS.Visible = True ' just show all buttons
                 UltraButton_Povezi.Visible = True
                 UltraButton_Cancel.Visible = True
                 UltraButton_page_up.Visible = True

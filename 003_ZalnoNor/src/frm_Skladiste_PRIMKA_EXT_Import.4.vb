@@ -222,7 +222,7 @@ Partial Public Class frm_Skladiste_PRIMKA_EXT_Import
         End Try
     End Sub
 
-    Private Sub UltraButton_ALL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UltraButton_Uvoz_ZalnoNor.Click, UltraButton_Povezi.Click, UltraButton_Cancel.Click
+    Private Sub UltraButton_ALL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UltraButton_Uvoz_BluePOS.Click, UltraButton_Povezi.Click, UltraButton_Cancel.Click
 
         Try
 
@@ -232,8 +232,8 @@ Partial Public Class frm_Skladiste_PRIMKA_EXT_Import
             ' of these buttons is renamed, clicking it silently does nothing.
             Select Case MyButton.Name
 
-                Case "UltraButton_Uvoz_ZalnoNor"
-                    Call StartOption_UVOZ_ZALNONOR()
+                Case "UltraButton_Uvoz_BluePOS"
+                    Call StartOption_UVOZ_BLUE_POS()
 
                 Case "UltraButton_Povezi"
                     Call StartOption_POVEZI()

@@ -41,7 +41,7 @@ Public Class frm_Skladiste_PRIMKA_MAIN_List
             ' designer placeholders that begin with "x".
             SetAllStaticStrings()
             '
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 ' Replaces the designer's borderless setting. FixedSingle gives the form a title
                 ' bar; None keeps it borderless.
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle

@@ -37,7 +37,7 @@ Partial Public Class frm_Skladiste_Report_KARTICA_SIROVINE
             DisplayGraphAndList()
 
             ' Display MainToolBar
-            If (varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True) Then
+            If (varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True) Then
                 Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 ' With None the form has no title bar or system close button.

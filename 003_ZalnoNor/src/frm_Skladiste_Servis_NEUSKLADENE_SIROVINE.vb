@@ -14,7 +14,7 @@ Public Class frm_Skladiste_Servis_NEUSKLADENE_SIROVINE
       SetAllStaticStrings()
 
       ' This runs after InitializeComponent and overrides the border style set in the designer.
-      If mod_CONFIGURATION.varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS Then
+      If mod_CONFIGURATION.varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS Then
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
       Else
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

@@ -22,7 +22,7 @@ Public Class frm_Skladiste_Servis_RAZLIKA_NAB_UTR_SKLADISTE
 
             ' This overrides the designer's borderless style, so the toolbar setting decides the
             ' final border.
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
 
                 FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else

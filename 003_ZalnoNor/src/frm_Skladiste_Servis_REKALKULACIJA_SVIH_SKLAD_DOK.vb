@@ -35,7 +35,7 @@ Public Class frm_Skladiste_Servis_REKALKULACIJA_SVIH_SKLAD_DOK
             ' Add any initialization after the InitializeComponent() call.
             Call Display_GUI()
             Call SetAllStaticStrings()
-            If varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_TOOLBAR_ON_FORMS = True Then
+            If varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_TOOLBAR_ON_FORMS = True Then
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedSingle
             Else
                 Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

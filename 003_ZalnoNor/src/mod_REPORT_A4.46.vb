@@ -11,13 +11,8 @@ Imports Infragistics.Win.UltraWinTree
 Imports Infragistics.Win.UltraWinGrid.ExcelExport
 Imports Infragistics.Documents.Excel
 
-Module mod_REPORT_A4
+Partial Module mod_REPORT_A4
 
-    Dim ReportPath_ProjectName As String
-    ''' <summary>
-    ''' When left empty, the SYSTEM_NAME parameter is not passed to either report.
-    ''' </summary>
-    Public var_Print_SYSTEM_NAME As String
 
     ''' <summary>
     ''' Loads the card terminal transaction layout, binds the filtered view and sets every header,

@@ -2,10 +2,8 @@ Imports BluePOS.mod_CONFIGURATION
 Imports BluePOS.mod_LANGUAGE
 Imports Microsoft.Reporting.WinForms
 
-Public Module mod_REPORT_A4
+Partial Public Module mod_REPORT_A4
 
-    Private ReportPath_ProjectName As String
-    Public var_Print_SYSTEM_NAME As String
 
 
 #Region "IZVJESTAJI"

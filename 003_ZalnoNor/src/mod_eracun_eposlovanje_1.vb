@@ -8,7 +8,7 @@ Imports Newtonsoft.Json.Linq
 ''' Wraps the provider's v2 REST API. Every call picks the test or live host by
 ''' var_IS_DEVELOPMENT_MODE. Every call also sends the same Authorization header.
 ''' </summary>
-Module mod_eracun_eposlovanje_1
+Public Module mod_eracun_eposlovanje_1
 
     ''' <summary>
     ''' Live endpoints. Each one has a test twin below with the same path, so a path change must be

@@ -144,7 +144,7 @@ Public Module mod_PUBLIC_FUNCTIONS
         Else
             ' Hours before the configured cut-off belong to the previous working day. With 4 extra
             ' hours, 02:30 on the 5th becomes 22:30 on the 4th, so the result is the 4th.
-            newDateTime = inDate.AddHours(varConfig_RAD_OSNOVNO.varConfig_ZALNONOR_DODATNI_SATI_NADNEVKA * -1)
+            newDateTime = inDate.AddHours(varConfig_RAD_OSNOVNO.varConfig_BLUEPOS_DODATNI_SATI_NADNEVKA * -1)
         End If
         ' The time part is dropped, so the result is always midnight of the business date.
         Dim newDateOnly As New DateTime(newDateTime.Year, newDateTime.Month, newDateTime.Day)

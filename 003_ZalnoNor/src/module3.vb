@@ -2,7 +2,7 @@
 ''' Screen texts for closing receipts, fiscal printouts and the e-invoice lists, plus the rules that
 ''' choose a receipt's fiscalization type.
 ''' </summary>
-Module Module3
+Public Module Module3
 
     Public str_ZAKLJUCAK_GOTOVINA As String = "ZAKLJUČAK GOTOVINA"
     Public str_ZAKLJUCAK_KARTICA As String = "ZAKLJUČAK KARTICA"

@@ -10,7 +10,7 @@ Imports System.Data.SqlClient
 Public Class frm_pub_WAIT
 
     'odabir stavke
-    Public enum_IndexDBAction As mod_public.Enum_DB_Wait
+    Friend enum_IndexDBAction As mod_public.Enum_DB_Wait
     'argument i result
     Public ArgumentObj As Object
     ''' <summary>

@@ -217,6 +217,11 @@ Namespace Infragistics.Win.Misc
             Dim e As New CancelEventArgs()
             RaiseEvent DroppingDown(Me, e)
             If e.Cancel Then Return
+            Dim popupTool = TryCast(PopupItem, Infragistics.Win.UltraWinToolbars.PopupMenuTool)
+            If popupTool IsNot Nothing Then
+                If popupTool.ToolbarsManager IsNot Nothing Then popupTool.ToolbarsManager.ShowPopup(popupTool, Me, New Point(0, Height))
+                Return
+            End If
             Dim ctl As Control = Nothing
             If TypeOf PopupItem Is UltraPopupControlContainer Then
                 ctl = CType(PopupItem, UltraPopupControlContainer).PopupControl

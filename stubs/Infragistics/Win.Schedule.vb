@@ -225,6 +225,13 @@ Namespace Infragistics.Win.UltraWinSchedule
         End Function
     End Class
 
+    Friend Module CalendarFonts
+        ''' <summary>The font a MonthCalendar is given: Mono's calendar draws no days below 12 points (seen).</summary>
+        Friend Function CalendarFont(f As Font) As Font
+            Return New Font(f.FontFamily, Math.Max(12.0F, f.SizeInPoints), f.Style, GraphicsUnit.Point)
+        End Function
+    End Module
+
     ' =====================================================================================
     Public Enum ViewStyle
         [Default] = 0
@@ -359,6 +366,7 @@ Namespace Infragistics.Win.UltraWinSchedule
         Private ReadOnly _appearance As New AppearanceSlot(Nothing)
 
         Public Sub New()
+            _cal.Font = CalendarFont(Font)
             Controls.Add(_cal)
             CalendarInfo = New UltraCalendarInfo()
             AddHandler _cal.DateSelected, AddressOf Cal_DateSelected
@@ -418,6 +426,16 @@ Namespace Infragistics.Win.UltraWinSchedule
         Public Property ScrollButtonTypes As Integer
         Public Property MonthPadding As Size
         Public Property DayDisplayStyle As Integer
+
+        Protected Overrides Sub OnFontChanged(e As EventArgs)
+            MyBase.OnFontChanged(e)
+            _cal.Font = CalendarFont(Font)
+        End Sub
+
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            ApplyLook()
+        End Sub
 
         Private Sub ApplyLook()
             If _look Is Nothing Then Return

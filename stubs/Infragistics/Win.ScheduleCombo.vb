@@ -166,7 +166,7 @@ Namespace Infragistics.Win.UltraWinSchedule
         ' ----- drop-down -----
         Public Property DroppedDown As Boolean
             Get
-                Return _popup IsNot Nothing AndAlso _popup.Visible
+                Return _popup IsNot Nothing AndAlso Not _popup.IsDisposed AndAlso _popup.Visible
             End Get
             Set(v As Boolean)
                 If v = DroppedDown Then Return
@@ -185,25 +185,32 @@ Namespace Infragistics.Win.UltraWinSchedule
                 If TypeOf _value Is Date Then _cal.SetDate(CDate(_value))
             Catch ex As ArgumentException
             End Try
-            Dim panel As New FlowLayoutPanel() With {.FlowDirection = FlowDirection.TopDown, .AutoSize = True, .WrapContents = False}
+            Dim panel As New Panel()
+            _cal.Font = CalendarFont(Font)
+            _cal.Location = New Point(0, 0)
             panel.Controls.Add(_cal)
-            Dim row As New FlowLayoutPanel() With {.AutoSize = True}
+            Dim x = 0
+            Dim rowTop = _cal.Height + 2
+            Dim rowHeight = 0
             For Each b In _buttons
                 Dim db = b
-                Dim btn As New Button() With {.Text = If(String.IsNullOrEmpty(db.Caption), db.Type.ToString(), db.Caption), .AutoSize = True}
+                Dim btn As New Button() With {.Text = If(String.IsNullOrEmpty(db.Caption), db.Type.ToString(), db.Caption), .Location = New Point(x, rowTop)}
+                btn.Width = Math.Max(60, TextRenderer.MeasureText(btn.Text, btn.Font).Width + 16)
                 AddHandler btn.Click, Sub(s, a)
                                           Value = If(db.Type = DateButtonType.Today, Date.Today, db.Date)
                                           ClosePopup()
                                       End Sub
-                row.Controls.Add(btn)
+                panel.Controls.Add(btn)
+                x += btn.Width + 4
+                rowHeight = btn.Height + 2
             Next
-            If row.Controls.Count > 0 Then panel.Controls.Add(row)
+            panel.Size = New Size(Math.Max(_cal.Width, x), rowTop + rowHeight)
             AddHandler _cal.DateSelected, Sub(s, a)
                                               Value = a.Start
                                               ClosePopup()
                                           End Sub
-            _popup = New ToolStripDropDown() With {.AutoClose = True}
-            _popup.Items.Add(New ToolStripControlHost(panel) With {.AutoSize = True})
+            _popup = New ToolStripDropDown() With {.AutoClose = True, .Font = Control.DefaultFont, .Padding = Padding.Empty}
+            _popup.Items.Add(New ToolStripControlHost(panel) With {.AutoSize = False, .Size = panel.Size, .Margin = Padding.Empty, .Padding = Padding.Empty})
             AddHandler _popup.Closed, Sub(s, a) RaiseEvent AfterCloseUp(Me, EventArgs.Empty)
             _popup.Show(Me, New Point(0, Height))
             RaiseEvent AfterDropDown(Me, EventArgs.Empty)

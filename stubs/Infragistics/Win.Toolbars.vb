@@ -435,11 +435,32 @@ Namespace Infragistics.Win.UltraWinToolbars
                 Next
                 _strips.Add(strip)
                 host.Controls.Add(strip)
+                If host Is _container Then
+                    strip.SendToBack()
+                    AddHandler _container.ControlAdded, Sub(snd, ev) If Not strip.IsDisposed AndAlso ev.Control IsNot strip Then strip.SendToBack()
+                End If
             Next
             If TypeOf host Is UltraToolbarsDockArea AndAlso _strips.Count > 0 Then host.Height = _strips.Sum(Function(s) s.Height)
         End Sub
 
-        Private Function MakeItem(instance As ToolBase, inMenu As Boolean) As ToolStripItem
+        ''' <summary>Shows a popup menu tool of this manager as a context menu at a point of a control.</summary>
+        Friend Sub ShowPopup(popup As PopupMenuTool, owner As Control, location As Point)
+            Dim root = TryCast(Resolve(popup), PopupMenuTool)
+            If root Is Nothing Then root = popup
+            RaiseEvent BeforeToolDropdown(Me, New ToolDropdownEventArgs(root))
+            Dim menu As New ContextMenuStrip()
+            Dim children = root.Tools.ToList()
+            If children.Count = 0 Then children = popup.Tools.ToList()
+            For Each c In children
+                If c.InstanceProps.IsFirstInGroup AndAlso menu.Items.Count > 0 Then menu.Items.Add(New ToolStripSeparator())
+                Dim it = MakeItem(c, True, False)
+                If it IsNot Nothing Then menu.Items.Add(it)
+            Next
+            AddHandler menu.Closed, Sub(s, e) RaiseEvent AfterToolCloseup(Me, New ToolDropdownEventArgs(root))
+            menu.Show(owner, location)
+        End Sub
+
+        Private Function MakeItem(instance As ToolBase, inMenu As Boolean, Optional live As Boolean = True) As ToolStripItem
             Dim t = Resolve(instance)
             t.Manager = Me
             Dim item As ToolStripItem
@@ -450,7 +471,7 @@ Namespace Infragistics.Win.UltraWinToolbars
                 If children.Count = 0 AndAlso popupInstance IsNot Nothing Then children = popupInstance.Tools.ToList()
                 For Each c In children
                     If c.InstanceProps.IsFirstInGroup AndAlso mi.DropDownItems.Count > 0 Then mi.DropDownItems.Add(New ToolStripSeparator())
-                    Dim ci = MakeItem(c, True)
+                    Dim ci = MakeItem(c, True, live)
                     If ci IsNot Nothing Then mi.DropDownItems.Add(ci)
                 Next
                 AddHandler mi.DropDownOpening, Sub(s, e) RaiseEvent BeforeToolDropdown(Me, New ToolDropdownEventArgs(t))
@@ -469,8 +490,10 @@ Namespace Infragistics.Win.UltraWinToolbars
             item.Tag = t
             Dim props = t.SharedProps
             ApplyProps(item, props, instance)
-            AddHandler props.Changed, Sub(s, e) ApplyProps(item, props, instance)
-            _items.Add(New KeyValuePair(Of ToolBase, ToolStripItem)(t, item))
+            If live Then
+                AddHandler props.Changed, Sub(s, e) ApplyProps(item, props, instance)
+                _items.Add(New KeyValuePair(Of ToolBase, ToolStripItem)(t, item))
+            End If
             Return item
         End Function
 

@@ -276,7 +276,7 @@ Public Class Frm_Custom_Jallero_DNEVNI_PROMETI_PLACANJA_POREZI
             ' name text and grid.
             filename = varConfig_FISKALIZACIJA.v_PoslProstor.Trim & "_" & varConfig_FISKALIZACIJA.v_NapUredaj.Trim & " DnevniPrometPoPlacanjimaPorezi " & var_CurrentObj.Selected_Day_Start.ToString("dd.MM.yyyy") & "-" & var_CurrentObj.Selected_Day_End.ToString("dd.MM.yyyy")
 
-            mod_print_excel_CREATE_EXCEL(Enum_PrintIndex.Custom_Jallero_DnevniPrometPoPlacanjimaPorezi, filename, var_CurrentObj, UltraGrid_Main)
+            mod_print_excel_CREATE_EXCEL(Enum_PrintIndex.PRINT_IZVJ_DNEVNI_PROMET_PO_DANIMA_PO_PLACANJIMA_POREZIMA, filename, var_CurrentObj, UltraGrid_Main)
         Catch ex As Exception
             ' Export errors are shown to the user as well as logged, unlike the other handlers,
             ' which only log.
@@ -292,7 +292,7 @@ Public Class Frm_Custom_Jallero_DNEVNI_PROMETI_PLACANJA_POREZI
 
             filename = varConfig_FISKALIZACIJA.v_PoslProstor.Trim & "_" & varConfig_FISKALIZACIJA.v_NapUredaj.Trim & " DnevniPrometPoPlacanjima " & var_CurrentObj.Selected_Day_Start.ToString("dd.MM.yyyy") & "-" & var_CurrentObj.Selected_Day_End.ToString("dd.MM.yyyy")
 
-            mod_print_excel_CREATE_EXCEL(Enum_PrintIndex.Custom_Jallero_DnevniPrometPoPlacanjimaPorezi, filename, var_CurrentObj, UltraGrid_Main2)
+            mod_print_excel_CREATE_EXCEL(Enum_PrintIndex.PRINT_IZVJ_DNEVNI_PROMET_PO_DANIMA_PO_PLACANJIMA_POREZIMA, filename, var_CurrentObj, UltraGrid_Main2)
         Catch ex As Exception
             Dim frm_MsgBox As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
             frm_MsgBox.ShowDialog()

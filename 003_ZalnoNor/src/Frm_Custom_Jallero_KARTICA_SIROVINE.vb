@@ -772,7 +772,7 @@ Public Class Frm_Custom_Jallero_KARTICA_SIROVINE
             GridNAmeStr = GridNAmeStr & "KarticaSirovine_" & Me.CurrentObj.SirovinaObj.Naziv & "-" & Me.CurrentObj.DateStart.ToString("ddMMyyyy")
 
 
-            mod_print_excel_CREATE_EXCEL(Enum_PrintIndex.KARTICA_SIROVINE, GridNAmeStr, Me.CurrentObj, Me.UltraGrid_Main)
+            mod_print_excel_CREATE_EXCEL(Enum_PrintIndex.PRINT_SKLADISTE_MAT_KARTICA_SIROVINE, GridNAmeStr, Me.CurrentObj, Me.UltraGrid_Main)
         Catch ex As Exception
 
         End Try

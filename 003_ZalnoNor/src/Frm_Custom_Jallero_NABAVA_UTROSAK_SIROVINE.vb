@@ -662,7 +662,7 @@ Public Class Frm_Custom_Jallero_NABAVA_UTROSAK_SIROVINE
             ' dd.MM.yyyy-dd.MM.yyyy.
             Dim FileName1 As String = varConfig_FISKALIZACIJA.v_PoslProstor.Trim & "_" & varConfig_FISKALIZACIJA.v_NapUredaj.Trim & " " & str_Report_Title_NABAVA_UTROSAK & " " & var_CurrentObj.DateStart.ToString("dd.MM.yyyy") & "-" & var_CurrentObj.DateEnd.ToString("dd.MM.yyyy")
 
-            mod_print_excel_CREATE_EXCEL(Enum_PrintIndex.PrintIndex_412_DO_402_NABAVA_UTROSAK_SIROVINE, FileName1, var_CurrentObj, Me.UltraGrid_Main)
+            mod_print_excel_CREATE_EXCEL(Enum_PrintIndex.PRINT_SKLADISTE_NAB_UTROSAK_SIROVINE, FileName1, var_CurrentObj, Me.UltraGrid_Main)
         Catch Exc As Exception
             ' Unlike the other options, export errors are shown to the user as well as logged.
             Dim oBox As New frm_Pub_MESSAGEBOX(Exc.Message, Enum_MessageBox.MSG_ERROR)

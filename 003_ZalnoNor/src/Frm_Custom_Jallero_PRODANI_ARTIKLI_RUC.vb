@@ -526,7 +526,7 @@ Public Class Frm_Custom_Jallero_PRODANI_ARTIKLI_RUC
             Filename = Filename & "RUC_po_prodanim_artiklima " & Me.Var_CurObj_ProdaniArtikli.SelDate_Start.ToString("dd.MM.yyyy") & "-" & Me.Var_CurObj_ProdaniArtikli.SelDate_End.ToString("dd.MM.yyyy")
 
             ' Create excel 
-            Call mod_PRINT_EXCEL.mod_print_excel_CREATE_EXCEL(mod_CONSTANTS.Enum_PrintIndex.mod_CONSTANTS_Custom_Jallero_PRODANI_ARTIKLI_RUC, Filename, Me.Var_CurObj_ProdaniArtikli, Me.UltraGrid_Main)
+            Call mod_PRINT_EXCEL.mod_print_excel_CREATE_EXCEL(mod_CONSTANTS.Enum_PrintIndex.PRINT_IZVJ_MAT_PRODANI_ARTIKLI, Filename, Me.Var_CurObj_ProdaniArtikli, Me.UltraGrid_Main)
 
         Catch ex As Exception
 

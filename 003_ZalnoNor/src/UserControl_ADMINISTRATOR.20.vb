@@ -399,7 +399,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             End If
 
             ' A fresh licence object that copies only the program type and company OIB.
-            PubVar_varConfig_LICENCE_WORK = New cls_settings_licence
+            PubVar_varConfig_LICENCE_WORK = New LorviLor.cls_settings_licence
             PubVar_varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM1 = varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM
             PubVar_varConfig_LICENCE_WORK.str_CONFIG_CompanyOIB = varConfig_LICENCE_WORK.str_CONFIG_CompanyOIB
 

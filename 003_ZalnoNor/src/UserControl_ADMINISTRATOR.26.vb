@@ -510,7 +510,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             ' from slot 7.
             Dim _Period_Type As mod_CONSTANTS.Enum_Period_Type = CType(Param_Input_7, Integer)
 
-            Dim _izvj_Fin_PreznaPotrosnju_PO_GRUPAMA As cls_izvj_Fin_PO_KATEGORIJAMA_PICA = var_DatabaseObject.DBase_Izvjesca_Get_FINANCIJSKO_PO_KATEGORIJAMA_PICA(_From, _To, _Period_Type)
+            Dim _izvj_Fin_PreznaPotrosnju_PO_GRUPAMA As cls_izvj_Fin_PREZ_NA_POTROSNJU = var_DatabaseObject.DBase_Izvjesca_Get_FINANCIJSKO_PO_KATEGORIJAMA_PICA(_From, _To, _Period_Type)
 
             Param_Output = _izvj_Fin_PreznaPotrosnju_PO_GRUPAMA
 

@@ -203,7 +203,7 @@ Partial Public Class UserControl_KONOBAR_TOUCH
             ' The panel is painted and pending messages are processed before the customer display
             ' call, so the screen updates first.
             Me.Refresh()
-            My.Application.DoEvents()
+            System.Windows.Forms.Application.DoEvents()
 
             DisplayKupacObj.DISPLAY_TEXT_UPDOWN2("", str_PT_UK, v_Current_RACUN.Total_Ukupno.ToString("####,##0.00"))
 

@@ -24,7 +24,7 @@ Partial Public Class cls_print_PRINTER_POS
             Call API_PRINT_RESET()
             ' The logo prints before the header, only when enabled, at the configured width and
             ' height.
-            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_IMAGE_LOGO Then Call API_PRINT_IMAGE(varConfig_COMP_LOGO_BMP, mod_PRINT_API_Printer_POS.mod_Print_API_Printer_POS_enum_IMAGE_WIDTH.Print_image_width_2, varConfig_IZGLED_RACUNA.var_CONFIG_Printer_LOGO_WIDTH, varConfig_IZGLED_RACUNA.var_CONFIG_Printer_LOGO_HEIGHT) 'PRINT LOGO
+            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_IMAGE_LOGO Then Call API_PRINT_IMAGE(varConfig_COMP_LOGO_BMP, IMAGE_POSITION.CENTER, varConfig_IZGLED_RACUNA.var_CONFIG_Printer_LOGO_WIDTH, varConfig_IZGLED_RACUNA.var_CONFIG_Printer_LOGO_HEIGHT) 'PRINT LOGO
             Call MAIN_PRINT_HEADER()
             ' Print time uses the pattern day.month.year hours:minutes, with a 24-hour clock.
             If varConfig_PRINT_OPTIONS.Config_SHOW_VRIJEME_ISPISA Then Call API_PRINT_NORMAL_Centered(str_PRINT_VRIJEME_ISPISA & " " & DateAndTime.Now.ToString("dd.MM.yyyy HH:mm"))

@@ -107,7 +107,7 @@ Partial Public Class cls_print_PRINTER_POS
             End If
 
             ' The footer is optional and is set off by one blank line.
-            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_DORLAVIO_INFO = True Then
+            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_PLAVO_INFO = True Then
                 Call API_PRINT_NORMAL_Enter()
                 Call API_PRINT_NORMAL_Centered(str_PRINT_FOOTER_DORLAVIO)
             End If
@@ -224,7 +224,7 @@ Partial Public Class cls_print_PRINTER_POS
             Call API_PRINT_NORMAL_LeftAndRight_Smart(str_PRINT_MARZA_POSTOTAK, InObj.marza_postotak)
             Call API_PRINT_NORMAL_LeftAndRight_Smart(str_PRINT_MARZA, InObj.marza)
 
-            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_DORLAVIO_INFO = True Then
+            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_PLAVO_INFO = True Then
                 Call API_PRINT_NORMAL_Enter()
                 Call API_PRINT_NORMAL_Centered(str_PRINT_FOOTER_DORLAVIO)
             End If
@@ -443,7 +443,7 @@ Partial Public Class cls_print_PRINTER_POS
 
             '// -------------------------------------------------------------------------- //
 
-            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_DORLAVIO_INFO = True Then
+            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_PLAVO_INFO = True Then
                 Call API_PRINT_NORMAL_Enter()
                 Call API_PRINT_NORMAL_Centered(str_PRINT_FOOTER_DORLAVIO)
             End If
@@ -538,7 +538,7 @@ Partial Public Class cls_print_PRINTER_POS
 
             End If
 
-            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_DORLAVIO_INFO = True Then
+            If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_SHOW_PLAVO_INFO = True Then
                 Call API_PRINT_NORMAL_Enter()
                 Call API_PRINT_NORMAL_Centered(str_PRINT_FOOTER_DORLAVIO)
             End If

@@ -26,7 +26,7 @@ Public Class cls_sklad_SERVIS_Rekalkulacija_Svih_Sklad_Dok
         Res_sklad_OTPIS_List = in_cls_sklad_OTPIS_List
         Res_sklad_INVENTURA_List = in_cls_sklad_INVENTURA_List
 
-        ResultList_DTable = Global.BluePOS.mod_datatables_empty_Get_SVI_SKLAD_DOKUMENTI()
+        ResultList_DTable = Global.ZalnoNor.mod_datatables_empty_Get_SVI_SKLAD_DOKUMENTI()
 
         'Punjenje izdatnice
         For Each row_temp_qry As DataRow In in_cls_sklad_IZDATNICA_List.IzdatnicaDTable.Rows

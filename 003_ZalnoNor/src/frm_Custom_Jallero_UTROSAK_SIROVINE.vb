@@ -1010,7 +1010,7 @@ Public Class Frm_Custom_Jallero_UTROSAK_SIROVINE
                 NameForExcelReport &= str_Report_Title_MATERIJALNO_UTROSAK_SIROVINE & " " & Var_CurObj_UtrosakSirovine.Selected_Day_Start.ToString("dd.MM.yyyy") & "-" & Var_CurObj_UtrosakSirovine.Selected_Day_End.ToString("dd.MM.yyyy")
             End If
 
-            mod_print_excel_CREATE_EXCEL(Enum_PrintIndex.LIST_UTROSAK_SIROVINA_Nr, NameForExcelReport, Var_CurObj_UtrosakSirovine, UltraGrid_Main)
+            mod_print_excel_CREATE_EXCEL(Enum_PrintIndex.PRINT_IZVJ_MAT_UTROSAK_SIROVINE, NameForExcelReport, Var_CurObj_UtrosakSirovine, UltraGrid_Main)
 
         Catch ex As Exception
 

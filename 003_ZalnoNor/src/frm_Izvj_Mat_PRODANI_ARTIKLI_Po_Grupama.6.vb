@@ -285,23 +285,23 @@ Partial Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Po_Grupama
 
       ' A choice that matches no case, such as closing the dialog, does nothing.
       Select Case var_form_Tisak_Select.v_Selected_Index
-        Case Enum_PrintIndex.PRINT_POS
+        Case Enum_PrintSelect_Index.PRINT_POS
           Call Me.StartOption_PRINT_POS()
           Return
 
-        Case Enum_PrintIndex.PRINT_A4
+        Case Enum_PrintSelect_Index.PRINT_A4
           Call Me.StartOption_PRINT_A4()
           Return
 
-        Case Enum_PrintIndex.PRINT_PDF
+        Case Enum_PrintSelect_Index.PRINT_PDF
           Call Me.StartOption_CREATE_PDF()
           Return
 
-        Case Enum_PrintIndex.PRINT_EXCEL
+        Case Enum_PrintSelect_Index.PRINT_EXCEL
           Call Me.StartOption_CREATE_EXCEL()
           Return
 
-        Case Enum_PrintIndex.PRINT_EMAIL
+        Case Enum_PrintSelect_Index.PRINT_EMAIL_SEND
           Call Me.StartOption_EMAIL_SEND()
           Return
 

@@ -604,7 +604,7 @@ Public Class frm_Manag_NAPOJNICA_Dostava_Nepotpisanih
                          frmManag_Napojnice_FiskNepotp_Msgbox_BROJ_POTPISANIH_NAPOJNICA & " " & CType(count_OK, String) & ". " & _
                          frmManag_Napojnice_FiskNepotp_Msgbox_BROJ_GRESAKA & " " & CType(count_ERRORS, String) & "."
 
-            Dim TmpFrm As New frm_Pub_MESSAGEBOX(str_RESULT, Enum_MessageBox.MSG_INFO)
+            TmpFrm = New frm_Pub_MESSAGEBOX(str_RESULT, Enum_MessageBox.MSG_INFO)
             TmpFrm.ShowDialog()
 
         Catch ex As Exception

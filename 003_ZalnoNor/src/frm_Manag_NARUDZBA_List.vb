@@ -772,19 +772,19 @@ Public Class frm_Manag_NARUDZBA_List
             ' An index matching none of the cases, for example when the dialog is closed without a
             ' choice, does nothing.
             Select Case varFrm.v_Selected_Index
-                Case Enum_Print_Types_Index.ENUM_POS_print
+                Case Enum_PrintSelect_Index.PRINT_POS
                     Call StartOption_PRINT_POS()
 
-                Case Enum_Print_Types_Index.ENUM_A4_print
+                Case Enum_PrintSelect_Index.PRINT_A4
                     Call StartOption_PRINT_A4()
 
-                Case Enum_Print_Types_Index.ENUM_pdf_print
+                Case Enum_PrintSelect_Index.PRINT_PDF
                     Call StartOption_CREATE_PDF()
 
-                Case Enum_Print_Types_Index.ENUM_EXCEL_print
+                Case Enum_PrintSelect_Index.PRINT_EXCEL
                     Call StartOption_CREATE_EXCEL()
 
-                Case Enum_Print_Types_Index.ENUM_EMAIL_send
+                Case Enum_PrintSelect_Index.PRINT_EMAIL_SEND
                     Call StartOption_EMAIL_SEND()
             End Select
 

@@ -158,51 +158,51 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
             o_TextBox.ForeColor = ObjSkin_FORMS.TextBoxGotFocus_ForeColor
             Select Case o_TextBox.Name
                 Case txt_sifra.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Default
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Default
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = True
                 Case txt_barcode.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Default
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Default
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = True
                 Case txt_opis.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Default
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Default
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = True
                 Case txt_name.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Default
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Default
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = True
                 Case txt_price.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Default
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Default
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = True
                 Case txt_priceWithDiscount.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Default
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Default
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = True
                 Case txt_priceWithDiscount_2.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Default
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Default
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = True
                 Case txt_priceWithDiscount_3.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Default
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Default
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = True
                 Case txt_index_color.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_IndexColor
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_IndexColor
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = False
 
                 Case txt_index_size.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_IndexSize
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_IndexSize
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = False
 
                 Case "txt_articleMenu"
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Choose_ARTIKAL_MENU
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Choose_ARTIKAL_MENU
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = False
 
                 Case txt_Type.Name
-                    lab_opt_F.Text = LANGUAGE_NEW.str_frmArticlesDetails_F_options_Choose_Type
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Choose_Type
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = False
 
                 Case txt_drinkGroup.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Choose_GRUPA_PICA
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Choose_GRUPA_PICA
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = False
 
                 Case txt_articleGroup.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Choose_GRUPA_ARTIKALA
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Choose_GRUPA_ARTIKALA
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = False
                 Case txt_sifra_kpd.Name
                     lab_opt_F.Text = str_frmArticlesDetails_F_options_Choose_KPD
@@ -210,25 +210,25 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
                     ' button as the previously focused field left it.
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.TOUCH Then UltraButton_Keyboard.Visible = False
                 Case txt_articleType.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Choose_KATEGORIJA
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Choose_KATEGORIJA
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = False
                 Case txt_PNP.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Choose_PNP
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Choose_PNP
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = False
                 Case txt_jmj.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Choose_JMJ
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Choose_JMJ
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = False
                 Case txt_PDV.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Choose_PDV
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Choose_PDV
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = False
                 Case txt_MjestoIzdavanja.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Choose_MJESTO_IZDAVANJA
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Choose_MJESTO_IZDAVANJA
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = False
                 Case txt_AutoNormativ.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Choose_AUTO_DA_NE
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Choose_AUTO_DA_NE
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = False
                 Case txt_artikal_aktivan.Name
-                    lab_opt_F.Text = LANGUAGE.str_frmArticlesDetails_F_options_Choose_AUTO_DA_NE
+                    lab_opt_F.Text = mod_LANGUAGE.str_frmArticlesDetails_F_options_Choose_AUTO_DA_NE
                     If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then UltraButton_Keyboard.Visible = False
             End Select
         Catch ex As Exception
@@ -261,12 +261,12 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
     Private Sub txt_DA_NE_TextChanged(sender As Object, e As System.EventArgs) Handles txt_AutoNormativ.TextChanged, txt_artikal_aktivan.TextChanged
         Try
             Dim o_TextBox As System.Windows.Forms.TextBox = CType(sender, System.Windows.Forms.TextBox)
-            If o_TextBox.Text.ToUpper = LANGUAGE.str_D Then
-                o_TextBox.Text = LANGUAGE.str_D
-            ElseIf o_TextBox.Text.ToUpper = LANGUAGE.str_N Then
-                o_TextBox.Text = LANGUAGE.str_N
+            If o_TextBox.Text.ToUpper = mod_LANGUAGE.str_D Then
+                o_TextBox.Text = mod_LANGUAGE.str_D
+            ElseIf o_TextBox.Text.ToUpper = mod_LANGUAGE.str_N Then
+                o_TextBox.Text = mod_LANGUAGE.str_N
             Else
-                o_TextBox.Text = LANGUAGE.str_N
+                o_TextBox.Text = mod_LANGUAGE.str_N
             End If
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("623434021" & vbNewLine & ex.ToString)
@@ -279,12 +279,12 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
             ' as an upper-case one.
             Dim c As Char = Char.ToUpper(e.KeyChar)
             ' CChar takes the first character of each language string for the comparison.
-            If c = CChar(LANGUAGE.str_D) Then
-                o_TextBox.Text = LANGUAGE.str_D
-            ElseIf c = CChar(LANGUAGE.str_N) Then
-                o_TextBox.Text = LANGUAGE.str_N
+            If c = CChar(mod_LANGUAGE.str_D) Then
+                o_TextBox.Text = mod_LANGUAGE.str_D
+            ElseIf c = CChar(mod_LANGUAGE.str_N) Then
+                o_TextBox.Text = mod_LANGUAGE.str_N
             ElseIf (Char.IsControl(e.KeyChar) = False) Then
-                o_TextBox.Text = LANGUAGE.str_N
+                o_TextBox.Text = mod_LANGUAGE.str_N
             End If
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("623434022" & vbNewLine & ex.ToString)

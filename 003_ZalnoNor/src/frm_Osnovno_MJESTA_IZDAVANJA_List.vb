@@ -197,11 +197,11 @@ Public Class frm_Osnovno_MJESTA_IZDAVANJA_List
             Me.UltraGrid_Main.DisplayLayout.Bands(0).ColHeaderLines = 2
             Me.UltraGrid_Main.DisplayLayout.Bands(0).GroupHeaderLines = 2
 
-            mod_ultra_grid_SetAppereanceOfColumn(Me.UltraGrid_Main, "mi_id_pk", str_GridHeader_ID, "", 30, HAlign.Left, HAlign.Left, 0)
-            mod_ultra_grid_SetAppereanceOfColumn(Me.UltraGrid_Main, "mi_oznaka", str_GridHeader_NAZIV, "", 140, HAlign.Left, HAlign.Left, 1)
-            mod_ultra_grid_SetAppereanceOfColumn(Me.UltraGrid_Main, "mi_note", str_GridHeader_OPIS, "", 140, HAlign.Left, HAlign.Left, 2)
-            mod_ultra_grid_SetAppereanceOfColumn(Me.UltraGrid_Main, "mi_vezano_string", str_GridHeader_VEZANA, "", 50, HAlign.Center, HAlign.Center, 3)
-            mod_ultra_grid_SetAppereanceOfColumn(Me.UltraGrid_Main, "mi_vezano_ispis_string", str_GridHeader_VEZANA & vbNewLine & str_GridHeader_ISPIS, "", 50, HAlign.Center, HAlign.Center, 4)
+            mod_ultra_grid_SetAppereanceOfColumn(Me.UltraGrid_Main, "mi_id_pk", str_GridHeader_ID, "", 30, Infragistics.Win.HAlign.Left, Infragistics.Win.HAlign.Left, 0)
+            mod_ultra_grid_SetAppereanceOfColumn(Me.UltraGrid_Main, "mi_oznaka", str_GridHeader_NAZIV, "", 140, Infragistics.Win.HAlign.Left, Infragistics.Win.HAlign.Left, 1)
+            mod_ultra_grid_SetAppereanceOfColumn(Me.UltraGrid_Main, "mi_note", str_GridHeader_OPIS, "", 140, Infragistics.Win.HAlign.Left, Infragistics.Win.HAlign.Left, 2)
+            mod_ultra_grid_SetAppereanceOfColumn(Me.UltraGrid_Main, "mi_vezano_string", str_GridHeader_VEZANA, "", 50, Infragistics.Win.HAlign.Center, Infragistics.Win.HAlign.Center, 3)
+            mod_ultra_grid_SetAppereanceOfColumn(Me.UltraGrid_Main, "mi_vezano_ispis_string", str_GridHeader_VEZANA & vbNewLine & str_GridHeader_ISPIS, "", 50, Infragistics.Win.HAlign.Center, Infragistics.Win.HAlign.Center, 4)
             ' The row count is written only when the layout is set up. Add and delete must update
             ' it themselves.
             Me.UltraGrid_Main.Text = frm_admin_listSmall_gridCaption_MJESTA_IZDAVANJA & " " & Me.UltraGrid_Main.Rows.Count

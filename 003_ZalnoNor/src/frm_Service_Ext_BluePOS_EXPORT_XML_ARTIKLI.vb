@@ -101,7 +101,7 @@ Public Class frm_Service_Ext_BluePOS_EXPORT_XML_ARTIKLI
             ' An empty XML text shows an error and opens no dialog. If SetData was never called,
             ' CurObj is Nothing and the outer Catch shows and logs the exception.
             If Me.CurObj.var_XML_Artikli = "" Then
-                Dim MsgBox = New frm_Pub_MESSAGEBOX(msg:=frmExt_Artikli_MsgBox_LOG_EMPTY, enum_box:=mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
+                Dim MsgBox = New frm_Pub_MESSAGEBOX(in_message:=frmExt_Artikli_MsgBox_LOG_EMPTY, in_enumMsgBox:=mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
                 MsgBox.ShowDialog()
             Else
 
@@ -144,10 +144,10 @@ Public Class frm_Service_Ext_BluePOS_EXPORT_XML_ARTIKLI
                         ' must decode with the same code page.
                         stream_writerXML = New StreamWriter(MyXMLFile.FileName, False, Encoding.GetEncoding(1250))
                         stream_writerXML.Write(Me.CurObj.var_XML_Artikli)
-                        Dim MsgBox = New frm_Pub_MESSAGEBOX(msg:=(frmExt_Artikli_MsgBox_DATOTEKA & " " & MyXMLFile.FileName & " " & frmExt_Artikli_MsgBox_JE_USPJESNO_KREIRANA), enum_box:=mod_CONSTANTS.Enum_MessageBox.MSG_INFO)
+                        Dim MsgBox = New frm_Pub_MESSAGEBOX(in_message:=(frmExt_Artikli_MsgBox_DATOTEKA & " " & MyXMLFile.FileName & " " & frmExt_Artikli_MsgBox_JE_USPJESNO_KREIRANA), in_enumMsgBox:=mod_CONSTANTS.Enum_MessageBox.MSG_INFO)
                         MsgBox.ShowDialog()
                     Catch ex As Exception
-                        Dim MsgBox = New frm_Pub_MESSAGEBOX(msg:=frmExt_Artikli_MsgBox_ERROR_SAVING_FILE & " " & ex.Message, enum_box:=mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
+                        Dim MsgBox = New frm_Pub_MESSAGEBOX(in_message:=frmExt_Artikli_MsgBox_ERROR_SAVING_FILE & " " & ex.Message, in_enumMsgBox:=mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
                         MsgBox.ShowDialog()
                     End Try
                     ' Runs after both success and failure. Close flushes the writer's buffer, so
@@ -166,7 +166,7 @@ Public Class frm_Service_Ext_BluePOS_EXPORT_XML_ARTIKLI
 
         Catch ex As Exception
             ' The full exception text is shown to the user as well as logged.
-            Dim MsgBox = New frm_Pub_MESSAGEBOX(msg:=ex.ToString, enum_box:=mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
+            Dim MsgBox = New frm_Pub_MESSAGEBOX(in_message:=ex.ToString, in_enumMsgBox:=mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
             MsgBox.ShowDialog()
             Call mod_log_ErrorFileWrite("34005450404" & vbNewLine & ex.ToString)
         End Try
@@ -178,22 +178,22 @@ Public Class frm_Service_Ext_BluePOS_EXPORT_XML_ARTIKLI
 
         Try
             Me.BackColor = Color.Black
-            SET_GUI_FORMS_LABEL_HEADLINE(obj:=Me.lbl_headline)
-            SET_GUI_FORMS_LABEL_COUNT(obj:=Me.lbl_article_nr)
-            SET_GUI_FORMS_LABEL_STATIC(obj:=Me.lbl_title_GRID)
-            SET_GUI_FORMS_LABEL_STATIC(obj:=Me.lbl_title_XML)
-            SET_GUI_FORMS_LABEL_F_OPTIONS(obj:=Me.lab_F_options)
+            SET_GUI_FORMS_LABEL_HEADLINE(inlabel:=Me.lbl_headline)
+            SET_GUI_FORMS_LABEL_COUNT(inlabel:=Me.lbl_article_nr)
+            SET_GUI_FORMS_LABEL_STATIC(inlabel:=Me.lbl_title_GRID)
+            SET_GUI_FORMS_LABEL_STATIC(inlabel:=Me.lbl_title_XML)
+            SET_GUI_FORMS_LABEL_F_OPTIONS(inlabel:=Me.lab_F_options)
 
 
-            Call SET_GUI_FORMS_TEXTBOX_XML(obj:=Me.txt_xml)
+            Call SET_GUI_FORMS_TEXTBOX_XML(inTextBox:=Me.txt_xml)
 
-            SET_GUI_FORMS_ULTRA_BUTTON(obj:=Me.UltraButton_up)
-            SET_GUI_FORMS_ULTRA_BUTTON(obj:=Me.UltraButton_down)
+            SET_GUI_FORMS_ULTRA_BUTTON(inButton:=Me.UltraButton_up)
+            SET_GUI_FORMS_ULTRA_BUTTON(inButton:=Me.UltraButton_down)
 
-            SET_GUI_FORMS_ULTRA_BUTTON(obj:=Me.UltraButton_save_XML)
-            SET_GUI_FORMS_ULTRA_BUTTON(obj:=Me.UltraButton_Cancel)
+            SET_GUI_FORMS_ULTRA_BUTTON(inButton:=Me.UltraButton_save_XML)
+            SET_GUI_FORMS_ULTRA_BUTTON(inButton:=Me.UltraButton_Cancel)
 
-            SET_GUI_FORMS_ULTRA_GRID(obj:=Me.UltraGrid_Main)
+            SET_GUI_FORMS_ULTRA_GRID(inObj:=Me.UltraGrid_Main)
 
 
             'STANDARD POS
@@ -248,7 +248,7 @@ Public Class frm_Service_Ext_BluePOS_EXPORT_XML_ARTIKLI
         Try
             ' Runs before the per-column setup below, so only the keys named there end up
             ' configured. A new table column needs its own line here.
-            Call mod_ultra_grid_SetAllColumns_Unvisible_NoEdit(obj:=Me.UltraGrid_Main)
+            Call mod_ultra_grid_SetAllColumns_Unvisible_NoEdit(inGrid:=Me.UltraGrid_Main)
 
             Me.UltraGrid_Main.DisplayLayout.Bands(0).HeaderVisible = False
             Me.UltraGrid_Main.DisplayLayout.Bands(0).ColHeadersVisible = True
@@ -257,22 +257,22 @@ Public Class frm_Service_Ext_BluePOS_EXPORT_XML_ARTIKLI
             Me.UltraGrid_Main.DisplayLayout.Bands(0).ColHeaderLines = 2
             Me.UltraGrid_Main.DisplayLayout.Bands(0).GroupHeaderLines = 2
 
-            Call mod_ultra_grid_SetAppereanceOfColumn(obj:=Me.UltraGrid_Main, column_key:="ar_sifra", column_caption:=str_GridHeader_SIFRA, column_format:="", column_width:=CStr(70), column_halign:=Infragistics.Win.HAlign.Left, column_halign_caption:=Infragistics.Win.HAlign.Left, column_position:=0)
-            Call mod_ultra_grid_SetAppereanceOfColumn(obj:=Me.UltraGrid_Main, column_key:="ar_naziv", column_caption:=str_GridHeader_NAZIV_ARTIKLA, column_format:="", column_width:=CStr(200), column_halign:=Infragistics.Win.HAlign.Left, column_halign_caption:=Infragistics.Win.HAlign.Left, column_position:=1)
-            Call mod_ultra_grid_SetAppereanceOfColumn(obj:=Me.UltraGrid_Main, column_key:="ar_cijena", column_caption:=str_GridHeader_CIJENA, column_format:="N2", column_width:=CStr(70), column_halign:=Infragistics.Win.HAlign.Right, column_halign_caption:=Infragistics.Win.HAlign.Right, column_position:=2)
+            Call mod_ultra_grid_SetAppereanceOfColumn(UltraGridMain:=Me.UltraGrid_Main, Column_Name:="ar_sifra", Column_HeaderText:=str_GridHeader_SIFRA, Column_Format:="", Column_Width:=CStr(70), Column_Row_Align:=Infragistics.Win.HAlign.Left, Column_Header_Align:=Infragistics.Win.HAlign.Left, Column_VisiblePosition:=0)
+            Call mod_ultra_grid_SetAppereanceOfColumn(UltraGridMain:=Me.UltraGrid_Main, Column_Name:="ar_naziv", Column_HeaderText:=str_GridHeader_NAZIV_ARTIKLA, Column_Format:="", Column_Width:=CStr(200), Column_Row_Align:=Infragistics.Win.HAlign.Left, Column_Header_Align:=Infragistics.Win.HAlign.Left, Column_VisiblePosition:=1)
+            Call mod_ultra_grid_SetAppereanceOfColumn(UltraGridMain:=Me.UltraGrid_Main, Column_Name:="ar_cijena", Column_HeaderText:=str_GridHeader_CIJENA, Column_Format:="N2", Column_Width:=CStr(70), Column_Row_Align:=Infragistics.Win.HAlign.Right, Column_Header_Align:=Infragistics.Win.HAlign.Right, Column_VisiblePosition:=2)
 
-            Call mod_ultra_grid_SetAppereanceOfColumn(obj:=Me.UltraGrid_Main, column_key:="gpdv_name", column_caption:=str_GridHeader_PDV + vbNewLine + str_GridHeader_POREZ, column_format:="", column_width:=CStr(90), column_halign:=Infragistics.Win.HAlign.Right, column_halign_caption:=Infragistics.Win.HAlign.Right, column_position:=3)
-            Call mod_ultra_grid_SetAppereanceOfColumn(obj:=Me.UltraGrid_Main, column_key:="gpdv_postotak", column_caption:=str_GridHeader_PDV + vbNewLine + str_GridHeader_POSTOTAK, column_format:="N2", column_width:=CStr(60), column_halign:=Infragistics.Win.HAlign.Right, column_halign_caption:=Infragistics.Win.HAlign.Right, column_position:=4)
+            Call mod_ultra_grid_SetAppereanceOfColumn(UltraGridMain:=Me.UltraGrid_Main, Column_Name:="gpdv_name", Column_HeaderText:=str_GridHeader_PDV + vbNewLine + str_GridHeader_POREZ, Column_Format:="", Column_Width:=CStr(90), Column_Row_Align:=Infragistics.Win.HAlign.Right, Column_Header_Align:=Infragistics.Win.HAlign.Right, Column_VisiblePosition:=3)
+            Call mod_ultra_grid_SetAppereanceOfColumn(UltraGridMain:=Me.UltraGrid_Main, Column_Name:="gpdv_postotak", Column_HeaderText:=str_GridHeader_PDV + vbNewLine + str_GridHeader_POSTOTAK, Column_Format:="N2", Column_Width:=CStr(60), Column_Row_Align:=Infragistics.Win.HAlign.Right, Column_Header_Align:=Infragistics.Win.HAlign.Right, Column_VisiblePosition:=4)
 
-            Call mod_ultra_grid_SetAppereanceOfColumn(obj:=Me.UltraGrid_Main, column_key:="gpnp_name", column_caption:=str_GridHeader_PNP + vbNewLine + str_GridHeader_POREZ, column_format:="", column_width:=CStr(90), column_halign:=Infragistics.Win.HAlign.Right, column_halign_caption:=Infragistics.Win.HAlign.Right, column_position:=5)
-            Call mod_ultra_grid_SetAppereanceOfColumn(obj:=Me.UltraGrid_Main, column_key:="gpnp_postotak", column_caption:=str_GridHeader_PNP + vbNewLine + str_GridHeader_POSTOTAK, column_format:="N2", column_width:=CStr(60), column_halign:=Infragistics.Win.HAlign.Right, column_halign_caption:=Infragistics.Win.HAlign.Right, column_position:=6)
+            Call mod_ultra_grid_SetAppereanceOfColumn(UltraGridMain:=Me.UltraGrid_Main, Column_Name:="gpnp_name", Column_HeaderText:=str_GridHeader_PNP + vbNewLine + str_GridHeader_POREZ, Column_Format:="", Column_Width:=CStr(90), Column_Row_Align:=Infragistics.Win.HAlign.Right, Column_Header_Align:=Infragistics.Win.HAlign.Right, Column_VisiblePosition:=5)
+            Call mod_ultra_grid_SetAppereanceOfColumn(UltraGridMain:=Me.UltraGrid_Main, Column_Name:="gpnp_postotak", Column_HeaderText:=str_GridHeader_PNP + vbNewLine + str_GridHeader_POSTOTAK, Column_Format:="N2", Column_Width:=CStr(60), Column_Row_Align:=Infragistics.Win.HAlign.Right, Column_Header_Align:=Infragistics.Win.HAlign.Right, Column_VisiblePosition:=6)
 
 
-            Call mod_ultra_grid_SetAppereanceOfColumn(obj:=Me.UltraGrid_Main, column_key:="syak_name", column_caption:=str_GridHeader_KATEG, column_format:="", column_width:=CStr(70), column_halign:=Infragistics.Win.HAlign.Right, column_halign_caption:=Infragistics.Win.HAlign.Right, column_position:=7)
-            Call mod_ultra_grid_SetAppereanceOfColumn(obj:=Me.UltraGrid_Main, column_key:="sypk_name", column_caption:=str_GridHeader_GRUPA_PICA, column_format:="", column_width:=CStr(140), column_halign:=Infragistics.Win.HAlign.Right, column_halign_caption:=Infragistics.Win.HAlign.Right, column_position:=8)
+            Call mod_ultra_grid_SetAppereanceOfColumn(UltraGridMain:=Me.UltraGrid_Main, Column_Name:="syak_name", Column_HeaderText:=str_GridHeader_KATEG, Column_Format:="", Column_Width:=CStr(70), Column_Row_Align:=Infragistics.Win.HAlign.Right, Column_Header_Align:=Infragistics.Win.HAlign.Right, Column_VisiblePosition:=7)
+            Call mod_ultra_grid_SetAppereanceOfColumn(UltraGridMain:=Me.UltraGrid_Main, Column_Name:="sypk_name", Column_HeaderText:=str_GridHeader_GRUPA_PICA, Column_Format:="", Column_Width:=CStr(140), Column_Row_Align:=Infragistics.Win.HAlign.Right, Column_Header_Align:=Infragistics.Win.HAlign.Right, Column_VisiblePosition:=8)
 
-            Call mod_ultra_grid_SetAppereanceOfColumn(obj:=Me.UltraGrid_Main, column_key:="mi_oznaka", column_caption:=str_GridHeader_LOK_ISP_1 + vbNewLine + str_GridHeader_LOK_ISP_2, column_format:="", column_width:=CStr(70), column_halign:=Infragistics.Win.HAlign.Right, column_halign_caption:=Infragistics.Win.HAlign.Right, column_position:=9)
-            Call mod_ultra_grid_SetAppereanceOfColumn(obj:=Me.UltraGrid_Main, column_key:="ga_name", column_caption:=str_GridHeader_GRUPA_ARTIKALA_1 + vbNewLine + str_GridHeader_GRUPA_ARTIKALA_2, column_format:="", column_width:=CStr(100), column_halign:=Infragistics.Win.HAlign.Right, column_halign_caption:=Infragistics.Win.HAlign.Right, column_position:=10)
+            Call mod_ultra_grid_SetAppereanceOfColumn(UltraGridMain:=Me.UltraGrid_Main, Column_Name:="mi_oznaka", Column_HeaderText:=str_GridHeader_LOK_ISP_1 + vbNewLine + str_GridHeader_LOK_ISP_2, Column_Format:="", Column_Width:=CStr(70), Column_Row_Align:=Infragistics.Win.HAlign.Right, Column_Header_Align:=Infragistics.Win.HAlign.Right, Column_VisiblePosition:=9)
+            Call mod_ultra_grid_SetAppereanceOfColumn(UltraGridMain:=Me.UltraGrid_Main, Column_Name:="ga_name", Column_HeaderText:=str_GridHeader_GRUPA_ARTIKALA_1 + vbNewLine + str_GridHeader_GRUPA_ARTIKALA_2, Column_Format:="", Column_Width:=CStr(100), Column_Row_Align:=Infragistics.Win.HAlign.Right, Column_Header_Align:=Infragistics.Win.HAlign.Right, Column_VisiblePosition:=10)
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("34005450407" & vbNewLine & ex.ToString)
@@ -285,7 +285,7 @@ Public Class frm_Service_Ext_BluePOS_EXPORT_XML_ARTIKLI
             Dim btn As Infragistics.Win.Misc.UltraButton = sender
             ' The button's Name is passed as the direction, so renaming UltraButton_up or
             ' UltraButton_down in the designer changes navigation.
-            Call mod_ultra_grid_NavigateBtnPresseed(obj:=Me.UltraGrid_Main, direction:=btn.Name)
+            Call mod_ultra_grid_NavigateBtnPresseed(inGrid:=Me.UltraGrid_Main, ButtonName:=btn.Name)
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("34005450408" & vbNewLine & ex.ToString)
         End Try

@@ -306,7 +306,7 @@ Partial Public Class frm_Service_Info_LICENCA_Main
         End If
 
         ' A new record always starts inactive, whatever status the loaded licence showed.
-        tmpObjLic.var_PROGRAM_STATUS_ENUM = Enum_PROGRAM_STATUS.PROGRAM_NEAKTIVAN
+        tmpObjLic.var_PROGRAM_STATUS_ENUM = Enum_PROGRAM_STATUS.NEAKTIVNO
         tmpObjLic.var_PROGRAM_STATUS_TEXT = str_NEAKTIVNO
 
         tmpObjLic.var_PROGRAM_TYPE_ENUM = CInt(lbl_program_type_int.Text.Trim)

@@ -472,7 +472,7 @@ Partial Public Class frm_Service_Info_LICENCA_Main
 
                 Select Case cur_res.RegError_Enum
 
-                    Case mod_CONSTANTS.Enum_Server_REGISTRATION_RESULT_ERROR.OK
+                    Case mod_CONSTANTS.Enum_Info_REGISTRATION_RESULT.REGISTRATION_OK
 
                         ' The current time is saved only on a successful registration, before the
                         ' returned server data is copied in.
@@ -485,7 +485,7 @@ Partial Public Class frm_Service_Info_LICENCA_Main
                         New_Licenca.var_Distributer_OIB = cur_res.res_Administrator_OIB
                         New_Licenca.var_MAIN_ACTIVATION_CODE = cur_res.ActivationCode
 
-                        New_Licenca.var_PROGRAM_STATUS_ENUM = mod_CONSTANTS.Enum_Aktivnost_Type.AKTIVNO
+                        New_Licenca.var_PROGRAM_STATUS_ENUM = mod_CONSTANTS.Enum_Program_Status.AKTIVNO
                         New_Licenca.var_PROGRAM_STATUS_TEXT = mod_LANGUAGE_NEW.str_AKTIVNO
 
                         ' The global main licence is replaced here, before the check below. If
@@ -548,25 +548,25 @@ Partial Public Class frm_Service_Info_LICENCA_Main
 
                     ' For every server error the form stays open with the data entered, so the
                     ' user can correct it and register again.
-                    Case mod_CONSTANTS.Enum_Server_REGISTRATION_RESULT_ERROR.CLIENT_SIDE_ERROR
+                    Case mod_CONSTANTS.Enum_Info_REGISTRATION_RESULT.CLIENT_ERROR
                         'DISPLAY ERROR MESSAGE
 
                         Dim MyMessageBox As New frm_Pub_MESSAGEBOX(mod_LANGUAGE.frm_lic_msgbox_LicError_CLIENT_ERROR, mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
                         MyMessageBox.ShowDialog()
 
-                    Case mod_CONSTANTS.Enum_Server_REGISTRATION_RESULT_ERROR.SERVER_DATABASE_ERROR
+                    Case mod_CONSTANTS.Enum_Info_REGISTRATION_RESULT.SERVER_ERROR
                         'DISPLAY ERROR MESSAGE
 
                         Dim MyMessageBox As New frm_Pub_MESSAGEBOX(mod_LANGUAGE.frm_lic_msgbox_LicError_SERVER_ERROR, mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
                         MyMessageBox.ShowDialog()
 
-                    Case mod_CONSTANTS.Enum_Server_REGISTRATION_RESULT_ERROR.SERVER_USER_NOT_OK
+                    Case mod_CONSTANTS.Enum_Info_REGISTRATION_RESULT.USER_ERROR
                         'DISPLAY ERROR MESSAGE
 
                         Dim MyMessageBox As New frm_Pub_MESSAGEBOX(mod_LANGUAGE.frm_lic_msgbox_LicError_WRONG_USER, mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
                         MyMessageBox.ShowDialog()
 
-                    Case mod_CONSTANTS.Enum_Server_REGISTRATION_RESULT_ERROR.SERVER_WRONG_VERSION_ERROR
+                    Case mod_CONSTANTS.Enum_Info_REGISTRATION_RESULT.VERSION_ERROR
                         'DISPLAY ERROR MESSAGE
 
                         Dim MyMessageBox As New frm_Pub_MESSAGEBOX(mod_LANGUAGE_NEW.frm_lic_msgbox_LicError_WRONG_VERSION, mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)

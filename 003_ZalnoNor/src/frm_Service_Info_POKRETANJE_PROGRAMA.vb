@@ -221,7 +221,7 @@ Public Class frm_Service_Info_POKRETANJE_PROGRAMA
             mod_ultra_grid_SetAllColumns_Unvisible_NoEdit(Me.UltraGrid_Main)
 
             '///"SP_NADNEVAK"
-            mod_ultra_grid_SetAppereanceOfColumn(Me.UltraGrid_Main, "sp_nadnevak", str_GridHeader_NADNEVAK, "dd.MM.yyyy", 70, Infragistics.Win.HAlign.Left, Infragistics.Win.HAlign.Left)
+            mod_ultra_grid_SetAppereanceOfColumn(Me.UltraGrid_Main, "sp_nadnevak", str_GridHeader_NADNEVAK, "dd.MM.yyyy", 70, Infragistics.Win.HAlign.Left, Infragistics.Win.HAlign.Left, 0)
 
             '///"SP_START"
             mod_ultra_grid_SetAppereanceOfColumn(Me.UltraGrid_Main, "sp_start", str_GridHeader_VRIJEME_POKRETANJA, "HH:mm", 130, Infragistics.Win.HAlign.Right, Infragistics.Win.HAlign.Right, 1)

@@ -185,7 +185,7 @@ Public Class frm_Service_Pod_ExtSus_BLUEPOS_List
 
             ' The PC program type works by keyboard. The touch buttons are hidden and the F-key
             ' hint label is shown. Otherwise it is the reverse.
-            If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM() = Enum_PROGRAM_TYPE.PC Then
+            If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC Then
                 ' The grid is docked to fill the space the hidden side buttons leave.
                 PanelMain2.Dock = DockStyle.Fill
                 Me.UltraGrid_Main.Dock = DockStyle.Fill

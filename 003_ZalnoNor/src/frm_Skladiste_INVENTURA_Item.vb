@@ -1388,7 +1388,7 @@ Public Class frm_Skladiste_INVENTURA_Item
         Try
             Dim mem_FileName As String = varConfig_FISKALIZACIJA.v_PoslProstor.Trim & "_" & varConfig_FISKALIZACIJA.v_NapUredaj.Trim & " " & str_Report_Title_INVENTURA & " " & Current_Obj.ID.ToString & Current_Obj.Nadnevak.ToString("ddMMyyyy")
             ' The Excel export is given the grid as well, unlike the PDF and e-mail paths.
-            mod_print_excel_CREATE_EXCEL(Enum_PrintIndex.EXCEL_SKLADISTE_INVENTURA_EMPTY, mem_FileName, Current_Obj, UltraGrid_Main)
+            mod_print_excel_CREATE_EXCEL(Enum_PrintIndex.PRINT_SKLADISTE_INVENTURA_EMPTY, mem_FileName, Current_Obj, UltraGrid_Main)
 
         Catch ex As Exception
 
@@ -1471,7 +1471,7 @@ Public Class frm_Skladiste_INVENTURA_Item
     Public Sub StartOption_CREATE_EXCEL()
         Try
             Dim mem_FileName As String = varConfig_FISKALIZACIJA.v_PoslProstor.Trim & "_" & varConfig_FISKALIZACIJA.v_NapUredaj.Trim & " " & str_Report_Title_INVENTURA & " " & Current_Obj.ID.ToString & Current_Obj.Nadnevak.ToString("ddMMyyyy")
-            mod_print_excel_CREATE_EXCEL(Enum_PrintIndex.EXCEL_SKLADISTE_INVENTURA, mem_FileName, Current_Obj, UltraGrid_Main)
+            mod_print_excel_CREATE_EXCEL(Enum_PrintIndex.PRINT_SKLADISTE_INVENTURA, mem_FileName, Current_Obj, UltraGrid_Main)
 
         Catch ex As Exception
             Dim msgError As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)

@@ -338,15 +338,15 @@ Public Class frm_Skladiste_Report_KALKULACIJA_ARTIKLA_Item
 
             '---CALL PRINT FUNCTION
             Select Case new_frm_Pub_PRINT_SELECT.v_Selected_Index
-                Case Enum_ApplicationSettings_PrinterSelect_Index.PRINT_POS
+                Case Enum_PrintSelect_Index.PRINT_POS
                     StartOption_PRINT_POS()
-                Case Enum_ApplicationSettings_PrinterSelect_Index.PRINT_A4
+                Case Enum_PrintSelect_Index.PRINT_A4
                     StartOption_PRINT_A4()
-                Case Enum_ApplicationSettings_PrinterSelect_Index.CREATE_PDF
+                Case Enum_PrintSelect_Index.PRINT_PDF
                     StartOption_CREATE_PDF()
-                Case Enum_ApplicationSettings_PrinterSelect_Index.CREATE_EXCEL
+                Case Enum_PrintSelect_Index.PRINT_EXCEL
                     StartOption_CREATE_EXCEL()
-                Case Enum_ApplicationSettings_PrinterSelect_Index.SEND_MAIL
+                Case Enum_PrintSelect_Index.PRINT_EMAIL_SEND
                     StartOption_EMAIL_SEND()
             End Select
 

@@ -29,7 +29,7 @@ Partial Public Class frm_Skladiste_Report_KARTICA_SIROVINE
 
             Select Case VrstaDokumenta
 
-                Case CStr(Enum_SKLADISNI_DOKUMENT_NABAVE.INVENTURA)
+                Case CStr(Enum_KarticaSirovineRowType.INVENTURA)
 
                     ' Write mode is requested by the row's document ID before anything is logged
                     ' or opened.
@@ -71,7 +71,7 @@ Partial Public Class frm_Skladiste_Report_KARTICA_SIROVINE
                     ' matched type.
                     Exit Sub
 
-                Case CStr(Enum_SKLADISNI_DOKUMENT_PRIMITAK.PRIMKA)
+                Case CStr(Enum_KarticaSirovineRowType.PRIMKA)
 
                     Dim retData As Integer = var_DatabaseObject.DBase_Skladiste_Set_PRIMKA_WRITE_MODE(ID_Dokumenta)
 
@@ -104,7 +104,7 @@ Partial Public Class frm_Skladiste_Report_KARTICA_SIROVINE
                     End If
                     Exit Sub
 
-                Case CStr(Enum_SKLADISNI_DOKUMENT_OTPISA.OTPIS)
+                Case CStr(Enum_KarticaSirovineRowType.OTPIS)
 
                     Dim retData As Integer = var_DatabaseObject.DBase_Skladiste_Set_OTPIS_WRITE_MODE(ID_Dokumenta)
 
@@ -138,7 +138,7 @@ Partial Public Class frm_Skladiste_Report_KARTICA_SIROVINE
                     End If
                     Exit Sub
 
-                Case CStr(Enum_SKLADISNI_DOKUMENT_VARIJACIJE.IZDATNICA)
+                Case CStr(Enum_KarticaSirovineRowType.IZDATNICA)
 
 
                     Dim retData As Integer = var_DatabaseObject.DBase_Skladiste_Set_IZDATNICA_WRITE_MODE(ID_Dokumenta)
@@ -174,7 +174,7 @@ Partial Public Class frm_Skladiste_Report_KARTICA_SIROVINE
 
 
                 ' Daily sales rows cannot be edited here, only viewed through the details option.
-                Case CStr(Enum_SKLADISNI_DOKUMENT_OSTALO.DNEVNI_PROMET)
+                Case CStr(Enum_KarticaSirovineRowType.DNEVNI_PROMET)
 
                     Dim msgBox As New frm_Pub_MESSAGEBOX(frm_MatKartica_MsgBox_Error_IzmjenaDnevnogPrometa_NijeMoguca, _
                                                              Enum_MessageBox.MSG_ERROR)
@@ -207,7 +207,7 @@ Partial Public Class frm_Skladiste_Report_KARTICA_SIROVINE
 
             Select Case VrstaDokumenta
 
-                Case CStr(Enum_SKLADISNI_DOKUMENT_NABAVE.INVENTURA)
+                Case CStr(Enum_KarticaSirovineRowType.INVENTURA)
 
                     Dim InventuraObj As cls_sklad_INVENTURA_Item = var_DatabaseObject.DBase_Skladiste_Get_INVENTURA_BY_ID(ID_Dokumenta)
                     Dim IN_frm As New frm_Skladiste_INVENTURA_Item
@@ -216,7 +216,7 @@ Partial Public Class frm_Skladiste_Report_KARTICA_SIROVINE
                     IN_frm.SetData(InventuraObj)
                     IN_frm.ShowDialog()
 
-                Case CStr(Enum_SKLADISNI_DOKUMENT_PRIMITAK.PRIMKA)
+                Case CStr(Enum_KarticaSirovineRowType.PRIMKA)
 
                     Dim PrimkaObj As cls_sklad_PRIMKA_MAIN_Item = var_DatabaseObject.DBase_Skladiste_Get_PRIMKA_BY_ID(ID_Dokumenta)
                     Dim PRMK_frm As New frm_Skladiste_PRIMKA_MAIN_Item
@@ -226,7 +226,7 @@ Partial Public Class frm_Skladiste_Report_KARTICA_SIROVINE
                     PRMK_frm.ShowDialog()
 
 
-                Case CStr(Enum_SKLADISNI_DOKUMENT_OTPISA.OTPIS)
+                Case CStr(Enum_KarticaSirovineRowType.OTPIS)
 
                     Dim OtpisObj As cls_sklad_OTPIS_Item = var_DatabaseObject.DBase_Skladiste_Get_OTPIS_BY_ID(ID_Dokumenta)
                     Dim OTPS_frm As New frm_Skladiste_OTPIS_Item
@@ -235,7 +235,7 @@ Partial Public Class frm_Skladiste_Report_KARTICA_SIROVINE
                     OTPS_frm.SetOtpis(OtpisObj)
                     OTPS_frm.ShowDialog()
 
-                Case CStr(Enum_SKLADISNI_DOKUMENT_VARIJACIJE.IZDATNICA)
+                Case CStr(Enum_KarticaSirovineRowType.IZDATNICA)
 
                     Dim IzdatnicaObj As cls_sklad_IZDATNICA_Item = var_DatabaseObject.DBase_Skladiste_Get_IZDATNICA_BY_ID(ID_Dokumenta)
                     Dim OTPS_frm As New frm_Skladiste_IZDATNICA_Item
@@ -246,7 +246,7 @@ Partial Public Class frm_Skladiste_Report_KARTICA_SIROVINE
 
                 ' For daily sales, the row's date selects that day's sales receipts, shown
                 ' together with the material name.
-                Case CStr(Enum_SKLADISNI_DOKUMENT_OSTALO.DNEVNI_PROMET)
+                Case CStr(Enum_KarticaSirovineRowType.DNEVNI_PROMET)
 
                     Dim DatumTMP As DateTime = mod_convert_data_DB_To_APP_Get_DATE(UltraGrid_Main.ActiveRow.Cells.Item("Datum").Value)
                     Dim RacuniTMP As DataTable = CurrentObj.Get_IZLAZNI_RACUNI_BY_NADNEVAK(DatumTMP)

@@ -8,6 +8,7 @@ Public Module mod_CONSTANTS
 
     Public Enum Enum_KORISNIK_INDEX
 
+        _NONE = 0
         BLAGAJNA = 1
         UDALJENI_PRISTUP = 2
         KNJIGOVODSTVO = 3
@@ -947,6 +948,8 @@ Public Module mod_CONSTANTS
 
     Public Enum Enum_Lic_Type
 
+        ne_definiran = -1
+        NONE = -1
         NEREGISTRIRANO = 0
         TRAJNO = 1
         SEZONSKI = 2
@@ -963,6 +966,7 @@ Public Module mod_CONSTANTS
         ''' Enum_Lic_Type.TRAJNO (1) reads as NEREGISTRIRANO.
         ''' </summary>
         PONISTI_AKCIJU_LICENCE = 0
+        ne_definiran = -1
         NEREGISTRIRANO = 1
         TRAJNA_LICENCA = 10
         SEZONSKA_LICENCA = 11
@@ -980,6 +984,7 @@ Public Module mod_CONSTANTS
 
     Public Enum Enum_PROGRAM_TYPE
 
+        _NONE = 0
         PC = 1
         TOUCH = 2
 

@@ -14,6 +14,8 @@ Module mod_DATABASE_YEAR_CURRENT
     ''' opening both build or check names from it.
     ''' </summary>
     Public DBNamePrefix As String = "ZalnoNor_"
+    ' The database's version as read at the year check (DBase_Get_SYS_VERSION); declared nowhere in the tree.
+    Public var_Config_Version_DATABASE As cls_ser_VERSION_Info
     ''' <summary>
     ''' All script paths are relative and are joined to app_directory when read.
     ''' </summary>

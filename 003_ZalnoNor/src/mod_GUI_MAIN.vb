@@ -943,7 +943,7 @@ Module mod_GUI_MAIN
         Try
             inObj.DisplayLayout.Appearance.BackColor = Color.Transparent
             ' Whatever BackColor the grid gets, the vertical gradient style applies to it.
-            inObj.DisplayLayout.Appearance.BackGradientStyle = GradientStyle.Vertical
+            inObj.DisplayLayout.Appearance.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
             inObj.DisplayLayout.CaptionAppearance.BackColor = ObjSkin_UC.Grid_ColHeaderBackColor
             inObj.DisplayLayout.CaptionAppearance.ForeColor = ObjSkin_UC.Grid_ColHeaderForeColor
             inObj.DisplayLayout.Override.HeaderAppearance.BackColor = ObjSkin_UC.Grid_ColHeaderBackColor
@@ -999,7 +999,7 @@ Module mod_GUI_MAIN
     Public Sub SET_GUI_UC_ULTRA_GRID_PC(ByRef inObj As UltraGrid)
         Try
             inObj.DisplayLayout.Appearance.BackColor = Color.Transparent
-            inObj.DisplayLayout.Appearance.BackGradientStyle = GradientStyle.Vertical
+            inObj.DisplayLayout.Appearance.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
 
             inObj.DisplayLayout.Override.CellAppearance.BorderColor = ObjSkin_UC.Grid_PC_CellBorderColor
             inObj.DisplayLayout.Override.RowAppearance.BorderColor = ObjSkin_UC.Grid_PC_RowBorderColor
@@ -1007,12 +1007,12 @@ Module mod_GUI_MAIN
             inObj.DisplayLayout.CaptionAppearance.BackColor2 = ObjSkin_UC.Grid_PC_ColHeaderBackColor2
             inObj.DisplayLayout.CaptionAppearance.ForeColor = ObjSkin_UC.Grid_PC_ColHeaderForeColor
             ' Caption and column headers share the same two-colour VerticalBump gradient.
-            inObj.DisplayLayout.CaptionAppearance.BackGradientStyle = GradientStyle.VerticalBump
+            inObj.DisplayLayout.CaptionAppearance.BackGradientStyle = Infragistics.Win.GradientStyle.VerticalBump
 
             inObj.DisplayLayout.Override.HeaderAppearance.BackColor = ObjSkin_UC.Grid_PC_ColHeaderBackColor
             inObj.DisplayLayout.Override.HeaderAppearance.BackColor2 = ObjSkin_UC.Grid_PC_ColHeaderBackColor2
             inObj.DisplayLayout.Override.HeaderAppearance.ForeColor = ObjSkin_UC.Grid_PC_ColHeaderForeColor
-            inObj.DisplayLayout.Override.HeaderAppearance.BackGradientStyle = GradientStyle.VerticalBump
+            inObj.DisplayLayout.Override.HeaderAppearance.BackGradientStyle = Infragistics.Win.GradientStyle.VerticalBump
 
             inObj.DisplayLayout.Override.RowAppearance.ForeColor = ObjSkin_UC.Grid_PC_RowForeColor
             inObj.DisplayLayout.Override.RowAppearance.BackColor = ObjSkin_UC.Grid_PC_RowBackColor
@@ -1022,17 +1022,17 @@ Module mod_GUI_MAIN
             inObj.DisplayLayout.Override.ActiveRowAppearance.BackColor = ObjSkin_UC.Grid_PC_RowSelectedBackColor_1
             inObj.DisplayLayout.Override.ActiveRowAppearance.BackColor2 = ObjSkin_UC.Grid_PC_RowSelectedBackColor_2
             inObj.DisplayLayout.Override.ActiveRowAppearance.ForeColor = ObjSkin_UC.Grid_PC_RowSelectedForeColor
-            inObj.DisplayLayout.Override.ActiveRowAppearance.BackGradientStyle = GradientStyle.RadialFromUpperLeft
+            inObj.DisplayLayout.Override.ActiveRowAppearance.BackGradientStyle = Infragistics.Win.GradientStyle.RadialFromUpperLeft
 
             inObj.DisplayLayout.Override.ActiveCellAppearance.BackColor = ObjSkin_UC.Grid_PC_CellSelectedBackColor_1
             inObj.DisplayLayout.Override.ActiveCellAppearance.BackColor2 = ObjSkin_UC.Grid_PC_CellSelectedBackColor_2
             inObj.DisplayLayout.Override.ActiveCellAppearance.ForeColor = ObjSkin_UC.Grid_PC_CellSelectedForeColor
-            inObj.DisplayLayout.Override.ActiveCellAppearance.BackGradientStyle = GradientStyle.RadialFromLowerLeft
+            inObj.DisplayLayout.Override.ActiveCellAppearance.BackGradientStyle = Infragistics.Win.GradientStyle.RadialFromLowerLeft
 
             inObj.DisplayLayout.Override.TemplateAddRowAppearance.BackColor = ObjSkin_UC.Grid_PC_AddRowSelectedBackColor_1
             inObj.DisplayLayout.Override.TemplateAddRowAppearance.BackColor2 = ObjSkin_UC.Grid_PC_AddRowSelectedBackColor_2
             inObj.DisplayLayout.Override.TemplateAddRowAppearance.ForeColor = ObjSkin_UC.Grid_PC_AddRowSelectedForeColor
-            inObj.DisplayLayout.Override.TemplateAddRowAppearance.BackGradientStyle = GradientStyle.RadialFromUpperLeft
+            inObj.DisplayLayout.Override.TemplateAddRowAppearance.BackGradientStyle = Infragistics.Win.GradientStyle.RadialFromUpperLeft
 
             inObj.DisplayLayout.ScrollBarLook.Appearance.BackColor = ObjSkin_UC.Grid_PC_RowBackColor
             inObj.DisplayLayout.ScrollBarLook.TrackAppearance.BackColor = ObjSkin_UC.Grid_PC_RowBackColor

@@ -126,10 +126,10 @@ Partial Public Module mod_REPORT_A4
             ' This format groups thousands and keeps two decimals, using the current culture's
             ' separators. For example, 1234.5 prints as "1,234.50" with comma grouping and as
             ' "1.234,50" under Croatian settings.
-            varParameters.Add(New ReportParameter("POVRATNA_NAKNADA", tobj_Sklad_OtpisObj.Count_POV_NAK().ToString("####,##0.00")))
-            varParameters.Add(New ReportParameter("OSNOVICA", tobj_Sklad_OtpisObj.Count_OSNOVICA().ToString("####,##0.00")))
-            varParameters.Add(New ReportParameter("PDV", tobj_Sklad_OtpisObj.Count_PDV().ToString("####,##0.00")))
-            varParameters.Add(New ReportParameter("IZNOS", tobj_Sklad_OtpisObj.Count_TOTAL().ToString("####,##0.00")))
+            varParameters.Add(New ReportParameter("POVRATNA_NAKNADA", tobj_Sklad_OtpisObj.Count_POV_NAK.ToString("####,##0.00")))
+            varParameters.Add(New ReportParameter("OSNOVICA", tobj_Sklad_OtpisObj.Count_OSNOVICA.ToString("####,##0.00")))
+            varParameters.Add(New ReportParameter("PDV", tobj_Sklad_OtpisObj.Count_PDV.ToString("####,##0.00")))
+            varParameters.Add(New ReportParameter("IZNOS", tobj_Sklad_OtpisObj.Count_TOTAL.ToString("####,##0.00")))
 
             ' The count is taken from the same view that is bound as the data source, so it
             ' matches the number of rows printed.
@@ -276,10 +276,10 @@ Partial Public Module mod_REPORT_A4
             varParameters.Add(New ReportParameter("STAT_PDV", str_frmPrintA4_lbl_PDV))
             varParameters.Add(New ReportParameter("STAT_IZNOS", str_frmPrintA4_lbl_UKUPNO))
 
-            varParameters.Add(New ReportParameter("POVRATNA_NAKNADA", tobj_Sklad_IzdatnicaObj.Count_POV_NAK().ToString("####,##0.00")))
-            varParameters.Add(New ReportParameter("OSNOVICA", tobj_Sklad_IzdatnicaObj.Count_OSNOVICA().ToString("####,##0.00")))
-            varParameters.Add(New ReportParameter("PDV", tobj_Sklad_IzdatnicaObj.Count_PDV().ToString("####,##0.00")))
-            varParameters.Add(New ReportParameter("IZNOS", tobj_Sklad_IzdatnicaObj.Count_TOTAL().ToString("####,##0.00")))
+            varParameters.Add(New ReportParameter("POVRATNA_NAKNADA", tobj_Sklad_IzdatnicaObj.Count_POV_NAK.ToString("####,##0.00")))
+            varParameters.Add(New ReportParameter("OSNOVICA", tobj_Sklad_IzdatnicaObj.Count_OSNOVICA.ToString("####,##0.00")))
+            varParameters.Add(New ReportParameter("PDV", tobj_Sklad_IzdatnicaObj.Count_PDV.ToString("####,##0.00")))
+            varParameters.Add(New ReportParameter("IZNOS", tobj_Sklad_IzdatnicaObj.Count_TOTAL.ToString("####,##0.00")))
 
             varParameters.Add(New ReportParameter("GRID_COUNT", str_frmPrintA4_BR_SIROVINE & " " & tobj_Sklad_IzdatnicaObj.SirovineList_DView.Count))
 

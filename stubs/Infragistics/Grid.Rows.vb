@@ -841,11 +841,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return New UltraGridRow(_grid, _band, _parent, Nothing)
             End Get
         End Property
-        Public ReadOnly Property AddRowModifiedByUser As Boolean
-            Get
-                Return False
-            End Get
-        End Property
+        ''' <summary>Marks the add-row as changed by the user, so UpdateData commits it; the grid keeps no template row.</summary>
+        Public Property AddRowModifiedByUser As Boolean
 
         Public Function IndexOf(row As UltraGridRow) As Integer
             Return _items.IndexOf(row)

@@ -75,6 +75,15 @@ Namespace Infragistics.Win.Misc
             _look = New LookKeeper(Me)
             _appearance = New AppearanceSlot(AddressOf ApplyAppearance)
         End Sub
+        ''' <summary>The space between the button's border and its image and text, as a width and height.</summary>
+        Public Shadows Property Padding As Size
+            Get
+                Return New Size(MyBase.Padding.Left, MyBase.Padding.Top)
+            End Get
+            Set(value As Size)
+                MyBase.Padding = New Padding(value.Width, value.Height, value.Width, value.Height)
+            End Set
+        End Property
 
         Public Property Appearance As AppearanceBase
             Get

@@ -144,6 +144,44 @@ Public Class frm_TestPodaci_GENERATOR_RACUNA_EDIT
 
     End Sub
 
+    ''' <summary>
+    ''' OK: the entered values go into CurrentGenerRacSettings_Obj ("DA", index 0, turns an option on;
+    ''' a ticked document type is made the number of times its counter shows), the day count, totals
+    ''' and document offsets are derived, and the form closes with OK.
+    ''' </summary>
+    Private Sub btn_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_OK.Click
+        Try
+            With CurrentGenerRacSettings_Obj
+                .IZNOS = NumericUpDown_Iznos.Value
+                .MaxOdstupanje = NumericUpDown_MaxOdstupanje.Value
+                .Nadnevak_START = DateTimePicker_START.Value
+                .Nadnevak_END = DateTimePicker_END.Value
+                .Use_NaciniPlacanja = (ComboBox_NaciniPlacanja.SelectedIndex = 0)
+                .Use_KombPlacanja = (ComboBox_KombPlacanjePlacanja.SelectedIndex = 0)
+                .Use_Djelatnici = (ComboBox_Djelatnici.SelectedIndex = 0)
+                .Use_Kase = (ComboBox_Kase.SelectedIndex = 0)
+                .Use_R1R2 = (ComboBox_R1R2.SelectedIndex = 0)
+                .Use_Narucitelj = (ComboBox_Narucitelj.SelectedIndex = 0)
+                .Use_Popust = (ComboBox_Popust.SelectedIndex = 0)
+                .PostotakNaknadnoPrijavljenihRacuna = CInt(cmb_fisk_postotak_naknadno_prijavljenih_racuna.Text)
+                .PostotakPrijavljenihParagonRacuna = CInt(cmb_fisk_postotak_prijavljenih_paragon_racuna.Text)
+                .NazivPoslovnogProstora = txt_oznaka_prostora.Text
+                .ParagonRacunPrefix = txt_paragon_prefix.Text
+                .Use_PRIMKE = ckbox_primke.Checked
+                .Use_IZDATNICA = ckbox_izdatnica.Checked
+                .Use_INVENTURA = ckbox_inventure.Checked
+                .Use_ZPC = ckbox_zpc.Checked
+                .Counter_IZDATNICA = If(ckbox_izdatnica.Checked, CInt(num_izdatnica.Value), 0)
+                .Counter_INVENTURA = If(ckbox_inventure.Checked, CInt(num_inventure.Value), 0)
+                .Counter_ZPC1 = If(ckbox_zpc.Checked, CInt(num_zpc.Value), 0)
+                .RecalculateOtherParams()
+            End With
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
 #End Region
 
 End Class

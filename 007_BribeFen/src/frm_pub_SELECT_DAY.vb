@@ -13,4 +13,15 @@ Public Class frm_pub_SELECT_DAY
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
     End Sub
 
+    ''' <summary>
+    ''' Joined in New with AddHandler: takes the day picked on the calendar and closes with OK.
+    ''' </summary>
+    Private Sub btn_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            selDate = MonthCalendarMain.SelectionStart
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
 End Class

@@ -19,4 +19,18 @@ Public Class frm_pub_SELECT_PERIOD
             MessageBox.Show(ex.ToString, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Joined in New with AddHandler: takes the first and the last day picked on the two
+    ''' calendars and closes with OK.
+    ''' </summary>
+    Private Sub btn_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            selDate_START = MonthCalendar_START.SelectionStart
+            selDate_END = MonthCalendar_END.SelectionStart
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
 End Class

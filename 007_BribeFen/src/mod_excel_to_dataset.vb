@@ -145,4 +145,73 @@ Public Module mod_excel_to_dataset
         End Try
     End Function
 
+    ''' <summary>
+    ''' Same as the ARTIKLI import but reads the KONOBARI sheet (waiters); the result table is named
+    ''' Attendence.
+    ''' </summary>
+    Function ImportExcell_KONOBARI_ToDataSet(ByVal PathExcelFile As String) As DataSet
+        Dim MyConnection As System.Data.OleDb.OleDbConnection = New System.Data.OleDb.OleDbConnection()
+        Try
+            MyConnection = New System.Data.OleDb.OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0; data source='" & PathExcelFile & " '; Extended Properties=Excel 8.0;")
+            Dim myCommand As System.Data.OleDb.OleDbDataAdapter = New System.Data.OleDb.OleDbDataAdapter("select * from [KONOBARI$]", MyConnection)
+            myCommand.TableMappings.Add("Table", "Attendence")
+            Dim ds As New DataSet
+            myCommand.Fill(ds)
+            MyConnection.Close()
+            Return ds
+        Catch ex As Exception
+            If Not MyConnection Is Nothing Then
+                MyConnection.Close()
+            End If
+            MessageBox.Show(ex.ToString(), "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return Nothing
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Same as the ARTIKLI import but reads the SIROVINE sheet (raw materials); the result table is named
+    ''' Attendence.
+    ''' </summary>
+    Function ImportExcell_SIROVINE_ToDataSet(ByVal PathExcelFile As String) As DataSet
+        Dim MyConnection As System.Data.OleDb.OleDbConnection = New System.Data.OleDb.OleDbConnection()
+        Try
+            MyConnection = New System.Data.OleDb.OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0; data source='" & PathExcelFile & " '; Extended Properties=Excel 8.0;")
+            Dim myCommand As System.Data.OleDb.OleDbDataAdapter = New System.Data.OleDb.OleDbDataAdapter("select * from [SIROVINE$]", MyConnection)
+            myCommand.TableMappings.Add("Table", "Attendence")
+            Dim ds As New DataSet
+            myCommand.Fill(ds)
+            MyConnection.Close()
+            Return ds
+        Catch ex As Exception
+            If Not MyConnection Is Nothing Then
+                MyConnection.Close()
+            End If
+            MessageBox.Show(ex.ToString(), "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return Nothing
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Same as the ARTIKLI import but reads the NORMATIVI sheet (recipes); the result table is named
+    ''' Attendence.
+    ''' </summary>
+    Function ImportExcell_NORMATIVI_ToDataSet(ByVal PathExcelFile As String) As DataSet
+        Dim MyConnection As System.Data.OleDb.OleDbConnection = New System.Data.OleDb.OleDbConnection()
+        Try
+            MyConnection = New System.Data.OleDb.OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0; data source='" & PathExcelFile & " '; Extended Properties=Excel 8.0;")
+            Dim myCommand As System.Data.OleDb.OleDbDataAdapter = New System.Data.OleDb.OleDbDataAdapter("select * from [NORMATIVI$]", MyConnection)
+            myCommand.TableMappings.Add("Table", "Attendence")
+            Dim ds As New DataSet
+            myCommand.Fill(ds)
+            MyConnection.Close()
+            Return ds
+        Catch ex As Exception
+            If Not MyConnection Is Nothing Then
+                MyConnection.Close()
+            End If
+            MessageBox.Show(ex.ToString(), "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return Nothing
+        End Try
+    End Function
+
 End Module

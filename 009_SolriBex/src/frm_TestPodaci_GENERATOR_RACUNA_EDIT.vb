@@ -418,4 +418,36 @@ Public Class frm_TestPodaci_GENERATOR_RACUNA_EDIT
         ' needed.
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
     End Sub
+
+    ''' <summary>
+    ''' OK: the settings as entered go into CurrentGenerRacSettings_Obj ("DA", index 0, turns an
+    ''' option on; the article lists are bound to it already), the day count and totals are derived,
+    ''' and the form closes with OK.
+    ''' </summary>
+    Private Sub btn_OK_Click(sender As System.Object, e As System.EventArgs) Handles btn_OK.Click
+        Try
+            With CurrentGenerRacSettings_Obj
+                .IZNOS = NumericUpDown_Iznos.Value
+                .MaxOdstupanje = NumericUpDown_MaxOdstupanje.Value
+                .Nadnevak_START = DateTimePicker_START.Value
+                .Nadnevak_END = DateTimePicker_END.Value
+                .Use_NaciniPlacanja = (ComboBox_NaciniPlacanja.SelectedIndex = 0)
+                .Use_KombPlacanja = (ComboBox_KombPlacanjePlacanja.SelectedIndex = 0)
+                .Use_Konobari = (ComboBox_Konobari.SelectedIndex = 0)
+                .Use_Stolovi = (ComboBox_Stolovi.SelectedIndex = 0)
+                .Use_Kase = (ComboBox_Kase.SelectedIndex = 0)
+                .Use_R1R2 = (ComboBox_R1R2.SelectedIndex = 0)
+                .Use_Narucitelj = (ComboBox_Narucitelj.SelectedIndex = 0)
+                .Use_Popust = (ComboBox_Popust.SelectedIndex = 0)
+                .PostotakNaknadnoPrijavljenihRacuna = CInt(cmb_fisk_postotak_naknadno_prijavljenih_racuna.Text)
+                .PostotakPrijavljenihParagonRacuna = CInt(cmb_fisk_postotak_prijavljenih_paragon_racuna.Text)
+                .NazivPoslovnogProstora = txt_oznaka_prostora.Text
+                .ParagonRacunPrefix = txt_paragon_prefix.Text
+                .RecalculateOtherParams()
+            End With
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
 End Class

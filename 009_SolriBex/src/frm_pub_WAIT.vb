@@ -37,10 +37,10 @@ Public Class frm_pub_WAIT
         Try
             ' An unlisted enum value does nothing: ResObj is left as it was and the result is OK.
             Select Case var_Enum_DB_WAIT
-                Case SolriBex.Enum_DB_WAIT.SVI_RACUNI
+                Case Enum_DB_WAIT.SVI_RACUNI
                     Dim oDB As New cls_db(var_Pub_DB_Settings)
                     ResObj = oDB.DBase_MAIN_Get_LISTA_RACUNA_SVI
-                Case SolriBex.Enum_DB_WAIT.BRISANJE_SVIH_TABLICA
+                Case Enum_DB_WAIT.BRISANJE_SVIH_TABLICA
                     Dim oDB As New cls_db(var_Pub_DB_Settings)
                     ' If any step throws, the later steps are skipped, including the trigger
                     ' create scripts.
@@ -54,7 +54,7 @@ Public Class frm_pub_WAIT
                     ooDB3.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_3)
                     ooDB4.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_4)
                     ooDB5.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_5)
-                Case SolriBex.Enum_DB_WAIT.BRISANJE_ODABRANIH_TABLICA
+                Case Enum_DB_WAIT.BRISANJE_ODABRANIH_TABLICA
                     Dim oDB As New cls_db(var_Pub_DB_Settings)
                     oDB.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_DELETE)
                     Dim ooDB As New cls_db(var_Pub_DB_Settings)
@@ -68,11 +68,11 @@ Public Class frm_pub_WAIT
                     ooDB3.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_3)
                     ooDB4.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_4)
                     ooDB5.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_5)
-                Case SolriBex.Enum_DB_WAIT.SQL_SCRIPT
+                Case Enum_DB_WAIT.SQL_SCRIPT
                     Dim oDB As New cls_db(var_Pub_DB_Settings)
                     Dim ArgObjCasted As String = ArgumentObj_1
                     ResObj = oDB.DBase_MAIN_EXECUTE_CUSTOM_SQL_SCRIPT(ArgObjCasted)
-                Case SolriBex.Enum_DB_WAIT.TEST_DATABASE
+                Case Enum_DB_WAIT.TEST_DATABASE
                     ' This case uses the settings passed in, not var_Pub_DB_Settings.
                     Dim ArgObjCasted As cls_settings_dbase = ArgumentObj_1
                     Dim oDB As New cls_db(ArgObjCasted)

@@ -755,4 +755,25 @@ Partial Module mod_datatables_empty
         End Try
     End Function
 
+    ''' <summary>
+    ''' Schema for the raw material card that cls_sklad_sirovina_info fills in document order:
+    ''' row type and its name, the document, its own figures, then the running totals after it.
+    ''' </summary>
+    Public Function mod_datatables_empty_Get_KARTICA_SIROVINE() As DataTable
+        Dim Dt As New DataTable
+        Dt.Columns.Add("RowTypeID", GetType(Integer))
+        Dt.Columns.Add("RowTypeName", GetType(String))
+        Dt.Columns.Add("ID_Dokumenta", GetType(Integer))
+        Dt.Columns.Add("Broj_Dokumenta", GetType(String))
+        Dt.Columns.Add("Datum", GetType(DateTime))
+        Dt.Columns.Add("Opis", GetType(String))
+        Dt.Columns.Add("Doc_Kolicina", GetType(Double))
+        Dt.Columns.Add("Doc_Ukupno", GetType(Double))
+        Dt.Columns.Add("Doc_Prosjecna_Cijena", GetType(Double))
+        Dt.Columns.Add("Ukupno_Stanje", GetType(Double))
+        Dt.Columns.Add("Ukupno_Prosjecna_Cijena", GetType(Double))
+        Dt.Columns.Add("Ukupno_Ukupno", GetType(Double))
+        Return Dt
+    End Function
+
 End Module

@@ -149,4 +149,65 @@ Public Module mod_object_to_object
         Return TmpKonzumacija_man_PONUDA_Item
     End Function
 
+    ''' <summary>
+    ''' The opening goods receipt of the external stock action: one line for every source row in
+    ''' STATE "OK" (found in the destination and with quantity and value above zero), on the
+    ''' destination's raw material (si_id_pk_DEST) and its VAT group, at the stock quantity and
+    ''' value. The receipt is dated today, has no supplier and is booked; totals are the sums of
+    ''' the lines.
+    ''' </summary>
+    Public Function mod_object_to_object_Get_PRIMKA_From_STANJE_SKLADISTA(ByVal in_StanjeObj As cls_temp_stanje_skladista_to_document) As cls_sklad_primka
+        Dim oPrimka As New cls_sklad_primka
+        oPrimka.ID = -1
+        oPrimka.RedniBrojUSistemu = -1
+        oPrimka.Broj = "1"
+        oPrimka.Dobavljac_ID = -1
+        oPrimka.Dobavljac_NAME = ""
+        oPrimka.Time = Today
+        oPrimka.Time_Knjizenja = Today
+        oPrimka.Time_Dospijece = Today
+        oPrimka.CreationTime = Now
+        oPrimka.Napomena = "Početno stanje skladišta"
+        oPrimka.Proknjizeno = True
+        oPrimka.KnjigaUlaznihRacuna = False
+
+        Dim DT As New DataTable
+        DT.Columns.Add("ps_si_id_fk", GetType(Integer))
+        DT.Columns.Add("ps_si_nabavljena_kolicina", GetType(Double))
+        DT.Columns.Add("ps_si_cijena_osnovna_netto", GetType(Double))
+        DT.Columns.Add("ps_rabat_postotak", GetType(Double))
+        DT.Columns.Add("ps_pdv_id_fk", GetType(Integer))
+        DT.Columns.Add("ps_tot_osnovica", GetType(Double))
+        DT.Columns.Add("ps_tot_pdv", GetType(Double))
+        DT.Columns.Add("ps_tot_ukupno", GetType(Double))
+        DT.Columns.Add("ps_tot_povratna_naknada", GetType(Double))
+
+        For Each src As DataRow In in_StanjeObj.DTable_Stanje_Skladista_SRC.Rows
+            If mod_convert_data_DB_To_APP_Get_TEXT(src("STATE")) <> "OK" Then Continue For
+            Dim SirID As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(src("si_id_pk_DEST"))
+            Dim Kolicina As Double = mod_convert_data_DB_To_APP_Get_DOUBLE(src("KolicinaNaSkladistu"))
+            Dim Vrijednost As Double = mod_convert_data_DB_To_APP_Get_DOUBLE(src("VrijednostZalihe"))
+            Dim PovNak As Double = 0
+            If src.Table.Columns.Contains("SirPovNak") Then PovNak = mod_convert_data_DB_To_APP_Get_DOUBLE(src("SirPovNak"))
+            Dim PdvID As Object = DBNull.Value
+            For Each dest As DataRow In in_StanjeObj.DTable_Sirovine_DEST.Rows
+                If mod_convert_data_DB_To_APP_Get_INTEGER(dest("si_id_pk")) = SirID Then
+                    PdvID = dest("si_pdv_id_fk")
+                    Exit For
+                End If
+            Next
+            DT.Rows.Add(SirID, Kolicina, Math.Round(Vrijednost / Kolicina, 4), 0, PdvID, Vrijednost, 0, Vrijednost, Math.Round(Kolicina * PovNak, 2))
+            oPrimka.Iznos_Netto += Vrijednost
+            oPrimka.Iznos_Total += Vrijednost
+            oPrimka.Iznos_POV_NAK += Math.Round(Kolicina * PovNak, 2)
+        Next
+        oPrimka.Iznos_Count_Netto = oPrimka.Iznos_Netto
+        oPrimka.Iznos_Count_Total = oPrimka.Iznos_Total
+        oPrimka.Iznos_Count_POV_NAK = oPrimka.Iznos_POV_NAK
+
+        oPrimka.SirovineList_DTable = DT
+        oPrimka.SirovineList_DView = DT.DefaultView
+        Return oPrimka
+    End Function
+
 End Module

@@ -190,5 +190,11 @@ Public Module mod_public_variables
     Public MemFrm_SelectPeriod As New frm_pub_SELECT_PERIOD
     Public MemFrm_GeneratorRacuna_EDIT As New frm_TestPodaci_GENERATOR_RACUNA_EDIT
     Public memfrm_frmMain As frm_pub_M_A_I_N
+    ''' <summary>
+    ''' The SOURCE_DEST_OK marks of the external stock list: the raw material is found in the
+    ''' destination database, or it is not.
+    ''' </summary>
+    Public str_SIR_OK As String = "OK"
+    Public str_SIR_ERROR As String = "ERROR"
 
 End Module

@@ -1,0 +1,298 @@
+Imports System.Reflection
+Imports SolriBex
+
+' Shared set-up: each test gets its own copy of the data folder (the jobs change its tables) and the
+' stand-in on it; var_Pub_DB_Settings points at it as the connect job leaves it.
+Friend Module Fixture
+    Friend Function NewDataFolder() As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "solribex_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data"))
+            File.Copy(f, Path.Combine(dir, Path.GetFileName(f)))
+        Next
+        Return dir
+    End Function
+
+    Friend Function Connect(sql As SqlStandIn) As cls_settings_dbase
+        var_Pub_DB_Settings = New cls_settings_dbase(sql.ServerName, "BluePOS_2025", "sa", "x")
+        Return var_Pub_DB_Settings
+    End Function
+
+    Friend Function CallPrivate(obj As Object, name As String, ParamArray args As Object()) As Object
+        Return obj.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(obj, args)
+    End Function
+
+    Friend Function Logged(sql As SqlStandIn, part As String) As Boolean
+        Return sql.LogLines().Any(Function(l) l.IndexOf(part, StringComparison.OrdinalIgnoreCase) >= 0)
+    End Function
+End Module
+
+Public Class JobTests
+
+    ' Connect: the connection test, then the working tables every other job reads.
+    <Fact>
+    Public Sub Connect_tests_the_database_and_loads_the_working_tables()
+        Using sql = SqlStandIn.Start(NewDataFolder()), ans As New Answerer()
+            Dim frm As New frm_pub_DB_CONNECT
+            frm.txt_host.Text = sql.ServerName
+            frm.txt_database_name.Text = "BluePOS_2025"
+            frm.txt_user.Text = "sa"
+            frm.txt_pswd.Text = "x"
+            CallPrivate(frm, "btn_connect_Click", Nothing, EventArgs.Empty)
+            Assert.Empty(ans.Texts)
+            Assert.Equal(DialogResult.OK, frm.DialogResult)
+            Assert.Equal("BluePOS_2025", var_Pub_DB_Settings.DBase_DATABASE_NAME)
+            Assert.Equal(3, Current_MAIN_object.DataTable_Placanje.Rows.Count)
+            Assert.Equal(2, Current_MAIN_object.DataTable_Tvrtke.Rows.Count)
+        End Using
+    End Sub
+
+    ' List databases: the server's databases, master left out.
+    <Fact>
+    Public Sub Lists_the_databases_of_the_server()
+        Using sql = SqlStandIn.Start(NewDataFolder())
+            Dim list As DataTable = New cls_db(Connect(sql)).DBase_Get_ALL_DATABASES()
+            Dim names = list.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("DbaseName"))).ToList()
+            Assert.Contains("BluePOS_2025", names)
+            Assert.Contains("BluePOS_2024", names)
+        End Using
+    End Sub
+
+    ' Update: the five scripts run in their order, the update script twice; the version gate lets
+    ' only a database below 14.0.0. through.
+    <Fact>
+    Public Sub Update_runs_the_database_scripts_in_order()
+        Using sql = SqlStandIn.Start(NewDataFolder())
+            Assert.Equal("", mod_database_UPDATE_BAZE_PODATAKA(Connect(sql)))
+            Dim log = sql.LogLines().Where(Function(l) l.StartsWith("UPDATE SYS_VERSION") OrElse l.StartsWith("DROP ") OrElse l.StartsWith("CREATE ")).
+                Select(Function(l) l.Split(" "c)(0) & " " & l.Split(" "c)(1)).ToArray()
+            Assert.Equal({"UPDATE SYS_VERSION", "DROP PROCEDURE", "DROP TYPE", "UPDATE SYS_VERSION", "CREATE TYPE", "CREATE PROCEDURE"}, log)
+            Assert.Contains("ROW 14|0|0", File.ReadAllText(Path.Combine(sql.DataFolder, "SYS_VERSION.txt")))
+        End Using
+        Dim cur As New cls_service_version_info("14.0.0.")
+        Assert.Equal(Enum_Program_Version_Compare.NEW_LOWER_THEN_OLD, mod_public_Check_CURRENT_And_NEW_PROGRAM_VERSION(cur, New cls_service_version_info("13.5.0.")))
+        Assert.Equal(Enum_Program_Version_Compare.NEW_EQUAL_OLD, mod_public_Check_CURRENT_And_NEW_PROGRAM_VERSION(cur, New cls_service_version_info("14.0.0.")))
+        Assert.Equal(Enum_Program_Version_Compare.NEW_BIGGER_THEN_OLD, mod_public_Check_CURRENT_And_NEW_PROGRAM_VERSION(cur, New cls_service_version_info("14.0.1.")))
+    End Sub
+
+    ' Delete selected tables: the invoice-protection triggers are dropped, only the ticked tables are
+    ' emptied (details before headers), and the triggers are made again.
+    <Fact(Skip:="Waits on the SQL stand-in: IF EXISTS (SELECT * FROM sys.objects ... AND [type] = TR) over several lines (notes/sqlserver-requests.md 2)")>
+    Public Sub Deleting_selected_tables_empties_only_the_ticked_ones_between_the_triggers()
+        Using sql = SqlStandIn.Start(NewDataFolder())
+            Connect(sql)
+            Dim info As New cls_temp_delete_tables_info
+            info.Is_delete_RACUNI = True
+            info.Is_delete_PONUDE = True
+            Dim frm As New frm_pub_WAIT
+            frm.var_Enum_DB_WAIT = Enum_DB_WAIT.BRISANJE_ODABRANIH_TABLICA
+            frm.ArgumentObj_1 = info
+            frm.ShowDialog()
+            Assert.Equal("", frm.m_bw_ErrMess)
+            Dim log = sql.LogLines()
+            Dim del = log.Single(Function(l) l.StartsWith("DELETE FROM"))
+            Assert.Equal("DELETE FROM PONUDA_STAVKE DELETE FROM PONUDA_ZAGLAVLJE DELETE FROM _sys_sql_assebmly DELETE FROM RACUNI_STAVKE DELETE FROM RACUNI_ZAGLAVLJE", del.Trim())
+            Dim iDel = Array.IndexOf(log, del)
+            Assert.True(log.Take(iDel).Any(Function(l) l.Contains("DROP TRIGGER [dbo].[sys_owner_bckp]")))
+            Assert.Equal(5, log.Skip(iDel).Count(Function(l) l.Contains("CREATE TRIGGER")))
+            Assert.DoesNotContain("ROW ", File.ReadAllText(Path.Combine(sql.DataFolder, "RACUNI_ZAGLAVLJE.txt")))
+            Assert.Contains("ROW ", File.ReadAllText(Path.Combine(sql.DataFolder, "ARTIKLI.txt")))
+        End Using
+    End Sub
+
+    ' Delete all tables: one script over every table, master data included.
+    <Fact(Skip:="Waits on the SQL stand-in: IF EXISTS (SELECT * FROM sys.objects ... AND [type] = TR) over several lines (notes/sqlserver-requests.md 2)")>
+    Public Sub Deleting_all_tables_empties_master_data_too()
+        Using sql = SqlStandIn.Start(NewDataFolder())
+            Connect(sql)
+            Dim frm As New frm_pub_WAIT
+            frm.var_Enum_DB_WAIT = Enum_DB_WAIT.BRISANJE_SVIH_TABLICA
+            frm.ShowDialog()
+            Assert.Equal(DialogResult.OK, frm.DialogResult)
+            Assert.DoesNotContain("ROW ", File.ReadAllText(Path.Combine(sql.DataFolder, "ARTIKLI.txt")))
+            Assert.DoesNotContain("ROW ", File.ReadAllText(Path.Combine(sql.DataFolder, "NACINI_PLACANJA.txt")))
+        End Using
+    End Sub
+
+    ' Starting invoice number: a receipt header with that number.
+    <Fact>
+    Public Sub Starting_invoice_number_is_written_as_a_receipt_header()
+        Using sql = SqlStandIn.Start(NewDataFolder())
+            Call New cls_db(Connect(sql)).DBase_MAIN_Insert_POCETNI_BROJ_RACUNA(120)
+            Assert.True(Logged(sql, "@rz_broj=120"))
+            Assert.Contains("|120|", File.ReadAllText(Path.Combine(sql.DataFolder, "RACUNI_ZAGLAVLJE.txt")).Replace("ROW ", "|"))
+        End Using
+    End Sub
+
+    ' SQL scripts: the text typed in the form runs on the current database.
+    <Fact>
+    Public Sub Sql_script_form_runs_the_typed_script()
+        Using sql = SqlStandIn.Start(NewDataFolder()), ans As New Answerer(DialogResult.OK)
+            Connect(sql)
+            Dim frm As New frm_Akcije_SQL_SKRIPTE
+            frm.txt_SQL.Text = "DELETE FROM SMJENE"
+            CallPrivate(frm, "btn_start_script_Click", Nothing, EventArgs.Empty)
+            Assert.True(Logged(sql, "DELETE FROM SMJENE"))
+            Assert.Contains("Postupak izvršavanje SQL skripte uspješno završen.", ans.Texts)
+        End Using
+    End Sub
+
+    ' Remote users XML: the list is written with booleans as 1/0, as the POS reads it back.
+    <Fact>
+    Public Sub Remote_users_list_is_written_as_xml()
+        Dim frm As New frm_Akcije_XML_KORISNICI_LIST
+        Dim dt As DataTable = frm.GetEmpty_DTable()
+        Dim r = dt.NewRow()
+        For Each c As DataColumn In dt.Columns
+            If c.DataType Is GetType(String) Then r(c) = ""
+        Next
+        r("ObjectName") = "Caffe Bar"
+        r("Lic_Stolovi") = True : r("Lic_Skladiste") = False : r("Lic_Narudzbe") = True
+        r("AddInfo_U_sustavu_PDV") = False : r("AddInfo_Active") = True
+        dt.Rows.Add(r)
+        Dim xml As String = frm.Get_XML_String_From_DataView(dt.DefaultView)
+        Dim doc As New Xml.XmlDocument
+        doc.LoadXml(xml)
+        Assert.Equal("Caffe Bar", doc.SelectSingleNode("/BPOS_DBases/RemoteDBUser/ObjectName").InnerText)
+        Assert.Equal("1", doc.SelectSingleNode("/BPOS_DBases/RemoteDBUser/Lic_Stolovi").InnerText)
+        Assert.Equal("0", doc.SelectSingleNode("/BPOS_DBases/RemoteDBUser/Lic_Skladiste").InnerText)
+    End Sub
+
+    ' Fiscal-type check: receipt 4 (transaction account, company without OIB) is the one wrong type;
+    ' the change mode sets it to "none" (-1). UUID check: receipts 2 and 4 are fiscalized the
+    ' first way without a UUID.
+    <Fact>
+    Public Sub Receipt_checks_find_and_change_the_faulty_receipts()
+        Using sql = SqlStandIn.Start(NewDataFolder())
+            Current_MAIN_object = New cls_db(Connect(sql)).DBase_MAIN_Get_ALL_WORKING_TABLES()
+            Dim main As New frm_pub_M_A_I_N
+            Dim chk As New Frm_Wait_With_Progress_DebugMessage With {.Frm_Parent = main, .WorkIndex = 2, .Argument1 = 1}
+            chk.ShowDialog()
+            Assert.Equal(1, chk.ErrorNr)
+            Dim uuid As New Frm_Wait_With_Progress_DebugMessage With {.Frm_Parent = main, .WorkIndex = 1, .Argument1 = 1}
+            uuid.ShowDialog()
+            Assert.Equal(2, uuid.ErrorNr)
+            Dim change As New Frm_Wait_With_Progress_DebugMessage With {.Frm_Parent = main, .WorkIndex = 2, .Argument1 = 2}
+            change.ShowDialog()
+            Assert.Equal(0, change.ErrorNr)
+            Assert.True(Logged(sql, "update RACUNI_ZAGLAVLJE set rz_fis_type = @rz_fis_type where rz_id_pk = @rz_id_pk -- @rz_id_pk=4, @rz_fis_type=-1"))
+        End Using
+    End Sub
+
+    ' Runs a form's job to its end: pumps the message loop until the form has a DialogResult.
+    Private Shared Sub WaitFor(frm As Form, Optional seconds As Integer = 120)
+        Dim until As Date = Now.AddSeconds(seconds)
+        While frm.DialogResult = DialogResult.None AndAlso Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        End While
+    End Sub
+
+    ' Standard test database: the tables are built and written stage by stage through the form's own
+    ' worker steps (a whole START run is the same steps in a row and takes minutes under Mono); every
+    ' article that the touch screen groups and note links name is among those written.
+    <Fact>
+    Public Sub Standard_test_database_writes_its_tables()
+        Using sql = SqlStandIn.Start(NewDataFolder())
+            Connect(sql)
+            Dim frm As New frm_TestPodaci_BAZA_STANDARD With {.Frm_Parent = New frm_pub_M_A_I_N, .ProgressWait_miliSec = 0}
+            frm.bw_main = New ComponentModel.BackgroundWorker With {.WorkerReportsProgress = True}
+            frm.FILL_ALL_DATATABLES()
+            Assert.False(frm.INSERT_Dtable_GRUPE_PDV())
+            Assert.False(frm.INSERT_Dtable_GRUPE_ARTIKALA())
+            Assert.False(frm.INSERT_Dtable_ARTIKLI())
+            Dim log = sql.LogLines()
+            Dim ids As New HashSet(Of Integer)
+            For Each r As DataRow In frm.Get_Grupe_TouchScreen_Artikli_DataTable().Rows : ids.Add(CInt(r("ar_id_pk"))) : Next
+            For Each r As DataRow In frm.Get_Napomene_Artikli_DataTable().Rows : ids.Add(CInt(r("artikal_id"))) : Next
+            Assert.Equal(ids.Count, log.Count(Function(l) l.StartsWith("EXEC Osnovno_Insert_ARTIKLI ")))
+            Assert.Equal(frm.Get_PDV_Grupe_DataTable().Rows.Count, log.Count(Function(l) l.StartsWith("EXEC Osnovno_Insert_GRUPE_PDV ")))
+        End Using
+    End Sub
+
+    ' Invoice generator: the settings form's OK hands its values on; two days of receipts go in.
+    <Fact(Skip:="Waits on the SQL stand-in: COUNT(col) AS 'alias' with GROUP BY in the working tables (notes/sqlserver-requests.md 1b)")>
+    Public Sub Invoice_generator_writes_receipts_for_each_day()
+        Using sql = SqlStandIn.Start(NewDataFolder()), ans As New Answerer(DialogResult.OK)
+            Current_MAIN_object = New cls_db(Connect(sql)).DBase_MAIN_Get_ALL_WORKING_TABLES()
+            Dim main As New frm_pub_M_A_I_N
+            Dim edit As New frm_TestPodaci_GENERATOR_RACUNA_EDIT
+            edit.frm_alati_generator_racuna_edit_Load(Nothing, EventArgs.Empty)
+            edit.DateTimePicker_START.Value = New Date(2025, 3, 1)
+            edit.DateTimePicker_END.Value = New Date(2025, 3, 2)
+            edit.NumericUpDown_Iznos.Value = 100
+            edit.NumericUpDown_MaxOdstupanje.Value = 20
+            CallPrivate(edit, "btn_OK_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(DialogResult.OK, edit.DialogResult)
+            Assert.Equal(2, edit.CurrentGenerRacSettings_Obj.Calc_BrojDana)
+            Assert.Equal(200.0, edit.CurrentGenerRacSettings_Obj.Calc_UkupniPromet)
+            Dim frm As New frm_TestPodaci_GENERATOR_RACUNA_PROGRESS With {.Frm_Parent = main}
+            frm.SetData(edit.CurrentGenerRacSettings_Obj)
+            CallPrivate(frm, "btn_MAIN_Click", Nothing, EventArgs.Empty)
+            WaitFor(frm, 60)
+            Assert.True(frm.DialogResult = DialogResult.OK, String.Join(" | ", ans.Texts))
+            Dim days = sql.LogLines().Where(Function(l) l.StartsWith("EXEC Konobar_Insert_RACUN_ALL")).
+                Select(Function(l) l.Substring(l.IndexOf("@rz_dan=") + 8, 10)).Distinct().ToList()
+            Assert.Equal({"2025-03-01", "2025-03-02"}, days)
+        End Using
+    End Sub
+
+    ' The daily amount the generator aims at lies in [amount - deviation, amount + deviation).
+    <Fact>
+    Public Sub Generator_daily_amount_stays_in_its_range()
+        Dim frm As New frm_TestPodaci_GENERATOR_RACUNA_PROGRESS
+        For i = 1 To 200
+            Dim v = frm.GetRandomIntegerValue(1000, 200)
+            Assert.InRange(v, 800, 1199)
+        Next
+        Assert.Equal(500, frm.GetRandomIntegerValue(500, 0))
+    End Sub
+
+    ' Test invoices: all receipts are read and checked one by one.
+    <Fact>
+    Public Sub Test_of_invoices_checks_every_receipt()
+        Using sql = SqlStandIn.Start(NewDataFolder()), ans As New Answerer(DialogResult.OK)
+            Connect(sql)
+            Dim wait As New frm_pub_WAIT With {.var_Enum_DB_WAIT = Enum_DB_WAIT.SVI_RACUNI}
+            wait.ShowDialog()
+            Assert.Equal(DialogResult.OK, wait.DialogResult)
+            Dim main As New frm_pub_M_A_I_N
+            Dim frm As New frm_Akcije_TEST_RACUNA With {.Frm_Parent = main}
+            frm.SetData(CType(wait.ResObj, DataTable))
+            CallPrivate(frm, "btn_OK_Click", Nothing, EventArgs.Empty)
+            WaitFor(frm)
+            Assert.Equal(DialogResult.OK, frm.DialogResult)
+            Assert.Equal(4, sql.LogLines().Count(Function(l) l.StartsWith("EXEC Pregledi_Get_RACUN_BY_ID")))
+            Assert.Equal(0, frm.Error_Counter_TOTAL)
+        End Using
+    End Sub
+
+    ' External stock: the opening receipt takes only the rows found in the destination with stock and
+    ' value, on the destination's raw material and VAT group.
+    <Fact>
+    Public Sub External_stock_becomes_an_opening_receipt_of_the_good_rows()
+        Dim src As New DataTable
+        For Each c In {"SirID", "SirSifra", "SirName", "SirPovNak", "KolicinaNaSkladistu", "VrijednostZalihe"}
+            src.Columns.Add(c, If(c.StartsWith("Sir") AndAlso c <> "SirPovNak" AndAlso c <> "SirID", GetType(String), GetType(Double)))
+        Next
+        src.Rows.Add(1, "1", "Kava", 0, 2, 30)
+        src.Rows.Add(2, "2", "Mlijeko", 0.5, 0, 0)
+        src.Rows.Add(3, "9", "Nepoznato", 0, 5, 10)
+        Dim stanje As New cls_sklad_stanje_detaljno
+        stanje.ResultListDView_STANJE_SKLADISTA = src.DefaultView
+        Dim dest As New DataTable
+        dest.Columns.Add("si_id_pk", GetType(Integer)) : dest.Columns.Add("si_ime", GetType(String))
+        dest.Columns.Add("si_sifra", GetType(String)) : dest.Columns.Add("si_pdv_id_fk", GetType(Integer))
+        dest.Columns.Add("si_povratna_naknada", GetType(Double))
+        dest.Rows.Add(11, "Kava", "1", 2, 0) : dest.Rows.Add(12, "Mlijeko", "2", 2, 0.5)
+        Dim doc As New cls_temp_stanje_skladista_to_document(stanje, dest)
+        Dim primka = mod_object_to_object_Get_PRIMKA_From_STANJE_SKLADISTA(doc)
+        Assert.Equal(1, primka.SirovineList_DTable.Rows.Count)
+        Dim line = primka.SirovineList_DTable.Rows(0)
+        Assert.Equal(11, CInt(line("ps_si_id_fk")))
+        Assert.Equal(2, CInt(line("ps_pdv_id_fk")))
+        Assert.Equal(15.0, CDbl(line("ps_si_cijena_osnovna_netto")))
+        Assert.Equal(30.0, primka.Iznos_Netto)
+    End Sub
+
+End Class

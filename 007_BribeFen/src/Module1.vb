@@ -92,17 +92,15 @@ Public Module Module1
     ''' Draws under 80 keep the receipt's own payment method. Otherwise a method is taken from
     ''' DataTable_Placanje. Callers must handle Nothing, which is returned after the error box is
     ''' shown.
-    ''' The receipt is taken late-bound: 009_SolriBex builds this module with its own cls_temp_racun,
-    ''' which names these fields Racun_Placanje_*; only this part's generator calls it.
     ''' </summary>
-    Public Function Get_NAPOJNICA_Placanje(ByVal inObj As Object) As cls_temp_get_result
+    Public Function Get_NAPOJNICA_Placanje(ByVal inObj As cls_temp_racun) As cls_temp_get_result
         Try
             Dim result As New cls_temp_get_result
             Dim rr As Integer = RandomClass.Next(0, 100)
             If rr < 80 Then
-                result.ResultID = inObj.Placanje_ID
-                result.ResultName = inObj.Placanje_Name
-                result.Result_SubID = inObj.Placanje_MainCategory_ID
+                result.ResultID = inObj.Racun_Placanje_ID
+                result.ResultName = inObj.Racun_Placanje_Name
+                result.Result_SubID = inObj.Racun_Placanje_MainCategory_ID
             Else
                 Dim rows As Integer = Current_MAIN_object.DataTable_Placanje.Rows.Count
                 ' An empty payment table gives -1 IDs and an empty name instead of throwing.

@@ -40,6 +40,16 @@ Public Class SqlText
         Dim list As New List(Of String)()
         For Each batch As String In Regex.Split(text, "^\s*GO\s*$", RegexOptions.Multiline Or RegexOptions.IgnoreCase)
             Dim parts As List(Of String) = SplitOutside(batch, ";"c)
+            ' A ';' inside BEGIN ... END ("IF ... BEGIN DROP TRIGGER x; END") doesn't end the statement.
+            Dim j As Integer = 0
+            Do While j < parts.Count - 1
+                If OpenBlocks(parts(j)) > 0 Then
+                    parts(j) = parts(j) & ";" & parts(j + 1)
+                    parts.RemoveAt(j + 1)
+                Else
+                    j += 1
+                End If
+            Loop
             For i As Integer = 0 To parts.Count - 1
                 ' A procedure, trigger, function or view runs to the end of its batch.
                 If Regex.IsMatch(parts(i), "^\s*(CREATE|ALTER)\s+(OR\s+ALTER\s+)?(PROC|PROCEDURE|TRIGGER|FUNCTION|VIEW)\b", Opts) Then
@@ -104,6 +114,15 @@ Public Class SqlText
         Next
         pieces.Add(text.Substring(start))
         Return pieces
+    End Function
+
+    ' BEGIN (not BEGIN TRAN) and CASE less END, at the top level of the text.
+    Private Shared Function OpenBlocks(ByVal text As String) As Integer
+        Dim n As Integer = 0
+        For Each m As Match In Regex.Matches(Mask(text), "\b(BEGIN|CASE|END)\b(?!\s+TRAN)", RegexOptions.IgnoreCase)
+            n += If(m.Value.ToUpperInvariant() = "END", -1, 1)
+        Next
+        Return n
     End Function
 
     Private Shared Function SplitOutside(ByVal text As String, ByVal sep As Char) As List(Of String)
@@ -370,40 +389,68 @@ Public Class SqlText
         Loop
 
         Dim rows As List(Of Object()) = Filter(rs, where, False)
-        If top >= 0 Then rows = rows.Take(top).ToList()
         Dim result As New ResultSet()
         Dim items As List(Of String) = SplitOutside(selectList, ","c).Select(Function(i) i.Trim()).ToList()
-        If items.Count = 1 AndAlso Regex.IsMatch(items(0), "^COUNT\s*\(\s*(\*|1)\s*\)(\s+(AS\s+)?\S+)?$", Opts) Then
-            Dim aliasM As Match = Regex.Match(items(0), "\)\s+(?:AS\s+)?(\S+)$", Opts)
-            result.Columns.Add(New TdsColumn() With {.Name = If(aliasM.Success, Unquote(aliasM.Groups(1).Value), ""), .Type = TdsType.Make(&H26, 4)})
-            result.Rows.Add(New Object() {rows.Count})
-        ElseIf items.All(Function(i) Regex.IsMatch(i, "^(?:" & NamePattern & "\.)?(?:\*|" & NamePattern & ")(?:\s+(?:AS\s+)?" & NamePattern & ")?$", Opts)) Then
-            ' Plain columns and t.*: those columns, in that order.
-            Dim idx As New List(Of Integer)()
+        ' Columns, t.*, COUNT(*|1|col) and CASE WHEN col = value THEN 'a' ELSE 'b' END, each with
+        ' [AS] alias: those values in that order, one row a group with GROUP BY or COUNT.
+        Const ColRef As String = "(?:" & NamePattern & "\.){0,2}" & NamePattern
+        Const Str As String = "N?'(?:[^']|'')*'"
+        Dim itemRe As New Regex("^(?:(?<all>(?:" & NamePattern & "\.)?\*)|(?<col>" & ColRef & ")|COUNT\s*\(\s*(?:\*|1|(?<cnt>" & ColRef & "))\s*\)|" &
+                                "CASE\s+WHEN\s+(?<when>" & ColRef & ")\s*=\s*(?<val>\S+?)\s+THEN\s+(?<then>" & Str & ")\s+ELSE\s+(?<else>" & Str & ")\s+END)" &
+                                "(?:(?:\s*\bAS\s+|\s+)(?<alias>" & NamePattern & "|'[^']*'))?$", Opts)
+        If items.All(Function(i) itemRe.IsMatch(i)) Then
+            Dim getters As New List(Of Func(Of List(Of Object()), Object))()
+            Dim grouped As Boolean = False
             For Each item As String In items
-                Dim mm As Match = Regex.Match(item, "^(?:(" & NamePattern & ")\.)?(\*|" & NamePattern & ")(?:\s+(?:AS\s+)?(" & NamePattern & "))?$", Opts)
-                If mm.Groups(2).Value = "*" Then
-                    Dim q As String = Unquote(mm.Groups(1).Value)
+                Dim mm As Match = itemRe.Match(item)
+                Dim name As String = Unquote(mm.Groups("alias").Value).Trim("'"c)
+                If mm.Groups("all").Success Then
+                    Dim q As String = Unquote(mm.Groups("all").Value.TrimEnd("*"c).TrimEnd("."c))
                     For k As Integer = 0 To rs.Columns.Count - 1
                         If q = "" OrElse String.Equals(rs.Columns(k).Qualifier, q, StringComparison.OrdinalIgnoreCase) Then
-                            idx.Add(k)
+                            Dim kk As Integer = k
+                            getters.Add(Function(g) g(0)(kk))
                             result.Columns.Add(rs.Columns(k))
                         End If
                     Next
+                ElseIf mm.Groups("col").Success Then
+                    Dim k As Integer = ColumnIndex(rs, mm.Groups("col").Value)
+                    getters.Add(Function(g) g(0)(k))
+                    result.Columns.Add(New TdsColumn() With {.Name = If(name <> "", name, rs.Columns(k).Name), .Type = rs.Columns(k).Type})
+                ElseIf mm.Groups("when").Success Then
+                    Dim k As Integer = ColumnIndex(rs, mm.Groups("when").Value)
+                    Dim v As Object = Literal(mm.Groups("val").Value)
+                    Dim a As Object = Literal(mm.Groups("then").Value)
+                    Dim b As Object = Literal(mm.Groups("else").Value)
+                    getters.Add(Function(g) If(SameValue(g(0)(k), v), a, b))
+                    result.Columns.Add(New TdsColumn() With {.Name = name, .Type = TdsType.FromName("nvarchar", {CStr(a), CStr(b)})})
                 Else
-                    Dim k As Integer = ColumnIndex(rs, item.Substring(0, mm.Groups(2).Index + mm.Groups(2).Length))
-                    idx.Add(k)
-                    Dim name As String = If(mm.Groups(3).Success, Unquote(mm.Groups(3).Value), rs.Columns(k).Name)
-                    result.Columns.Add(New TdsColumn() With {.Name = name, .Type = rs.Columns(k).Type})
+                    ' COUNT(*) counts the rows, COUNT(col) the values that are not NULL.
+                    Dim k As Integer = If(mm.Groups("cnt").Success, ColumnIndex(rs, mm.Groups("cnt").Value), -1)
+                    getters.Add(Function(g) g.Where(Function(r) k < 0 OrElse r(k) IsNot DBNull.Value).Count())
+                    result.Columns.Add(New TdsColumn() With {.Name = name, .Type = TdsType.Make(&H26, 4)})
+                    grouped = True
                 End If
             Next
-            For Each r As Object() In rows
-                result.Rows.Add(idx.Select(Function(k) r(k)).ToArray())
+            ' Groups: by the GROUP BY columns; without them, all rows are one group (COUNT alone).
+            Dim groups As List(Of List(Of Object()))
+            Dim gm As Match = Regex.Match(masked, "\sGROUP\s+BY\s+(.*?)(?=\s+(?:HAVING|ORDER\s+BY|OPTION)\b|\s*$)", Opts)
+            If gm.Success Then
+                Dim keys As List(Of Integer) = SplitOutside(rest.Substring(gm.Groups(1).Index, gm.Groups(1).Length), ","c).Select(Function(c) ColumnIndex(rs, c)).ToList()
+                groups = rows.GroupBy(Function(r) String.Join("|", keys.Select(Function(k) FormatValue(r(k)).ToUpperInvariant()))).Select(Function(g) g.ToList()).ToList()
+            ElseIf grouped Then
+                groups = New List(Of List(Of Object())) From {rows}
+            Else
+                groups = rows.Select(Function(r) New List(Of Object()) From {r}).ToList()
+            End If
+            If top >= 0 Then groups = groups.Take(top).ToList()
+            For Each g As List(Of Object()) In groups
+                result.Rows.Add(getters.Select(Function(f) f(g)).ToArray())
             Next
         Else
             ' Expressions the stand-in doesn't compute: every column of the tables.
             result.Columns.AddRange(rs.Columns)
-            result.Rows.AddRange(rows)
+            result.Rows.AddRange(If(top >= 0, rows.Take(top), rows))
         End If
         o.Sets.Add(result)
     End Sub
@@ -656,12 +703,14 @@ Public Class SqlText
         End If
         If Regex.IsMatch(stmt, "^(DBCC\s|(CREATE|ALTER|DROP)\s+(OR\s+ALTER\s+)?(PROC|PROCEDURE|TRIGGER|FUNCTION|VIEW|TYPE|SCHEMA|STATISTICS|(UNIQUE\s+)?(NON)?(CLUSTERED\s+)?INDEX)\b|ALTER\s+TABLE\s|(ENABLE|DISABLE)\s+TRIGGER\s)", Opts) Then Return True
         ' IF [NOT] EXISTS (SELECT ... FROM sys.objects|sys.triggers|sys.tables WHERE [name] = N'x' ...)
-        ' BEGIN <statements above> END: x exists when it is a trigger made or a table file.
-        m = Regex.Match(stmt, "^IF\s+(NOT\s+)?EXISTS\s*\(\s*SELECT\s.*?\bFROM\s+sys\.\w+\s+WHERE\s+\[?name\]?\s*=\s*N?'([^']*)'[^)]*\)\s*BEGIN\s+(.*)\s+END$", Opts)
+        ' BEGIN <statements above> END: x exists when it is a trigger made or a table file (with
+        ' AND [type] = 'TR': a trigger made).
+        m = Regex.Match(stmt, "^IF\s+(NOT\s+)?EXISTS\s*\(\s*SELECT\s.*?\bFROM\s+sys\.\w+\s+WHERE\s+\[?name\]?\s*=\s*N?'([^']*)'([^)]*)\)\s*BEGIN\s+(.*)\s+END$", Opts)
         If m.Success Then
-            Dim found As Boolean = TriggerExists(m.Groups(2).Value) OrElse FindFile(m.Groups(2).Value) IsNot Nothing
+            Dim isTrigger As Boolean = Regex.IsMatch(m.Groups(3).Value, "\[?type\]?\s*=\s*N?'TR'", Opts)
+            Dim found As Boolean = TriggerExists(m.Groups(2).Value) OrElse (Not isTrigger AndAlso FindFile(m.Groups(2).Value) IsNot Nothing)
             If found = m.Groups(1).Success Then Return True
-            For Each inner As String In SplitStatements(m.Groups(3).Value)
+            For Each inner As String In SplitStatements(m.Groups(4).Value)
                 If Not RunTableStatement(inner, o) Then Return False
             Next
             Return True

@@ -137,7 +137,7 @@ Partial Public Class UserControl_KONOBAR_PC
             ' Doubling the ampersand makes it show as a literal character instead of being taken
             ' as a mnemonic prefix.
             lbl_ObjectType.Text = varConfig_LICENCE_WORK.str_CONFIG_ObjectType.Replace("&", "&&")
-            lbl_plavo_ZalnoNor_server.Text = str_UC_Konobar_LblStat_PlavoInfo
+            lbl_plavo_BluePOS_server.Text = str_UC_Konobar_LblStat_PlavoInfo
             lbl_ObjectName.Text = varConfig_LICENCE_WORK.str_CONFIG_ObjectName.Replace("&", "&&")
             lbl_discount_stat.Text = str_PT_POPUST
             lbl_iznos_bez_popusta_static.Text = str_UC_Konobar_LblStat_IZNOS_BEZ_POPUSTA

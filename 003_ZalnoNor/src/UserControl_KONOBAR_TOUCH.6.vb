@@ -47,7 +47,7 @@ Partial Public Class UserControl_KONOBAR_TOUCH
             SET_GUI_UC_ULTRA_LABEL_MAIN(lbl_ObjectName)  ' USED TO DISPLAY CUSTOM BUTTON CLASSIFICATION PATH
             SET_GUI_UC_ULTRA_LABEL_POPUST(lbl_popust)
 
-            SET_GUI_UC_ULTRA_LABEL_STATIC(lbl_BluePOS_server_activity)
+            SET_GUI_UC_ULTRA_LABEL_STATIC(lbl_ZalnoNor_server_activity)
 
             '==================================================================
             '<<<<=================================================================================
@@ -344,8 +344,8 @@ Partial Public Class UserControl_KONOBAR_TOUCH
     ''' </summary>
     Public Sub SetRemoteOrder_NewOrderText(ByVal inText As String)
         Try
-            lbl_BluePOS_server_activity.Visible = True
-            lbl_BluePOS_server_activity.Text = str_frmMain_BPOS_Server_StandBy & " - " & inText
+            lbl_ZalnoNor_server_activity.Visible = True
+            lbl_ZalnoNor_server_activity.Text = str_frmMain_BPOS_Server_StandBy & " - " & inText
         Catch ex As Exception
             mod_log_ErrorFileWrite("250119760017" & vbNewLine & ex.ToString)
         End Try
@@ -357,11 +357,11 @@ Partial Public Class UserControl_KONOBAR_TOUCH
     ''' </summary>
     Public Sub SetRemoteOrder_Color_1()
         Try
-            lbl_BluePOS_server_activity.Appearance.ForeColor = ObjSkin_UC.lbl_RemoteOrder_Blink_ForeColor1
+            lbl_ZalnoNor_server_activity.Appearance.ForeColor = ObjSkin_UC.lbl_RemoteOrder_Blink_ForeColor1
             ' Refresh repaints the label immediately instead of waiting for the next paint
             ' message. Without it, each colour might not appear while the UI thread is busy
             ' between switches.
-            lbl_BluePOS_server_activity.Refresh()
+            lbl_ZalnoNor_server_activity.Refresh()
         Catch ex As Exception
             mod_log_ErrorFileWrite("250119760018" & vbNewLine & ex.ToString)
         End Try
@@ -371,9 +371,9 @@ Partial Public Class UserControl_KONOBAR_TOUCH
     ''' </summary>
     Public Sub SetRemoteOrder_Color_2()
         Try
-            lbl_BluePOS_server_activity.Appearance.ForeColor = ObjSkin_UC.lbl_RemoteOrder_Blink_ForeColor2
+            lbl_ZalnoNor_server_activity.Appearance.ForeColor = ObjSkin_UC.lbl_RemoteOrder_Blink_ForeColor2
             ' This repaints immediately for the same reason as in SetRemoteOrder_Color_1.
-            lbl_BluePOS_server_activity.Refresh()
+            lbl_ZalnoNor_server_activity.Refresh()
         Catch ex As Exception
             mod_log_ErrorFileWrite("250119760019" & vbNewLine & ex.ToString)
         End Try

@@ -14,8 +14,6 @@ Module mod_DATABASE_YEAR_CURRENT
     ''' opening both build or check names from it.
     ''' </summary>
     Public DBNamePrefix As String = "ZalnoNor_"
-    ' The database's version as read at the year check (DBase_Get_SYS_VERSION); declared nowhere in the tree.
-    Public var_Config_Version_DATABASE As cls_ser_VERSION_Info
     ''' <summary>
     ''' All script paths are relative and are joined to app_directory when read.
     ''' </summary>
@@ -270,7 +268,7 @@ Module mod_DATABASE_YEAR_CURRENT
     ''' </summary>
     Private Sub mod_database_DATABASE_PROGRAM_CHECK_VERSION_FINAL_NORMAL()
         'Usporedba verzija (App <-> Upravljački program) Ako se razlikuju mora se napraviti update baze podataka 
-        var_Config_Version_DATABASE = var_DatabaseObject.DBase_Get_SYS_VERSION
+        varConfig_Version_DATABASE = var_DatabaseObject.DBase_Get_SYS_VERSION
 
         Select Case mod_public_Check_DB_Program_Version_WORK(varConfig_Version_PROGRAM, varConfig_Version_DATABASE)
             Case Enum_DB_Program_Version_Result.DB_BIGGER_THEN_PROGRAM
@@ -309,7 +307,7 @@ Module mod_DATABASE_YEAR_CURRENT
         Try
             ' The version read is guarded, since a failure here would otherwise escape startup
             ' unhandled.
-            var_Config_Version_DATABASE = var_DatabaseObject.DBase_Get_SYS_VERSION
+            varConfig_Version_DATABASE = var_DatabaseObject.DBase_Get_SYS_VERSION
         Catch ex As Exception
             Dim MSG As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
             MSG.ShowDialog()

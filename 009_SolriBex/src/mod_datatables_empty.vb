@@ -40,7 +40,7 @@ Partial Module mod_datatables_empty
             col_kzs_id_pk.DefaultValue = System.DBNull.Value
             DeviceDtable.Columns.Add(col_kzs_id_pk)
 
-            Dim col_kzs_kz_id_fk As New DataColumn("kzs_kz_id_fk", GetType(Integer))
+            Dim col_kzs_kz_id_fk As New DataColumn("kzs_kzz_id_fk", GetType(Integer))
             col_kzs_kz_id_fk.AllowDBNull = True
             col_kzs_kz_id_fk.DefaultValue = System.DBNull.Value
             DeviceDtable.Columns.Add(col_kzs_kz_id_fk)
@@ -125,6 +125,14 @@ Partial Module mod_datatables_empty
             col_gpnp_postotak.AllowDBNull = True
             col_gpnp_postotak.DefaultValue = System.DBNull.Value
             DeviceDtable.Columns.Add(col_gpnp_postotak)
+
+            ' The article and tax group names that mod_object_to_object copies from a receipt line.
+            DeviceDtable.Columns.Add("ar_naziv", GetType(String))
+            DeviceDtable.Columns.Add("ar_sifra", GetType(Integer))
+            DeviceDtable.Columns.Add("ar_barcode", GetType(String))
+            DeviceDtable.Columns.Add("ar_jmj", GetType(String))
+            DeviceDtable.Columns.Add("gpdv_name", GetType(String))
+            DeviceDtable.Columns.Add("gpnp_name", GetType(String))
 
             mod_datatables_empty_Get_KONZUMACIJA_STAVKE = DeviceDtable
 
@@ -773,6 +781,36 @@ Partial Module mod_datatables_empty
         Dt.Columns.Add("Ukupno_Stanje", GetType(Double))
         Dt.Columns.Add("Ukupno_Prosjecna_Cijena", GetType(Double))
         Dt.Columns.Add("Ukupno_Ukupno", GetType(Double))
+        Return Dt
+    End Function
+
+    ''' <summary>
+    ''' Offer lines (pns_) as mod_object_to_object fills them from a receipt and
+    ''' mod_Pub_Get_DataTable_For_DB_PONUDA hands them to Management_Insert_PONUDA_ALL: the line keys,
+    ''' prices and taxes (VAT and PNP), then the article and tax group columns of the joined view.
+    ''' </summary>
+    Public Function mod_datatables_empty_Get_PONUDA_STAVKE() As DataTable
+        Dim Dt As New DataTable
+        Dt.Columns.Add("pns_id_pk", GetType(Integer))
+        Dt.Columns.Add("pns_ponuda_id_fk", GetType(Integer))
+        Dt.Columns.Add("pns_artikal_id_fk", GetType(Integer))
+        Dt.Columns.Add("pns_gpdv_id_fk", GetType(Integer))
+        Dt.Columns.Add("pns_gpnp_id_fk", GetType(Integer))
+        Dt.Columns.Add("pns_popust", GetType(Double))
+        Dt.Columns.Add("pns_cijena_bez_popusta", GetType(Double))
+        Dt.Columns.Add("pns_cijena", GetType(Double))
+        Dt.Columns.Add("pns_kolicina", GetType(Double))
+        Dt.Columns.Add("pns_pdv", GetType(Double))
+        Dt.Columns.Add("pns_pnp", GetType(Double))
+        Dt.Columns.Add("pns_iznos_bez_popusta", GetType(Double))
+        Dt.Columns.Add("pns_iznos", GetType(Double))
+        Dt.Columns.Add("ar_sifra", GetType(String))
+        Dt.Columns.Add("ar_naziv", GetType(String))
+        Dt.Columns.Add("ar_jmj", GetType(String))
+        Dt.Columns.Add("gpdv_name", GetType(String))
+        Dt.Columns.Add("gpdv_postotak", GetType(Double))
+        Dt.Columns.Add("gpnp_name", GetType(String))
+        Dt.Columns.Add("gpnp_postotak", GetType(Double))
         Return Dt
     End Function
 

@@ -210,8 +210,9 @@ Public Class JobTests
         End Using
     End Sub
 
-    ' Invoice generator: the settings form's OK hands its values on; two days of receipts go in.
-    <Fact(Skip:="The generator stops on an offer-lines table without pns_gpnp_id_fk (being mended)")>
+    ' Invoice generator: the settings form's OK hands its values on; two days of receipts go in, the
+    ' receipts with a company also as offers (numbered by the database).
+    <Fact>
     Public Sub Invoice_generator_writes_receipts_for_each_day()
         Using sql = SqlStandIn.Start(NewDataFolder()), ans As New Answerer(DialogResult.OK)
             Current_MAIN_object = New cls_db(Connect(sql)).DBase_MAIN_Get_ALL_WORKING_TABLES()
@@ -233,8 +234,9 @@ Public Class JobTests
             WaitFor(frm, 60)
             Assert.True(frm.DialogResult = DialogResult.OK, String.Join(" | ", ans.Texts))
             Dim days = sql.LogLines().Where(Function(l) l.StartsWith("EXEC Konobar_Insert_RACUN_ALL")).
-                Select(Function(l) l.Substring(l.IndexOf("@rz_dan=") + 8, 10)).Distinct().ToList()
+                Select(Function(l) l.Substring(l.IndexOf("@rz_day=") + 8, 10)).Distinct().ToList()
             Assert.Equal({"2025-03-01", "2025-03-02"}, days)
+            Assert.True(Logged(sql, "EXEC Management_Insert_PONUDA_ALL @RetVal_ID=NULL, @pnz_broj=1,"))
         End Using
     End Sub
 

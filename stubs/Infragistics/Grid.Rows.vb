@@ -278,6 +278,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend ListObject_ As Object
         Friend ParentCollection_ As RowsCollection
         Friend IsAddRow_ As Boolean
+        Friend IsTemplate_ As Boolean
         Friend Deleted As Boolean
 
         Friend Sub New(grid As UltraGrid, band As UltraGridBand, parent As UltraGridRow, listObject As Object)
@@ -358,7 +359,7 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
         Public ReadOnly Property IsTemplateAddRow As Boolean
             Get
-                Return False
+                Return IsTemplate_
             End Get
         End Property
         Public ReadOnly Property IsFilteredOut As Boolean
@@ -544,7 +545,16 @@ Namespace Infragistics.Win.UltraWinGrid
             End If
             Dim o As Object = Nothing
             If _unbound.TryGetValue(column, o) Then Return o
+            ' The template add-row's bound cells are empty (DBNull) until typed into.
+            If IsTemplate_ AndAlso column.Prop IsNot Nothing AndAlso column.DefaultCellValue Is Nothing Then Return DBNull.Value
             Return column.DefaultCellValue
+        End Function
+
+        ''' <summary>The template add-row's typed values, handed to the real row it becomes; the template is empty again.</summary>
+        Friend Function TakeUnbound() As List(Of KeyValuePair(Of UltraGridColumn, Object))
+            Dim l = _unbound.ToList()
+            _unbound.Clear()
+            Return l
         End Function
 
         Friend Sub SetCellValue(column As UltraGridColumn, value As Object, raiseEvents As Boolean)
@@ -835,13 +845,16 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return False
             End Get
         End Property
-        ''' <summary>The grid keeps no separate template row: its cells write to nothing until a row is added.</summary>
+        Private _templateAddRow As UltraGridRow
+        ''' <summary>The empty new-item row of the band (AllowAddNew): it holds typed values until an edit of it is
+        ''' committed, when the grid adds a real row to the data source in its place (UltraGrid.EndAddRowEdit).</summary>
         Public ReadOnly Property TemplateAddRow As UltraGridRow
             Get
-                Return New UltraGridRow(_grid, _band, _parent, Nothing)
+                If _templateAddRow Is Nothing Then _templateAddRow = New UltraGridRow(_grid, _band, _parent, Nothing) With {.IsAddRow_ = True, .IsTemplate_ = True}
+                Return _templateAddRow
             End Get
         End Property
-        ''' <summary>Marks the add-row as changed by the user, so UpdateData commits it; the grid keeps no template row.</summary>
+        ''' <summary>Marks the add-row as changed by the user, so UpdateData commits it.</summary>
         Public Property AddRowModifiedByUser As Boolean
 
         Public Function IndexOf(row As UltraGridRow) As Integer

@@ -2,6 +2,8 @@
 ' The grid binds to its DataSource (DataTable, DataView, DataSet and member, any list), makes its bands,
 ' columns and rows from that data, raises InitializeLayout / InitializeRow / row activation, selection,
 ' cell and click events at their moment, and shows band 0 in a WinForms DataGridView it holds.
+' The template add-row (Rows.TemplateAddRow) is edited in a text box above the view; a committed edit of it
+' adds a real row to the data source (the add-row), committed in turn by UpdateData or leaving the row.
 Imports System.Drawing
 Imports Infragistics.Win
 
@@ -67,6 +69,10 @@ Namespace Infragistics.Win.UltraWinGrid
         Private _viewDirty As Boolean
         Private _lookPending As Boolean
         Private _rowHeight As Integer
+        Private ReadOnly _addBox As New TextBox() With {.Dock = DockStyle.Top, .Visible = False}
+        Private _addEditCell As UltraGridCell
+        Private _addCommitting As Boolean
+        Private _pendingAddRow As UltraGridRow
 
         Public Sub New()
             _layout.Grid = Me
@@ -77,6 +83,9 @@ Namespace Infragistics.Win.UltraWinGrid
                 .EnableHeadersVisualStyles = False}
             Controls.Add(_view)
             Controls.Add(_caption)
+            Controls.Add(_addBox)
+            AddHandler _addBox.KeyDown, Sub(s, e) OnKeyDown(e)
+            AddHandler _addBox.KeyPress, Sub(s, e) OnKeyPress(e)
             _layout.Bands.AddBand(New UltraGridBand("Band 0", -1))
             _rows = New RowsCollection(Me, _layout.Bands(0), Nothing, Nothing)
             AddHandler _view.CurrentCellChanged, AddressOf View_CurrentCellChanged
@@ -201,6 +210,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
             Set(value As UltraGridCell)
                 If value Is _activeCell Then Return
+                If _addEditCell IsNot Nothing AndAlso Not _addCommitting Then EndAddRowEdit(True)
                 If _activeCell IsNot Nothing Then
                     Dim ce As New CancelEventArgs()
                     RaiseEvent BeforeCellDeactivate(Me, ce)
@@ -220,7 +230,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public ReadOnly Property IsInEditMode As Boolean
             Get
-                Return _view.IsCurrentCellInEditMode
+                Return _view.IsCurrentCellInEditMode OrElse _addEditCell IsNot Nothing
             End Get
         End Property
 
@@ -231,6 +241,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         ''' <summary>Writes pending edits of the current cell to the data.</summary>
         Public Sub UpdateData()
+            If _addEditCell IsNot Nothing AndAlso Not _addCommitting Then EndAddRowEdit(True)
             If _view.IsCurrentCellInEditMode Then _view.EndEdit()
             If _list IsNot Nothing Then
                 For Each r In _rows.Items
@@ -238,6 +249,78 @@ Namespace Infragistics.Win.UltraWinGrid
                     If eo IsNot Nothing Then eo.EndEdit()
                 Next
             End If
+            CommitAddRow()
+        End Sub
+
+        ''' <summary>The add-row's edit is over: it becomes an ordinary row (AfterRowUpdate).</summary>
+        Private Sub CommitAddRow()
+            Dim r = _pendingAddRow
+            _pendingAddRow = Nothing
+            If r Is Nothing OrElse r.Deleted Then Return
+            r.IsAddRow_ = False
+            RaiseEvent AfterRowUpdate(Me, New RowEventArgs(r))
+        End Sub
+
+        ''' <summary>Edit mode on a cell of the template add-row: its text box shows the cell's value.</summary>
+        Private Function BeginAddRowEdit(cell As UltraGridCell) As Boolean
+            If cell.Activation <> Activation.AllowEdit Then Return False
+            Dim ce As New CancelEventArgs()
+            RaiseEvent BeforeEnterEditMode(Me, ce)
+            If ce.Cancel Then Return False
+            _addEditCell = cell
+            Dim v = cell.Value
+            _addBox.Text = If(v Is Nothing OrElse v Is DBNull.Value, "", v.ToString())
+            _addBox.Visible = True
+            If _addBox.CanFocus Then _addBox.Focus()
+            RaiseEvent AfterEnterEditMode(Me, EventArgs.Empty)
+            Return True
+        End Function
+
+        ''' <summary>
+        ''' Ends the template add-row's edit. Committed with a changed text, the template becomes a real row of
+        ''' the data source (the add-row, with the values typed so far), the text goes into its cell and
+        ''' AfterCellUpdate is raised while the cell still counts as in edit mode.
+        ''' </summary>
+        Private Sub EndAddRowEdit(commit As Boolean)
+            Dim cell = _addEditCell
+            If cell Is Nothing Then Return
+            Dim text = _addBox.Text
+            _addBox.Visible = False
+            Dim old = cell.Value
+            If Not commit OrElse text = If(old Is Nothing OrElse old Is DBNull.Value, "", old.ToString()) Then
+                _addEditCell = Nothing
+                If Not commit Then RaiseEvent AfterCellCancelUpdate(Me, New CellEventArgs(cell))
+                Return
+            End If
+            If Not OnBeforeCellUpdate(cell, text) Then
+                _addEditCell = Nothing
+                Return
+            End If
+            _addCommitting = True
+            Try
+                If cell.Row.IsTemplate_ Then
+                    Dim added = AddNewRow(cell.Row.Band)
+                    If added Is Nothing Then Return
+                    For Each kv In cell.Row.TakeUnbound()
+                        added.SetCellValue(kv.Key, kv.Value, False)
+                    Next
+                    cell = added.Cells(cell.Column)
+                    _addEditCell = cell
+                    _activeCell = cell
+                End If
+                RaiseEvent CellChange(Me, New CellEventArgs(cell))
+                Try
+                    cell.Row.SetCellValue(cell.Column, text, False)
+                Catch ex As Exception
+                    RaiseEvent CellDataError(Me, New CellDataErrorEventArgs(False))
+                    RaiseEvent AfterCellCancelUpdate(Me, New CellEventArgs(cell))
+                    Return
+                End Try
+                RaiseEvent AfterCellUpdate(Me, New CellEventArgs(cell))
+            Finally
+                _addCommitting = False
+                _addEditCell = Nothing
+            End Try
         End Sub
 
         Public Sub BeginUpdate()
@@ -311,6 +394,9 @@ Namespace Infragistics.Win.UltraWinGrid
                 _selected.Rows.SetFromView(New UltraGridRow() {})
                 _activeRow = Nothing
                 _activeCell = Nothing
+                _addEditCell = Nothing
+                _addBox.Visible = False
+                _pendingAddRow = Nothing
                 _rows = New RowsCollection(Me, root, Nothing, _list)
                 For Each r In _rows.Items.ToList()
                     FireInitializeRow(r, False)
@@ -443,6 +529,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 End If
             End If
             If row IsNot Nothing Then RaiseEvent BeforeRowActivate(Me, New RowEventArgs(row))
+            If _pendingAddRow IsNot Nothing AndAlso _pendingAddRow Is _activeRow Then CommitAddRow()
             _activeRow = row
             If _activeCell IsNot Nothing AndAlso _activeCell.Row IsNot row Then _activeCell = Nothing
             If syncView Then SyncViewCurrent()
@@ -548,15 +635,19 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Friend Sub CellValueSet(cell As UltraGridCell, raiseEvents As Boolean)
             RefreshCellView(cell)
+            ' The add-row cell whose edit is being committed raises its AfterCellUpdate once.
+            If _addCommitting AndAlso cell Is _addEditCell Then Return
             If raiseEvents Then RaiseEvent AfterCellUpdate(Me, New CellEventArgs(cell))
         End Sub
 
         Friend Function IsCellInEditMode(cell As UltraGridCell) As Boolean
+            If _addEditCell IsNot Nothing Then Return cell Is _addEditCell
             If Not _view.IsCurrentCellInEditMode OrElse _view.CurrentCell Is Nothing Then Return False
             Return RowOfView(_view.CurrentCell.RowIndex) Is cell.Row AndAlso _view.Columns(_view.CurrentCell.ColumnIndex).Tag Is cell.Column
         End Function
 
         Friend Function EditingBox(cell As UltraGridCell) As TextBoxBase
+            If _addEditCell IsNot Nothing AndAlso cell Is _addEditCell Then Return _addBox
             If Not IsCellInEditMode(cell) Then Return Nothing
             Return TryCast(_view.EditingControl, TextBoxBase)
         End Function
@@ -611,6 +702,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim row = _rows.Items.FirstOrDefault(Function(r) r.ListObject_ Is item)
             If row IsNot Nothing Then
                 row.IsAddRow_ = True
+                _pendingAddRow = row
                 RaiseEvent AfterRowInsert(Me, New RowEventArgs(row))
                 SetActiveRow(row, True)
             End If
@@ -648,7 +740,13 @@ Namespace Infragistics.Win.UltraWinGrid
                     Dim first = FirstDisplayedRow
                     target = Math.Min(visible.Count - 1, If(first Is Nothing, 0, Math.Max(0, visible.IndexOf(first))) + page - 1)
                 Case UltraGridAction.ExitEditMode
-                    If _view.IsCurrentCellInEditMode Then
+                    If _addEditCell IsNot Nothing Then
+                        Dim be As New BeforeExitEditModeEventArgs(False, False)
+                        RaiseEvent BeforeExitEditMode(Me, be)
+                        If be.Cancel Then Return False
+                        EndAddRowEdit(True)
+                        RaiseEvent AfterExitEditMode(Me, EventArgs.Empty)
+                    ElseIf _view.IsCurrentCellInEditMode Then
                         Dim be As New BeforeExitEditModeEventArgs(False, False)
                         RaiseEvent BeforeExitEditMode(Me, be)
                         If be.Cancel Then Return False
@@ -657,12 +755,15 @@ Namespace Infragistics.Win.UltraWinGrid
                     End If
                     Return True
                 Case UltraGridAction.EnterEditMode, UltraGridAction.EnterEditModeAndDropdown, UltraGridAction.ToggleEditMode
+                    If _addEditCell IsNot Nothing Then Return True
+                    If _activeCell IsNot Nothing AndAlso _activeCell.Row.IsTemplate_ Then Return BeginAddRowEdit(_activeCell)
                     If _view.CurrentCell Is Nothing Then Return False
                     Return _view.BeginEdit(True)
                 Case UltraGridAction.CommitRow
                     UpdateData()
                     Return True
                 Case UltraGridAction.UndoCell, UltraGridAction.UndoRow, UltraGridAction.Undo
+                    If _addEditCell IsNot Nothing Then EndAddRowEdit(False)
                     If _view.IsCurrentCellInEditMode Then _view.CancelEdit()
                     Return True
                 Case UltraGridAction.ToggleRowSel

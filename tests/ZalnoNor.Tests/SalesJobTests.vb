@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.Threading
 Imports Xunit
+Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' The program started behind its licence (nothing passes it) on a thread of its own, as
@@ -178,6 +179,66 @@ Public Class SalesJobTests
         Assert.Equal(41, racun.ID)
         Assert.Equal(3, racun.Stol_ID)
         Assert.Contains(P.Sql.LogLines(), Function(l) l.StartsWith("EXEC Konobar_Init_KONOBAR_STOL") AndAlso l.Contains("@wks_stol_id_fk=3"))
+    End Sub
+
+    ''' <summary>Types text into the bill grid's new-item row (its code cell) and ends the edit as Enter does.</summary>
+    Private Shared Function BillGrid(ByVal m As frm_MAIN) As UltraGrid
+        Return DirectCast(m.UC_Konobar.Controls.Find("UltraGrid_Main", True)(0), UltraGrid)
+    End Function
+
+    Private Shared Sub TypeCode(ByVal m As frm_MAIN, ByVal code As String)
+        Dim g = BillGrid(m)
+        m.UC_Konobar.UltraGrid_Main_NEW_ROW_CELL()
+        Assert.True(g.PerformAction(UltraGridAction.EnterEditMode), "add-row code cell in edit mode")
+        g.ActiveCell.EditorResolved.Value = code
+        g.PerformAction(UltraGridAction.ExitEditMode)
+    End Sub
+
+    ' Bill entry: an article code typed into the new-item row adds the article (Osnovno_Get_ARTIKLI) as a
+    ' bill item of quantity 1 and the bill total follows; the new-item row is empty again for the next code.
+    <Fact>
+    Public Sub Article_code_typed_in_the_new_item_row_goes_on_the_bill()
+        Dim count As Integer
+        Dim naziv As String = Nothing
+        Dim kolicina, iznos, total As Double
+        Dim nextCell As String = Nothing
+        Dim templateEmpty As Boolean
+        P.Do(Sub(m)
+                 LoginAndOpenTable(m)
+                 m.UC_Stol.StartOption_STOL_INSERTED("5")
+                 TypeCode(m, "101")
+                 Dim g = BillGrid(m)
+                 count = g.Rows.Count
+                 naziv = CStr(g.Rows(0).Cells("ar_naziv").Value)
+                 kolicina = CDbl(g.Rows(0).Cells("wkss_kolicina").Value)
+                 iznos = CDbl(g.Rows(0).Cells("wkss_iznos").Value)
+                 total = m.UC_Konobar.v_Current_RACUN.Total_Ukupno
+                 nextCell = If(g.ActiveCell.Row.IsTemplateAddRow, g.ActiveCell.Column.Key, Nothing)
+                 templateEmpty = g.Rows.TemplateAddRow.Cells("ar_sifra").Value Is DBNull.Value
+             End Sub)
+        Assert.Equal(1, count)
+        Assert.Equal("Kava", naziv)
+        Assert.Equal(1.0, kolicina)
+        Assert.Equal(10.0, iznos)
+        Assert.Equal(10.0, total)
+        Assert.Equal("ar_sifra", nextCell)
+        Assert.True(templateEmpty)
+    End Sub
+
+    ' An unknown code removes the row it made; the bill stays empty.
+    <Fact>
+    Public Sub Unknown_article_code_leaves_the_bill_empty()
+        Dim count As Integer = -1
+        Dim total As Double = -1
+        P.Do(Sub(m)
+                 LoginAndOpenTable(m)
+                 m.UC_Stol.StartOption_STOL_INSERTED("5")
+                 TypeCode(m, "999")
+                 count = BillGrid(m).Rows.Count
+                 total = m.UC_Konobar.v_Current_RACUN.Total_Ukupno
+             End Sub)
+        Assert.Equal(0, count)
+        Assert.Equal(0.0, total)
     End Sub
 
 End Class

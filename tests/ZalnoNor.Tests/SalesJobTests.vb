@@ -241,4 +241,40 @@ Public Class SalesJobTests
         Assert.Equal(0.0, total)
     End Sub
 
+    ' Discount on an item (the waiter's percent-discount right): the item chosen, 20 typed into
+    ' frm_Input_NUMBER; the item's price and the bill total drop by 20 %.
+    <Fact>
+    Public Sub Percent_discount_on_an_item_lowers_its_price_and_the_total()
+        Dim popust, cijena, total As Double
+        P.Do(Sub(m)
+                 LoginAndOpenTable(m)
+                 m.UC_Stol.StartOption_STOL_INSERTED("5")
+                 TypeCode(m, "101")
+                 mod_PUBLIC_VARIABLES.varConfig_KONOBAR_VODITELJ_USED.var_CONFIG_Konobar_RACUN_POPUST_POSTOTAK = True
+                 Dim g = BillGrid(m)
+                 g.ActiveRow = g.Rows(0)
+                 Dim answer As New System.Windows.Forms.Timer With {.Interval = 100}
+                 AddHandler answer.Tick, Sub()
+                                             Dim f = System.Windows.Forms.Application.OpenForms.OfType(Of frm_Input_NUMBER)().FirstOrDefault(Function(x) x.Visible)
+                                             If f Is Nothing Then Return
+                                             answer.Stop()
+                                             f.txt_value.Text = "20"
+                                             f.btn_OK.PerformClick()
+                                         End Sub
+                 answer.Start()
+                 Try
+                     m.UC_Konobar.StartOption_POPUST_NA_STAVKU()
+                 Finally
+                     answer.Stop()
+                     mod_PUBLIC_VARIABLES.varConfig_KONOBAR_VODITELJ_USED.var_CONFIG_Konobar_RACUN_POPUST_POSTOTAK = False
+                 End Try
+                 popust = CDbl(g.Rows(0).Cells("wkss_popust").Value)
+                 cijena = CDbl(g.Rows(0).Cells("wkss_cijena").Value)
+                 total = m.UC_Konobar.v_Current_RACUN.Total_Ukupno
+             End Sub)
+        Assert.Equal(20.0, popust)
+        Assert.Equal(8.0, cijena)
+        Assert.Equal(8.0, total)
+    End Sub
+
 End Class

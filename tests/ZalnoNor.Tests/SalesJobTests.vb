@@ -277,4 +277,42 @@ Public Class SalesJobTests
         Assert.Equal(8.0, total)
     End Sub
 
+    ' Kitchen/bar order: the unordered item goes to the order printer of its place of issue (a FILE
+    ' printer writes the program's print file), the order is saved (Konobar_Insert_NARUDZBA_ALL) and
+    ' the bill line is marked as ordered under the saved order's ID.
+    <Fact>
+    Public Sub Order_prints_the_unordered_item_to_its_place_printer_and_is_saved()
+        Dim printFile = Path.Combine(P.Dir, "log", "bcprint.txt")
+        Dim nenarucene As Integer = -1
+        Dim narudzbaId As Object = Nothing
+        P.Do(Sub(m)
+                 LoginAndOpenTable(m)
+                 m.UC_Stol.StartOption_STOL_INSERTED("5")
+                 TypeCode(m, "101")
+                 If File.Exists(printFile) Then File.Delete(printFile)
+                 Dim printers = mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE
+                 Dim useNarudzba = mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA
+                 Dim izdavanje = mod_PUBLIC_VARIABLES.varConfig_KONOBAR_VODITELJ_USED.var_CONFIG_Konobar_NARUDZBE_IZDAVANJE
+                 mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE = New cls_settings_printer_pos_narudzba()
+                 mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE.Printer_Add(1, "ŠANK", mod_CONFIGURATION.Init_Config_Default_PrintInfoObj())
+                 mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = True
+                 mod_PUBLIC_VARIABLES.varConfig_KONOBAR_VODITELJ_USED.var_CONFIG_Konobar_NARUDZBE_IZDAVANJE = True
+                 Try
+                     m.UC_Konobar.StartSelectedOption_NARUDZBA_CREATE()
+                 Finally
+                     mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE = printers
+                     mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = useNarudzba
+                     mod_PUBLIC_VARIABLES.varConfig_KONOBAR_VODITELJ_USED.var_CONFIG_Konobar_NARUDZBE_IZDAVANJE = izdavanje
+                 End Try
+                 nenarucene = m.UC_Konobar.v_Current_RACUN.Get_STAVKE_COUNT(Enum_STAVKE_OTVORENOG_RACUNA.NENARUCENE)
+                 narudzbaId = m.UC_Konobar.v_Current_RACUN.Stavke_DView(0).Item("wkss_nar_ns_id_pk")
+             End Sub)
+        Assert.Equal(0, nenarucene)
+        Assert.Equal(9, CInt(narudzbaId))
+        Assert.Contains(P.Sql.LogLines(), Function(l) l.StartsWith("EXEC Konobar_Insert_NARUDZBA_ALL") AndAlso l.Contains("@nz_stol_id_fk=3") AndAlso l.Contains("@nz_konobar_id_fk=7"))
+        Dim printed = File.ReadAllText(printFile)
+        Assert.Contains("NARUDŽBA", printed)
+        Assert.Matches("Kava +1[.,]00", printed)
+    End Sub
+
 End Class

@@ -196,6 +196,46 @@ Public Class AdminJobTests
         Assert.Contains(Log(), Function(l) l.StartsWith("EXEC Osnovno_Insert_DOBAVLJACI") AndAlso l.Contains("@do_name=Vinarija Istok"))
     End Sub
 
+    ' Articles: Izbornik > Osnovno > Lista artikala lists the active articles; "Unos" opens the item form with
+    ' the next free code, the new article goes to its insert procedure and the reloaded list selects it.
+    <Fact>
+    Public Sub Articles_list_and_a_new_article_saved()
+        Dim answer = Path.Combine(P.Sql.DataFolder, "Osnovno_Get_ARTIKLI.txt")
+        Dim before = File.ReadAllText(answer)
+        Dim rows, rowsAfter As Integer
+        Dim code As String = Nothing, selected As Object = Nothing
+        Try
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_artikli_lista"),
+                   OnForm(Of frm_Osnovno_ARTIKLI_List)(Sub(f)
+                                                           rows = Grid(f).Rows.Count
+                                                           f.UltraButton_Upis.PerformClick()
+                                                           rowsAfter = Grid(f).Rows.Count
+                                                           selected = Grid(f).ActiveRow.Cells("ar_naziv").Value
+                                                           f.UltraButton_Cancel.PerformClick()
+                                                       End Sub),
+                   OnForm(Of frm_Osnovno_ARTIKLI_Item)(Sub(f)
+                                                           code = f.txt_sifra.Text
+                                                           f.txt_name.Text = "Limunada"
+                                                           f.txt_price.Text = "3"
+                                                           ' The VAT group as its selection list sets it.
+                                                           f.txt_PDV.Text = "PDV 25%" : f.lbl_PDV_ID.Text = "1" : f.lbl_PDV_postotak.Text = "25" : f.lbl_PDV_type.Text = "1"
+                                                           ' The stand-in's database holds the article once it is inserted.
+                                                           File.WriteAllText(answer, before.Replace(vbLf & "COLUMNS ar_id_pk:int|NormativItems:int",
+                                                               vbLf & "ROW 3|3||Limunada|0|kom|3.00|-1.00|-1.00|-1.00|1|Piće|1|Bezalkoholna pića|-1|NULL|-1|NULL|0.00|1|PDV 25%|25.00|1|-1|NULL|-1|2025-01-05 10:00:00||1||-1|-1" &
+                                                               vbLf & "COLUMNS ar_id_pk:int|NormativItems:int"))
+                                                           f.UltraButton_OK.PerformClick()
+                                                       End Sub))
+        Finally
+            File.WriteAllText(answer, before)
+        End Try
+        Assert.Empty(Messages)
+        Assert.Equal(2, rows)
+        Assert.Equal("3", code)
+        Assert.Equal(3, rowsAfter)
+        Assert.Equal("Limunada", selected)
+        Assert.Contains(Log(), Function(l) l.StartsWith("EXEC Osnovno_Insert_ARTIKLI") AndAlso l.Contains("@ar_naziv=Limunada") AndAlso l.Contains("@ar_sifra=3") AndAlso l.Contains("@ar_pdv_fk=1"))
+    End Sub
+
     ' Waiters and payment types: each button of the admin control opens its list with the rows of its
     ' procedure (waiters filtered to the active ones, with the label the query adds). Tables are a licence feature:
     ' on this unregistered copy their button is locked and says so.

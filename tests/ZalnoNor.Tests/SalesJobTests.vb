@@ -8,7 +8,8 @@ Imports Infragistics.Win.UltraWinGrid
 ''' mod_STARTUP.main runs it: the splash's steps after the licence step, then frm_MAIN with its
 ''' login control; the tests hand their work to that thread. The licence file names a PC edition
 ''' with tables (it stays unregistered); the database settings name the SQL Server stand-in
-''' (data_sales); the fiscalization server setting points at 127.0.0.1.
+''' (data_sales); the fiscalization server setting points at 127.0.0.1 (business premises PP1, a
+''' self-signed test signing certificate in cert\certifikat.pfx, password 1234).
 ''' </summary>
 Public NotInheritable Class SalesProgram
     Implements IDisposable
@@ -44,6 +45,7 @@ Public NotInheritable Class SalesProgram
                 Directory.CreateDirectory(Path.Combine(Dir, d))
             Next
             File.WriteAllText(Path.Combine(Dir, "custom", "cust_orig.bps"), "")
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_sales", "certifikat.pfx"), Dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Certifikat)
             mod_STARTUP.app_directory = Dir
             Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
             lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
@@ -52,6 +54,7 @@ Public NotInheritable Class SalesProgram
             mod_FILESYSTEM.modFile_SaveObject_Serialized(New cls_settings_dbase(Sql.ServerName, "BluePOS_" & Now.Year, "sa", "x", Now.Year), Dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_DataBaseSettings)
             Dim fiskal = mod_CONFIGURATION.Init_Config_Default_FISKALIZACIJA()
             fiskal.v_HostName = "https://127.0.0.1:9/FiskalizacijaService"
+            fiskal.v_PoslProstor = "PP1"
             mod_FILESYSTEM.modFile_SaveObject_Serialized(fiskal, Dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Fiskalizacija)
 
             Dim answering As New System.Windows.Forms.Timer With {.Interval = 100}
@@ -313,6 +316,53 @@ Public Class SalesJobTests
         Dim printed = File.ReadAllText(printFile)
         Assert.Contains("NARUDŽBA", printed)
         Assert.Matches("Kava +1[.,]00", printed)
+    End Sub
+
+    ' Closing with cash: the bill is saved (Konobar_Insert_RACUN_ALL) under the cash payment type (G);
+    ' the fiscalization service at 127.0.0.1 is unreachable, so the program shows its error and keeps
+    ' the bill unsigned (no JIR, left for late signing); the bill goes to the POS printer (FILE)
+    ' and the table's open bill is deleted.
+    <Fact>
+    Public Sub Closing_with_cash_saves_prints_and_deletes_the_open_bill()
+        Dim printFile = Path.Combine(P.Dir, "log", "bcprint.txt")
+        Dim lastNr As String = Nothing
+        Dim fiskError As String = Nothing
+        P.Do(Sub(m)
+                 LoginAndOpenTable(m)
+                 m.UC_Stol.StartOption_STOL_INSERTED("5")
+                 TypeCode(m, "101")
+                 If File.Exists(printFile) Then File.Delete(printFile)
+                 Dim printer = mod_CONFIGURATION.varConfig_PRINTER_POS
+                 mod_CONFIGURATION.varConfig_PRINTER_POS = mod_CONFIGURATION.Init_Config_Default_PrintInfoObj()
+                 Dim answer As New System.Windows.Forms.Timer With {.Interval = 100}
+                 AddHandler answer.Tick, Sub()
+                                             Dim f = System.Windows.Forms.Application.OpenForms.OfType(Of frm_Pub_MESSAGEBOX_ERROR_FISKALIZACIJA)().FirstOrDefault(Function(x) x.Visible)
+                                             If f Is Nothing Then Return
+                                             answer.Stop()
+                                             fiskError = f.lbl_err_description.Text
+                                             f.UltraButton_OK.PerformClick()
+                                         End Sub
+                 answer.Start()
+                 Try
+                     m.UC_Konobar.StartSelectedOption_ZAKLJUCAK_RACUNA_GOTOVINA()
+                 Finally
+                     answer.Stop()
+                     mod_CONFIGURATION.varConfig_PRINTER_POS = printer
+                 End Try
+                 lastNr = m.UC_Konobar.lbl_pred_racun_broj.Text
+             End Sub)
+        Assert.Equal("12/1/1", lastNr)
+        Assert.False(String.IsNullOrEmpty(fiskError), "fiscalization error shown")
+        Dim log = P.Sql.LogLines()
+        Assert.Contains(log, Function(l) l.StartsWith("EXEC Konobar_Insert_RACUN_ALL") AndAlso l.Contains("@rz_stol_id_fk=3") AndAlso
+                            l.Contains("@rz_placanje_id_fk=1,") AndAlso l.Contains("@rz_fis_np=G,") AndAlso l.Contains("@rz_iznos=10,"))
+        Assert.DoesNotContain(log, Function(l) l.StartsWith("EXEC Konobar_Update_RACUN_FISKAL "))
+        Assert.Contains("EXEC Konobar_Delete_OTVORENI_RACUN_ALL @wks_id_pk=41", log)
+        Dim printed = File.ReadAllText(printFile)
+        Assert.Contains("Račun broj: 12/1/1", printed)
+        Assert.Contains("Plaćanje: Gotovina", printed)
+        Assert.Matches("Kava +10[.,]00 +1[.,]00 +10[.,]00", printed)
+        Assert.Contains("JIR: Nije dobavljiv", printed)
     End Sub
 
 End Class

@@ -2,174 +2,45 @@
 ''' The admin jobs of the POS: each from its tool or button on UserControl_ADMINISTRATOR (ToolClick /
 ''' UltraButton_Click -> StartOption_* -> the worker's DoWork_* -> EndOption_*) to the form it opens,
 ''' behind the licence (as StartTests: nothing makes or passes a key), against the SQL Server stand-in
-''' with data_admin. The forms are answered by WinForms timers.
+''' with data_admin, through the shared fixture (ZalnoNorProgram).
 ''' </summary>
 Public Class AdminJobTests
     Implements IClassFixture(Of AdminJobTests.Program)
 
-    ''' <summary>
-    ''' The program behind the licence, once for the class: its folder, the database settings on the
-    ''' stand-in's year database, the splash's steps that build the main form, and the super-admin login.
-    ''' </summary>
+    ''' <summary>The program behind the licence, once for the class, on the stand-in with data_admin.</summary>
     Public Class Program
-        Implements IDisposable
-        Public ReadOnly Sql As SqlStandIn
-
+        Inherits ZalnoNorProgram
         Public Sub New()
-            Dim dir As String = Path.Combine(Path.GetTempPath(), "zalnonor_adm_" & Guid.NewGuid().ToString("N"))
-            For Each d In {"cnfg", "lic", "cert", "cert_posl", "custom", "db_init", "db_scripts", "kpd", "log", "log_tmp", "rem_users", "tasks", "tmg"}
-                Directory.CreateDirectory(Path.Combine(dir, d))
-            Next
-            File.WriteAllText(Path.Combine(dir, "custom", "cust_orig.bps"), "")
-            mod_STARTUP.app_directory = dir
-            Dim data As String = dir & "_sql"
-            Directory.CreateDirectory(data)
-            For Each src In {"data", "data_admin"}
-                For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, src))
-                    File.Copy(f, Path.Combine(data, Path.GetFileName(f)), True)
-                Next
-            Next
-            File.AppendAllText(Path.Combine(data, "databases.txt"), "BluePOS_" & Now.Year & vbLf)
-            Sql = SqlStandIn.Start(data)
-            mod_FILESYSTEM.modFile_SaveObject_Serialized(New cls_settings_dbase(Sql.ServerName, "BluePOS_" & Now.Year, "sa", "x", Now.Year), dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_DataBaseSettings)
-            ' A form shown while the steps run is closed and named; message boxes (a new install has no
-            ' fiscal certificate) are answered with OK.
-            Dim shown As New List(Of String)
-            Dim guard As New Timer With {.Interval = 200}
-            AddHandler guard.Tick, Sub()
-                                       For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible).ToList()
-                                           If TypeOf f Is frm_Pub_MESSAGEBOX Then
-                                               DirectCast(f, frm_Pub_MESSAGEBOX).UltraButton_OK.PerformClick()
-                                           Else
-                                               shown.Add(f.GetType().Name)
-                                               f.Close()
-                                           End If
-                                       Next
-                                   End Sub
-            guard.Start()
-            Using splash As New frm_Pub_SPLASHSCREEN_MAIN
-                splash.mod_startup_Init_RESURSI()
-                splash.mod_startup_Init_HW_INFO()
-                splash.mod_startup_Init_MASTER_ALL()
-                splash.mod_startup_Init_TEST_DATABASE()
-                splash.mod_startup_Init_MEMORY_OBJECTS()
-                splash.mod_startup_Init_DATABASE()
-                splash.mod_startup_Init_CERTIFIKAT()
-                splash.mod_startup_Init_CUSTOM_OPTIONS()
-                splash.mod_startup_Init_MAIN_FORM()
-            End Using
-            guard.Dispose()
-            If shown.Count > 0 Then Throw New InvalidOperationException("shown at the start: " & String.Join(", ", shown))
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Sql.Dispose()
+            MyBase.New("data_admin")
         End Sub
     End Class
 
     Private ReadOnly P As Program
-    Private ReadOnly Messages As New List(Of String)
 
     Public Sub New(p As Program)
         Me.P = p
     End Sub
 
-    ''' <summary>
-    ''' Shows the main form, logs the super admin in, runs start on the admin control; each step then
-    ''' runs once on the first shown form of its type (a message box is read and closed with OK). Actions
-    ''' run posted to the message loop (Mono's timer doesn't tick while its own Tick runs, and an action
-    ''' may open the next form modally). The main form closes when the steps are done, or after 20 s.
-    ''' </summary>
+    Private ReadOnly Property Messages As List(Of String)
+        Get
+            Return P.Messages
+        End Get
+    End Property
+
     Private Sub RunJob(start As Action(Of UserControl_ADMINISTRATOR), ParamArray steps As Func(Of Form, Type)())
-        Dim main = mod_STARTUP.memfrm_frmMain
-        Dim pending As New List(Of Func(Of Form, Type))(steps)
-        Dim started As Boolean
-        Dim running As Integer = 0
-        Dim deadline = Now.AddSeconds(20)
-        Dim tm As New Timer With {.Interval = 100}
-        Dim post = Sub(a As Action)
-                       running += 1
-                       main.BeginInvoke(Sub()
-                                            Try
-                                                a()
-                                            Finally
-                                                running -= 1
-                                            End Try
-                                        End Sub)
-                   End Sub
-        AddHandler tm.Tick,
-            Sub()
-                If Not main.Visible Then Return
-                If Not started Then
-                    started = True
-                    If main.UC_Login.Visible Then
-                        main.UC_Login.TextBox_password.Text = mod_CONFIGURATION.str_CONFIG_SUPER_ADMIN_Password
-                        main.UC_Login.btn_key_ENTER.PerformClick()
-                    End If
-                    post(Sub() start(main.UC_Admin))
-                    Return
-                End If
-                Dim open = Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso x IsNot main).ToList()
-                For Each f As Form In open
-                    If TypeOf f Is frm_Pub_MESSAGEBOX Then
-                        Dim m = DirectCast(f, frm_Pub_MESSAGEBOX)
-                        Messages.Add(m.lbl_message.Text)
-                        m.UltraButton_OK.PerformClick()
-                        Return
-                    End If
-                    Dim s = pending.FirstOrDefault(Function(x) x(Nothing) Is f.GetType())
-                    If s Is Nothing Then Continue For
-                    pending.Remove(s)
-                    post(Sub() s(f))
-                    Return
-                Next
-                If (pending.Count = 0 AndAlso running = 0 AndAlso open.Count = 0) OrElse Now > deadline Then
-                    For Each f In open
-                        f.Close()
-                    Next
-                    If open.Count = 0 Then
-                        mod_EXIT.var_ExitOK = True
-                        main.Close()
-                    End If
-                End If
-            End Sub
-        tm.Start()
-        ' The workers of the admin control report back through the context they start in: the UI
-        ' thread's, as in the program (not the test runner's).
-        Dim context = Threading.SynchronizationContext.Current
-        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-        Try
-            main.ShowDialog()
-        Finally
-            Threading.SynchronizationContext.SetSynchronizationContext(context)
-            tm.Stop()
-            tm.Dispose()
-        End Try
-        Assert.True(pending.Count = 0, "steps left: " & pending.Count & "; messages: " & String.Join(" | ", Messages))
-        Dim errors = mod_STARTUP.app_directory & "\" & mod_UPDATE.str_CONFIG_FILE_NAME_Errors
-        Assert.False(File.Exists(errors), "program error log: " & If(File.Exists(errors), File.ReadAllText(errors), ""))
+        P.RunJob(start, steps)
     End Sub
 
-    ''' <summary>A step for the first shown form of type T.</summary>
     Private Shared Function OnForm(Of T As Form)(action As Action(Of T)) As Func(Of Form, Type)
-        Return Function(f)
-                   If f IsNot Nothing Then action(DirectCast(f, T))
-                   Return GetType(T)
-               End Function
+        Return ZalnoNorProgram.OnForm(action)
     End Function
 
-    ''' <summary>The form's grid (some forms keep it private).</summary>
     Private Shared Function Grid(c As Control) As Infragistics.Win.UltraWinGrid.UltraGrid
-        If TypeOf c Is Infragistics.Win.UltraWinGrid.UltraGrid Then Return DirectCast(c, Infragistics.Win.UltraWinGrid.UltraGrid)
-        For Each child As Control In c.Controls
-            Dim g = Grid(child)
-            If g IsNot Nothing Then Return g
-        Next
-        Return Nothing
+        Return ZalnoNorProgram.Grid(c)
     End Function
 
     Private Function Log() As List(Of String)
-        Return P.Sql.LogLines().ToList()
+        Return P.Log()
     End Function
 
     ' Suppliers: Izbornik > Partneri > Dobavljači lists the suppliers; "Unos" opens the item form, the new

@@ -4,133 +4,24 @@ Imports Xunit
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' The program started behind its licence (nothing passes it) on a thread of its own, as
-''' mod_STARTUP.main runs it: the splash's steps after the licence step, then frm_MAIN with its
-''' login control; the tests hand their work to that thread. The licence file names a PC edition
-''' with tables (it stays unregistered); the database settings name the SQL Server stand-in
-''' (data_sales); the fiscalization server setting points at 127.0.0.1 (business premises PP1, a
-''' self-signed test signing certificate in cert\certifikat.pfx, password 1234).
+''' The program behind its licence (the shared fixture, ZalnoNorProgram) on the stand-in with data_sales.
+''' The licence file names a PC edition with tables (it stays unregistered); the fiscalization server
+''' setting points at 127.0.0.1 (business premises PP1, a self-signed test signing certificate in
+''' cert\certifikat.pfx, password 1234).
 ''' </summary>
 Public NotInheritable Class SalesProgram
-    Implements IDisposable
-
-    Public ReadOnly Sql As SqlStandIn
-    Public ReadOnly Dir As String
-    Public ReadOnly Messages As New List(Of String)
-    Private ReadOnly Ui As Thread
-    Private ReadOnly Ready As New ManualResetEventSlim()
-    Private StartError As Exception
+    Inherits ZalnoNorProgram
 
     Public Sub New()
-        Dim server = Path.Combine(Path.GetTempPath(), "zalnonor_sales_sql_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(server)
-        For Each folder In {"data", "data_sales"}
-            For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, folder))
-                File.Copy(f, Path.Combine(server, Path.GetFileName(f)), True)
-            Next
-        Next
-        File.AppendAllText(Path.Combine(server, "databases.txt"), "BluePOS_" & Now.Year & vbLf)
-        Sql = SqlStandIn.Start(server)
-        Dir = Path.Combine(Path.GetTempPath(), "zalnonor_sales_" & Guid.NewGuid().ToString("N"))
-        Ui = New Thread(AddressOf Run) With {.IsBackground = True}
-        Ui.SetApartmentState(ApartmentState.STA)
-        Ui.Start()
-        If Not Ready.Wait(60000) Then Throw New TimeoutException("start")
-        If StartError IsNot Nothing Then Throw New Exception("start", StartError)
+        MyBase.New("data_sales")
     End Sub
 
-    Private Sub Run()
-        Try
-            For Each d In {"cnfg", "lic", "cert", "cert_posl", "custom", "db_init", "db_scripts", "kpd", "log", "log_tmp", "rem_users", "tasks", "tmg"}
-                Directory.CreateDirectory(Path.Combine(Dir, d))
-            Next
-            File.WriteAllText(Path.Combine(Dir, "custom", "cust_orig.bps"), "")
-            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_sales", "certifikat.pfx"), Dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Certifikat)
-            mod_STARTUP.app_directory = Dir
-            Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
-            lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
-            lic.var_PROGRAM_USE_TABLES = True
-            mod_FILESYSTEM.modFile_SaveObject_Serialized(lic, Dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Licence)
-            mod_FILESYSTEM.modFile_SaveObject_Serialized(New cls_settings_dbase(Sql.ServerName, "BluePOS_" & Now.Year, "sa", "x", Now.Year), Dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_DataBaseSettings)
-            Dim fiskal = mod_CONFIGURATION.Init_Config_Default_FISKALIZACIJA()
-            fiskal.v_HostName = "https://127.0.0.1:9/FiskalizacijaService"
-            fiskal.v_PoslProstor = "PP1"
-            mod_FILESYSTEM.modFile_SaveObject_Serialized(fiskal, Dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Fiskalizacija)
-
-            Dim answering As New System.Windows.Forms.Timer With {.Interval = 100}
-            AddHandler answering.Tick, AddressOf AnswerDialogs
-            answering.Start()
-
-            Dim splash As New frm_Pub_SPLASHSCREEN_MAIN
-            splash.mod_startup_Init_RESURSI()
-            splash.mod_startup_Init_HW_INFO()
-            splash.mod_startup_Init_MASTER_ALL()
-            splash.mod_startup_Init_AZURIRANJE()
-            splash.mod_startup_Init_REMOTE_USERS()
-            splash.mod_startup_Init_TEST_DATABASE()
-            If mod_LICENCE.mod_lic_Is_licence_OK(mod_CONFIGURATION.varConfig_LICENCE_MAIN) Then Throw New InvalidOperationException("licence")
-            splash.mod_startup_Init_MEMORY_OBJECTS()
-            splash.mod_startup_Init_DATABASE()
-            splash.mod_startup_Init_INSERT_START_LOG()
-            splash.mod_startup_Init_PROVJERA_AUTO_ZADATAKA()
-            splash.mod_startup_Init_CERTIFIKAT()
-            splash.mod_startup_Init_OTVORENI_RACUNI()
-            splash.mod_startup_Init_CUSTOM_OPTIONS()
-            splash.mod_startup_Init_MAIN_FORM()
-            splash.mod_startup_Init_FISKALIZACIJA_CONNECTION_TEST()
-            splash.mod_startup_Init_FISKALIZACIJA_DISPLAY_INFO()
-            splash.Dispose()
-            AddHandler mod_STARTUP.memfrm_frmMain.Shown, Sub() Ready.Set()
-            mod_EXIT.var_ExitOK = True
-            System.Windows.Forms.Application.Run(mod_STARTUP.memfrm_frmMain)
-        Catch ex As Exception
-            StartError = ex
-            Ready.Set()
-        End Try
-    End Sub
-
-    Private Sub AnswerDialogs(sender As Object, e As EventArgs)
-        For Each f In System.Windows.Forms.Application.OpenForms.OfType(Of frm_Pub_MESSAGEBOX)().ToList()
-            If f.Visible AndAlso f.Tag Is Nothing Then
-                f.Tag = "answered"
-                SyncLock Messages
-                    Messages.Add(f.lbl_message.Text)
-                End SyncLock
-                f.UltraButton_OK.PerformClick()
-            End If
-        Next
-        For Each f In System.Windows.Forms.Application.OpenForms.OfType(Of frm_Pub_MESSAGEBOX_TIMER)().ToList()
-            If f.Visible AndAlso f.Tag Is Nothing Then
-                f.Tag = "answered"
-                SyncLock Messages
-                    Messages.Add(f.lab_message.Text)
-                End SyncLock
-                f.Close()
-            End If
-        Next
-    End Sub
-
-    ''' <summary>Runs work on the program's thread (its dialogs answered there); fails after 30 s.</summary>
-    Public Sub [Do](ByVal work As Action(Of frm_MAIN))
-        Dim main = mod_STARTUP.memfrm_frmMain
-        Dim err As Exception = Nothing
-        Dim ar = main.BeginInvoke(New Action(Sub()
-                                                 Try
-                                                     work(main)
-                                                 Catch ex As Exception
-                                                     err = ex
-                                                 End Try
-                                             End Sub))
-        If Not ar.AsyncWaitHandle.WaitOne(30000) Then Throw New TimeoutException("program thread")
-        If err IsNot Nothing Then Throw New Exception(err.Message, err)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Try
-            [Do](Sub(m) m.Close())
-        Catch
-        End Try
-        Sql.Dispose()
+    Protected Overrides Sub Prepare(ByVal programFolder As String)
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_sales", "certifikat.pfx"), programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Certifikat)
+        Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
+        lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
+        lic.var_PROGRAM_USE_TABLES = True
+        mod_FILESYSTEM.modFile_SaveObject_Serialized(lic, programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Licence)
     End Sub
 End Class
 

@@ -1,0 +1,303 @@
+''' <summary>
+''' The admin's master-data jobs (issue 19): each code list and partner list from its tool or button on
+''' UserControl_ADMINISTRATOR, its rows from the SQL Server stand-in's answer (data_master), a record
+''' entered through its item form and saved by its insert procedure, and one mistake the form refuses.
+''' Tables, stock and orders are licence features: this class's program has them set in memory, as a
+''' registered copy has them (AdminJobTests keeps the locked case).
+''' </summary>
+Public Class MasterDataJobTests
+    Implements IClassFixture(Of MasterDataJobTests.Program)
+
+    Public Class Program
+        Inherits ZalnoNorProgram
+        Public Sub New()
+            MyBase.New("data_master")
+        End Sub
+
+        Protected Overrides Sub Licensed()
+            mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_TABLES = True
+            mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_SKLADISTE = True
+            mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = True
+        End Sub
+    End Class
+
+    Private ReadOnly P As Program
+
+    Public Sub New(p As Program)
+        Me.P = p
+    End Sub
+
+    ''' <summary>
+    ''' A job as the fixture runs it, once the admin control has left the wait of its last job: a list closed by a
+    ''' step is gone before its ShowDialog returns, and a tool clicked in between is ignored by the control.
+    ''' </summary>
+    Private Sub RunJob(start As Action(Of UserControl_ADMINISTRATOR), ParamArray steps As Func(Of Form, Type)())
+        Dim waiting = GetType(UserControl_ADMINISTRATOR).GetField("var_IsPleaseWaitActive", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim busy As Boolean = True
+        For i = 1 To 100
+            P.Do(Sub(m) busy = CBool(waiting.GetValue(m.UC_Admin)))
+            If Not busy Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        P.RunJob(start, steps)
+    End Sub
+
+    Private Shared Function OnForm(Of T As Form)(action As Action(Of T)) As Func(Of Form, Type)
+        Return ZalnoNorProgram.OnForm(action)
+    End Function
+
+    ''' <summary>The control of that name on the form (some forms keep theirs private).</summary>
+    Private Shared Function C(f As Control, name As String) As Control
+        Return f.Controls.Find(name, True).First()
+    End Function
+
+    Private Shared Sub Click(f As Control, name As String)
+        DirectCast(C(f, name), Infragistics.Win.Misc.UltraButton).PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' A list from its tool: its rows counted, the "new" button opens TItem, where OK is first pressed
+    ''' with the form's mistake in it (when given), then with the values filled in; the rows after.
+    ''' </summary>
+    Private Function NewRecord(Of TList As Form, TItem As Form)(start As Action(Of UserControl_ADMINISTRATOR), newButton As String,
+                                                               mistake As Action(Of TItem), fill As Action(Of TItem)) As Integer()
+        Dim rows(1) As Integer
+        RunJob(start,
+                 OnForm(Of TList)(Sub(f)
+                                      rows(0) = ZalnoNorProgram.Grid(f).Rows.Count
+                                      Click(f, newButton)
+                                      rows(1) = ZalnoNorProgram.Grid(f).Rows.Count
+                                      f.Close()
+                                  End Sub),
+                 OnForm(Of TItem)(Sub(f)
+                                      If mistake IsNot Nothing Then
+                                          mistake(f)
+                                          Click(f, "UltraButton_OK")
+                                      End If
+                                      fill(f)
+                                      Click(f, "UltraButton_OK")
+                                  End Sub))
+        Return rows
+    End Function
+
+    Private Function Called(proc As String, ParamArray values As String()) As Boolean
+        Return P.Log().Any(Function(l) l.StartsWith("EXEC " & proc & " ") AndAlso values.All(Function(v) l.Contains(v)))
+    End Function
+
+    ' Groups (Izbornik > Grupe): article, raw-material, touch-screen groups, shifts and VAT groups each list
+    ' their two rows; a new one with an empty name is refused with the form's message, then saved with its
+    ' typed values; the consumption-tax group is named from its percentage.
+    <Fact>
+    Public Sub Groups_listed_and_a_new_group_of_each_kind_saved()
+        Dim tool = Function(key As String) New Action(Of UserControl_ADMINISTRATOR)(Sub(a) a.UltraToolbarsManager.PerformToolClick(key))
+
+        Dim art = NewRecord(Of frm_Osnovno_GRUPE_ARTIKALA_List, frm_Osnovno_GRUPE_ARTIKALA_Item)(tool("tool_osn_grupe_artikala"), "UltraButton_Upis",
+            Sub(f) f.txt_GroupName.Text = "",
+            Sub(f)
+                f.txt_GroupName.Text = "Deserti"
+                f.txt_redoslijed.Text = "3"
+            End Sub)
+        Assert.Equal({2, 3}, art)
+        Assert.Equal({mod_LANGUAGE.str_frmGroup_EmptyName}, P.Messages)
+        Assert.True(Called("Osnovno_Insert_GRUPE_ARTIKALA", "@ga_name=Deserti", "@ga_order_index=3"))
+
+        Dim sir = NewRecord(Of frm_Osnovno_GRUPE_SIROVINE_List, frm_Osnovno_GRUPE_SIROVINE_Item)(tool("tool_osn_grupe_sirovina"), "UltraButton_Upis",
+            Sub(f) f.txt_GroupName.Text = "",
+            Sub(f) f.txt_GroupName.Text = "Vino")
+        Assert.Equal({2, 3}, sir)
+        Assert.Equal({mod_LANGUAGE.str_frmGroup_EmptyName}, P.Messages)
+        Assert.True(Called("Osnovno_Insert_GRUPE_SIROVINA", "@gs_name=Vino"))
+
+        Dim touch = NewRecord(Of frm_Osnovno_GRUPE_TOUCH_List, frm_Osnovno_GRUPE_TOUCH_Item)(tool("tool_osn_grupe_touch_screen"), "UltraButton_UPIS_GRUPE",
+            Sub(f) f.txt_name.Text = "",
+            Sub(f) f.txt_name.Text = "Kolači")
+        Assert.Equal({2, 3}, touch)
+        Assert.Single(P.Messages)
+        Assert.True(Called("Osnovno_Insert_GRUPE_TOUCH_SCREEN", "@gt_name=Kolači"))
+
+        Dim pdv = NewRecord(Of frm_Osnovno_GRUPE_PDV_List, frm_Osnovno_GRUPE_PDV_Item)(tool("tool_osn_grupe_pdv"), "UltraButton_Upis",
+            Nothing,
+            Sub(f) f.txt_postotak.Text = "5")
+        Assert.Equal({2, 3}, pdv)
+        Assert.True(Called("Osnovno_Insert_GRUPE_PDV", "@gpdv_name=PDV (5%)", "@gpdv_postotak=5"))
+
+        Dim smjene = NewRecord(Of frm_Osnovno_SMJENE_List, frm_Osnovno_SMJENE_Item)(tool("tool_osn_grupe_smjene"), "UltraButton_UPIS",
+            Sub(f) f.txt_naziv.Text = "",
+            Sub(f)
+                f.txt_naziv.Text = "Noćna"
+                f.txt_Start_hour.Text = "23" : f.txt_Start_minute.Text = "00"
+                f.txt_End_hour.Text = "7" : f.txt_End_minute.Text = "30"
+            End Sub)
+        Assert.Equal({2, 3}, smjene)
+        Assert.Single(P.Messages)
+        Assert.True(Called("Osnovno_Insert_SMJENA", "@sm_name=Noćna", "23:00", "07:30"))
+
+        Dim pnp = NewRecord(Of frm_Osnovno_GRUPE_PNP_List, frm_Osnovno_GRUPE_PNP_Item)(tool("tool_osn_grupe_pnp"), "UltraButton_Upis",
+            Nothing,
+            Sub(f) f.txt_postotak.Text = "5")
+        Assert.Equal({2, 3}, pnp)
+        Assert.True(Called("Osnovno_Insert_GRUPE_PNP", "@gpnp_name=PNP (5%)"))
+    End Sub
+
+    ' Partners (Izbornik > Partneri): companies and customers list their two rows; a company without a name and a
+    ' customer with an OIB that fails its check digit are refused with the form's message, then saved with the typed
+    ' values (the customer's company as the company choice sets it).
+    <Fact>
+    Public Sub Companies_and_customers_listed_and_a_new_one_of_each_saved()
+        Dim tvrtke = NewRecord(Of frm_Osnovno_TVRTKE_List, frm_Osnovno_TVRTKE_Item)(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_partneri_tvrtke"), "UltraButton_Upis",
+            Sub(f) f.txt_name.Text = "",
+            Sub(f)
+                f.txt_name.Text = "Konoba Stari Mlin"
+                f.txt_oib.Text = "33392005961"
+                f.txt_address.Text = "Mlinska"
+                f.txt_adresa_broj.Text = "7"
+                f.txt_place.Text = "Samobor"
+                f.txt_sifra.Text = "T3"
+            End Sub)
+        Assert.Equal({2, 3}, tvrtke)
+        Assert.Equal({mod_LANGUAGE.str_frmTvrtke_MsgBox_Error_EmptyName}, P.Messages)
+        Assert.True(Called("Osnovno_Insert_TVRTKE", "@tv_ime=Konoba Stari Mlin", "@tv_oib=33392005961", "@tv_mjesto=Samobor", "@tv_sifra=T3"))
+
+        Dim osobe = NewRecord(Of frm_Osnovno_NARUCITELJI_List, frm_Osnovno_NARUCITELJI_Item)(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_partneri_osobe"), "UltraButton_Upis",
+            Sub(f)
+                f.txt_name.Text = "Luka Lukić"
+                f.txt_oib.Text = "33392005962"
+            End Sub,
+            Sub(f)
+                f.txt_oib.Text = "33392005961"
+                f.txt_company.Text = "Hotel Jadran d.o.o." : f.lbl_company_ID.Text = "1"
+                f.txt_mob_private.Text = "098 765 432"
+            End Sub)
+        Assert.Equal({2, 3}, osobe)
+        Assert.Equal({mod_LANGUAGE.str_frmNarucitelji_MsgBox_Error_WrongOIB}, P.Messages)
+        Assert.True(Called("Osnovno_Insert_NARUCITELJI", "@na_ime=Luka Lukić", "@na_oib=33392005961", "@na_tvrtka_fk=1", "@na_mob=098 765 432"))
+    End Sub
+
+    ' Locations (Izbornik > Lokacije; the control has no separate buttons for them): issue and dispatch places; a place without its code is
+    ' refused, then saved with the typed code and note.
+    <Fact>
+    Public Sub Issue_and_dispatch_places_listed_and_a_new_one_of_each_saved()
+        Dim izd = NewRecord(Of frm_Osnovno_MJESTA_IZDAVANJA_List, frm_Osnovno_MJESTA_IZDAVANJA_Item)(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_lokacije_mjesta_izdavanja"), "UltraButton_Upis",
+            Sub(f) f.txt_oznaka.Text = "",
+            Sub(f)
+                f.txt_oznaka.Text = "PIZZERIA"
+                f.txt_opis.Text = "Peć"
+            End Sub)
+        Assert.Equal({2, 3}, izd)
+        Assert.Equal({mod_LANGUAGE.str_frmMjesto_Error_EmptyOznaka}, P.Messages)
+        Assert.True(Called("Osnovno_Insert_MJESTA_IZDAVANJA", "@mi_oznaka=PIZZERIA", "@mi_note=Peć"))
+
+        Dim otp = NewRecord(Of frm_Osnovno_MJESTA_OTPREME_List, frm_Osnovno_MJESTA_OTPREME_Item)(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_lokacije_mjesta_otpreme"), "UltraButton_Upis",
+            Sub(f) f.txt_oznaka.Text = "",
+            Sub(f)
+                f.txt_oznaka.Text = "DOSTAVA"
+                f.txt_opis.Text = "Dostava"
+            End Sub)
+        Assert.Equal({2, 3}, otp)
+        Assert.Equal({mod_LANGUAGE.str_frmMjesto_Error_EmptyOznaka}, P.Messages)
+        Assert.True(Called("Osnovno_Insert_MJESTA_OTPREME", "@mo_oznaka=DOSTAVA", "@mo_note=Dostava"))
+    End Sub
+
+    ' Orders (Izbornik > Narudžbe): the notes list and the articles with their note counts come from one answer; a
+    ' new note and a new sequence are saved (a sequence without its one-letter code is refused).
+    <Fact>
+    Public Sub Order_notes_articles_and_sequences_listed_and_new_ones_saved()
+        Dim nap = NewRecord(Of frm_Osnovno_NAPOMENE_List, frm_Osnovno_NAPOMENE_Item)(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_narudzbe_napomene_list"), "UltraButton_UPIS_NAPOMENE",
+            Sub(f) f.txt_name.Text = "",
+            Sub(f) f.txt_name.Text = "Bez šećera")
+        Assert.Equal({2, 3}, nap)
+        Assert.Single(P.Messages)
+        Assert.True(Called("Osnovno_Insert_NARUDZBE_NAPOMENE", "@nr_napomena=Bez šećera"))
+
+        Dim articles As Integer, notes As Object = Nothing
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_narudzbe_napomene_artikli"),
+                 OnForm(Of frm_Osnovno_NAPOMENE_ARTIKLI_List)(Sub(f)
+                                                                  articles = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                  notes = ZalnoNorProgram.Grid(f).Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("ar_naziv").Value) = "Mineralna voda").Cells("BrNap").Value
+                                                                  f.Close()
+                                                              End Sub))
+        Assert.Equal(2, articles)
+        Assert.Equal(2, CInt(notes))
+
+        Dim sli = NewRecord(Of frm_Osnovno_SLIJEDOVI_List, frm_Osnovno_SLIJEDOVI_Item)(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_narudzbe_slijedovi"), "UltraButton_UPIS",
+            Sub(f)
+                f.txt_naziv_slijeda.Text = "Desert"
+                f.txt_oznaka_slijeda.Text = ""
+            End Sub,
+            Sub(f) f.txt_oznaka_slijeda.Text = "D")
+        Assert.Equal({2, 3}, sli)
+        Assert.Equal({mod_LANGUAGE.frm_admin_SlijedItem_Msg_EMPTY_OZNAKA}, P.Messages)
+        Assert.True(Called("Osnovno_Insert_NARUDZBE_SLIJEDOVI", "@ns_naziv_long=Desert", "@ns_naziv_short=D"))
+    End Sub
+
+    ' Terraces and tables (a licence feature, set for this program): terraces from their tool, tables from their button, list their rows; a terrace
+    ' without a name and a table whose number is not a number are refused, then saved.
+    <Fact>
+    Public Sub Terraces_and_tables_listed_and_a_new_one_of_each_saved()
+        Dim ter = NewRecord(Of frm_Osnovno_TERASE_List, frm_Osnovno_TERASE_Item)(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_terase_list"), "UltraButton_UPIS_TERASE",
+            Sub(f) f.txt_name.Text = "",
+            Sub(f) f.txt_name.Text = "Galerija")
+        Assert.Equal({2, 3}, ter)
+        Assert.Equal({mod_LANGUAGE.frm_admin_Terase_Details_Msg_EMPTY_NAME}, P.Messages)
+        Assert.True(Called("Osnovno_Insert_TERASE", "@ts_name=Galerija"))
+
+        Dim sto = NewRecord(Of frm_Osnovno_STOLOVI_List, frm_Osnovno_STOLOVI_Item)(Sub(a) a.btn_osn_stolovi.PerformClick(), "UltraButton_Upis",
+            Sub(f)
+                f.txt_oznaka.Text = "A"
+                f.txt_description.Text = "Stol uz prozor"
+            End Sub,
+            Sub(f)
+                f.txt_oznaka.Text = "3"
+                f.txt_shape.Text = "2"
+            End Sub)
+        Assert.Equal({2, 3}, sto)
+        Assert.Equal({mod_LANGUAGE.str_frmTable_MsgBox_Error_NameNotNumber}, P.Messages)
+        Assert.True(Called("Osnovno_Insert_STOLOVI", "@st_name=3", "@st_description=Stol uz prozor", "@st_shape_id=2"))
+    End Sub
+
+End Class
+Public Class MdDebugTests
+    Implements IClassFixture(Of MasterDataJobTests.Program)
+    Private ReadOnly P As MasterDataJobTests.Program
+    Public Sub New(p As MasterDataJobTests.Program)
+        Me.P = p
+    End Sub
+    <Fact>
+    Public Sub Dbg()
+        Dim key = Environment.GetEnvironmentVariable("MD_TOOL")
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_grupe_smjene"),
+                 ZalnoNorProgram.OnForm(Of frm_Osnovno_SMJENE_List)(Sub(f)
+                    DirectCast(f.Controls.Find("UltraButton_UPIS", True).First(), Infragistics.Win.Misc.UltraButton).PerformClick()
+                    f.Close()
+                 End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Osnovno_SMJENE_Item)(Sub(f)
+                    f.txt_naziv.Text = "X"
+                    f.UltraButton_OK.PerformClick()
+                 End Sub))
+        Dim n0 = P.Log().Count
+        Dim names As New List(Of String)
+        Dim th As New Threading.Thread(Sub()
+                                           Threading.Thread.Sleep(5000)
+                                           P.Do(Sub(m)
+                                                    For Each f As Form In Application.OpenForms
+                                                        Console.WriteLine("FORM " & f.GetType().Name & " " & f.Visible & " rows=" & If(ZalnoNorProgram.Grid(f) Is Nothing, -1, ZalnoNorProgram.Grid(f).Rows.Count))
+                                                    Next
+                                                End Sub)
+                                       End Sub)
+        th.Start()
+        Try
+            P.RunJob(Sub(a)
+                         Console.WriteLine("START")
+                         If key.StartsWith("btn_") Then
+                             DirectCast(a.Controls.Find(key, True).First(), Infragistics.Win.Misc.UltraButton).PerformClick()
+                         Else
+                             a.UltraToolbarsManager.PerformToolClick(key)
+                         End If
+                     End Sub, ZalnoNorProgram.OnForm(Of frm_Pub_SPLASHSCREEN_MAIN)(Sub(f) f.Close()))
+        Catch ex As Exception
+            Console.WriteLine("ERR " & ex.Message)
+        End Try
+        For Each l In P.Log().Skip(n0) : Console.WriteLine("LOG " & l) : Next
+        For Each m In P.Messages : Console.WriteLine("MSG " & m) : Next
+    End Sub
+End Class

@@ -60,9 +60,10 @@ Public Class MasterDataJobTests
     ''' with the form's mistake in it (when given), then with the values filled in; the rows after.
     ''' </summary>
     Private Function NewRecord(Of TList As Form, TItem As Form)(start As Action(Of UserControl_ADMINISTRATOR), newButton As String,
-                                                               mistake As Action(Of TItem), fill As Action(Of TItem)) As Integer()
+                                                               mistake As Action(Of TItem), fill As Action(Of TItem),
+                                                               ParamArray more As Func(Of Form, Type)()) As Integer()
         Dim rows(1) As Integer
-        RunJob(start,
+        Dim steps As New List(Of Func(Of Form, Type)) From {
                  OnForm(Of TList)(Sub(f)
                                       rows(0) = ZalnoNorProgram.Grid(f).Rows.Count
                                       Click(f, newButton)
@@ -76,7 +77,8 @@ Public Class MasterDataJobTests
                                       End If
                                       fill(f)
                                       Click(f, "UltraButton_OK")
-                                  End Sub))
+                                  End Sub)}
+        RunJob(start, steps.Concat(more).ToArray())
         Return rows
     End Function
 
@@ -253,6 +255,72 @@ Public Class MasterDataJobTests
         Assert.Equal({2, 3}, sto)
         Assert.Equal({mod_LANGUAGE.str_frmTable_MsgBox_Error_NameNotNumber}, P.Messages)
         Assert.True(Called("Osnovno_Insert_STOLOVI", "@st_name=3", "@st_description=Stol uz prozor", "@st_shape_id=2"))
+    End Sub
+
+    ' Raw materials (Izbornik > Sirovine; stock is a licence feature, set for this program): the raw materials list
+    ' their rows and a new one without its code is refused, then saved with its VAT group and group as their choices
+    ' set them; the suppliers' items (external raw materials) list theirs and a new one without a code or EAN is
+    ' refused, then saved; the links of external to own raw materials show both.
+    <Fact>
+    Public Sub Raw_materials_and_external_raw_materials_listed_and_new_ones_saved()
+        Dim answer = Path.Combine(P.Sql.DataFolder, "Osnovno_Get_SIROVINE.txt")
+        Dim before = File.ReadAllText(answer)
+        Dim sir As Integer()
+        Try
+            sir = NewRecord(Of frm_Osnovno_SIROVINE_List, frm_Osnovno_SIROVINE_Item)(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_sirovine_main"), "UltraButton_Upis",
+            Sub(f)
+                f.txt_sifra.Text = ""
+                f.txt_naziv.Text = "Mlijeko"
+            End Sub,
+            Sub(f)
+                f.txt_sifra.Text = "3"
+                f.txt_JMJ.Text = "l"
+                f.txt_PDV.Text = "PDV 13%" : f.lbl_PDV_ID.Text = "2" : f.lbl_PDV_Postotak.Text = "13"
+                f.txt_group.Text = "Namirnice" : f.lbl_group_ID.Text = "2"
+                ' The list is read again from the database, which then holds the new raw material.
+                File.AppendAllText(answer, "ROW 3|3|Mlijeko|l|0|2|PDV 13%|13.00|2|Namirnice|1|Piće|0.000|0.00|0.00|1|2025-01-05 10:00:00" & vbLf)
+            End Sub)
+        Finally
+            File.WriteAllText(answer, before)
+        End Try
+        Assert.Equal({2, 3}, sir)
+        Assert.Equal({mod_LANGUAGE.str_frmSirovineDetails_MsgBox_Error_EmptySifra}, P.Messages)
+        Assert.True(Called("Osnovno_Insert_SIROVINE", "@si_sifra=3", "@si_ime=Mlijeko", "@si_jmj=l", "@si_pdv_id_fk=2", "@si_grupa_fk=2"))
+
+        Dim extAnswer = Path.Combine(P.Sql.DataFolder, "Osnovno_Get_SIROVINE_EXTERNAL.txt")
+        Dim extBefore = File.ReadAllText(extAnswer)
+        Dim ext As Integer()
+        Try
+            ext = NewRecord(Of frm_Osnovno_SIROVINEEXT_List, frm_Osnovno_SIROVINEEXT_Item)(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_sirovine_ext_external"), "UltraButton_Unos",
+            Sub(f) f.txt_naziv.Text = "Mlijeko 1 l",
+            Sub(f)
+                f.txt_sifra.Text = "M-1"
+                f.txt_JMJ.Text = "kom"
+                f.txt_KolPaketa.Text = "12"
+                f.UltraButton_Select_SIROVINA.PerformClick()
+                File.AppendAllText(extAnswer, "ROW 3|0|M-1||Mlijeko 1 l|kom|12.000|||2|2|Limun|kg" & vbLf)
+            End Sub,
+            OnForm(Of frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT)(Sub(f)
+                                                                Dim g = ZalnoNorProgram.Grid(f)
+                                                                g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("si_ime").Value) = "Limun")
+                                                                f.UltraButton_OK.PerformClick()
+                                                            End Sub))
+        Finally
+            File.WriteAllText(extAnswer, extBefore)
+        End Try
+        Assert.Equal({2, 3}, ext)
+        Assert.Equal({mod_LANGUAGE.str_frm_SirExt_Det_MsgBox_Error_EmptySifra_Or_EanCode}, P.Messages)
+        Assert.True(Called("Osnovno_Insert_SIROVINE_EXTERNAL", "@sxt_sifra=M-1", "@sxt_naziv=Mlijeko 1 l", "@sxt_jmj_paket_kol=12", "@sxt_sir_id_fk=2"))
+
+        Dim links As Integer, linked As Object = Nothing
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_sirovine_ext_sirovine"),
+               OnForm(Of frm_Osnovno_SIROVINEEXT_POVEZNICE_List)(Sub(f)
+                                                                     links = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                     linked = ZalnoNorProgram.Grid(f).Rows(0).Cells("si_ime").Value
+                                                                     f.Close()
+                                                                 End Sub))
+        Assert.Equal(2, links)
+        Assert.Equal("Pivo točeno", linked)
     End Sub
 
 End Class

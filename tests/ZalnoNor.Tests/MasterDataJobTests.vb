@@ -14,6 +14,15 @@ Public Class MasterDataJobTests
             MyBase.New("data_master")
         End Sub
 
+        ' The article image folders beside the exe (the build makes them), with a picture of the first article.
+        Protected Overrides Sub Prepare(programFolder As String)
+            Directory.CreateDirectory(Path.Combine(programFolder, "ImgAct", "Icons"))
+            Directory.CreateDirectory(Path.Combine(programFolder, "ImgAct", "Images"))
+            Using bmp As New Drawing.Bitmap(40, 30)
+                bmp.Save(Path.Combine(programFolder, "ImgAct", "Images", "mineralna_voda.img"), Drawing.Imaging.ImageFormat.Jpeg)
+            End Using
+        End Sub
+
         Protected Overrides Sub Licensed()
             mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_TABLES = True
             mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_SKLADISTE = True
@@ -323,6 +332,54 @@ Public Class MasterDataJobTests
         Assert.Equal("Pivo točeno", linked)
     End Sub
 
+    ' Article images (Izbornik > Artikli > Slike): the articles list with their pictures from ImgAct\Images (the first
+    ' has one, the second none); clearing the first one's picture, confirmed, deletes its file.
+    <Fact>
+    Public Sub Article_images_listed_from_the_image_folder_and_one_cleared()
+        Dim picture = Path.Combine(P.Dir, "ImgAct", "Images", "mineralna_voda.img")
+        Dim has As New Dictionary(Of String, Boolean)
+        Dim after As Boolean = True
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_artikli_image_info"),
+               OnForm(Of frm_Osnovno_ARTIKLI_SLIKE_List)(Sub(f)
+                                                             Dim g = f.UltraGrid_Main
+                                                             For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In g.Rows
+                                                                 has(CStr(r.Cells("ar_naziv").Value)) = CBool(r.Cells("ar_image_exists").Value)
+                                                             Next
+                                                             g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("ar_naziv").Value) = "Mineralna voda")
+                                                             f.UltraButton_Image_Clear.PerformClick()
+                                                             after = CBool(g.ActiveRow.Cells("ar_image_exists").Value)
+                                                             f.Close()
+                                                         End Sub))
+        Assert.True(has("Mineralna voda"))
+        Assert.False(has("Kroasan"))
+        Assert.Equal({mod_LANGUAGE.str_frmOsnArtImgs_MsgBox_DeleteImage_Ask}, P.Messages)
+        Assert.False(after)
+        Assert.False(File.Exists(picture))
+    End Sub
+
+    ' KPD codes (Izbornik > Artikli > KPD šifrarnik): the articles with their KPD codes; the code of the first is cancelled,
+    ' confirmed, through its update procedure; cancelling on the second, which has none, is refused with the form's message.
+    <Fact>
+    Public Sub Article_KPD_codes_listed_and_one_cancelled()
+        Dim rows As Integer
+        Dim texts As String() = Nothing
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_artikli_kpd_sifrarnik"),
+               OnForm(Of frm_Osnovno_ARTIKLI_KPD_List)(Sub(f)
+                                                           texts = {f.frm_Artikli_KPD_Sifre_MsgBox_AKCIJA_NIJE_DOZVOLJENA_ARTIKAL_NEMA_KPD, f.frm_Artikli_KPD_Sifre_MsgBox_ASK_PONISTAVANJE_KPD_SIFRE}
+                                                           Dim g = ZalnoNorProgram.Grid(f)
+                                                           rows = g.Rows.Count
+                                                           g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("ar_naziv").Value) = "Kroasan")
+                                                           f.UltraButton_Ponisti_KPD.PerformClick()
+                                                           g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("ar_naziv").Value) = "Mineralna voda")
+                                                           f.UltraButton_Ponisti_KPD.PerformClick()
+                                                           f.Close()
+                                                       End Sub))
+        Assert.Equal(2, rows)
+        Assert.Equal(texts, P.Messages)
+        Assert.True(Called("Osnovno_Update_ARTIKLI", "@ar_id_pk=1", "@ar_naziv=Mineralna voda"))
+        Assert.False(Called("Osnovno_Update_ARTIKLI", "@ar_kpd_sifra=11.07.19"))
+    End Sub
+
 End Class
 Public Class MdDebugTests
     Implements IClassFixture(Of MasterDataJobTests.Program)
@@ -367,5 +424,8 @@ Public Class MdDebugTests
         End Try
         For Each l In P.Log().Skip(n0) : Console.WriteLine("LOG " & l) : Next
         For Each m In P.Messages : Console.WriteLine("MSG " & m) : Next
+        Console.WriteLine("DIR " & P.Dir & " " & String.Join(",", Directory.GetFileSystemEntries(P.Dir)))
+        Dim errors = mod_STARTUP.app_directory & "\" & mod_UPDATE.str_CONFIG_FILE_NAME_Errors
+        If File.Exists(errors) Then Console.WriteLine("ERRLOG " & File.ReadAllText(errors)) : File.Delete(errors)
     End Sub
 End Class

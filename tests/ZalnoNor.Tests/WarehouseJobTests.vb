@@ -1,0 +1,93 @@
+''' <summary>
+''' The warehouse jobs of the admin control (issue 21): documents entered on their forms and saved by their
+''' procedures (items as a table-valued parameter), against the SQL Server stand-in with data_warehouse. Stock is a
+''' licence feature: this class's program has it set in memory, as a registered copy has it.
+''' </summary>
+Public Class WarehouseJobTests
+    Implements IClassFixture(Of WarehouseJobTests.Program)
+
+    Public Class Program
+        Inherits ZalnoNorProgram
+        Public Sub New()
+            MyBase.New("data_warehouse")
+        End Sub
+
+        Protected Overrides Sub Licensed()
+            mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_SKLADISTE = True
+        End Sub
+    End Class
+
+    Private ReadOnly P As Program
+
+    Public Sub New(p As Program)
+        Me.P = p
+    End Sub
+
+    ''' <summary>A job as the fixture runs it, once the admin control has left the wait of its last job.</summary>
+    Private Sub RunJob(start As Action(Of UserControl_ADMINISTRATOR), ParamArray steps As Func(Of Form, Type)())
+        Dim waiting = GetType(UserControl_ADMINISTRATOR).GetField("var_IsPleaseWaitActive", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim busy As Boolean = True
+        For i = 1 To 100
+            P.Do(Sub(m) busy = CBool(waiting.GetValue(m.UC_Admin)))
+            If Not busy Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        P.RunJob(start, steps)
+    End Sub
+
+    Private Shared Function OnForm(Of T As Form)(action As Action(Of T)) As Func(Of Form, Type)
+        Return ZalnoNorProgram.OnForm(action)
+    End Function
+
+    ''' <summary>The raw-material choice of a document item: the row of that name, confirmed.</summary>
+    Private Shared Function Choose(name As String) As Func(Of Form, Type)
+        Return OnForm(Of frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT)(Sub(f)
+                                                                  Dim g = ZalnoNorProgram.Grid(f)
+                                                                  g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("si_ime").Value) = name)
+                                                                  f.UltraButton_OK.PerformClick()
+                                                              End Sub)
+    End Function
+
+    ''' <summary>A receipt item: quantity and purchase price typed, reckoned as leaving the price field does, confirmed.</summary>
+    Private Shared Function Item(quantity As String, price As String) As Func(Of Form, Type)
+        Return OnForm(Of frm_Skladiste_PRIMKA_MAIN_Stavka)(Sub(f)
+                                                              f.txt_kupljena_kolicina.Text = quantity
+                                                              f.txt_osnovna_nab_cijena.Text = price
+                                                              f.Recalculate_And_Reload_Data(f.txt_osnovna_nab_cijena)
+                                                              f.UltraButton_OK.PerformClick()
+                                                          End Sub)
+    End Function
+
+    ' Goods receipt (Skladište > Primke > Upis): a new receipt from its supplier is refused for posting while it has no
+    ' items; two raw materials are entered (10 l beer at 2.00 with 25% VAT, 4 kg lemons at 1.50 with 13% VAT), the form
+    ' reckons its totals, and posting, confirmed, inserts it with its items as a table-valued parameter.
+    <Fact>
+    Public Sub Goods_receipt_entered_with_two_raw_materials_and_posted()
+        Dim rows As Integer, total As String = Nothing, expected As String = Nothing, result As DialogResult
+        Dim texts As String() = Nothing
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_primke_upis"),
+               OnForm(Of frm_Skladiste_PRIMKA_MAIN_Item)(Sub(f)
+                                                             f.UltraButton_KnjizenjePrimke.PerformClick()
+                                                             f.UltraButton_UpisStavke.PerformClick()
+                                                             f.UltraButton_UpisStavke.PerformClick()
+                                                             rows = f.UltraGrid_Main.Rows.Count
+                                                             total = f.lbl_Count_TOTAL.Text
+                                                             expected = (31.78).ToString("####,##0.00")
+                                                             f.UltraButton_KnjizenjePrimke.PerformClick()
+                                                             result = f.DialogResult
+                                                         End Sub),
+               Choose("Pivo točeno"), Item("10", "2"),
+               Choose("Limun"), Item("4", "1.5"))
+        Assert.Equal({mod_LANGUAGE.frm_Primka_NeKnjizi_NEMA_STAVKI, mod_LANGUAGE.frm_Primka_KnjiziPrimku_ASK}, P.Messages)
+        Assert.Equal(2, rows)
+        Assert.Equal(expected, total)
+        Assert.Equal(DialogResult.OK, result)
+        Dim insert = P.Log().Single(Function(l) l.StartsWith("EXEC Skladiste_Insert_PRIMKA_ALL "))
+        Assert.Contains("@pr_broj=P-7/2025", insert)
+        Assert.Contains("@pr_dobavljac_id_fk=1", insert)
+        Assert.Contains("@pr_proknjizeno=1", insert)
+        ' Items: raw material, quantity, price, discount, VAT group, base, VAT, total (as the item form reckons them).
+        Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|1|10|2|0|1|20|5|25|0|0; NULL|NULL|2|4|1.5|0|2|6|0.78|6.78|0|0)", insert)
+    End Sub
+
+End Class

@@ -90,4 +90,48 @@ Public Class WarehouseJobTests
         Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|1|10|2|0|1|20|5|25|0|0; NULL|NULL|2|4|1.5|0|2|6|0.78|6.78|0|0)", insert)
     End Sub
 
+    ' Goods receipts listed (Skladište > Primke > Lista, a period and "all receipts"): the list shows its two receipts; the
+    ' second is opened to view with its item; "Ispravak", confirmed, puts it in write mode and opens it again for entry
+    ' (the database then gives it as the receipt in entry), where a second item is added and posting updates it.
+    <Fact>
+    Public Sub Goods_receipts_listed_one_opened_again_and_edited()
+        Dim init = Path.Combine(P.Sql.DataFolder, "Skladiste_Get_INIT_PRIMKA.txt")
+        Dim before = File.ReadAllText(init)
+        Dim listed, viewed, edited As Integer
+        Try
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_primke_list"),
+                   OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f) f.UltraButton_OK.PerformClick()),
+                   OnForm(Of frm_Input_TWO_OPTIONS)(Sub(f) f.UltraButton_OPTION_1.PerformClick()),
+                   OnForm(Of frm_Skladiste_PRIMKA_MAIN_List)(Sub(f)
+                                                                 Dim g = ZalnoNorProgram.Grid(f)
+                                                                 listed = g.Rows.Count
+                                                                 g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("pr_broj").Value) = "P-6/2025")
+                                                                 f.UltraButton_PregledPodataka.PerformClick()
+                                                                 File.Copy(Path.Combine(P.Sql.DataFolder, "Skladiste_Get_PRIMKA_BY_ID.txt"), init, True)
+                                                                 f.UltraButton_Ispravak.PerformClick()
+                                                             End Sub),
+                   OnForm(Of frm_Skladiste_PRIMKA_MAIN_Item)(Sub(f)
+                                                                 viewed = f.UltraGrid_Main.Rows.Count
+                                                                 f.Close()
+                                                             End Sub),
+                   OnForm(Of frm_Skladiste_PRIMKA_MAIN_Item)(Sub(f)
+                                                                 f.UltraButton_UpisStavke.PerformClick()
+                                                                 edited = f.UltraGrid_Main.Rows.Count
+                                                                 f.UltraButton_KnjizenjePrimke.PerformClick()
+                                                             End Sub),
+                   Choose("Limun"), Item("2", "1.5"))
+        Finally
+            File.WriteAllText(init, before)
+        End Try
+        Assert.Equal(2, listed)
+        Assert.Equal(1, viewed)
+        Assert.Equal(2, edited)
+        Assert.Equal({mod_LANGUAGE.frm_Sklad_List_PrimOtpisIzdat_Primke_MsgBox_ISPRAVAK, mod_LANGUAGE.frm_Primka_KnjiziPrimku_ASK}, P.Messages)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Set_PRIMKA_WRITE_MODE ") AndAlso l.Contains("@pr_id_pk=6"))
+        Dim update = P.Log().Single(Function(l) l.StartsWith("EXEC Skladiste_Update_PRIMKA_ALL "))
+        Assert.Contains("@pr_id_pk=6", update)
+        Assert.Contains("@pr_broj=P-6/2025", update)
+        Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|1|20|2|0|1|40|10|50|0|0; NULL|NULL|2|2|1.5|0|2|3|0.39|3.39|0|0)", update)
+    End Sub
+
 End Class

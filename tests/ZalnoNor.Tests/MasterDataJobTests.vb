@@ -390,15 +390,6 @@ Public Class MdDebugTests
     <Fact>
     Public Sub Dbg()
         Dim key = Environment.GetEnvironmentVariable("MD_TOOL")
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_grupe_smjene"),
-                 ZalnoNorProgram.OnForm(Of frm_Osnovno_SMJENE_List)(Sub(f)
-                    DirectCast(f.Controls.Find("UltraButton_UPIS", True).First(), Infragistics.Win.Misc.UltraButton).PerformClick()
-                    f.Close()
-                 End Sub),
-                 ZalnoNorProgram.OnForm(Of frm_Osnovno_SMJENE_Item)(Sub(f)
-                    f.txt_naziv.Text = "X"
-                    f.UltraButton_OK.PerformClick()
-                 End Sub))
         Dim n0 = P.Log().Count
         Dim names As New List(Of String)
         Dim th As New Threading.Thread(Sub()

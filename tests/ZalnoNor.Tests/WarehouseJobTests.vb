@@ -134,4 +134,39 @@ Public Class WarehouseJobTests
         Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|1|20|2|0|1|40|10|50|0|0; NULL|NULL|2|2|1.5|0|2|3|0.39|3.39|0|0)", update)
     End Sub
 
+    ' Stock state, basic (Skladište > Stanje osnovno): now, and at a chosen day and time; each raw material's quantity is
+    ' reckoned from the answer's received, issued, written-off, sold and counted quantities (beer 30 - 5 - 1 - 4 = 20 l,
+    ' lemons 4 - 1.5 = 2.5 kg).
+    <Fact>
+    Public Sub Stock_state_now_and_at_a_past_day()
+        Dim stock As New Dictionary(Of String, Double)
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_osnovno_trenutno"),
+               OnForm(Of frm_Skladiste_Report_SKLADISTE_OSNOVNO)(Sub(f)
+                                                                     For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In ZalnoNorProgram.Grid(f).Rows
+                                                                         stock(CStr(r.Cells("SirName").Value)) = CDbl(r.Cells("KolicinaNaSkladistu").Value)
+                                                                     Next
+                                                                     f.Close()
+                                                                 End Sub))
+        Assert.Equal(20.0, stock("Pivo točeno"))
+        Assert.Equal(2.5, stock("Limun"))
+
+        Dim pastRows As Integer
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_osnovno_povijest"),
+               OnForm(Of frm_Pub_SELECT_DAY)(Sub(f)
+                                                 f.UltraCalendarMain.CalendarInfo.ActiveDay = f.UltraCalendarMain.CalendarInfo.GetDay(New Date(2025, 2, 15))
+                                                 f.UltraButton_OK.PerformClick()
+                                             End Sub),
+               OnForm(Of frm_Pub_SELECT_TIME)(Sub(f)
+                                                  f.txt_hour.Text = "18"
+                                                  f.txt_minute.Text = "30"
+                                                  f.UltraButton_OK.PerformClick()
+                                              End Sub),
+               OnForm(Of frm_Skladiste_Report_SKLADISTE_OSNOVNO)(Sub(f)
+                                                                     pastRows = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                     f.Close()
+                                                                 End Sub))
+        Assert.Equal(2, pastRows)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_STANJE_SKLADISTA_KOLICINE ") AndAlso l.Contains("@dateStart=2000-01-01 00:00:00") AndAlso l.Contains("@dateEnd=2025-02-15 18:30:00"))
+    End Sub
+
 End Class

@@ -380,4 +380,24 @@ Public Class MasterDataJobTests
         Assert.False(Called("Osnovno_Update_ARTIKLI", "@ar_kpd_sifra=11.07.19"))
     End Sub
 
+    ' Terraces and tables (Izbornik > Terase > Stolovi): the terraces with their tables; the table in no terrace is added
+    ' to the selected (first) terrace through the multi-select list, saved by its update procedure.
+    <Fact>
+    Public Sub Tables_assigned_to_a_terrace()
+        Dim free As Integer
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_terase_stolovi"),
+               OnForm(Of frm_Osnovno_TERASE_STOLOVI)(Sub(f)
+                                                         f.UltraButton_DODAJ_STOL.PerformClick()
+                                                         f.Close()
+                                                     End Sub),
+               OnForm(Of frm_Pub_LIST_SELECT_MULTISELECT)(Sub(f)
+                                                              Dim g = ZalnoNorProgram.Grid(f)
+                                                              free = g.Rows.Count
+                                                              g.Rows(0).Cells("IsSelected").Value = ">"
+                                                              f.UltraButton_OK.PerformClick()
+                                                          End Sub))
+        Assert.Equal(1, free)
+        Assert.True(Called("Osnovno_Update_TERASE_STOLOVI", "@st_id_pk=3", "@ts_id_fk=1"))
+    End Sub
+
 End Class

@@ -400,4 +400,46 @@ Public Class MasterDataJobTests
         Assert.True(Called("Osnovno_Update_TERASE_STOLOVI", "@st_id_pk=3", "@ts_id_fk=1"))
     End Sub
 
+    ' Recipes (the article list's "Normativ"): a service has none and is refused; the first article's recipe shows its raw
+    ' material, a second one is chosen and its quantity typed, and saving writes the recipe again (deleted, each line
+    ' inserted).
+    <Fact>
+    Public Sub Article_recipe_shown_and_a_raw_material_added()
+        Dim lines, linesAfter As Integer
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_artikli_lista"),
+               OnForm(Of frm_Osnovno_ARTIKLI_List)(Sub(f)
+                                                       Dim g = ZalnoNorProgram.Grid(f)
+                                                       g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("ar_naziv").Value) = "Kroasan")
+                                                       f.UltraButton_Normativ.PerformClick()
+                                                       g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("ar_naziv").Value) = "Mineralna voda")
+                                                       f.UltraButton_Normativ.PerformClick()
+                                                       f.Close()
+                                                   End Sub),
+               OnForm(Of frm_Osnovno_ARTIKLI_NORMATIV_Item)(Sub(f)
+                                                                lines = f.DataGridView_Normativ.Rows.Count
+                                                                f.UltraButton_UnosSirovine.PerformClick()
+                                                                linesAfter = f.DataGridView_Normativ.Rows.Count
+                                                                Dim row = CType(f.DataGridView_Normativ.Rows(linesAfter - 1).DataBoundItem, DataRowView)
+                                                                row("no_kolicina") = 0.5
+                                                                row.EndEdit()
+                                                                f.UltraButton_OK.PerformClick()
+                                                            End Sub),
+               Choose("Pivo točeno"))
+        Assert.Equal({mod_LANGUAGE.str_frmARTIKLIlist_NormativNotAlowedForUsluga}, P.Messages)
+        Assert.Equal(1, lines)
+        Assert.Equal(2, linesAfter)
+        Assert.True(Called("Osnovno_Delete_NORMATIVI_BY_ARTICLE_ID"))
+        Assert.True(Called("Osnovno_Insert_NORMATIVI", "@no_article_id_fk=1", "@no_sirovina_id_fk=2", "@no_kolicina=0.01"))
+        Assert.True(Called("Osnovno_Insert_NORMATIVI", "@no_article_id_fk=1", "@no_sirovina_id_fk=1", "@no_kolicina=0.5"))
+    End Sub
+
+    ''' <summary>The raw-material choice: the row of that name, confirmed.</summary>
+    Private Shared Function Choose(name As String) As Func(Of Form, Type)
+        Return OnForm(Of frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT)(Sub(f)
+                                                                  Dim g = ZalnoNorProgram.Grid(f)
+                                                                  g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("si_ime").Value) = name)
+                                                                  f.UltraButton_OK.PerformClick()
+                                                              End Sub)
+    End Function
+
 End Class

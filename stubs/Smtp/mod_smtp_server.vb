@@ -7,7 +7,7 @@
 ' followed by the message as sent (headers, body, attachments). One log line per message:
 '   <time> MAIL from=<sender> to=<rcpt>[,<rcpt>] user=<user> subject=<decoded subject>
 '          attachments=<file names> file=<n>.eml
-' Start: Smtp.exe <port> <folder> [logFile]
+' Start: Smtp.exe <port> <folder> [logFile] [-stdin]   (-stdin: stop when standard input closes)
 '=================================================================================================
 Imports System.Net
 Imports System.Net.Sockets
@@ -29,8 +29,16 @@ Public Module mod_smtp_server
         Dim port As Integer = CInt(args(0))
         var_Folder = Path.GetFullPath(args(1))
         Directory.CreateDirectory(var_Folder)
-        If args.Length > 2 Then var_LogFile = Path.GetFullPath(args(2))
+        If args.Length > 2 AndAlso args(2) <> "-stdin" Then var_LogFile = Path.GetFullPath(args(2))
         var_Count = Directory.GetFiles(var_Folder, "*.eml").Length
+        If args.Contains("-stdin") Then
+            Dim watcher As New Thread(Sub()
+                                          While Console.In.ReadLine() IsNot Nothing
+                                          End While
+                                          Environment.Exit(0)
+                                      End Sub) With {.IsBackground = True}
+            watcher.Start()
+        End If
 
         Dim listener As New TcpListener(IPAddress.Loopback, port)
         listener.Start()

@@ -1,0 +1,127 @@
+Imports System.Diagnostics
+Imports System.Net
+Imports System.Net.Sockets
+
+''' <summary>
+''' The waiters' Android clients (frm_MAIN's TCP server -> cls_rest_TCP_CLIENT_FULL -> RemoteOrder_StartOption_*),
+''' behind the licence: the server is a licence feature, set in memory as a registered copy has it, and
+''' started from Servis > Android > Server (F4). The app's part is played by stubs/AndroidClient. One
+''' device (DEV-1) is in the device list; the waiters, tables and articles are the sales data's.
+''' </summary>
+Public Class AndroidJobTests
+    Implements IClassFixture(Of AndroidJobTests.Program)
+
+    Public Class Program
+        Inherits ZalnoNorProgram
+
+        Public Shared Port As Integer
+        Public Started As Boolean
+
+        Public Sub New()
+            MyBase.New("data_android")
+        End Sub
+
+        ''' <summary>A PC edition with tables (unregistered), the server's address and port, one known device.</summary>
+        Protected Overrides Sub Prepare(ByVal dir As String)
+            Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
+            lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
+            lic.var_PROGRAM_USE_TABLES = True
+            mod_FILESYSTEM.modFile_SaveObject_Serialized(lic, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Licence)
+            Dim l As New TcpListener(IPAddress.Loopback, 0)
+            l.Start()
+            Port = CType(l.LocalEndpoint, IPEndPoint).Port
+            l.Stop()
+            Dim server = mod_CONFIGURATION.Init_Config_Default_BLUEPOS_SERVER()
+            server.var_ServerAddress = "127.0.0.1"
+            server.var_ServerPort = Port
+            mod_FILESYSTEM.modFile_SaveObject_Serialized(server, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_bluepos_server)
+            Dim users = mod_CONFIGURATION.Init_Config_Default_BLUEPOS_SERVER_USERS()
+            users.Var_DataTable.Rows.Add("DEV-1", "Terasa", True, True, True, True, 1, True, True, True, True, True, "")
+            mod_FILESYSTEM.modFile_SaveObject_Serialized(users, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_bluepos_server_users)
+        End Sub
+    End Class
+
+    Private ReadOnly P As Program
+
+    Public Sub New(p As Program)
+        Me.P = p
+        If P.Started Then Return
+        ' The licence feature as a registered copy has it, in memory only; the server started from its tool.
+        mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_ANDROID_SERVER = True
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_ser_pod_android_server"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_And_ANDROID_SERVER_Main)(Sub(f)
+                                                                                       f.StartOption_START_STOP_SERVER()
+                                                                                       f.StartOption_EXIT()
+                                                                                   End Sub))
+        P.Started = True
+    End Sub
+
+    ''' <summary>One message sent by the example client; its answer line.</summary>
+    Private Shared Function Send(ByVal message As String) As String
+        Dim psi As New ProcessStartInfo("mono", String.Join(" ", {Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AndroidClient.exe"), "127.0.0.1", Program.Port.ToString(), """" & message & """"})) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using pr = Process.Start(psi)
+            Dim answer = pr.StandardOutput.ReadToEnd().TrimEnd()
+            Assert.True(pr.WaitForExit(60000), "client ended")
+            Return answer
+        End Using
+    End Function
+
+    ' BPOSTEST: the known device gets BPOS_OK; a device not in the list gets ERR_UNKNOWN_DEVICE.
+    <Fact>
+    Public Sub Test_message_answers_known_and_unknown_devices()
+        Assert.Equal("BPOS_OK", Send("BPOSTEST#DEV-1"))
+        Assert.Equal("ERR_UNKNOWN_DEVICE", Send("BPOSTEST#DEV-9"))
+    End Sub
+
+    ' BPOSSYNC: waiters, touch groups, articles, terraces, tables, notes, payment types, courses,
+    ' each part from the program's working tables.
+    <Fact>
+    Public Sub Sync_sends_waiters_groups_articles_and_tables()
+        Dim parts = Send("BPOSSYNC#DEV-1").Split("#"c)
+        Assert.Equal(8, parts.Length)
+        Assert.Equal("1234;Ana=", parts(0))
+        Assert.Equal("2;Topli napitci;1=", parts(1))
+        Assert.Equal("2;101;Kava;Kava;kom;10,00;_=", parts(2))
+        Assert.Equal("1;Terasa;1=", parts(3))
+        Assert.StartsWith("1;5;Stol 5;", parts(4))
+        Assert.Equal("101;Bez secera=", parts(5))
+        Assert.Equal("Gotovina=Kartice=", parts(6))
+        Assert.Equal("Predjelo=Glavno jelo=", parts(7))
+    End Sub
+
+    ' ORDER: waiter 1234 orders two coffees to table 5: the table opened (Konobar_Init_KONOBAR_STOL),
+    ' the order saved through Konobar_Insert_NARUDZBA_ALL, the open bill updated, the order printed on
+    ' the FILE order printer; the app gets SENT_OK.
+    <Fact>
+    Public Sub Order_to_a_table_is_saved_and_printed()
+        Dim printFile = Path.Combine(P.Dir, "log", "bcprint.txt")
+        Dim printers = mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE
+        Dim useNarudzba = mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA
+        P.Do(Sub(m)
+                 If File.Exists(printFile) Then File.Delete(printFile)
+                 mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE = New cls_settings_printer_pos_narudzba()
+                 mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE.Printer_Add(1, "ŠANK", mod_CONFIGURATION.Init_Config_Default_PrintInfoObj())
+                 mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = True
+             End Sub)
+        Try
+            Assert.Equal("SENT_OK", Send("ORDER#DEV-1#1234;5=101;2,00;;"))
+            Dim deadline = Now.AddSeconds(20)
+            While Not File.Exists(printFile) AndAlso Now < deadline
+                Threading.Thread.Sleep(200)
+            End While
+            Threading.Thread.Sleep(500)
+        Finally
+            P.Do(Sub(m)
+                     mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE = printers
+                     mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = useNarudzba
+                 End Sub)
+        End Try
+        Dim log = P.Log()
+        Assert.Contains(log, Function(l) l.StartsWith("EXEC Konobar_Init_KONOBAR_STOL") AndAlso l.Contains("@wks_stol_id_fk=3"))
+        Assert.Contains(log, Function(l) l.StartsWith("EXEC Konobar_Insert_NARUDZBA_ALL") AndAlso l.Contains("@nz_stol_id_fk=3") AndAlso l.Contains("@nz_konobar_id_fk=7"))
+        Dim printed = File.ReadAllText(printFile)
+        Assert.Contains("NARUDŽBA", printed)
+        Assert.Matches("Kava +2[.,]00", printed)
+    End Sub
+
+End Class

@@ -12,9 +12,18 @@ Public Class SerialDeviceTests
 
     Public Class Program
         Inherits ZalnoNorProgram
+        Implements IDisposable
+
+        ''' <summary>The customer display on COM8 (from the start on: the program opens it at its start).</summary>
+        Public Display As Device
 
         Public Sub New()
             MyBase.New("data_serial")
+        End Sub
+
+        Public Overloads Sub Dispose() Implements IDisposable.Dispose
+            MyBase.Dispose()
+            Display.Dispose()
         End Sub
 
         ''' <summary>A PC edition with tables (unregistered); the scale on COM7 (request "W" and Enter);
@@ -28,6 +37,19 @@ Public Class SerialDeviceTests
             vaga.USE_VAGA = True
             vaga.com_port_NUMBER = 7
             mod_FILESYSTEM.modFile_SaveObject_Serialized(vaga, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_vaga)
+            Dim disp = mod_CONFIGURATION.Init_Config_Default_DISPLAY_KUPAC()
+            disp.Display_IsUsed = True
+            disp.COM_Port = 8
+            disp.Display_NrOfChars_TOTAL = 20
+            disp.Display_DeviceTypeName = str_DISPLAY_KUPAC_BIXOLON_BCD_1100
+            disp.CONTROL_Cursor_Home = Chr(27) & Chr(91) & Chr(72)
+            disp.CONTROL_Text_Clear = Chr(12)
+            disp.CONTROL_Cursor_OFF = Chr(31) & Chr(67) & Chr(0)
+            disp.CONTROL_Cursor_ON = Chr(31) & Chr(67) & Chr(1)
+            disp.CONTROL_Blink_ON = Chr(31) & Chr(69) & Chr(6)
+            disp.CONTROL_Blink_OFF = Chr(31) & Chr(69) & Chr(0)
+            mod_FILESYSTEM.modFile_SaveObject_Serialized(disp, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_display_kupac)
+            Display = New Device(dir, 8, "display", Path.Combine(dir, "display.out"))
             Environment.CurrentDirectory = dir
         End Sub
     End Class
@@ -40,7 +62,7 @@ Public Class SerialDeviceTests
     End Sub
 
     ''' <summary>A device on COM&lt;n&gt; of the program's folder, played by serial_device.sh until disposed.</summary>
-    Private Class Device
+    Public Class Device
         Implements IDisposable
         Private ReadOnly Proc As Process
 
@@ -123,6 +145,29 @@ Public Class SerialDeviceTests
         SyncLock P.Messages
             Assert.Equal({str_Podes_vaga_Message_VAGA_NOT_RESPONSE}, P.Messages.Skip(before).ToArray())
         End SyncLock
+    End Sub
+
+    ' Customer display (BCD-1100 on COM8, opened at the start): coffee typed on the bill shows the item
+    ' and its price on the upper line, the total on the lower, after the cursor-home control string;
+    ' then the display settings tool's test (F9) writes its test lines to the display.
+    <Fact>
+    Public Sub Customer_display_shows_the_item_and_the_total()
+        Dim shown = Path.Combine(P.Dir, "display.out")
+        P.Do(Sub(m) BillWithCoffee(m))
+        Threading.Thread.Sleep(500)
+        Dim written = File.ReadAllText(shown, System.Text.Encoding.ASCII)
+        Dim price = (10.0).ToString("####,##0.00")
+        Dim line = "Kava" & Space(10) & price.PadLeft(6) & str_PT_UK.PadRight(9).Substring(0, 9) & price.PadLeft(11)
+        Assert.Contains(Chr(31) & Chr(67) & Chr(0) & Chr(27) & Chr(91) & Chr(72) & line, written)
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_uredaji_display_kupac"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_ExtUre_DISPLAY_KUPAC)(Sub(f)
+                                                                                    EmailJobTests.PressKey(f, Keys.F9)
+                                                                                    EmailJobTests.PressKey(f, Keys.Escape)
+                                                                                End Sub))
+        Threading.Thread.Sleep(500)
+        Dim tested = File.ReadAllText(shown, System.Text.Encoding.ASCII).Substring(written.Length)
+        Assert.Contains(str_TestDisplay_LINE_1_FULL.PadRight(20) & str_TestDisplay_LINE_2_FULL.PadRight(20), tested)
+        Assert.Contains(str_TestDisplay_LINE_1_LEFT, tested)
     End Sub
 
 End Class

@@ -10,8 +10,8 @@
 # The program also needs stubs/Serial/libmodemlines.so preloaded (LD_PRELOAD): a pty refuses the
 # modem-line ioctls Mono's serial port makes. Each request received is one line of <folder>/COM<n>.log.
 # Paths without spaces, commas or colons (socat's address syntax).
-# Start: serial_device.sh <folder> <n> scale <weight>... | display <file> | printer <file>
-# It runs until killed (TERM ends socat and removes the link).
+# Start: serial_device.sh [-stdin] <folder> <n> scale <weight>... | display <file> | printer <file>
+# It runs until killed (TERM ends socat and removes the link), with -stdin also until its standard input closes.
 set -u
 if [ "${1:-}" = "--play-scale" ]; then
   # The scale's side: stdin/stdout are the pty's other end (socat EXEC). A request is what arrives
@@ -28,7 +28,9 @@ if [ "${1:-}" = "--play-scale" ]; then
     printf '%sKG\r\n' "$weight"
   done
 fi
-[ $# -ge 4 ] || { echo "usage: $0 <folder> <n> scale <weight>... | display <file> | printer <file>" >&2; exit 2; }
+watch_stdin=0
+[ "${1:-}" = "-stdin" ] && { watch_stdin=1; shift; }
+[ $# -ge 4 ] || { echo "usage: $0 [-stdin] <folder> <n> scale <weight>... | display <file> | printer <file>" >&2; exit 2; }
 folder="$(cd "$1" && pwd)"; n="$2"; kind="$3"; shift 3
 link="$folder/COM$n"
 log="$folder/COM$n.log"
@@ -39,7 +41,9 @@ case "$kind" in
   *) echo "unknown device $kind" >&2; exit 2 ;;
 esac
 pid=$!
-trap 'kill $pid 2>/dev/null; rm -f "$link"; exit 0' TERM INT
+watcher=""
+if [ $watch_stdin = 1 ]; then { cat > /dev/null; kill -TERM $$; } <&0 & watcher=$!; fi
+trap 'kill $pid $watcher 2>/dev/null; rm -f "$link"; exit 0' TERM INT
 for _ in $(seq 100); do [ -e "$link" ] && break; sleep 0.05; done
 # Held open here, so the pty stays up while the program opens and closes the port again and again.
 exec 3<>"$link"

@@ -68,7 +68,7 @@ Public Class SerialDeviceTests
 
         Public Sub New(ByVal dir As String, ByVal n As Integer, ByVal ParamArray play As String())
             Dim script = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "Serial", "serial_device.sh"))
-            Dim psi As New ProcessStartInfo("bash", String.Join(" ", {script, dir, n.ToString()}.Concat(play))) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+            Dim psi As New ProcessStartInfo("bash", String.Join(" ", {script, "-stdin", dir, n.ToString()}.Concat(play))) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardInput = True}
             psi.EnvironmentVariables.Remove("LD_PRELOAD")
             Proc = Process.Start(psi)
             Assert.StartsWith("COM" & n & " ready", Proc.StandardOutput.ReadLine())
@@ -168,6 +168,53 @@ Public Class SerialDeviceTests
         Dim tested = File.ReadAllText(shown, System.Text.Encoding.ASCII).Substring(written.Length)
         Assert.Contains(str_TestDisplay_LINE_1_FULL.PadRight(20) & str_TestDisplay_LINE_2_FULL.PadRight(20), tested)
         Assert.Contains(str_TestDisplay_LINE_1_LEFT, tested)
+    End Sub
+
+    ' POS printer on COM9 (cp852, control strings): the kitchen/bar order of the bill goes to the order
+    ' printer of its place of issue on the port: the text in cp852 after the printer's normal-text
+    ' string, the cutter's string at the end. (A bill itself is not printed on COM or LPT: the program
+    ' refuses those interfaces for the bill printer.)
+    <Fact>
+    Public Sub Order_is_printed_on_the_COM_printer()
+        Dim printed As Byte()
+        Using New Device(P.Dir, 9, "printer", Path.Combine(P.Dir, "printer.out"))
+            P.Do(Sub(m)
+                     BillWithCoffee(m)
+                     Dim printers = mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE
+                     Dim useNarudzba = mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA
+                     Dim izdavanje = mod_PUBLIC_VARIABLES.varConfig_KONOBAR_VODITELJ_USED.var_CONFIG_Konobar_NARUDZBE_IZDAVANJE
+                     Dim com = mod_CONFIGURATION.Init_Config_Default_PrintInfoObj()
+                     com.CurrentPRINTER_INTERFACE = Enum_PrintInterface.COM
+                     com.CurrentPRINTER_PORT = 9
+                     com.CurrentPRINTER_PORT_SPEED = 9600
+                     com.PrintSettingsObj.CONTROL_TextNormal = Chr(27) & "!" & Chr(0)
+                     com.PrintSettingsObj.CONTROL_TextBold_1 = Chr(27) & "!" & Chr(8)
+                     com.PrintSettingsObj.CONTROL_TextBold_2 = Chr(27) & "!" & Chr(56)
+                     com.PrintSettingsObj.CONTROL_Rezac = Chr(29) & "V" & Chr(1)
+                     mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE = New cls_settings_printer_pos_narudzba()
+                     mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE.Printer_Add(1, "ŠANK", com)
+                     mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = True
+                     mod_PUBLIC_VARIABLES.varConfig_KONOBAR_VODITELJ_USED.var_CONFIG_Konobar_NARUDZBE_IZDAVANJE = True
+                     Try
+                         m.UC_Konobar.StartSelectedOption_NARUDZBA_CREATE()
+                     Finally
+                         mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE = printers
+                         mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = useNarudzba
+                         mod_PUBLIC_VARIABLES.varConfig_KONOBAR_VODITELJ_USED.var_CONFIG_Konobar_NARUDZBE_IZDAVANJE = izdavanje
+                     End Try
+                 End Sub)
+            Threading.Thread.Sleep(1000)
+            printed = File.ReadAllBytes(Path.Combine(P.Dir, "printer.out"))
+        End Using
+        Dim text = System.Text.Encoding.GetEncoding(852).GetString(printed)
+        Assert.StartsWith(Chr(27) & "!" & Chr(0), text)
+        Assert.Contains("NARUDŽBA", text)
+        Assert.Contains("Lokacija isporuke: ŠANK", text)
+        Assert.Matches("Kava +1[.,]00", text)
+        Assert.EndsWith(Chr(29) & "V" & Chr(1), text.TrimEnd(Chr(10), Chr(13)))
+        ' "Š" is byte E6 in cp852 (8A in cp1250).
+        Assert.Contains(CByte(&HE6), printed)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Konobar_Insert_NARUDZBA_ALL") AndAlso l.Contains("@nz_stol_id_fk=3"))
     End Sub
 
 End Class

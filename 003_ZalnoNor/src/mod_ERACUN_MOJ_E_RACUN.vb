@@ -40,7 +40,7 @@ Module mod_ERACUN_MOJ_E_RACUN
             Dim client = New HttpClient()
             Dim contentPost = New StringContent(http_Post_DATA, Encoding.UTF8, "application/json")
             Dim httpResponseMessage As HttpResponseMessage
-            If mod_eracun_XML.var_IS_DEVELOPMENT_MODE = True Then httpResponseMessage = client.PostAsync(var_eracun_WEB_ADDRESS_MOJ_E_RACUN_DEMO, contentPost).Result Else httpResponseMessage = client.PostAsync(var_eracun_WEB_ADDRESS_MOJ_E_RACUN_PRODUKCIJA, contentPost).Result
+            If mod_eracun_XML.var_IS_DEVELOPMENT_MODE = True Then httpResponseMessage = client.PostAsync(mod_ERacun_Get_WEB_ADDRESS(var_eracun_WEB_ADDRESS_MOJ_E_RACUN_DEMO, str_ERACUN_SETTING_MOJ_ERACUN_WEB_ADDRESS), contentPost).Result Else httpResponseMessage = client.PostAsync(mod_ERacun_Get_WEB_ADDRESS(var_eracun_WEB_ADDRESS_MOJ_E_RACUN_PRODUKCIJA, str_ERACUN_SETTING_MOJ_ERACUN_WEB_ADDRESS), contentPost).Result
 
             Dim contents = httpResponseMessage.Content.ReadAsStringAsync().Result
 
@@ -93,7 +93,7 @@ Module mod_ERACUN_MOJ_E_RACUN
             Dim contentPost = New StringContent(http_Post_DATA, Encoding.UTF8, "application/json")
             Dim httpResponseMessage As HttpResponseMessage
             ' .Result blocks the calling thread until the reply arrives.
-            If mod_eracun_XML.var_IS_DEVELOPMENT_MODE = True Then httpResponseMessage = client.PostAsync(var_eracun_WEB_ADDRESS_MOJ_E_RACUN_DEMO, contentPost).Result Else httpResponseMessage = client.PostAsync(var_eracun_WEB_ADDRESS_MOJ_E_RACUN_PRODUKCIJA, contentPost).Result
+            If mod_eracun_XML.var_IS_DEVELOPMENT_MODE = True Then httpResponseMessage = client.PostAsync(mod_ERacun_Get_WEB_ADDRESS(var_eracun_WEB_ADDRESS_MOJ_E_RACUN_DEMO, str_ERACUN_SETTING_MOJ_ERACUN_WEB_ADDRESS), contentPost).Result Else httpResponseMessage = client.PostAsync(mod_ERacun_Get_WEB_ADDRESS(var_eracun_WEB_ADDRESS_MOJ_E_RACUN_PRODUKCIJA, str_ERACUN_SETTING_MOJ_ERACUN_WEB_ADDRESS), contentPost).Result
 
             Dim contents As String = httpResponseMessage.Content.ReadAsStringAsync().Result
 

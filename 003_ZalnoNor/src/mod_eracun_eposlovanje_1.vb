@@ -38,6 +38,17 @@ Public Module mod_eracun_eposlovanje_1
     Public var_Eposlovanje_API_TOKEN_2 As String = "YOUR_API_TOKEN_2"
 
 
+    ''' <summary>appSettings keys of ZalnoNor.exe.config that point an intermediary at another host (empty: the address above stands).</summary>
+    Public Const str_ERACUN_SETTING_EPOSLOVANJE_WEB_ADDRESS As String = "ERACUN_EPOSLOVANJE_WEB_ADDRESS"
+    Public Const str_ERACUN_SETTING_MOJ_ERACUN_WEB_ADDRESS As String = "ERACUN_MOJ_ERACUN_WEB_ADDRESS"
+
+    ''' <summary>in_Address with its scheme, host and port replaced by the appSettings value of in_Key when that is set.</summary>
+    Public Function mod_ERacun_Get_WEB_ADDRESS(ByVal in_Address As String, ByVal in_Key As String) As String
+        Dim base As String = System.Configuration.ConfigurationManager.AppSettings(in_Key)
+        If base Is Nothing OrElse base.Trim = "" Then Return in_Address
+        Return base.Trim.TrimEnd("/"c) & New Uri(in_Address).PathAndQuery
+    End Function
+
     Public Function mod_ERacun_EPoslovanje_PING() As cls_eracun_eposlovanje_Racun_Ping
         Dim vRezultat As New cls_eracun_eposlovanje_Racun_Ping
 
@@ -60,7 +71,7 @@ Public Module mod_eracun_eposlovanje_1
             End If
 
 
-            Dim request As WebRequest = WebRequest.Create(vApiEndpoint)
+            Dim request As WebRequest = WebRequest.Create(mod_ERacun_Get_WEB_ADDRESS(vApiEndpoint, str_ERACUN_SETTING_EPOSLOVANJE_WEB_ADDRESS))
             request.ContentType = "application/json"
             ' The token goes into Authorization as the raw value, with no scheme prefix.
             request.Headers.Add("Authorization", var_Eposlovanje_API_TOKEN)
@@ -129,7 +140,7 @@ Public Module mod_eracun_eposlovanje_1
             ' digits, '-', 'T' and ':'.
             vApiEndpoint = vApiEndpoint & "?insertedFrom=" & vDatumStart & "&insertedTo=" & vDatumEnd
 
-            Dim request As WebRequest = WebRequest.Create(vApiEndpoint)
+            Dim request As WebRequest = WebRequest.Create(mod_ERacun_Get_WEB_ADDRESS(vApiEndpoint, str_ERACUN_SETTING_EPOSLOVANJE_WEB_ADDRESS))
             request.ContentType = "application/json"
             request.Headers.Add("Authorization", var_Eposlovanje_API_TOKEN)
             request.Method = "GET"
@@ -197,7 +208,7 @@ Public Module mod_eracun_eposlovanje_1
 
             vApiEndpoint = vApiEndpoint & "?insertedFrom=" & vDatumStart & "&insertedTo=" & vDatumEnd
 
-            Dim request As WebRequest = WebRequest.Create(vApiEndpoint)
+            Dim request As WebRequest = WebRequest.Create(mod_ERacun_Get_WEB_ADDRESS(vApiEndpoint, str_ERACUN_SETTING_EPOSLOVANJE_WEB_ADDRESS))
             request.ContentType = "application/json"
             request.Headers.Add("Authorization", var_Eposlovanje_API_TOKEN)
             request.Method = "GET"
@@ -267,7 +278,7 @@ Public Module mod_eracun_eposlovanje_1
             End If
 
 
-            Dim request As WebRequest = WebRequest.Create(vApiEndpoint)
+            Dim request As WebRequest = WebRequest.Create(mod_ERacun_Get_WEB_ADDRESS(vApiEndpoint, str_ERACUN_SETTING_EPOSLOVANJE_WEB_ADDRESS))
             request.ContentType = "application/json"
 
             request.Headers.Add("Authorization", var_Eposlovanje_API_TOKEN)
@@ -327,7 +338,7 @@ Public Module mod_eracun_eposlovanje_1
             End If
 
 
-            Dim request As WebRequest = WebRequest.Create(vApiEndpoint)
+            Dim request As WebRequest = WebRequest.Create(mod_ERacun_Get_WEB_ADDRESS(vApiEndpoint, str_ERACUN_SETTING_EPOSLOVANJE_WEB_ADDRESS))
             request.ContentType = "application/json"
             request.Headers.Add("Authorization", var_Eposlovanje_API_TOKEN)
             request.Method = "GET"
@@ -413,7 +424,7 @@ Public Module mod_eracun_eposlovanje_1
             Dim vPostObjStr As String = JsonConvert.SerializeObject(vPostObj)
 
             'Post
-            Dim request As WebRequest = WebRequest.Create(vApiEndpoint)
+            Dim request As WebRequest = WebRequest.Create(mod_ERacun_Get_WEB_ADDRESS(vApiEndpoint, str_ERACUN_SETTING_EPOSLOVANJE_WEB_ADDRESS))
             request.ContentType = "application/json"
             request.Headers.Add("Authorization", var_Eposlovanje_API_TOKEN)
             request.Method = "POST"

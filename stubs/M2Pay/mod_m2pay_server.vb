@@ -117,7 +117,7 @@ Public Module mod_m2pay_server
                 status = 400 : Return Error_Json(400, "BadRequest", "Amount differs from the original transaction")
             End If
         End If
-        Dim id As String = Guid.NewGuid().ToString()
+        Dim id As String = "TR" & Guid.NewGuid().ToString("N").Substring(0, 16).ToUpperInvariant()
         Dim stored As New JObject From {
             {"transactionResultId", id}, {"operation", operation}, {"requestedAmount", amount},
             {"currency", CStr(req("currency"))}, {"terminal_type", CStr(req("terminal_type"))},
@@ -148,7 +148,7 @@ Public Module mod_m2pay_server
             t("transactionID") = id
             t("efttransactionID") = Guid.NewGuid().ToString()
             t("type") = If(isSale, "SALE", "VOID_SALE")
-            If Not isSale Then t("originalEFTTransactionID") = CStr(Load(CStr(t("originalTransactionId")))("efttransactionID"))
+            t("originalEFTTransactionID") = If(isSale, "", CStr(Load(CStr(t("originalTransactionId")))("efttransactionID")))
             t("tipAmount") = 0
             t("totalAmount") = If(authorised, amount, 0)
             t("merchantName") = Value(settings, "MERCHANT_NAME", "")

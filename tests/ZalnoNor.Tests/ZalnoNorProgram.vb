@@ -220,6 +220,10 @@ Public Class ZalnoNorProgram
         cfg.AppSettings.Settings.Add(key, value)
         cfg.Save(ConfigurationSaveMode.Modified)
         ConfigurationManager.RefreshSection("appSettings")
+        ' Mono keeps the configuration it read first (RefreshSection leaves it): drop it so the file is read again.
+        Dim sys = GetType(ConfigurationManager).GetField("configSystem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)?.GetValue(Nothing)
+        Dim cached = sys?.GetType().GetField("cfg", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If cached IsNot Nothing Then cached.SetValue(sys, Nothing)
         If ConfigurationManager.AppSettings(key) <> value Then Throw New InvalidOperationException("appSettings already read in this process: set " & key & " in the class's fixture")
     End Sub
 

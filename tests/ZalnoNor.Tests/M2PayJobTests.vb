@@ -200,4 +200,31 @@ Public Class M2PayJobTests
         Assert.Equal(1, items)
     End Sub
 
+    ' Uređivanje računa > Kartično plaćanje: the bills paid with the M2PAY payment type; F5 on closed bill
+    ' 11/PP1/1 (24.50) charges it on the terminal and stores the authorised transaction with that bill.
+    <Fact>
+    Public Sub Card_payment_of_a_closed_bill_from_the_bill_list()
+        P.CustomerAnswers("AUTHORISED")
+        Dim listed As Integer = -1
+        Dim printer = mod_CONFIGURATION.varConfig_PRINTER_POS
+        mod_CONFIGURATION.varConfig_PRINTER_POS = mod_CONFIGURATION.Init_Config_Default_PrintInfoObj()
+        Try
+            P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_rac_uredivanje_karticno_placanje"),
+                     ZalnoNorProgram.OnForm(Of frm_Manag_RACUN_List)(
+                         Sub(f)
+                             listed = ZalnoNorProgram.Grid(f).Rows.Count
+                             f.StartOption_AKCIJA()
+                             f.Close()
+                         End Sub))
+        Finally
+            mod_CONFIGURATION.varConfig_PRINTER_POS = printer
+        End Try
+        Assert.Equal(1, listed)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE") AndAlso l.Contains("@pay_type_id=2"))
+        Dim sale = P.Service.LogLines().Last(Function(l) l.StartsWith("POST /transactions"))
+        Assert.Contains("""amount"":""2450""", sale)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC xxx_Custom_KARTICE_M2PAY_Insert_Transakcija") AndAlso l.Contains("@m2pay_rz_id_fk=50,") AndAlso l.Contains("@m2pay_Var_PRINT_Iznos=24.5,"))
+        Assert.Contains(frmManag_ChPayType_MsgBox_KarticnoPlacanje_DONE_OK, P.Messages)
+    End Sub
+
 End Class

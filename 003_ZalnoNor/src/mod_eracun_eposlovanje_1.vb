@@ -81,6 +81,7 @@ Public Module mod_eracun_eposlovanje_1
             Dim dataStream As Stream = response.GetResponseStream()
             Dim reader As New StreamReader(dataStream)
             Dim responseFromServer As String = reader.ReadToEnd()
+            response.Close()
 
             ' On success var_status comes only from Fill_With_JSON. This function writes
             ' var_status only on failure, as "ERROR".
@@ -149,6 +150,7 @@ Public Module mod_eracun_eposlovanje_1
             Dim dataStream As Stream = response.GetResponseStream()
             Dim reader As New StreamReader(dataStream)
             Dim responseFromServer As String = reader.ReadToEnd()
+            response.Close()
 
             inObj.Fill_With_JSON(responseFromServer)
 
@@ -217,6 +219,7 @@ Public Module mod_eracun_eposlovanje_1
             Dim dataStream As Stream = response.GetResponseStream()
             Dim reader As New StreamReader(dataStream)
             Dim responseFromServer As String = reader.ReadToEnd()
+            response.Close()
 
             inObj.Fill_With_JSON(responseFromServer)
 
@@ -291,6 +294,7 @@ Public Module mod_eracun_eposlovanje_1
             Dim reader As New StreamReader(dataStream)
             ' Read the content.
             Dim responseFromServer As String = reader.ReadToEnd()
+            response.Close()
 
             vRezultat.Fill_With_JSON(responseFromServer)
 
@@ -347,6 +351,7 @@ Public Module mod_eracun_eposlovanje_1
             Dim dataStream As Stream = response.GetResponseStream()
             Dim reader As New StreamReader(dataStream)
             Dim responseFromServer As String = reader.ReadToEnd()
+            response.Close()
 
             Dim jObj As JObject = JObject.Parse(responseFromServer)
 
@@ -442,6 +447,7 @@ Public Module mod_eracun_eposlovanje_1
             Dim dataStreamResponse As Stream = response.GetResponseStream()
             Dim reader As New StreamReader(dataStreamResponse)
             Dim responseFromServer As String = reader.ReadToEnd()
+            response.Close()
 
             Dim jObj As JObject = JObject.Parse(responseFromServer)
 

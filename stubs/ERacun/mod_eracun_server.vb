@@ -116,6 +116,7 @@ Public Module mod_eracun_server
             Dim arr As New JArray
             For Each d In If(route = "document/incoming", Incoming(), Outgoing("E-POSLOVANJE"))
                 Dim inserted As DateTime = DateTime.ParseExact(CStr(d("insertedOn")), DATE_FORMAT, INV)
+                d.Remove("file") : d.Remove("provider") : d.Remove("statusHistory")
                 If inserted >= fromDate AndAlso inserted <= toDate Then arr.Add(d)
             Next
             Return arr.ToString(Formatting.None)
@@ -214,7 +215,10 @@ Public Module mod_eracun_server
     Private Function Outgoing(ByVal provider As String) As List(Of JObject)
         Dim ret As New List(Of JObject)
         For Each f In Directory.GetFiles(Path.Combine(var_DataFolder, "outgoing"), "*.json")
-            Dim d As JObject = JObject.Parse(File.ReadAllText(f))
+            Dim d As JObject
+            Using r As New JsonTextReader(New StringReader(File.ReadAllText(f))) With {.DateParseHandling = DateParseHandling.None}
+                d = JObject.Load(r)
+            End Using
             If provider IsNot Nothing AndAlso CStr(d("provider")) <> provider Then Continue For
             d("file") = Path.ChangeExtension(f, ".xml")
             d.Remove("softwareId")

@@ -1,0 +1,193 @@
+Imports Newtonsoft.Json.Linq
+
+''' <summary>
+''' The program behind its licence (shared fixture) on the stand-in with data_sales and data_eracun, its
+''' ERACUN_EPOSLOVANJE_WEB_ADDRESS and ERACUN_MOJ_ERACUN_WEB_ADDRESS pointed at the e-invoice
+''' intermediaries' stand-in (stubs/ERacun, data_eracun/service: API key, moj-eRacun user, one incoming
+''' invoice R-2026-77 as 501, one invoice 7/PP1/1 sent earlier as 1001). The shop's settings: intermediary
+''' ePoslovanje with that key, the moj-eRacun user, business process P1. Licence, certificate and
+''' fiscalization as in SalesProgram.
+''' </summary>
+Public NotInheritable Class ERacunProgram
+    Inherits ZalnoNorProgram
+    Implements IDisposable
+
+    Public Service As HttpStandIn
+
+    Public Sub New()
+        MyBase.New("data_sales", "data_eracun")
+    End Sub
+
+    Protected Overrides Sub Prepare(ByVal programFolder As String)
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_sales", "certifikat.pfx"), programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Certifikat)
+        Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
+        lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
+        lic.var_PROGRAM_USE_TABLES = True
+        mod_FILESYSTEM.modFile_SaveObject_Serialized(lic, programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Licence)
+        Dim posrednik = mod_CONFIGURATION.Init_Config_Default_EXTERNAL_ERACUN_POSREDNIK()
+        posrednik.v_ERacun_Provider_Index = Enum_ERACUN_PROVIDERI.E_POSLOVANJE
+        posrednik.v_ERacun_Provider = "ePoslovanje"
+        mod_FILESYSTEM.modFile_SaveObject_Serialized(posrednik, programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_ExtSust_ERacun_Posrednik)
+        Dim epos = mod_CONFIGURATION.Init_Config_Default_EXT_SUSTAVI_E_POSLOVANJE()
+        epos.v_API_KEY = "test-eposlovanje-key"
+        mod_FILESYSTEM.modFile_SaveObject_Serialized(epos, programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_ExtSust_EPoslovanje)
+        Dim mer = mod_CONFIGURATION.Init_Config_Default_EXT_SUSTAVI_MOJ_E_RACUN()
+        mer.v_Korisnicko_Ime = "zalno"
+        mer.v_Lozinka = "tajna"
+        mer.v_Email = "racuni@zalno.example"
+        mod_FILESYSTEM.modFile_SaveObject_Serialized(mer, programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_ExtSust_MojERacun)
+        Dim postavke = mod_CONFIGURATION.Init_Config_Default_ERACUN_POSTAVKE()
+        postavke.var_CONFIG_ERacun_POSLOVNI_PROCES_DEFAULT = "P1"
+        postavke.var_CONFIG_ERacun_PRIKAZ_OPCIJA = False
+        mod_FILESYSTEM.modFile_SaveObject_Serialized(postavke, programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_ERacun_Postavke)
+        Service = New HttpStandIn("ERacun.exe", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_eracun", "service"))
+        ZalnoNorProgram.SetAppSetting("ERACUN_EPOSLOVANJE_WEB_ADDRESS", Service.Address)
+        ZalnoNorProgram.SetAppSetting("ERACUN_MOJ_ERACUN_WEB_ADDRESS", Service.Address)
+    End Sub
+
+    Private Sub DisposeAll() Implements IDisposable.Dispose
+        MyBase.Dispose()
+        If Service IsNot Nothing Then Service.Dispose()
+    End Sub
+End Class
+
+Public Class ERacunJobTests
+    Implements IClassFixture(Of ERacunProgram)
+
+    Private ReadOnly P As ERacunProgram
+
+    Public Sub New(ByVal program As ERacunProgram)
+        P = program
+    End Sub
+
+    ''' <summary>Postavke > Vanjski sustavi > ePoslovanje: a new API key typed (F4) and saved as the window closes.</summary>
+    Private Sub SetApiKey(ByVal key As String)
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_sustavi_eracun_eposlovanje"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_ExtSus_ERACUN_EPOSLOVANJE)(
+                     Sub(f)
+                         f.StartOption_API_KEY()
+                         f.Close()
+                     End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Input_TEXT)(
+                     Sub(f)
+                         f.txt_value.Text = key
+                         f.btn_OK.PerformClick()
+                     End Sub))
+    End Sub
+
+    ''' <summary>Upravljanje > E-računi > Posrednik: the ePoslovanje screen's connection test.</summary>
+    Private Sub Ping()
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_e_racuni_posrednik"),
+                 ZalnoNorProgram.OnForm(Of Frm_Eracun_Eposlovanje_MAIN)(
+                     Sub(f)
+                         f.UltraButton_TEST.PerformClick()
+                         f.Close()
+                     End Sub))
+    End Sub
+
+    ' ePoslovanje settings and connection test: a wrong key is saved and the intermediary refuses it with
+    ' the program's message; the right key saved, the test connects.
+    <Fact>
+    Public Sub EPoslovanje_key_saved_and_connection_tested()
+        Try
+            SetApiKey("wrong-key")
+            Dim saved = DirectCast(mod_FILESYSTEM.modFile_GetObject_Deserialized(P.Dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_ExtSust_EPoslovanje), cls_settings_ext_sust_eposlovanje)
+            Assert.Equal("wrong-key", saved.v_API_KEY)
+            Ping()
+            Assert.Contains(P.Messages, Function(m) m.StartsWith("Spajanje na poslužitelj nije uspješno završeno!"))
+            Assert.Contains(P.Service.LogLines(), Function(l) l.StartsWith("GET /api/v2/ping auth=wrong-key ") AndAlso l.Contains(" -> 401 "))
+        Finally
+            SetApiKey("test-eposlovanje-key")
+        End Try
+        Ping()
+        Assert.Contains(P.Messages, Function(m) m.StartsWith("Spajanje na poslužitelj uspješno."))
+        Assert.Contains(P.Service.LogLines(), Function(l) l.StartsWith("GET /api/v2/ping auth=test-eposlovanje-key ") AndAlso l.Contains(" -> 200 "))
+    End Sub
+
+    ''' <summary>The period form's answer: from 1 December 2026 to today.</summary>
+    Private Shared Function Period() As Func(Of Form, Type)
+        Return ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(
+            Sub(f)
+                f.var_SelectedDay_Start = New Date(2026, 12, 1)
+                f.var_SelectedDay_End = Today
+                f.StartOptions_DONE()
+            End Sub)
+    End Function
+
+    ' Outgoing e-invoices for a period (ePoslovanje screen): the invoice sent earlier is listed; its status
+    ' (details) is asked for and shown with its history.
+    <Fact>
+    Public Sub EPoslovanje_outgoing_list_and_status_of_an_invoice()
+        Dim listed As New List(Of String)
+        Dim documentId As String = Nothing
+        Dim status As String = Nothing
+        Dim history As String = Nothing
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_e_racuni_posrednik"),
+                 ZalnoNorProgram.OnForm(Of Frm_Eracun_Eposlovanje_MAIN)(
+                     Sub(f)
+                         f.UltraButton_Racuni_Lista_Izlazni.PerformClick()
+                         f.Close()
+                     End Sub),
+                 Period(),
+                 ZalnoNorProgram.OnForm(Of Frm_Eracun_Eposlovanje_LISTA_RACUNI_IZLAZNI)(
+                     Sub(f)
+                         Dim g = ZalnoNorProgram.Grid(f)
+                         For Each r In g.Rows
+                             listed.Add(CStr(r.Cells("id").Value) & " " & CStr(r.Cells("documentId").Value))
+                         Next
+                         g.ActiveRow = g.Rows.First(Function(r) CStr(r.Cells("id").Value) = "1001")
+                         f.StartOption_DETALJI()
+                         f.Close()
+                     End Sub),
+                 ZalnoNorProgram.OnForm(Of Frm_Eracun_Eposlovanje_RACUN_STATUS)(
+                     Sub(f)
+                         documentId = f.lbl_documentId.Text
+                         status = f.lbl_status.Text
+                         history = f.txt_povijest_statusa.Text
+                         f.Close()
+                     End Sub))
+        Assert.Contains("1001 7/PP1/1", listed)
+        Assert.Equal("7/PP1/1", documentId)
+        Assert.Equal("(2) Na slanju", status)
+        Assert.Matches("Zaprimljen[\s\S]*Potpisan, čeka slanje", history)
+        Dim log = P.Service.LogLines()
+        Assert.Contains(log, Function(l) l.StartsWith("GET /api/v2/document/outgoing?insertedFrom=2026-12-01T00:00:00&insertedTo=") AndAlso l.Contains(" -> 200 "))
+        Assert.Contains(log, Function(l) l.StartsWith("GET /api/v2/document/status/1001 ") AndAlso l.Contains(" -> 200 "))
+    End Sub
+
+    ' Incoming e-invoices for a period: invoice R-2026-77 of the roaster is listed, fetched (its UBL) and
+    ' imported as an external goods receipt (Skladiste_Insert_PRIMKA_EXTERNAL_ALL with its number, supplier
+    ' and totals).
+    <Fact>
+    Public Sub EPoslovanje_incoming_invoice_listed_and_imported_as_external_goods_receipt()
+        Dim listed As New List(Of String)
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_e_racuni_posrednik"),
+                 ZalnoNorProgram.OnForm(Of Frm_Eracun_Eposlovanje_MAIN)(
+                     Sub(f)
+                         f.UltraButton_Racuni_Lista_Ulazni.PerformClick()
+                         f.Close()
+                     End Sub),
+                 Period(),
+                 ZalnoNorProgram.OnForm(Of Frm_Eracun_Eposlovanje_LISTA_RACUNI_ULAZNI)(
+                     Sub(f)
+                         Dim g = ZalnoNorProgram.Grid(f)
+                         For Each r In g.Rows
+                             listed.Add(CStr(r.Cells("id").Value) & " " & CStr(r.Cells("documentId").Value))
+                         Next
+                         g.ActiveRow = g.Rows.First(Function(r) CStr(r.Cells("id").Value) = "501")
+                         f.StartOption_GET_XML_FOR_IMPORT()
+                         f.Close()
+                     End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Skladiste_PRIMKA_EXT_Item)(Sub(f) f.StartOption_UVOZ_EXTERNA_PRIMKA()))
+        Assert.Equal({"501 R-2026-77"}, listed.ToArray())
+        Assert.Contains(P.Service.LogLines(), Function(l) l.StartsWith("GET /api/v2/document/get/501 ") AndAlso l.Contains(" -> 200 "))
+        Dim insert = P.Log().Single(Function(l) l.StartsWith("EXEC Skladiste_Insert_PRIMKA_EXTERNAL_ALL"))
+        Assert.Contains("@pez_source=E-RACUN,", insert)
+        Assert.Contains("@pez_broj=R-2026-77,", insert)
+        Assert.Contains("@pez_dob_oib=69435151530,", insert)
+        Assert.Contains("@pez_dob_naziv=Pržionica Zrno d.o.o.,", insert)
+        Assert.Contains("@pez_uk_MPC=50,", insert)
+        Assert.Contains("ERačun je uspješno uvezen u BluePOS kao eksterna primka.", P.Messages)
+    End Sub
+
+End Class

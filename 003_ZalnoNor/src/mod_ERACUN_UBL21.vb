@@ -1198,7 +1198,7 @@ Module mod_ERACUN_UBL21
 
         'PDF BASE64 STRING
 
-        Dim FileName_PDF_RACUN As String = app_directory & "\" & str_CONFIG_FILE_NAME_TempFolder & "Racun_" & inObj.Racun_Full_Nr & Now.ToString("_yyyy_MM_dd__HH_mm_ss") & ".pdf"
+        Dim FileName_PDF_RACUN As String = app_directory & "\" & str_CONFIG_FILE_NAME_TempFolder & "Racun_" & inObj.Racun_Full_Nr.Replace("/", "-") & Now.ToString("_yyyy_MM_dd__HH_mm_ss") & ".pdf"
         Dim rpv_RACUN_PDF As New Microsoft.Reporting.WinForms.LocalReport
 
         '---PRIPREMA IZVJESCA

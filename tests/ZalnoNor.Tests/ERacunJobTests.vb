@@ -190,4 +190,107 @@ Public Class ERacunJobTests
         Assert.Contains("ERačun je uspješno uvezen u BluePOS kao eksterna primka.", P.Messages)
     End Sub
 
+    ''' <summary>Logs the waiter in, opens table 5 and puts article 101 (Kava, 10.00, KPD 56.30.11) on its bill.</summary>
+    Private Shared Sub BillWithCoffee(ByVal m As frm_MAIN)
+        m.UC_BPOS_START___M_A_I_N()
+        m.UC_Login.TextBox_password.Text = "1234"
+        m.UC_Login.btn_key_ENTER.PerformClick()
+        m.UC_Stol.StartOption_STOL_INSERTED("5")
+        Dim g = ZalnoNorProgram.Grid(m.UC_Konobar)
+        m.UC_Konobar.UltraGrid_Main_NEW_ROW_CELL()
+        Assert.True(g.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode))
+        g.ActiveCell.EditorResolved.Value = "101"
+        g.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
+    End Sub
+
+    ''' <summary>
+    ''' Closes the bill through the closing options: payment types, the bank transfer (category 3) chosen with
+    ''' an R1 company, the company Pržionica Zrno picked from the list; POS printer FILE. The licence's company
+    ''' data in memory as a registered copy has them (OIB, address, IBAN).
+    ''' </summary>
+    Private Shared Sub CloseToCompany(ByVal m As frm_MAIN)
+        Dim printer = mod_CONFIGURATION.varConfig_PRINTER_POS
+        Dim lic = mod_CONFIGURATION.varConfig_LICENCE_WORK
+        Dim saved = {lic.str_CONFIG_CompanyOIB, lic.str_CONFIG_CompanyName, lic.str_CONFIG_CompanyAddress_Name, lic.str_CONFIG_CompanyAddress_Broj, lic.str_CONFIG_CompanyPlace_Name, lic.str_CONFIG_CompanyPlace_PostanskiBroj, lic.str_CONFIG_CompanyIBAN}
+        mod_CONFIGURATION.varConfig_PRINTER_POS = mod_CONFIGURATION.Init_Config_Default_PrintInfoObj()
+        lic.str_CONFIG_CompanyOIB = "12345678903"
+        lic.str_CONFIG_CompanyName = "Zalno d.o.o."
+        lic.str_CONFIG_CompanyAddress_Name = "Ilica"
+        lic.str_CONFIG_CompanyAddress_Broj = "1"
+        lic.str_CONFIG_CompanyPlace_Name = "Zagreb"
+        lic.str_CONFIG_CompanyPlace_PostanskiBroj = "10000"
+        lic.str_CONFIG_CompanyIBAN = "HR1723600001101234565"
+        Dim answer As New Timer With {.Interval = 100}
+        AddHandler answer.Tick,
+            Sub()
+                For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.Tag Is Nothing).ToList()
+                    If TypeOf f Is frm_Konobar_OPCIJE_ZAKLJUCAK Then
+                        f.Tag = "answered"
+                        DirectCast(f, frm_Konobar_OPCIJE_ZAKLJUCAK).btn_Option_ZAKLJUCAK_VRSTE_PLACANJA.PerformClick()
+                    ElseIf TypeOf f Is frm_Konobar_OPCIJE_NACINI_PLACANJA Then
+                        f.Tag = "answered"
+                        Dim g = ZalnoNorProgram.Grid(f)
+                        g.ActiveRow = g.Rows.First(Function(r) CInt(r.Cells("np_category_fk").Value) = 3)
+                        DirectCast(f, frm_Konobar_OPCIJE_NACINI_PLACANJA).UltraButton_Odaberi_R1_TVRTKA.PerformClick()
+                    ElseIf TypeOf f Is frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT Then
+                        f.Tag = "answered"
+                        Dim g = ZalnoNorProgram.Grid(f)
+                        g.ActiveRow = g.Rows(0)
+                        DirectCast(f, frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT).UltraButton_OK.PerformClick()
+                    End If
+                Next
+            End Sub
+        answer.Start()
+        Try
+            m.UC_Konobar.StartSelectedOption_ZAKLJUCAK_RACUNA_OPCIJE()
+        Finally
+            answer.Stop()
+            mod_CONFIGURATION.varConfig_PRINTER_POS = printer
+            lic.str_CONFIG_CompanyOIB = saved(0) : lic.str_CONFIG_CompanyName = saved(1) : lic.str_CONFIG_CompanyAddress_Name = saved(2)
+            lic.str_CONFIG_CompanyAddress_Broj = saved(3) : lic.str_CONFIG_CompanyPlace_Name = saved(4) : lic.str_CONFIG_CompanyPlace_PostanskiBroj = saved(5)
+            lic.str_CONFIG_CompanyIBAN = saved(6)
+        End Try
+    End Sub
+
+    ''' <summary>The UBL document the stand-in stored under an id (outgoing/id.xml).</summary>
+    Private Function StoredDocument(ByVal id As String) As Xml.XmlDocument
+        Dim doc As New Xml.XmlDocument()
+        doc.Load(Path.Combine(P.Service.DataFolder, "outgoing", id & ".xml"))
+        Return doc
+    End Function
+
+    Private Shared Function UblText(ByVal doc As Xml.XmlDocument, ByVal xpath As String) As String
+        Dim ns As New Xml.XmlNamespaceManager(doc.NameTable)
+        ns.AddNamespace("i", "urn:oasis:names:specification:ubl:schema:xsd:Invoice-2")
+        ns.AddNamespace("cbc", "urn:oasis:names:specification:ubl:schema:xsd:CommonBasicComponents-2")
+        ns.AddNamespace("cac", "urn:oasis:names:specification:ubl:schema:xsd:CommonAggregateComponents-2")
+        Dim n = doc.SelectSingleNode(xpath, ns)
+        Return If(n Is Nothing, Nothing, n.InnerText)
+    End Function
+
+    ' Closing a bill to a company in the VAT system with the bank transfer payment (FISKALIZACIJA_2): the
+    ' bill is saved, its UBL invoice goes to ePoslovanje, which stores it under a new id; the id is saved
+    ' with the bill (Konobar_Update_RACUN_FISKAL_2). The stored document carries the bill's item, totals and
+    ' the buyer's OIB.
+    <Fact>
+    Public Sub Closing_a_bill_to_a_company_sends_its_e_invoice_through_ePoslovanje()
+        P.Do(Sub(m)
+                 BillWithCoffee(m)
+                 CloseToCompany(m)
+             End Sub)
+        Dim send = P.Service.LogLines().LastOrDefault(Function(l) l.StartsWith("POST /api/v2/document/send "))
+        Assert.True(send IsNot Nothing, "sent; messages: " & String.Join(" | ", P.Messages))
+        Assert.Contains(" -> 200 ", send)
+        Dim id = CStr(JObject.Parse(send.Substring(send.IndexOf(" -> 200 ") + 8))("id"))
+        Dim log = P.Log()
+        Assert.Contains(log, Function(l) l.StartsWith("EXEC Konobar_Insert_RACUN_ALL") AndAlso l.Contains("@rz_placanje_id_fk=3,") AndAlso l.Contains("@rz_tvrtka_id_fk=12,") AndAlso l.Contains("@rz_fis_type=2,"))
+        Assert.Contains(log, Function(l) l.StartsWith("EXEC Konobar_Update_RACUN_FISKAL_2") AndAlso l.Contains("=" & id & ",") AndAlso l.Contains("E-POSLOVANJE"))
+        Assert.Contains("E-Račun je uspješno poslan.", P.Messages)
+        Dim doc = StoredDocument(id)
+        Assert.Equal("12/1/1", UblText(doc, "/i:Invoice/cbc:ID"))
+        Assert.Equal("10.00", UblText(doc, "/i:Invoice/cac:LegalMonetaryTotal/cbc:PayableAmount"))
+        Assert.Contains("69435151530", UblText(doc, "/i:Invoice/cac:AccountingCustomerParty"))
+        Assert.Equal("Kava", UblText(doc, "/i:Invoice/cac:InvoiceLine/cac:Item/cbc:Name"))
+    End Sub
+
 End Class

@@ -293,4 +293,47 @@ Public Class ERacunJobTests
         Assert.Equal("Kava", UblText(doc, "/i:Invoice/cac:InvoiceLine/cac:Item/cbc:Name"))
     End Sub
 
+    ' The same closing with moj-eRacun as intermediary (provider 2): the invoice goes with the shop's user,
+    ' password and OIB; the ElectronicId that came back is saved with the bill. A wrong password is
+    ' refused and the program shows the intermediary's answer; nothing is saved.
+    <Fact>
+    Public Sub Closing_a_bill_to_a_company_sends_its_e_invoice_through_moj_eRacun()
+        Dim posrednik = mod_CONFIGURATION.varConfig_EXT_SUSTAVI_ERACUN_POSREDNIK.v_ERacun_Provider_Index
+        Dim lozinka = mod_CONFIGURATION.varConfig_EXT_SUSTAVI_MOJ_E_RACUN.v_Lozinka
+        Dim refused As List(Of String)
+        Dim before As Integer
+        mod_CONFIGURATION.varConfig_EXT_SUSTAVI_ERACUN_POSREDNIK.v_ERacun_Provider_Index = Enum_ERACUN_PROVIDERI.MER
+        Try
+            mod_CONFIGURATION.varConfig_EXT_SUSTAVI_MOJ_E_RACUN.v_Lozinka = "kriva"
+            P.Do(Sub(m)
+                     BillWithCoffee(m)
+                     CloseToCompany(m)
+                 End Sub)
+            refused = P.Messages.ToList()
+            before = P.Log().Count
+            mod_CONFIGURATION.varConfig_EXT_SUSTAVI_MOJ_E_RACUN.v_Lozinka = lozinka
+            P.Do(Sub(m)
+                     BillWithCoffee(m)
+                     CloseToCompany(m)
+                 End Sub)
+        Finally
+            mod_CONFIGURATION.varConfig_EXT_SUSTAVI_ERACUN_POSREDNIK.v_ERacun_Provider_Index = posrednik
+            mod_CONFIGURATION.varConfig_EXT_SUSTAVI_MOJ_E_RACUN.v_Lozinka = lozinka
+        End Try
+        Dim sends = P.Service.LogLines().Where(Function(l) l.StartsWith("POST /apis/v2/send ")).ToList()
+        Assert.Equal(2, sends.Count)
+        Assert.Contains(" -> 400 ", sends(0))
+        Assert.Contains(refused, Function(m) m.StartsWith("Greška u slanju E-Računa!") AndAlso m.Contains("Neispravno korisničko ime ili lozinka."))
+        Assert.Contains("""Username"":""zalno""", sends(1))
+        Assert.Contains("""CompanyId"":""12345678903""", sends(1))
+        Assert.Contains(" -> 200 ", sends(1))
+        Dim id = Text.RegularExpressions.Regex.Match(sends(1), """ElectronicId"":(\d+)").Groups(1).Value
+        Dim log = P.Log()
+        Assert.DoesNotContain(log.Take(before), Function(l) l.StartsWith("EXEC Konobar_Update_RACUN_FISKAL_2") AndAlso l.Contains("MER"))
+        Assert.Contains(log.Skip(before), Function(l) l.StartsWith("EXEC Konobar_Update_RACUN_FISKAL_2") AndAlso l.Contains("=" & id & ",") AndAlso l.Contains("MER"))
+        Dim doc = StoredDocument(id)
+        Assert.Equal("12/1/1", UblText(doc, "/i:Invoice/cbc:ID"))
+        Assert.Contains("69435151530", UblText(doc, "/i:Invoice/cac:AccountingCustomerParty"))
+    End Sub
+
 End Class

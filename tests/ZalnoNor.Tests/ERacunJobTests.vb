@@ -104,11 +104,11 @@ Public Class ERacunJobTests
         Assert.Contains(P.Service.LogLines(), Function(l) l.StartsWith("GET /api/v2/ping auth=test-eposlovanje-key ") AndAlso l.Contains(" -> 200 "))
     End Sub
 
-    ''' <summary>The period form's answer: from 1 December 2026 to today.</summary>
+    ''' <summary>The period form's answer: from 1 June 2025 to today.</summary>
     Private Shared Function Period() As Func(Of Form, Type)
         Return ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(
             Sub(f)
-                f.var_SelectedDay_Start = New Date(2026, 12, 1)
+                f.var_SelectedDay_Start = New Date(2025, 6, 1)
                 f.var_SelectedDay_End = Today
                 f.StartOptions_DONE()
             End Sub)
@@ -151,7 +151,7 @@ Public Class ERacunJobTests
         Assert.Equal("(2) Na slanju", status)
         Assert.Matches("Zaprimljen[\s\S]*Potpisan, čeka slanje", history)
         Dim log = P.Service.LogLines()
-        Assert.Contains(log, Function(l) l.StartsWith("GET /api/v2/document/outgoing?insertedFrom=2026-12-01T00:00:00&insertedTo=") AndAlso l.Contains(" -> 200 "))
+        Assert.Contains(log, Function(l) l.StartsWith("GET /api/v2/document/outgoing?insertedFrom=2025-06-01T00:00:00&insertedTo=") AndAlso l.Contains(" -> 200 "))
         Assert.Contains(log, Function(l) l.StartsWith("GET /api/v2/document/status/1001 ") AndAlso l.Contains(" -> 200 "))
     End Sub
 

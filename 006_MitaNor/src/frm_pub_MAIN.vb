@@ -225,6 +225,7 @@ Public Class frm_pub_MAIN
             ' closes.
             Dim my_frm_pub_POSTAVKE As New frm_pub_POSTAVKE
             my_frm_pub_POSTAVKE.ShowDialog()
+            my_frm_pub_POSTAVKE.Dispose()
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString(), "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)

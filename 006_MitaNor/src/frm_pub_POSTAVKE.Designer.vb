@@ -39,6 +39,7 @@ Partial Class frm_pub_POSTAVKE
         Me.txt_WorkHour_PERIOD_2_HOUR_END = New System.Windows.Forms.TextBox()
         Me.btn_OK = New System.Windows.Forms.Button()
         Me.btn_CANCEL = New System.Windows.Forms.Button()
+        Me.chk_IS_DEMO = New System.Windows.Forms.CheckBox()
         Me.SuspendLayout()
         '
         'lbl_headline
@@ -228,17 +229,27 @@ Partial Class frm_pub_POSTAVKE
         Me.txt_WorkHour_PERIOD_2_HOUR_END.Size = New System.Drawing.Size(134, 26)
         Me.txt_WorkHour_PERIOD_2_HOUR_END.TabIndex = 16
         '
+        'chk_IS_DEMO
+        '
+        Me.chk_IS_DEMO.Font = New System.Drawing.Font("Tahoma", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.chk_IS_DEMO.ForeColor = System.Drawing.Color.SteelBlue
+        Me.chk_IS_DEMO.Location = New System.Drawing.Point(14, 418)
+        Me.chk_IS_DEMO.Name = "chk_IS_DEMO"
+        Me.chk_IS_DEMO.Size = New System.Drawing.Size(780, 24)
+        Me.chk_IS_DEMO.TabIndex = 17
+        Me.chk_IS_DEMO.Text = "Demo (centralni server se ne poziva)"
+        '
         'btn_OK
         '
         Me.btn_OK.BackColor = System.Drawing.Color.LightSeaGreen
         Me.btn_OK.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btn_OK.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.btn_OK.ForeColor = System.Drawing.Color.Black
-        Me.btn_OK.Location = New System.Drawing.Point(180, 432)
+        Me.btn_OK.Location = New System.Drawing.Point(180, 456)
         Me.btn_OK.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.btn_OK.Name = "btn_OK"
         Me.btn_OK.Size = New System.Drawing.Size(180, 67)
-        Me.btn_OK.TabIndex = 17
+        Me.btn_OK.TabIndex = 18
         Me.btn_OK.Text = "POTVRDI (ENTER)"
         Me.btn_OK.UseVisualStyleBackColor = False
         '
@@ -248,11 +259,11 @@ Partial Class frm_pub_POSTAVKE
         Me.btn_CANCEL.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btn_CANCEL.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.btn_CANCEL.ForeColor = System.Drawing.Color.Black
-        Me.btn_CANCEL.Location = New System.Drawing.Point(450, 432)
+        Me.btn_CANCEL.Location = New System.Drawing.Point(450, 456)
         Me.btn_CANCEL.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.btn_CANCEL.Name = "btn_CANCEL"
         Me.btn_CANCEL.Size = New System.Drawing.Size(180, 67)
-        Me.btn_CANCEL.TabIndex = 18
+        Me.btn_CANCEL.TabIndex = 19
         Me.btn_CANCEL.Text = "ODUSTANI (ESC)"
         Me.btn_CANCEL.UseVisualStyleBackColor = False
         '
@@ -261,8 +272,9 @@ Partial Class frm_pub_POSTAVKE
         Me.AutoScaleDimensions = New System.Drawing.SizeF(10.0!, 23.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(24, Byte), Integer), CType(CType(24, Byte), Integer), CType(CType(24, Byte), Integer))
-        Me.ClientSize = New System.Drawing.Size(808, 512)
+        Me.ClientSize = New System.Drawing.Size(808, 536)
         Me.Controls.Add(Me.btn_CANCEL)
+        Me.Controls.Add(Me.chk_IS_DEMO)
         Me.Controls.Add(Me.btn_OK)
         Me.Controls.Add(Me.txt_WorkHour_PERIOD_2_HOUR_END)
         Me.Controls.Add(Me.lbl_WorkHour_PERIOD_2_HOUR_END)
@@ -316,4 +328,5 @@ Partial Class frm_pub_POSTAVKE
     Friend WithEvents txt_WorkHour_PERIOD_2_HOUR_END As System.Windows.Forms.TextBox
     Friend WithEvents btn_OK As System.Windows.Forms.Button
     Friend WithEvents btn_CANCEL As System.Windows.Forms.Button
+    Friend WithEvents chk_IS_DEMO As System.Windows.Forms.CheckBox
 End Class

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Settings of the program: shows the PubVar_settings_* values of mod_public (both connection
-''' strings, register type, working hours for sending the daily report) and sets them on POTVRDI.
+''' strings, register type, working hours for sending the daily report, demo mode) and sets them on
+''' POTVRDI.
 ''' </summary>
 Public Class frm_pub_POSTAVKE
 
@@ -14,6 +15,7 @@ Public Class frm_pub_POSTAVKE
             txt_WorkHour_PERIOD_1_HOUR_END.Text = PubVar_settings_WorkHour_PERIOD_1_HOUR_END.ToString
             txt_WorkHour_PERIOD_2_HOUR_START.Text = PubVar_settings_WorkHour_PERIOD_2_HOUR_START.ToString
             txt_WorkHour_PERIOD_2_HOUR_END.Text = PubVar_settings_WorkHour_PERIOD_2_HOUR_END.ToString
+            chk_IS_DEMO.Checked = PubVar_settings_IS_DEMO
         Catch ex As Exception
             MessageBox.Show(ex.ToString(), "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -56,6 +58,7 @@ Public Class frm_pub_POSTAVKE
             PubVar_settings_WorkHour_PERIOD_1_HOUR_END = period_1_end
             PubVar_settings_WorkHour_PERIOD_2_HOUR_START = period_2_start
             PubVar_settings_WorkHour_PERIOD_2_HOUR_END = period_2_end
+            PubVar_settings_IS_DEMO = chk_IS_DEMO.Checked
 
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Catch ex As Exception

@@ -1,6 +1,7 @@
 ' One test a job of 006 (shared/JOBS.md), through the part's own forms and classes as frm_pub_MAIN
 ' joins them: frm_pub_WAIT loads, the job's wait form sends. The POS database is the SQL Server
-' stand-in with data/ugo or data/mal; the central server's part is the demo mode the code sets.
+' stand-in with data/ugo or data/mal; the central server's part is the demo mode the code sets, but
+' for the daily report, which is sent with demo off to the stand-in's CENTRALA database.
 Public Class JobTests
 
     ' A copy of data/<name>: the stand-in rewrites table files on UPDATE / DELETE.
@@ -72,6 +73,7 @@ Public Class JobTests
     Public Sub Daily_report_is_read_for_the_day_and_sent()
         Using sql = SqlStandIn.Start(DataFolder("mal"))
             Configure(sql, "BLUEPOS_MAL", 1)
+            PubVar_settings_IS_DEMO = False
             Dim day As New Date(2024, 3, 9)
             Dim loaded = Load(Enum_DB_Wait.PRODANI_ARTIKALI_MAL, day)
             Dim report = CType(loaded.ResObj, DataTable)
@@ -84,8 +86,10 @@ Public Class JobTests
             frm.CurDay = day
             frm.MainDTable = report
             frm.ShowDialog()
+            PubVar_settings_IS_DEMO = True
             Assert.Equal(0, frm.Cntr_ERR)
             Assert.Contains("OBRAĐENO    Naziv: Cappuccino", main.txt_debug.Text)
+            Assert.Equal(3, Count(sql, "EXEC _BlueDnevniUtrosak @cError=NULL, @cUtr_sifra_poslovnice=12, @dUtr_datum=2024-03-09 00:00:00"))
         End Using
     End Sub
 
@@ -163,6 +167,8 @@ Public Class JobTests
         frm.txt_WorkHour_PERIOD_1_HOUR_END.Text = "16"
         frm.txt_WorkHour_PERIOD_2_HOUR_START.Text = "-1"
         frm.txt_WorkHour_PERIOD_2_HOUR_END.Text = "0"
+        Assert.True(frm.chk_IS_DEMO.Checked)
+        frm.chk_IS_DEMO.Checked = False
         frm.btn_OK.PerformClick()
         Assert.Equal(DialogResult.OK, frm.DialogResult)
         frm.Dispose()
@@ -173,12 +179,15 @@ Public Class JobTests
         Assert.Equal(8, PubVar_settings_WorkHour_PERIOD_1_HOUR_START)
         Assert.Equal(16, PubVar_settings_WorkHour_PERIOD_1_HOUR_END)
         Assert.Equal(-1, PubVar_settings_WorkHour_PERIOD_2_HOUR_START)
+        Assert.False(PubVar_settings_IS_DEMO)
         ' The form shows the values it set when it opens again.
         frm = New frm_pub_POSTAVKE
         frm.Show()
         Assert.Equal("16", frm.txt_WorkHour_PERIOD_1_HOUR_END.Text)
+        Assert.False(frm.chk_IS_DEMO.Checked)
         frm.Dispose()
         PubVar_settings_WorkHour_IS_USED = 0
+        PubVar_settings_IS_DEMO = True
     End Sub
 
     <Fact>

@@ -60,6 +60,34 @@ Public Class JobTests
         End Using
     End Sub
 
+    ' Suppliers' Excel import after the Jet step (its sheet as ImportExcell_DOBAVLJACI_ToDataSet reads it): the
+    ' classes the menu item joins in 007's build; a supplier already there by name is skipped.
+    <Fact>
+    Public Sub Suppliers_Excel_import_writes_the_new_suppliers()
+        Using sql = SqlStandIn.Start(NewDataFolder()), ans As New Answerer()
+            Connect(sql)
+            Dim sheet As New DataTable("Attendence")
+            For Each c In {"SIFRA DOBAVLJACA", "NAZIV DOBAVLJACA", "ADRESA DOBAVLJACA", "MJESTO DOBAVLJACA", "OIB", "ZIRO RACUN", "TEL", "DRZAVA", "POREZNI BROJ"}
+                sheet.Columns.Add(c, GetType(String))
+            Next
+            sheet.Rows.Add("D-1", "Dobavljač d.o.o.", "Ilica 1", "Zagreb", "12345678901", "HR1210010051863000160", "01 111 222", "HR", "")
+            sheet.Rows.Add(" D-2 ", "Mljekara Zagorje", "Glavna 5", "Krapina", "98765432109", "HR6523400091110123456", "049 333 444", "HR", "HR98765432109")
+            Dim ds As New DataSet
+            ds.Tables.Add(sheet)
+            Dim frm As New frm_Unos_EXCEL_DOBAVLJACI With {.Frm_Parent = New frm_pub_M_A_I_N}
+            frm.SetData(New cls_excel_dobavljaci(ds))
+            frm.Show()
+            frm.GetType().BaseType.GetMethod("btn_START_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
+            Assert.Equal(DialogResult.OK, frm.DialogResult)
+            Assert.Equal(0, frm.ErrorNr)
+            Dim inserts = sql.LogLines().Where(Function(l) l.Contains("Osnovno_Insert_DOBAVLJACI")).ToList()
+            Assert.Single(inserts)
+            Assert.Contains("@do_name=Mljekara Zagorje, @do_sifra=D-2,", inserts(0))
+            Assert.Contains("@do_state=HR, @do_porezni_broj=HR98765432109", inserts(0))
+            frm.Dispose()
+        End Using
+    End Sub
+
     ' Price calculation (mod_KALKULACIJA_CIJENA): VAT on the net price, the deposit after VAT, the
     ' discount and the margin, each back and forth.
     <Fact>

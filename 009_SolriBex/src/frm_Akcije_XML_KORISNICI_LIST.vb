@@ -102,14 +102,19 @@ Public Class frm_Akcije_XML_KORISNICI_LIST
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Each binding (SetData, and the grid's own when the form is shown) makes the columns anew
+    ''' from the table; their look is set again on them.
+    ''' </summary>
+    Private Sub DataGridView_MAIN_DataBindingComplete(ByVal sender As Object, ByVal e As DataGridViewBindingCompleteEventArgs) Handles DataGridView_MAIN.DataBindingComplete
+        SetGridViewAppereance()
+    End Sub
+
     Public Sub SetGridViewAppereance()
         Try
             Me.DataGridView_MAIN.AllowUserToOrderColumns = False
             Me.DataGridView_MAIN.SelectionMode = DataGridViewSelectionMode.FullRowSelect
             Me.DataGridView_MAIN.MultiSelect = False
-            ' The grid columns were already generated when DataSource was set in SetData. This
-            ' setting does not remove them; it only stops later rebinding from adding more.
-            Me.DataGridView_MAIN.AutoGenerateColumns = False
 
             mod_datagrid.mod_datagrid_Set_Columns_UNVISIBLE_READONLY(Me.DataGridView_MAIN)
 

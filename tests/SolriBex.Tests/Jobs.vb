@@ -158,6 +158,69 @@ Public Class JobTests
         Assert.Equal("0", doc.SelectSingleNode("/BPOS_DBases/RemoteDBUser/Lic_Skladiste").InnerText)
     End Sub
 
+    ' Remote users list as the user keeps it: two entries added and saved, the list closed (Zatvori) and
+    ' the file opened again (Otvori); the grid shows both under its captions and Izmjena opens the picked
+    ' one. The entry forms and the file dialogs are answered as a user would; message boxes by Answerer.
+    <Fact>
+    Public Sub Remote_users_list_is_saved_closed_and_opened_again()
+        Dim file As String = Path.Combine(Path.GetTempPath(), "solribex_" & Guid.NewGuid().ToString("N") & ".xml")
+        Dim entries As New Queue(Of String)({"Caffe Bar|12345678903", "Bistro Mlin|69740213216"})
+        Dim picked As String = Nothing
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim tick As New Timer With {.Interval = 150}
+        AddHandler tick.Tick,
+            Sub()
+                tick.Stop()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    Dim item = TryCast(f, frm_Akcije_XML_KORISNICI_ITEM)
+                    If item IsNot Nothing AndAlso item.Visible Then
+                        If item.txt_TVRTKA_naziv.Text = "" Then
+                            Dim e = entries.Dequeue().Split("|"c)
+                            item.txt_DB_host.Text = "127.0.0.1,1433" : item.txt_DB_prefix.Text = "BluePOS_" : item.txt_DB_user.Text = "sa" : item.txt_DB_pswd.Text = "x"
+                            item.txt_TVRTKA_naziv.Text = e(0) : item.txt_TVRTKA_adresa_naziv.Text = "Ilica" : item.txt_TVRTKA_mjesto_postanski_broj.Text = "10000"
+                            item.txt_TVRTKA_mjesto_naziv.Text = "Zagreb" : item.txt_TVRTKA_OIB.Text = e(1) : item.txt_OBJEKT_naziv.Text = e(0)
+                        Else
+                            picked = item.txt_TVRTKA_naziv.Text
+                        End If
+                        item.btn_ok.PerformClick()
+                    ElseIf f.GetType().Name = "DialogForm" AndAlso f.Visible Then
+                        Dim dialog = f.GetType().GetField("owner", flags).GetValue(f)
+                        CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = file
+                        GetType(FileDialog).GetMethod("OnClickOpenSaveButton", flags).Invoke(dialog, {Nothing, EventArgs.Empty})
+                    End If
+                Next
+                tick.Start()
+            End Sub
+        Using ans As New Answerer()
+            tick.Start()
+            Dim frm As New frm_Akcije_XML_KORISNICI_LIST
+            frm.Show()
+            Application.DoEvents()
+            frm.btn_ITEM_NEW.PerformClick()
+            frm.btn_ITEM_NEW.PerformClick()
+            frm.btn_Main_SAVE_AS.PerformClick()
+            Dim saved As New Xml.XmlDocument
+            saved.LoadXml(IO.File.ReadAllText(file))
+            Assert.Equal(2, saved.SelectNodes("/BPOS_DBases/RemoteDBUser").Count)
+            frm.btn_Main_CLOSE.PerformClick()
+            Assert.Equal(0, frm.DataGridView_MAIN.Rows.Count)
+            frm.btn_Main_BROWSE.PerformClick()
+            Application.DoEvents()
+            Assert.Equal(file, frm.lbl_datoteka.Text)
+            Assert.Equal(2, frm.DataGridView_MAIN.Rows.Count)
+            Assert.Equal("TVR. NAZIV", frm.DataGridView_MAIN.Columns("CompanyName").HeaderText)
+            Assert.True(frm.DataGridView_MAIN.Columns("NR").Visible)
+            frm.DataGridView_MAIN.Rows(1).Selected = True
+            frm.btn_ITEM_EDIT.PerformClick()
+            tick.Dispose()
+            Assert.Equal("Bistro Mlin", picked)
+            Assert.Equal("Bistro Mlin", frm.DataGridView_MAIN.Rows(1).Cells("ObjectName").Value)
+            Assert.Empty(ans.Texts)
+            frm.Dispose()
+        End Using
+        IO.File.Delete(file)
+    End Sub
+
     ' Fiscal-type check: receipt 4 (transaction account, company without OIB) is the one wrong type;
     ' the change mode sets it to "none" (-1). UUID check: receipts 2 and 4 are fiscalized the
     ' first way without a UUID.

@@ -599,6 +599,13 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private Sub View_CurrentCellChanged(sender As Object, e As EventArgs)
             If _syncing OrElse _view.CurrentCell Is Nothing Then Return
+            ' Only the user moves the active row, with the view focused (a click selects it first). Mono's
+            ' DataGridView puts its current cell on the first row itself when its handle is made or its binding
+            ' context changes: the view is put back on the active row and selection once it is done.
+            If Not _view.ContainsFocus Then
+                If IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf SyncViewCurrent))
+                Return
+            End If
             Dim row = RowOfView(_view.CurrentCell.RowIndex)
             If row Is Nothing Then Return
             SetActiveRow(row, False)
@@ -610,7 +617,7 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Private Sub View_SelectionChanged(sender As Object, e As EventArgs)
-            If _syncing Then Return
+            If _syncing OrElse Not _view.ContainsFocus Then Return
             Dim rows As New List(Of UltraGridRow)
             If _view.SelectionMode = DataGridViewSelectionMode.FullRowSelect Then
                 For Each vr As DataGridViewRow In _view.SelectedRows

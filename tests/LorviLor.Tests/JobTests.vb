@@ -92,10 +92,27 @@ Public Class JobTests
         Assert.Equal(Date.MinValue, invoice.var_DATUM_ISPORUKE)
         Assert.Equal(513.0, CDbl(invoice.DTable_ARTIKLI.Rows(1)("var_IZNOS_BEZ_POREZA")), 2)
         Assert.Equal(2, invoice.DTable_POREZI.Rows.Count)
-        Dim frm As New frm_Lanrera_PARTNER_FAKTURE()
-        frm.SetData(invoices)
-        ' The grid's last row (latest date) is active and its invoice is shown beside it.
-        Assert.Equal("R-19-00231", frm.lbl_detalji_BROJ_RACUNA.Text)
+        ' Opened from the main form's option: once the form is shown, the grid's last row (latest
+        ' date) is still the active one and its invoice is shown beside it.
+        Using lanrera = LanreraStandIn.Start(DataFolder("lanrera"))
+            Configure(lanrera)
+            Dim shown As String = Nothing
+            Dim tick As New Timer With {.Interval = 300}
+            AddHandler tick.Tick,
+                Sub()
+                    Dim frm = Application.OpenForms.OfType(Of frm_Lanrera_PARTNER_FAKTURE)().FirstOrDefault()
+                    If frm Is Nothing OrElse Not frm.Visible Then Return
+                    tick.Stop()
+                    shown = frm.lbl_detalji_BROJ_RACUNA.Text
+                    frm.UltraButton_Cancel.PerformClick()
+                End Sub
+            tick.Start()
+            Dim main As New frm_Lanrera__MAIN()
+            main.StartOption_PARTNER_FAKTURE()
+            tick.Dispose()
+            main.Dispose()
+            Assert.Equal("R-19-00231", shown)
+        End Using
     End Sub
 
     ' The 2019 invoice is looked up and written as an external receipt; the 2018 one is outside

@@ -381,6 +381,11 @@ Partial Public Class UserControl_ADMINISTRATOR
             PubVar_Dobavljac_LANRERA_IBAN = "HR8124840081105514875"
             PubVar_TCP_SERVER_HOST = "www.pos-sync.example"
             PubVar_TCP_SERVER_PORT = 22500 'Izlazni Client port prema TCP serveru MUST BE BIGGER THAN 2000
+            Dim str_Lanrera_Address As String = mod_service_Get_SETTING(str_LANRERA_SETTING_SERVER_ADDRESS)
+            If str_Lanrera_Address <> "" Then
+                PubVar_TCP_SERVER_HOST = str_Lanrera_Address.Substring(0, str_Lanrera_Address.LastIndexOf(":"c))
+                PubVar_TCP_SERVER_PORT = CInt(str_Lanrera_Address.Substring(str_Lanrera_Address.LastIndexOf(":"c) + 1))
+            End If
 
             ' The bookkeeping licence type reads credentials from var_AddInfo_2 as
             ' "user,password". Split always returns at least one element, so the user is always

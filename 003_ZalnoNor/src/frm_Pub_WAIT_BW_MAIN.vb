@@ -442,7 +442,7 @@ Public Class frm_Pub_WAIT_BW_MAIN
         Dim WebClient As New System.Net.WebClient
         Dim VarTextOpis As String
         '
-        VarTextOpis = WebClient.DownloadString(str_Version_WebPath_DESCRIPTION_TXT)
+        VarTextOpis = WebClient.DownloadString(mod_service_Get_WEB_ADDRESS(str_Version_WebPath_DESCRIPTION_TXT, str_UPDATE_SETTING_WEB_ADDRESS))
         '
 
         'RETURN

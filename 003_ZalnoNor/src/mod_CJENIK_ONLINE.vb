@@ -439,7 +439,7 @@ Public Module mod_CJENIK_ONLINE
         Try
 
             Dim soapHttpRequest As Net.HttpWebRequest
-            Dim soapApiUri As Uri = New Uri(v_HOST)
+            Dim soapApiUri As Uri = New Uri(mod_service_Get_WEB_ADDRESS(v_HOST, str_QR_CJENIK_SETTING_WEB_ADDRESS))
 
 
             soapHttpRequest = Net.HttpWebRequest.Create(soapApiUri)

@@ -33,7 +33,7 @@ Module mod_UPDATE
 #Region "UPDATE VERSION FUNCTIONS"
     Public Sub mod_version_update_START_DOWNLOAD(ByVal in_Enum_Info_VERSION_DOWNLOAD_TYPE As Enum_Info_VERSION_DOWNLOAD_TYPE)
 
-        Dim iFileName_WEBPATH As String = str_Version_WebPath_PACKAGE_NAME
+        Dim iFileName_WEBPATH As String = mod_service_Get_WEB_ADDRESS(str_Version_WebPath_PACKAGE_NAME, str_UPDATE_SETTING_WEB_ADDRESS)
         Dim iFileName_SAVE As String = str_Version_PACKAGE_NAME
         Dim iFileName_PATHWORK As String = app_directory & "\" & str_Version_PACKAGE_SUBFOLDER_NAME & "\" & str_Version_PACKAGE_NAME
         Dim iStr_OverWriteExisitng As String = False

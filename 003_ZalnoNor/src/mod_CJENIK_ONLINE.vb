@@ -477,6 +477,7 @@ Public Module mod_CJENIK_ONLINE
                     Dim reader As System.IO.StreamReader = New System.IO.StreamReader(soapResponseStream, enc)
 
                     Dim soapResult As String = reader.ReadToEnd()
+                    soapResponse.Close()
 
                     Dim SOAPResponseXML As New Xml.XmlDocument
                     SOAPResponseXML.XmlResolver = Nothing

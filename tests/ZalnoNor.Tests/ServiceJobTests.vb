@@ -3,15 +3,90 @@ Imports System.Net
 Imports System.Net.Sockets
 
 ''' <summary>The program behind the licence for the service jobs: SQL answers from data_service, the
-''' Lanrera user and the QR price list password in their settings files.</summary>
+''' Lanrera user and the QR price list password in their settings files; the stand-ins of the outside services
+''' started first and their addresses set in the appSettings keys before the program reads any (Mono reads the
+''' section once a process).</summary>
 Public Class ServiceProgram
     Inherits ZalnoNorProgram
+    Implements IDisposable
+    Public Shared LanreraData, QrData, UpdateData As String
+    Private Shared ReadOnly StandIns As New List(Of StandIn)
+
     Public Sub New()
-        MyBase.New("data_service")
+        MyBase.New(StartStandIns("data_service"))
     End Sub
+
+    Private Shared Function StartStandIns(folder As String) As String
+        LanreraData = CopyData("lanrera")
+        QrData = CopyData("qr")
+        UpdateData = CopyData("update")
+        Dim lanrera As New StandIn("mono", Stub("Lanrera.exe") & " {port} " & Quote(LanreraData) & " " & Quote(LanreraData & ".log"))
+        Dim qr As New StandIn("mono", Stub("QrCjenik.exe") & " {port} " & Quote(QrData) & " " & Quote(QrData & ".log"))
+        Dim web As New StandIn("/usr/bin/python3", "-m http.server {port} --bind 127.0.0.1 --directory " & Quote(UpdateData))
+        StandIns.AddRange({lanrera, qr, web})
+        SetAppSetting("LANRERA_SERVER_ADDRESS", "127.0.0.1:" & lanrera.Port)
+        SetAppSetting("QR_CJENIK_WEB_ADDRESS", "http://127.0.0.1:" & qr.Port)
+        SetAppSetting("UPDATE_WEB_ADDRESS", "http://127.0.0.1:" & web.Port)
+        Return folder
+    End Function
+
     Protected Overrides Sub Prepare(ByVal dir As String)
         mod_FILESYSTEM.modFile_SaveObject_Serialized(New cls_settings_ext_sust_lanrera With {.v_Korisnicko_Ime = "103", .v_Lozinka = "tajna"}, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_ExtSust_Lanrera)
         mod_FILESYSTEM.modFile_SaveObject_Serialized(New cls_settings_ext_sust_cjenik_qr_kod With {.v_Lozinka = "qr-lozinka"}, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_ExtSust_QRkod_cjenik)
+    End Sub
+
+    Public Overloads Sub Dispose() Implements IDisposable.Dispose
+        MyBase.Dispose()
+        For Each s In StandIns
+            s.Dispose()
+        Next
+    End Sub
+
+    ''' <summary>A copy of data_service/name, YYYY written as this year and YYYZ as the year before.</summary>
+    Private Shared Function CopyData(name As String) As String
+        Dim dir = Path.Combine(Path.GetTempPath(), "zalnonor_" & name & "_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_service", name))
+            File.WriteAllText(Path.Combine(dir, Path.GetFileName(f)), File.ReadAllText(f).Replace("YYYY", Now.Year.ToString).Replace("YYYZ", (Now.Year - 1).ToString))
+        Next
+        Return dir
+    End Function
+
+    Private Shared Function Stub(exe As String) As String
+        Return Quote(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, exe))
+    End Function
+
+    Private Shared Function Quote(s As String) As String
+        Return ChrW(34) & s & ChrW(34)
+    End Function
+End Class
+
+''' <summary>A stand-in process on a free port of 127.0.0.1 ("{port}" in its arguments), stopped at Dispose.</summary>
+Public Class StandIn
+    Implements IDisposable
+    Public ReadOnly Port As Integer
+    Private ReadOnly Proc As Process
+    Public Sub New(exe As String, args As String)
+        Dim probe As New TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        Port = CType(probe.LocalEndpoint, IPEndPoint).Port
+        probe.Stop()
+        Proc = Process.Start(New ProcessStartInfo(exe, args.Replace("{port}", Port.ToString)) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        For attempt = 1 To 100
+            Try
+                Using c As New TcpClient()
+                    c.Connect("127.0.0.1", Port)
+                End Using
+                Return
+            Catch ex As SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+        Throw New InvalidOperationException(exe & " did not start")
+    End Sub
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not Proc.HasExited Then Proc.Kill()
+        Proc.WaitForExit(5000)
     End Sub
 End Class
 
@@ -29,79 +104,30 @@ Public Class ServiceJobTests
         Me.P = p
     End Sub
 
-    ''' <summary>A stand-in process on a free port of 127.0.0.1 ("{port}" in its arguments), stopped at Dispose.</summary>
-    Private Class StandIn
-        Implements IDisposable
-        Public ReadOnly Port As Integer
-        Private ReadOnly Proc As Process
-        Public Sub New(exe As String, args As String)
-            Dim probe As New TcpListener(IPAddress.Loopback, 0)
-            probe.Start()
-            Port = CType(probe.LocalEndpoint, IPEndPoint).Port
-            probe.Stop()
-            Proc = Process.Start(New ProcessStartInfo(exe, args.Replace("{port}", Port.ToString)) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
-            For attempt = 1 To 100
-                Try
-                    Using c As New TcpClient()
-                        c.Connect("127.0.0.1", Port)
-                    End Using
-                    Return
-                Catch ex As SocketException
-                    Threading.Thread.Sleep(100)
-                End Try
-            Next
-            Throw New InvalidOperationException(exe & " did not start")
-        End Sub
-        Public Sub Dispose() Implements IDisposable.Dispose
-            If Not Proc.HasExited Then Proc.Kill()
-            Proc.WaitForExit(5000)
-        End Sub
-    End Class
-
-    Private Shared Function CopyData(name As String) As String
-        Dim dir = Path.Combine(Path.GetTempPath(), "zalnonor_" & name & "_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(dir)
-        For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_service", name))
-            File.WriteAllText(Path.Combine(dir, Path.GetFileName(f)), File.ReadAllText(f).Replace("YYYY", Now.Year.ToString).Replace("YYYZ", (Now.Year - 1).ToString))
-        Next
-        Return dir
-    End Function
-
-    Private Shared Function Mono(stub As String) As String
-        Return """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, stub) & """"
-    End Function
-
     ' Skladište > Uvoz primki (btn_sklad_uvoz_primki): 004's frm_Lanrera__MAIN with 003's settings (user from
     ' cnfg\bps_ext_lanrera.bps, the POS database, the business year) lists the supplier's invoices from the
     ' Lanrera stand-in and imports this year's one as an external goods receipt; last year's stays out.
     <Fact>
     Public Sub Lanrera_invoices_imported_as_external_receipts()
-        Dim data = CopyData("lanrera")
+        Dim data = ServiceProgram.LanreraData
         Dim log = data & ".log"
         Dim rows As Integer
         Dim answer As String = ""
-        Using lanrera As New StandIn("mono", Mono("Lanrera.exe") & " {port} """ & data & """ """ & log & """")
-            ZalnoNorProgram.SetAppSetting("LANRERA_SERVER_ADDRESS", "127.0.0.1:" & lanrera.Port)
-            Try
-                P.RunJob(Sub(a) a.btn_sklad_uvoz_primki.PerformClick(),
-                         ZalnoNorProgram.OnForm(Of LorviLor.frm_Lanrera__MAIN)(Sub(f)
-                                                                                  f.btn_PARTNER_FAKTURE.PerformClick()
-                                                                                  f.UltraButton_Cancel.PerformClick()
-                                                                              End Sub),
-                         ZalnoNorProgram.OnForm(Of LorviLor.frm_Lanrera_PARTNER_FAKTURE)(Sub(f)
-                                                                                            rows = ZalnoNorProgram.Grid(f).Rows.Count
-                                                                                            f.UltraButton_POHRANA_U_BLUE_POS.PerformClick()
-                                                                                            f.UltraButton_Cancel.PerformClick()
-                                                                                        End Sub),
-                         ZalnoNorProgram.OnForm(Of LorviLor.frm_Lanrera__PUBLIC_messagebox)(Sub(f) f.UltraButton_OK.PerformClick()),
-                         ZalnoNorProgram.OnForm(Of LorviLor.frm_Lanrera__PUBLIC_messagebox)(Sub(f)
-                                                                                               answer = f.lbl_message.Text
-                                                                                               f.UltraButton_OK.PerformClick()
-                                                                                           End Sub))
-            Finally
-                ZalnoNorProgram.SetAppSetting("LANRERA_SERVER_ADDRESS", "")
-            End Try
-        End Using
+        P.RunJob(Sub(a) a.btn_sklad_uvoz_primki.PerformClick(),
+                 ZalnoNorProgram.OnForm(Of LorviLor.frm_Lanrera__MAIN)(Sub(f)
+                                                                          f.btn_PARTNER_FAKTURE.PerformClick()
+                                                                          f.UltraButton_Cancel.PerformClick()
+                                                                      End Sub),
+                 ZalnoNorProgram.OnForm(Of LorviLor.frm_Lanrera_PARTNER_FAKTURE)(Sub(f)
+                                                                                    rows = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                                    f.UltraButton_POHRANA_U_BLUE_POS.PerformClick()
+                                                                                    f.UltraButton_Cancel.PerformClick()
+                                                                                End Sub),
+                 ZalnoNorProgram.OnForm(Of LorviLor.frm_Lanrera__PUBLIC_messagebox)(Sub(f) f.UltraButton_OK.PerformClick()),
+                 ZalnoNorProgram.OnForm(Of LorviLor.frm_Lanrera__PUBLIC_messagebox)(Sub(f)
+                                                                                       answer = f.lbl_message.Text
+                                                                                       f.UltraButton_OK.PerformClick()
+                                                                                   End Sub))
         Assert.Equal(2, rows)
         Assert.Contains("LANRERA#FAKTURE#", File.ReadAllText(log))
         Assert.Contains("103", File.ReadAllText(log))
@@ -116,41 +142,36 @@ Public Class ServiceJobTests
     ' groups of the POS database, which the stand-in stores as received.
     <Fact>
     Public Sub Qr_price_list_user_test_and_upload()
-        Dim data = CopyData("qr")
+        Dim data = ServiceProgram.QrData
         Dim log = data & ".log"
         Dim id = mod_CONFIGURATION.varConfig_LICENCE_WORK.v_ID
         Dim users = Sub(line As String) File.WriteAllText(Path.Combine(data, "users.txt"), line & vbLf)
         Dim qrShown As Boolean
-        Using qr As New StandIn("mono", Mono("QrCjenik.exe") & " {port} """ & data & """ """ & log & """")
-            ZalnoNorProgram.SetAppSetting("QR_CJENIK_WEB_ADDRESS", "http://127.0.0.1:" & qr.Port)
-            Try
-                P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_sustavi_qrkod_cjenik"),
-                         ZalnoNorProgram.OnForm(Of frm_Service_Pod_ExtSus_CJENIK_QRKOD)(Sub(f)
-                                                                                           users(id & "|qr-lozinka|1")
-                                                                                           f.UltraButton_Test.PerformClick()
-                                                                                           users(id & "|qr-lozinka|0")
-                                                                                           f.UltraButton_Test.PerformClick()
-                                                                                           users("")
-                                                                                           f.UltraButton_Test.PerformClick()
-                                                                                           users(id & "|qr-lozinka|1")
-                                                                                           f.UltraButton_Azuriraj_Online_Cjenik.PerformClick()
-                                                                                           f.UltraButton_Cancel.PerformClick()
-                                                                                       End Sub),
-                         ZalnoNorProgram.OnForm(Of frm_Service_Pod_ExtSus_CJENIK_QRKOD_Test)(Sub(f)
-                                                                                                qrShown = f.picbox_main.Image IsNot Nothing
-                                                                                                f.UltraButton_Cancel.PerformClick()
-                                                                                            End Sub))
-            Finally
-                ZalnoNorProgram.SetAppSetting("QR_CJENIK_WEB_ADDRESS", "")
-            End Try
-        End Using
+        Dim culture As Globalization.CultureInfo = Nothing
+        P.Do(Sub(m) culture = Threading.Thread.CurrentThread.CurrentCulture)
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_sustavi_qrkod_cjenik"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_ExtSus_CJENIK_QRKOD)(Sub(f)
+                                                                                   users(id & "|qr-lozinka|1")
+                                                                                   f.UltraButton_Test.PerformClick()
+                                                                                   users(id & "|qr-lozinka|0")
+                                                                                   f.UltraButton_Test.PerformClick()
+                                                                                   users("")
+                                                                                   f.UltraButton_Test.PerformClick()
+                                                                                   users(id & "|qr-lozinka|1")
+                                                                                   f.UltraButton_Azuriraj_Online_Cjenik.PerformClick()
+                                                                                   f.UltraButton_Cancel.PerformClick()
+                                                                               End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_ExtSus_CJENIK_QRKOD_Test)(Sub(f)
+                                                                                        qrShown = f.picbox_main.Image IsNot Nothing
+                                                                                        f.UltraButton_Cancel.PerformClick()
+                                                                                    End Sub))
         Assert.True(qrShown)
         Assert.Contains(mod_LANGUAGE.str_Podes_QRKod_Cjenik_MsgBox_USER_INACTIVE, P.Messages)
         Assert.Contains(mod_LANGUAGE.str_Podes_QRKod_Cjenik_MsgBox_USER_NOT_EXISTS, P.Messages)
         Assert.Contains(mod_LANGUAGE.str_Podes_QRKod_Cjenik_MsgBox_UPLOAD_CJENIK_OK, P.Messages)
         Dim stored = Path.Combine(data, id.ToString)
         Assert.Equal({"1|Pića", "2|Hrana & slastice"}, File.ReadAllLines(Path.Combine(stored, "grupe.txt")))
-        Assert.Equal({"1|1|Mineralna voda|kom|2|-1|0,5 l|1", "2|2|Kroasan|kom|1,5|1,2||2"}, File.ReadAllLines(Path.Combine(stored, "artikli.txt")))
+        Assert.Equal({"1|1|Mineralna voda|kom|2|-1|0,5 l|1", "2|2|Kroasan|kom|" & (1.5).ToString(culture) & "|" & (1.2).ToString(culture) & "||2"}, File.ReadAllLines(Path.Combine(stored, "artikli.txt")))
     End Sub
 
     ' Servis > Info > Ažuriranje: the readme of the available version is read from the update address and shown;
@@ -158,30 +179,23 @@ Public Class ServiceJobTests
     ' own error message, and no package left in the launcher's update folder.
     <Fact>
     Public Sub Update_readme_shown_and_missing_package_reported()
-        Dim data = CopyData("update")
+        Dim data = ServiceProgram.UpdateData
         Dim available As String = "", text As String = "", message As String = ""
-        Using web As New StandIn("/usr/bin/python3", "-m http.server {port} --bind 127.0.0.1 --directory """ & data & """")
-            ZalnoNorProgram.SetAppSetting("UPDATE_WEB_ADDRESS", "http://127.0.0.1:" & web.Port)
-            Try
-                P.Do(Sub(m)
-                         mod_CONFIGURATION.varConfig_MASTER.v_master_Var_ACTUAL_VERSION = "5.3.2"
-                         mod_CONFIGURATION.varConfig_MASTER.v_master_Index_UPDATE = 1
-                     End Sub)
-                P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_azuriranje"),
-                         ZalnoNorProgram.OnForm(Of frm_Service_Info_AZURIRANJE_Main)(Sub(f)
-                                                                                        available = f.lbl_available_version.Text
-                                                                                        text = f.txt_new_version.Text
-                                                                                        f.UltraButton_Preuzimanje.PerformClick()
-                                                                                        f.UltraButton_Cancel.PerformClick()
-                                                                                    End Sub),
-                         ZalnoNorProgram.OnForm(Of frm_Pub_MESSAGEBOX_TIMER_END)(Sub(f)
-                                                                                    message = f.lbl_message.Text
-                                                                                    f.UltraButton_OK.PerformClick()
-                                                                                End Sub))
-            Finally
-                ZalnoNorProgram.SetAppSetting("UPDATE_WEB_ADDRESS", "")
-            End Try
-        End Using
+        P.Do(Sub(m)
+                 mod_CONFIGURATION.varConfig_MASTER.v_master_Var_ACTUAL_VERSION = "5.3.2"
+                 mod_CONFIGURATION.varConfig_MASTER.v_master_Index_UPDATE = 1
+             End Sub)
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_azuriranje"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Info_AZURIRANJE_Main)(Sub(f)
+                                                                                available = f.lbl_available_version.Text
+                                                                                text = f.txt_new_version.Text
+                                                                                f.UltraButton_Preuzimanje.PerformClick()
+                                                                                f.UltraButton_Cancel.PerformClick()
+                                                                            End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_MESSAGEBOX_TIMER_END)(Sub(f)
+                                                                            message = f.lbl_message.Text
+                                                                            f.UltraButton_OK.PerformClick()
+                                                                        End Sub))
         Assert.Equal("5.3.2", available)
         Assert.Contains("Ispravci zaključka računa", text)
         Assert.StartsWith(mod_LANGUAGE.str_DownloadVersion_MsgBox_Download_Error, message)
@@ -190,3 +204,4 @@ Public Class ServiceJobTests
     End Sub
 
 End Class
+

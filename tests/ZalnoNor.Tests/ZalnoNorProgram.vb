@@ -210,8 +210,8 @@ Public Class ZalnoNorProgram
 
     ''' <summary>
     ''' Sets an appSettings key of the running configuration (ZalnoNor.exe.config's keys as the program
-    ''' reads them): the test host's config file is written and the section read again. Mono reads the
-    ''' section once a process: set the keys before the program first reads one (in the class's fixture).
+    ''' reads them): the test host's config file is written and the section read again (under Mono, which reads the
+    ''' section once a process, set in the section it keeps), so the program reads it at its next call.
     ''' </summary>
     Public Shared Sub SetAppSetting(ByVal key As String, ByVal value As String)
         Dim map As New ExeConfigurationFileMap With {.ExeConfigFilename = AppDomain.CurrentDomain.SetupInformation.ConfigurationFile}
@@ -220,7 +220,14 @@ Public Class ZalnoNorProgram
         cfg.AppSettings.Settings.Add(key, value)
         cfg.Save(ConfigurationSaveMode.Modified)
         ConfigurationManager.RefreshSection("appSettings")
-        If ConfigurationManager.AppSettings(key) <> value Then Throw New InvalidOperationException("appSettings already read in this process: set " & key & " in the class's fixture")
+        If ConfigurationManager.AppSettings(key) <> value Then
+            ' Mono's RefreshSection reads nothing again: the key is set in the section of the configuration it keeps.
+            Dim system = GetType(ConfigurationManager).GetField("configSystem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+            Dim running = CType(system.GetType().GetProperty("Configuration", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(system, Nothing), Configuration)
+            Dim section = CType(running.GetSection("appSettings"), AppSettingsSection)
+            section.Settings.Remove(key)
+            section.Settings.Add(key, value)
+        End If
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

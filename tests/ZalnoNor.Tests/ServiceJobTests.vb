@@ -203,5 +203,35 @@ Public Class ServiceJobTests
         Assert.False(File.Exists(Path.Combine(P.Dir, "update", "BluePOS_Web_UGO.zip")))
     End Sub
 
-End Class
+    ''' <summary>Runs a work-settings tool: its first setting (a yes/no) turned over through frm_Input_DA_NE.</summary>
+    Private Sub ToggleFirstSetting(Of T As Form)(tool As String, before As Boolean)
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick(tool),
+                 ZalnoNorProgram.OnForm(Of T)(Sub(f)
+                                                  Dim g = ZalnoNorProgram.Grid(f)
+                                                  g.ActiveRow = g.Rows(0)
+                                                  CType(f.Controls.Find("UltraButton_Izmjena", True)(0), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                  f.Close()
+                                              End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Input_DA_NE)(Sub(f) f.DialogResult = If(before, DialogResult.No, DialogResult.Yes)))
+    End Sub
 
+    ' Servis > Podešavanja rada > Računi, Narudžbe, Konzumacija: the first setting of each turned over is saved to its
+    ' cnfg file and is the program's setting from then on.
+    <Fact>
+    Public Sub Work_settings_of_bills_orders_and_consumption_saved()
+        Dim racuni = mod_CONFIGURATION.varConfig_RAD_RACUNI.varConfig_ODABIR_POPUSTNIH_CIJENA
+        Dim narudzbe = mod_CONFIGURATION.varConfig_RAD_NARUDZBE.var_CONFIG_ZAKLJUCAK_RACUNA_AUTO
+        Dim konzumacije = mod_CONFIGURATION.varConfig_RAD_KONZUMACIJE.varConfig_ZAKLJUCAK_GLAVNI_BOTUN
+        ToggleFirstSetting(Of frm_Service_Pod_Rada_RACUNI)("tool_ser_pod_rada_racuni", racuni)
+        ToggleFirstSetting(Of frm_Service_Pod_Rada_NARUDZBE)("tool_ser_pod_rada_narudzbe", narudzbe)
+        ToggleFirstSetting(Of frm_Service_Pod_Rada_KONZUMACIJE)("tool_ser_pod_rada_konzumacija", konzumacije)
+        Dim saved = Function(file As String) mod_FILESYSTEM.modFile_GetObject_Deserialized(mod_STARTUP.app_directory & "\" & file)
+        Assert.Equal(Not racuni, CType(saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_Rad_Racuni), cls_settings_rad_racuni).varConfig_ODABIR_POPUSTNIH_CIJENA)
+        Assert.Equal(Not narudzbe, CType(saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_Rad_Narudzbe), cls_settings_rad_narudzbe).var_CONFIG_ZAKLJUCAK_RACUNA_AUTO)
+        Assert.Equal(Not konzumacije, CType(saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_Rad_Konzumacije), cls_settings_rad_konzumacije).varConfig_ZAKLJUCAK_GLAVNI_BOTUN)
+        Assert.Equal(Not racuni, mod_CONFIGURATION.varConfig_RAD_RACUNI.varConfig_ODABIR_POPUSTNIH_CIJENA)
+        Assert.Equal(Not narudzbe, mod_CONFIGURATION.varConfig_RAD_NARUDZBE.var_CONFIG_ZAKLJUCAK_RACUNA_AUTO)
+        Assert.Equal(Not konzumacije, mod_CONFIGURATION.varConfig_RAD_KONZUMACIJE.varConfig_ZAKLJUCAK_GLAVNI_BOTUN)
+    End Sub
+
+End Class

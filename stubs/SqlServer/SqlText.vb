@@ -203,6 +203,46 @@ Public Class SqlText
                 o.Messages.Add(New SqlMessage(5701, 1, 0, "Changed database context to '" & db & "'."))
                 Return
             End If
+            ' Variables of the batch: DECLARE @v type, ...; SET @v = value | @@IDENTITY; SELECT @v = col FROM t
+            ' [WHERE ...] (the last row's value; none leaves it as it was); IF @v IS [NOT] NULL BEGIN ... END.
+            m = Regex.Match(stmt, "^DECLARE\s+(.*)$", Opts)
+            If m.Success Then
+                For Each decl As String In SplitOutside(m.Groups(1).Value, ","c)
+                    Values(Regex.Match(decl.Trim(), "^@(\w+)").Groups(1).Value) = DBNull.Value
+                Next
+                Return
+            End If
+            m = Regex.Match(stmt, "^SET\s+@(\w+)\s*=\s*(.+)$", Opts)
+            If m.Success Then
+                Dim expr As String = m.Groups(2).Value.Trim()
+                If Regex.IsMatch(expr, "^(@@IDENTITY|SCOPE_IDENTITY\(\s*\))$", Opts) Then
+                    Values(m.Groups(1).Value) = If(Conn.LastIdentity.HasValue, CObj(CDec(Conn.LastIdentity.Value)), DBNull.Value)
+                Else
+                    Values(m.Groups(1).Value) = Literal(expr)
+                End If
+                Return
+            End If
+            m = Regex.Match(stmt, "^SELECT\s+@(\w+)\s*=\s*(" & NamePattern & ")\s+FROM\s+" & ObjectPattern & "(?:\s+WHERE\s+(.*))?$", Opts)
+            If m.Success Then
+                Dim path As String = Nothing
+                Dim rs As ResultSet = LoadTable(ObjectName(m.Groups(3).Value), path).ResultSets(0)
+                Dim k As Integer = ColumnIndex(rs, m.Groups(2).Value)
+                For Each r As Object() In Filter(rs, m.Groups(4).Value, True)
+                    Values(m.Groups(1).Value) = r(k)
+                Next
+                Return
+            End If
+            m = Regex.Match(stmt, "^IF\s+@(\w+)\s+IS\s+(NOT\s+)?NULL\s+BEGIN\s+(.*)\s+END$", Opts)
+            If m.Success Then
+                Dim isNull As Boolean = Literal("@" & m.Groups(1).Value) Is DBNull.Value
+                If isNull <> m.Groups(2).Success Then
+                    For Each inner As String In SplitStatements(m.Groups(3).Value)
+                        RunOne(inner, o)
+                        If o.HasError Then Return
+                    Next
+                End If
+                Return
+            End If
             If Regex.IsMatch(stmt, "^(SET\s|BEGIN\s+TRAN|COMMIT\b|ROLLBACK\b|PRINT\s)", Opts) Then Return
 
             m = Regex.Match(stmt, "^CREATE\s+DATABASE\s+(" & NamePattern & ")(\s.*)?$", Opts)
@@ -496,15 +536,19 @@ Public Class SqlText
     Private Function Filter(ByVal rs As ResultSet, ByVal where As String, ByVal strict As Boolean) As List(Of Object())
         If String.IsNullOrWhiteSpace(where) Then Return rs.Rows.ToList()
         Dim conds As New List(Of KeyValuePair(Of Integer, Object))()
+        Dim nots As New List(Of Boolean)()
         For Each part As String In Regex.Split(where, "\s+AND\s+", Opts)
-            Dim m As Match = Regex.Match(part.Trim(), "^\(?\s*((?:" & NamePattern & "\.)?" & NamePattern & ")\s*=\s*(.+?)\s*\)?$", Opts)
+            ' NOT col = value: true where the value differs and is not NULL (NOT unknown is unknown).
+            Dim negated As Boolean = Regex.IsMatch(part.Trim(), "^NOT\s", Opts)
+            Dim m As Match = Regex.Match(Regex.Replace(part.Trim(), "^NOT\s+", "", Opts), "^\(?\s*((?:" & NamePattern & "\.)?" & NamePattern & ")\s*=\s*(.+?)\s*\)?$", Opts)
             If Not m.Success OrElse m.Groups(1).Value.StartsWith("@") Then
                 If strict Then Throw New SqlError(102, 1, 15, "Incorrect syntax near '" & part.Trim() & "'.")
                 Return rs.Rows.ToList()
             End If
             conds.Add(New KeyValuePair(Of Integer, Object)(ColumnIndex(rs, m.Groups(1).Value), Literal(m.Groups(2).Value)))
+            nots.Add(negated)
         Next
-        Return rs.Rows.Where(Function(r) conds.All(Function(c) SameValue(r(c.Key), c.Value))).ToList()
+        Return rs.Rows.Where(Function(r) Enumerable.Range(0, conds.Count).All(Function(i) If(nots(i), r(conds(i).Key) IsNot DBNull.Value AndAlso conds(i).Value IsNot DBNull.Value AndAlso Not SameValue(r(conds(i).Key), conds(i).Value), SameValue(r(conds(i).Key), conds(i).Value)))).ToList()
     End Function
 
     Private Shared Function SameValue(ByVal a As Object, ByVal b As Object) As Boolean

@@ -234,4 +234,27 @@ Public Class ServiceJobTests
         Assert.Equal(Not konzumacije, mod_CONFIGURATION.varConfig_RAD_KONZUMACIJE.varConfig_ZAKLJUCAK_GLAVNI_BOTUN)
     End Sub
 
+    ' Servis > Automatski zadaci > Ulaz / izlaz u sustav PDV-a: entering the VAT system gives food (category 2) the 13%
+    ' group and the other articles with a category the 25% one (the missing 13% group made); leaving it gives every
+    ' article the 0% group (made). mod_SQL_SKRIPTE's batches run on the stand-in's table files.
+    <Fact>
+    Public Sub Entering_and_leaving_the_VAT_system_rewrites_the_articles()
+        Dim vat = Function() File.ReadAllLines(Path.Combine(P.Sql.DataFolder, "ARTIKLI.txt")).Where(Function(l) l.StartsWith("ROW ")).Select(Function(l) l.Split("|"c)(4)).ToArray()
+        Dim groups = Function() File.ReadAllLines(Path.Combine(P.Sql.DataFolder, "GRUPE_PDV.txt")).Where(Function(l) l.StartsWith("ROW ")).ToArray()
+        Dim afterEntering As String() = Nothing, groupsAfterEntering As String() = Nothing
+        For Each choice In {DialogResult.Yes, DialogResult.No}
+            P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_auto_zadaci_ulaz_izlaz_u_pdv"),
+                     ZalnoNorProgram.OnForm(Of frm_Input_TWO_OPTIONS)(Sub(f) f.DialogResult = choice))
+            Assert.Contains(mod_LANGUAGE.str_UC_Admin_MsgBox_Auto_PDV_Done, P.Messages)
+            If choice = DialogResult.Yes Then
+                afterEntering = vat()
+                groupsAfterEntering = groups()
+            End If
+        Next
+        Assert.Equal({"1", "2", "-1"}, afterEntering)
+        Assert.Equal({"ROW 1|PDV 25%|25.00", "ROW 2|PDV (13%)|13"}, groupsAfterEntering)
+        Assert.Equal({"3", "3", "3"}, vat())
+        Assert.Equal("ROW 3|PDV (0%)|0", groups().Last())
+    End Sub
+
 End Class

@@ -33,6 +33,10 @@ Public Class ServiceProgram
     Protected Overrides Sub Prepare(ByVal dir As String)
         mod_FILESYSTEM.modFile_SaveObject_Serialized(New cls_settings_ext_sust_lanrera With {.v_Korisnicko_Ime = "103", .v_Lozinka = "tajna"}, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_ExtSust_Lanrera)
         mod_FILESYSTEM.modFile_SaveObject_Serialized(New cls_settings_ext_sust_cjenik_qr_kod With {.v_Lozinka = "qr-lozinka"}, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_ExtSust_QRkod_cjenik)
+        ' The database scripts as the build leaves them beside the exe.
+        For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "db_scripts"), "*.sql")
+            File.Copy(f, Path.Combine(dir, "db_scripts", Path.GetFileName(f)), True)
+        Next
     End Sub
 
     Public Overloads Sub Dispose() Implements IDisposable.Dispose
@@ -255,6 +259,22 @@ Public Class ServiceJobTests
         Assert.Equal({"ROW 1|PDV 25%|25.00", "ROW 2|PDV (13%)|13"}, groupsAfterEntering)
         Assert.Equal({"3", "3", "3"}, vat())
         Assert.Equal("ROW 3|PDV (0%)|0", groups().Last())
+    End Sub
+
+    ' Servis > Baza podataka > Ažuriranje: the scripts of db_scripts\ run on the year database in the program's order
+    ' (version update, procedures and types dropped, version update, types and procedures made); the version is set.
+    <Fact>
+    Public Sub Database_update_runs_the_shipped_scripts()
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dbase_update"))
+        Assert.Contains(mod_LANGUAGE.str_Frm_DBUpdate_MsgBox_Update_OK, P.Messages)
+        Dim log = P.Log()
+        Dim order = {"UPDATE SYS_VERSION", "DROP PROCEDURE dbo.System_Get_SYS_VERSION", "DROP TYPE dbo.TT_STAVKE", "UPDATE SYS_VERSION", "CREATE TYPE dbo.TT_STAVKE", "CREATE PROCEDURE dbo.System_Get_SYS_VERSION"}
+        Dim at = -1
+        For Each stmt In order
+            at = log.FindIndex(at + 1, Function(l) l.StartsWith(stmt))
+            Assert.True(at >= 0, stmt)
+        Next
+        Assert.Contains("ROW 5|3|1", File.ReadAllText(Path.Combine(P.Sql.DataFolder, "SYS_VERSION.txt")))
     End Sub
 
 End Class

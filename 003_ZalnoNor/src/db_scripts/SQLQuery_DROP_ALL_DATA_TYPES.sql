@@ -1,0 +1,2 @@
+DROP TYPE dbo.TT_STAVKE
+GO

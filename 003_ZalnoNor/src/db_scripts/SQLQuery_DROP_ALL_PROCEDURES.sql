@@ -1,0 +1,2 @@
+DROP PROCEDURE dbo.System_Get_SYS_VERSION
+GO

@@ -1,0 +1,4 @@
+USE [ElveRen_DB_SRC]
+GO
+USE [ElveRen_DB_DEST]
+GO

@@ -56,11 +56,11 @@ Public Class frm_Input_NUMBER
     End Sub
 
     ''' <summary>
-    ''' A value that is no number (or no whole number where one is asked) keeps the dialog open.
+    ''' A value that is no number keeps the dialog open; the callers round what they take.
     ''' </summary>
     Private Sub btn_OK_Click(sender As Object, e As EventArgs) Handles btn_OK.Click
         Dim value As Double
-        If Double.TryParse(txt_value.Text.Trim, value) AndAlso (var_NumberType <> Enum_InsertNumber.NR_INTEGER OrElse value = Math.Truncate(value)) Then
+        If Double.TryParse(txt_value.Text.Trim, value) Then
             newValue = value
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Else

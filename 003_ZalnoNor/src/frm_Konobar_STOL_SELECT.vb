@@ -368,7 +368,7 @@ Public Class frm_Konobar_STOL_SELECT
 
                 New_Stol_ID = new_STOL
                 New_Stol_Oznaka = new_STOL_NAME
-                New_Stol_Name = new_STOL_DESCRIPTION
+                Me.New_Stol_Name = new_STOL_DESCRIPTION
 
                 DialogResult = Windows.Forms.DialogResult.OK
             End If

@@ -118,6 +118,7 @@ Module mod_STARTUP
             ' started later use the same formats.
             CultureInfo.DefaultThreadCurrentCulture = System.Windows.Forms.Application.CurrentCulture
             CultureInfo.DefaultThreadCurrentUICulture = System.Windows.Forms.Application.CurrentCulture
+            Threading.Thread.CurrentThread.CurrentCulture = System.Windows.Forms.Application.CurrentCulture
 #End Region
 
 

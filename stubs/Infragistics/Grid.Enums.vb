@@ -182,7 +182,7 @@ Namespace Infragistics.Win.UltraWinGrid
         LastRowInGrid = 23
         FirstRowInRootBand = 24
         LastRowInRootBand = 25
-        EnterEditMode = 26
+        EnterEditMode = 44
         ExitEditMode = 27
         EnterEditModeAndDropdown = 28
         ToggleEditMode = 29
@@ -200,7 +200,7 @@ Namespace Infragistics.Win.UltraWinGrid
         UndoCell = 41
         UndoRow = 42
         Undo = 43
-        Redo = 44
+        Redo = 26
         CloseDropdown = 45
         FirstColPos = 46
         LastColPos = 47

@@ -82,6 +82,8 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
             Set(v As Activation)
                 _activation = v : _activationSet = True : Notify()
+                Dim g = OwnerGrid
+                If g IsNot Nothing Then g.CellActivationChanged(Me)
             End Set
         End Property
 

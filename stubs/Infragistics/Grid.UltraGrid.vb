@@ -73,6 +73,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Private _addEditCell As UltraGridCell
         Private _addCommitting As Boolean
         Private _pendingAddRow As UltraGridRow
+        Private _viewCommitting As Boolean
 
         Public Sub New()
             _layout.Grid = Me
@@ -100,6 +101,7 @@ Namespace Infragistics.Win.UltraWinGrid
             AddHandler _view.CellPainting, AddressOf View_CellPainting
             AddHandler _view.CellBeginEdit, AddressOf View_CellBeginEdit
             AddHandler _view.CellEndEdit, AddressOf View_CellEndEdit
+            AddHandler _view.EditingControlShowing, AddressOf View_EditingControlShowing
             AddHandler _view.DataError, AddressOf View_DataError
             AddHandler _view.ColumnWidthChanged, AddressOf View_ColumnWidthChanged
             AddHandler _view.KeyDown, Sub(s, e) OnKeyDown(e)
@@ -242,7 +244,7 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' <summary>Writes pending edits of the current cell to the data.</summary>
         Public Sub UpdateData()
             If _addEditCell IsNot Nothing AndAlso Not _addCommitting Then EndAddRowEdit(True)
-            If _view.IsCurrentCellInEditMode Then _view.EndEdit()
+            If _view.IsCurrentCellInEditMode AndAlso Not _viewCommitting Then _view.EndEdit()
             If _list IsNot Nothing Then
                 For Each r In _rows.Items
                     Dim eo = TryCast(r.ListObject_, IEditableObject)
@@ -656,8 +658,14 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim allowUpdate = Ov(Function(o) o.AllowUpdate, Function(v) v <> DefaultableBoolean.Default) <> DefaultableBoolean.False
             Dim click = Ov(Function(o) o.CellClickAction, Function(v) v <> CellClickAction.Default)
             If c.CellClickAction <> CellClickAction.Default Then click = c.CellClickAction
-            Return allowUpdate AndAlso click <> CellClickAction.RowSelect AndAlso c.CellActivation = Activation.AllowEdit
+            Return allowUpdate AndAlso click <> CellClickAction.RowSelect
         End Function
+
+        ''' <summary>A cell's own Activation changed: the editor of that cell in edit mode follows it.</summary>
+        Friend Sub CellActivationChanged(cell As UltraGridCell)
+            Dim box = EditingBox(cell)
+            If box IsNot Nothing Then box.ReadOnly = cell.Activation <> Activation.AllowEdit
+        End Sub
 
         Friend Function DeleteRows(rows As UltraGridRow(), displayPrompt As Boolean) As Boolean
             Dim e As New BeforeRowsDeletedEventArgs(rows, displayPrompt)
@@ -1240,12 +1248,28 @@ Namespace Infragistics.Win.UltraWinGrid
             If col IsNot Nothing Then RaiseEvent DoubleClickHeader(Me, New DoubleClickHeaderEventArgs(col.Header))
         End Sub
 
+        ''' <summary>
+        ''' Edit mode follows the cell's own Activation: AllowEdit edits, NoEdit enters edit mode with a read-only
+        ''' text, ActivateOnly and Disabled (and NoEdit outside a text cell) don't enter it.
+        ''' </summary>
         Private Sub View_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs)
+            Dim cell = CellAt(e.RowIndex, e.ColumnIndex)
+            If cell IsNot Nothing AndAlso cell.Activation <> Activation.AllowEdit AndAlso
+                Not (cell.Activation = Activation.NoEdit AndAlso TypeOf _view.Columns(e.ColumnIndex) Is DataGridViewTextBoxColumn) Then
+                e.Cancel = True
+                Return
+            End If
             If _syncing Then Return
             Dim ce As New CancelEventArgs()
             RaiseEvent BeforeEnterEditMode(Me, ce)
             If ce.Cancel Then e.Cancel = True : Return
             RaiseEvent AfterEnterEditMode(Me, EventArgs.Empty)
+        End Sub
+
+        Private Sub View_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs)
+            Dim cell = CellAt(_view.CurrentCell.RowIndex, _view.CurrentCell.ColumnIndex)
+            Dim box = TryCast(e.Control, TextBoxBase)
+            If cell IsNot Nothing AndAlso box IsNot Nothing Then box.ReadOnly = cell.Activation <> Activation.AllowEdit
         End Sub
 
         Private Sub View_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs)
@@ -1264,6 +1288,8 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim cell = CellAt(e.RowIndex, e.ColumnIndex)
             If cell Is Nothing Then Return
             RaiseEvent CellChange(Me, New CellEventArgs(cell))
+            ' The view's edit is being committed: handlers that commit the row meanwhile don't end it again.
+            _viewCommitting = True
             Try
                 cell.Row.SetCellValue(cell.Column, _view.Rows(e.RowIndex).Cells(e.ColumnIndex).Value, True)
                 RaiseEvent AfterRowUpdate(Me, New RowEventArgs(cell.Row))
@@ -1273,6 +1299,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 RaiseEvent [Error](Me, New ErrorEventArgs(ex, New DataErrorInfo(ex, cell, cell.Row)))
                 RefreshCellView(cell)
                 RaiseEvent AfterCellCancelUpdate(Me, New CellEventArgs(cell))
+            Finally
+                _viewCommitting = False
             End Try
         End Sub
 

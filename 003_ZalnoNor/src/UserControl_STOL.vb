@@ -226,7 +226,8 @@ Public Class UserControl_STOL
         Try
             ' In PC mode the table box takes focus back whenever it loses it, so typed table
             ' numbers always land there. In other modes focus may move to the touch buttons.
-            If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC Then
+            ' Only while the map is shown: Windows gives no focus to a hidden box, Mono does.
+            If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC AndAlso Me.Visible Then
                 Me.TextBox_stol.Select()
                 Me.TextBox_stol.Focus()
             End If

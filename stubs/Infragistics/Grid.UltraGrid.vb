@@ -1057,9 +1057,24 @@ Namespace Infragistics.Win.UltraWinGrid
             Return fallback
         End Function
 
+        ''' <summary>A see-through colour shows what lies behind the grid: the first solid back colour of its parents.</summary>
+        Private Function Solid(c As Color) As Color
+            If c.A = 255 Then Return c
+            Dim p = Parent
+            While p IsNot Nothing AndAlso p.BackColor.A <> 255
+                p = p.Parent
+            End While
+            Return If(p Is Nothing, SystemColors.Window, p.BackColor)
+        End Function
+
+        Protected Overrides Sub OnParentBackColorChanged(e As EventArgs)
+            MyBase.OnParentBackColorChanged(e)
+            LayoutChanged()
+        End Sub
+
         Private Sub ApplyStyle(style As DataGridViewCellStyle, app As AppearanceBase, baseFont As Font)
             If app Is Nothing Then Return
-            If app.HasBackColor AndAlso app.BackColor.A = 255 Then style.BackColor = app.BackColor
+            If app.HasBackColor Then style.BackColor = Solid(app.BackColor)
             If app.HasForeColor Then style.ForeColor = app.ForeColor
             Dim f = app.FontData.CreateFont(If(style.Font, baseFont))
             If f IsNot Nothing Then style.Font = f
@@ -1073,7 +1088,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim band = _layout.Bands(0)
                 Dim baseApp = _layout.PeekApp("Appearance")
                 If baseApp IsNot Nothing Then
-                    If baseApp.HasBackColor AndAlso baseApp.BackColor.A = 255 Then _view.BackgroundColor = baseApp.BackColor : _view.DefaultCellStyle.BackColor = baseApp.BackColor
+                    If baseApp.HasBackColor Then _view.BackgroundColor = Solid(baseApp.BackColor) : _view.DefaultCellStyle.BackColor = Solid(baseApp.BackColor)
                     If baseApp.HasForeColor Then _view.DefaultCellStyle.ForeColor = baseApp.ForeColor
                     Dim f = baseApp.FontData.CreateFont(Font)
                     If f IsNot Nothing Then _view.Font = f

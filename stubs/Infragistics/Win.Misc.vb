@@ -183,7 +183,13 @@ Namespace Infragistics.Win.Misc
                 End If
                 Image = img
                 ImageAlign = AppearanceBase.ToContentAlignment(app.ImageHAlign, app.ImageVAlign, ContentAlignment.MiddleCenter)
-                If Not String.IsNullOrEmpty(Text) Then TextImageRelation = TextImageRelation.ImageBeforeText
+                ' Image and text placed alike (a table's picture with its name on it) lie over each other.
+                Dim placedAlike = app.ImageHAlign <> HAlign.Default AndAlso app.ImageHAlign = app.TextHAlign AndAlso app.ImageVAlign = app.TextVAlign
+                If placedAlike Then
+                    TextImageRelation = TextImageRelation.Overlay
+                ElseIf Not String.IsNullOrEmpty(Text) Then
+                    TextImageRelation = TextImageRelation.ImageBeforeText
+                End If
             End If
             TextAlign = AppearanceBase.ToContentAlignment(app.TextHAlign, app.TextVAlign, ContentAlignment.MiddleCenter)
         End Sub
@@ -391,6 +397,15 @@ Namespace Infragistics.Win.Misc
         Protected Overrides Sub OnFontChanged(e As EventArgs)
             _look.FontSetFromOutside()
             MyBase.OnFontChanged(e)
+        End Sub
+
+        ''' <summary>
+        ''' The client area takes the panel's size at once, not at the next layout (which the designer code
+        ''' suspends): the controls anchored in it then keep the distances the designer gave them.
+        ''' </summary>
+        Protected Overrides Sub OnSizeChanged(e As EventArgs)
+            MyBase.OnSizeChanged(e)
+            If _client IsNot Nothing AndAlso _client.Dock = DockStyle.Fill Then _client.Bounds = DisplayRectangle
         End Sub
 
         Private Sub ApplyAppearance()

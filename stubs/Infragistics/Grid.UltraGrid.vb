@@ -1116,7 +1116,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim multi = Ov(Function(o) o.CellMultiLine, Function(v) v <> DefaultableBoolean.Default)
                 Dim wrapHeaders = Ov(Function(o) o.WrapHeaderText, Function(v) v <> DefaultableBoolean.Default)
                 _view.ColumnHeadersDefaultCellStyle.WrapMode = If(wrapHeaders = DefaultableBoolean.True, DataGridViewTriState.True, DataGridViewTriState.False)
-                _view.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.AutoSize
                 Dim anyMulti = multi = DefaultableBoolean.True
                 Dim fit = _layout.AutoFitStyle
                 Dim lastVisible As DataGridViewColumn = Nothing
@@ -1145,6 +1144,13 @@ Namespace Infragistics.Win.UltraWinGrid
                     If dc.Visible AndAlso (lastVisible Is Nothing OrElse dc.DisplayIndex > lastVisible.DisplayIndex) Then lastVisible = dc
                 Next
                 If fit = AutoFitStyle.ExtendLastColumn AndAlso lastVisible IsNot Nothing Then lastVisible.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+                ' headers as high as their font (the view's own header sizing leaves them at its default height)
+                Dim headerHeight = If(_view.ColumnHeadersDefaultCellStyle.Font, _view.Font).Height
+                For Each dc As DataGridViewColumn In _view.Columns
+                    If dc.Visible AndAlso dc.HeaderCell.Style.Font IsNot Nothing Then headerHeight = Math.Max(headerHeight, dc.HeaderCell.Style.Font.Height)
+                Next
+                _view.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+                _view.ColumnHeadersHeight = headerHeight + 8
                 ' rows as high as the layout asks, and never lower than their largest font
                 Dim fontHeight = If(_view.DefaultCellStyle.Font, _view.Font).Height
                 For Each dc As DataGridViewColumn In _view.Columns

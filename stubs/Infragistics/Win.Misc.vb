@@ -347,6 +347,22 @@ Namespace Infragistics.Win.Misc
     ''' <summary>The area of an UltraPanel that holds its child controls.</summary>
     Public Class PanelClientArea
         Inherits Panel
+
+        ''' <summary>The panel's two-colour gradient (BackColor to BackColor2), drawn plain: across or down.</summary>
+        Protected Overrides Sub OnPaintBackground(e As PaintEventArgs)
+            Dim owner = TryCast(Parent, UltraPanel)
+            Dim app = If(owner Is Nothing, Nothing, owner.Appearance)
+            If app Is Nothing OrElse Not app.HasBackColor OrElse app.BackColor2.IsEmpty OrElse app.BackGradientStyle = GradientStyle.None OrElse
+                app.BackGradientStyle = GradientStyle.Default OrElse ClientRectangle.Width <= 0 OrElse ClientRectangle.Height <= 0 Then
+                MyBase.OnPaintBackground(e)
+                Return
+            End If
+            Dim across = app.BackGradientStyle = GradientStyle.Horizontal OrElse app.BackGradientStyle = GradientStyle.HorizontalBump
+            Using b As New Drawing2D.LinearGradientBrush(ClientRectangle, app.BackColor, app.BackColor2,
+                                                         If(across, Drawing2D.LinearGradientMode.Horizontal, Drawing2D.LinearGradientMode.Vertical))
+                e.Graphics.FillRectangle(b, ClientRectangle)
+            End Using
+        End Sub
     End Class
 
     Public Class UltraPanel
@@ -413,6 +429,7 @@ Namespace Infragistics.Win.Misc
             If app Is Nothing Then Return
             _look.Apply(app)
             If app.ImageBackground IsNot Nothing Then BackgroundImage = app.ImageBackground
+            If _client IsNot Nothing Then _client.Invalidate()
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

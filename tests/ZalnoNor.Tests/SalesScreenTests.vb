@@ -71,6 +71,35 @@ Public Class SalesScreenTests
         tm.Start()
     End Sub
 
+    ''' <summary>The visible controls of a screen that lie outside the main form's client area, by name.</summary>
+    Friend Shared Function OutsideTheForm(ByVal m As frm_MAIN, ByVal screen As Control) As List(Of String)
+        Dim result As New List(Of String)
+        Dim walk As Action(Of Control) = Nothing
+        walk = Sub(c)
+                   If Not c.Visible Then Return
+                   Dim r = m.RectangleToClient(c.RectangleToScreen(c.ClientRectangle))
+                   If Not m.ClientRectangle.Contains(r) Then result.Add(c.Name & " " & r.ToString())
+                   For Each child As Control In c.Controls
+                       walk(child)
+                   Next
+               End Sub
+        walk(screen)
+        Return result
+    End Function
+
+    ''' <summary>Each shown cell of a grid as the waiter reads it: its text, or "unreadable" when its colours are alike.</summary>
+    Friend Shared Function ShownCells(ByVal g As UltraGrid) As List(Of String)
+        Dim v = g.Controls.OfType(Of DataGridView)().Single()
+        Dim result As New List(Of String)
+        For Each vr As DataGridViewRow In v.Rows
+            For Each dc In v.Columns.Cast(Of DataGridViewColumn)().Where(Function(x) x.Visible).OrderBy(Function(x) x.DisplayIndex)
+                Dim st = vr.Cells(dc.Index).InheritedStyle
+                result.Add(If(st.ForeColor.ToArgb() = st.BackColor.ToArgb(), "unreadable", CStr(vr.Cells(dc.Index).FormattedValue)))
+            Next
+        Next
+        Return result
+    End Function
+
     ''' <summary>The waiter logs in by code and opens table 5, where the article code is typed into the new-item row.</summary>
     Private Shared Sub OpenTableWithArticle(ByVal m As frm_MAIN, ByVal code As String)
         m.UC_BPOS_START___M_A_I_N()
@@ -84,6 +113,49 @@ Public Class SalesScreenTests
         g.PerformAction(UltraGridAction.ExitEditMode)
     End Sub
 
+    ' What the waiter sees (PC): the table map's buttons carry their tables (with the open bill's
+    ' waiter and total), the bill grid's headers and the three items typed show readable texts, and
+    ' each screen's controls lie within the main form.
+    <Fact>
+    Public Sub Table_map_and_bill_grid_show_their_texts_within_the_form()
+        Dim tables As New List(Of String)
+        Dim mapOutside, billOutside As List(Of String)
+        Dim headers As New List(Of String)
+        Dim cells As List(Of String) = Nothing
+        mapOutside = Nothing : billOutside = Nothing
+        P.Do(Sub(m)
+                 Threading.Thread.CurrentThread.CurrentCulture = SalesScreenProgram.Formats()
+                 m.UC_BPOS_START___M_A_I_N()
+                 m.UC_Login.TextBox_password.Text = "1234"
+                 m.UC_Login.btn_key_ENTER.PerformClick()
+                 For Each n In {"MyButton_5", "MyButton_2", "MyButton_7"}
+                     Dim b = m.UC_Stol.Controls.Find(n, True).Single()
+                     tables.Add(If(b.Visible, b.Text, "hidden"))
+                 Next
+                 mapOutside = OutsideTheForm(m, m.UC_Stol)
+                 OpenTableWithArticle(m, "101")
+                 Dim g = ZalnoNorProgram.Grid(m.UC_Konobar)
+                 For Each code In {"102", "103"}
+                     m.UC_Konobar.UltraGrid_Main_NEW_ROW_CELL()
+                     g.PerformAction(UltraGridAction.EnterEditMode)
+                     g.ActiveCell.EditorResolved.Value = code
+                     g.PerformAction(UltraGridAction.ExitEditMode)
+                 Next
+                 Application.DoEvents()
+                 Dim v = g.Controls.OfType(Of DataGridView)().Single()
+                 headers.AddRange(v.Columns.Cast(Of DataGridViewColumn)().Where(Function(x) x.Visible).OrderBy(Function(x) x.DisplayIndex).Select(Function(x) If(v.ColumnHeadersVisible, x.HeaderText, "")))
+                 cells = ShownCells(g)
+                 billOutside = OutsideTheForm(m, m.UC_Konobar)
+             End Sub)
+        Assert.Equal({"Stol 5", "Stol 2" & vbCrLf & "(Marko)" & vbCrLf & "12,60", "Vrt 7"}, tables)
+        Assert.Empty(mapOutside)
+        Assert.Equal({"Šifra", "Naziv", "JMJ", "Kol.", "P(%)", "Cijena", "Iznos"}, headers)
+        Assert.Equal({"101", "Kava", "kom", "1,00", "0,00", "10,00", "10,00",
+                      "102", "Voda", "kom", "1,00", "0,00", "1,80", "1,80",
+                      "103", "Sok", "kom", "1,00", "0,00", "3,00", "3,00"}, cells)
+        Assert.Empty(billOutside)
+    End Sub
+
     ' Typing a quantity on a bill item (PC): the activated quantity cell enters edit mode (the code's
     ' action 44, then the cell's own Activation made AllowEdit), 2 typed and committed recalculates
     ' the item (1.80 -> 3.60) and the bill total.
@@ -92,6 +164,7 @@ Public Class SalesScreenTests
         Dim inEdit, editable As Boolean
         Dim kolicina, iznos, total As Double
         P.Do(Sub(m)
+                 Threading.Thread.CurrentThread.CurrentCulture = SalesScreenProgram.Formats()
                  OpenTableWithArticle(m, "102")
                  Dim g = ZalnoNorProgram.Grid(m.UC_Konobar)
                  Dim cell = g.Rows(0).Cells("wkss_kolicina")
@@ -169,5 +242,74 @@ Public Class SalesScreenTests
         Assert.Equal("7", label)
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Konobar_Update_OTVORENI_RACUN_ZAGLAVLJE") AndAlso l.Contains("@wks_stol_id_fk=9"))
         Assert.False(File.Exists(errors), "program error log: " & If(File.Exists(errors), File.ReadAllText(errors), ""))
+    End Sub
+End Class
+
+Public Class SalesTouchScreenTests
+    Implements IClassFixture(Of SalesTouchScreenProgram)
+
+    Private ReadOnly P As SalesTouchScreenProgram
+
+    Public Sub New(ByVal program As SalesTouchScreenProgram)
+        P = program
+    End Sub
+
+    ' What the waiter sees (TOUCH): the table map's buttons carry their tables and its controls lie
+    ' within the main form; the bill screen shows its article and group buttons with their names
+    ' within the form, and an article tapped shows as a readable row of the bill grid.
+    <Fact>
+    Public Sub Table_map_and_touch_bill_show_their_buttons_and_rows_within_the_form()
+        Dim tables As New List(Of String)
+        Dim buttons As New List(Of String)
+        Dim mapOutside As List(Of String) = Nothing
+        Dim billOutside As List(Of String) = Nothing
+        Dim cells As List(Of String) = Nothing
+        P.Do(Sub(m)
+                 Threading.Thread.CurrentThread.CurrentCulture = SalesScreenProgram.Formats()
+                 m.UC_BPOS_START___M_A_I_N()
+                 m.UC_Login.TextBox_password.Text = "1234"
+                 m.UC_Login.btn_key_ENTER.PerformClick()
+                 For Each n In {"MyButton_5", "MyButton_2", "MyButton_7"}
+                     Dim b = m.UC_Stol.Controls.Find(n, True).Single()
+                     tables.Add(If(b.Visible, b.Text, "hidden"))
+                 Next
+                 mapOutside = SalesScreenTests.OutsideTheForm(m, m.UC_Stol)
+                 m.UC_Stol.StartOption_STOL_INSERTED("5")
+                 Dim touch = m.UC_Konobar_TOUCH
+                 For Each n In {"MyButton_101", "MyButton_102", "MyButton_103"}
+                     Dim b = touch.Controls.Find(n, True).Single()
+                     buttons.Add(If(b.Visible, b.Text, "hidden"))
+                 Next
+                 CType(touch.Controls.Find("MyButton_102", True).Single(), Infragistics.Win.Misc.UltraButton).PerformClick()
+                 Application.DoEvents()
+                 ' the bill grid of the view in use: the one bound to the bill's items
+                 Dim billGrid As UltraGrid = Nothing
+                 For Each n In {"UltraGrid_Main_VIEW_1_A", "UltraGrid_Main_VIEW_1_B", "UltraGrid_Main_VIEW_2"}
+                     Dim g = CType(touch.Controls.Find(n, True).Single(), UltraGrid)
+                     If g.DataSource Is touch.v_Current_RACUN.Stavke_DView Then billGrid = g
+                 Next
+                 cells = SalesScreenTests.ShownCells(billGrid)
+                 billOutside = SalesScreenTests.OutsideTheForm(m, billGrid)
+                 For Each n In {"MyButton_101", "MyButton_102", "MyButton_103"}
+                     billOutside.AddRange(SalesScreenTests.OutsideTheForm(m, touch.Controls.Find(n, True).Single()))
+                 Next
+                 ' the group button (it has no name: found by its text)
+                 Dim grupa As Control = Nothing
+                 Dim find As Action(Of Control) = Nothing
+                 find = Sub(c)
+                            If grupa Is Nothing AndAlso TypeOf c Is Infragistics.Win.Misc.UltraButton AndAlso c.Visible AndAlso c.Text = "Pica" Then grupa = c
+                            For Each child As Control In c.Controls
+                                find(child)
+                            Next
+                        End Sub
+                 find(touch)
+                 buttons.Add(If(grupa Is Nothing, "no group button", grupa.Text))
+                 If grupa IsNot Nothing Then billOutside.AddRange(SalesScreenTests.OutsideTheForm(m, grupa))
+             End Sub)
+        Assert.Equal({"Stol 5", "Stol 2" & vbCrLf & "(Marko)" & vbCrLf & "12,60", "Vrt 7"}, tables)
+        Assert.Empty(mapOutside)
+        Assert.Equal({"Kava", "Voda", "Sok", "Pica"}, buttons)
+        Assert.Equal({"102", "Voda", "kom", "1,00", "1,80", "0,00", "1,80"}, cells)
+        Assert.Empty(billOutside)
     End Sub
 End Class

@@ -4,7 +4,7 @@
 ''' Init_Config_ routine that uses a default function ends normally, its variable is not Nothing.
 ''' </summary>
 Public Module mod_CONFIGURATION
-    Public str_CONFIG_SUPER_ADMIN_Password As String = "SUPER_ADMIN_PASSWORD_PLACEHOLDER" 'string koji omogućuje pristup određenim opcijama
+    Public str_CONFIG_SUPER_ADMIN_Password As String = "98765432" 'string koji omogućuje pristup određenim opcijama
     'ovdje se uvijek nalazi zadani naziv baze
     'ova opcija je potrebna zbog update postavki lokalnog SQL serverara, jer ćemo uvijek spajati na zadanu bazu
     Public str_CONFIG_DefaultDBaseName As String = "master"

@@ -12,7 +12,7 @@
 ' the request must hold, the Oib (11 digits) and the ZastKod (32 hex digits). A failed check is
 ' answered with HTTP 500 and tns:Greske/tns:Greska (tns:SifraGreske, tns:PorukaGreske) in the answer.
 ' The program reads the answer's elements by their prefixed names (tns:DatumVrijeme, tns:Jir, ...).
-' Start: Fiskalizacija.exe <port> [logFile]
+' Start: Fiskalizacija.exe <port> [logFile] [-stdin]   (-stdin: stop when standard input closes, as tests start it)
 '   The program reaches it when its fiscal setting v_HostName is http://127.0.0.1:<port>/FiskalizacijaService.
 '   Every request is one line of the log: kind, bill number, Oib, amount, then the JIR given or the error.
 '=================================================================================================
@@ -37,11 +37,19 @@ Public Module mod_fiskalizacija_server
 
     Function Main(ByVal args As String()) As Integer
         If args.Length < 1 Then
-            Console.Error.WriteLine("Usage: Fiskalizacija.exe <port> [logFile]")
+            Console.Error.WriteLine("Usage: Fiskalizacija.exe <port> [logFile] [-stdin]")
             Return 2
         End If
         Dim port As Integer = CInt(args(0))
-        If args.Length > 1 Then var_LogFile = Path.GetFullPath(args(1))
+        If args.Length > 1 AndAlso args(1) <> "-stdin" Then var_LogFile = Path.GetFullPath(args(1))
+        If args.Contains("-stdin") Then
+            Dim watcher As New Thread(Sub()
+                                          Console.In.ReadToEnd()
+                                          Environment.Exit(0)
+                                      End Sub)
+            watcher.IsBackground = True
+            watcher.Start()
+        End If
 
         Dim listener As New HttpListener()
         listener.Prefixes.Add("http://127.0.0.1:" & port.ToString & "/")

@@ -841,6 +841,7 @@ Public Class frm_Pub_WAIT_FISKALIZACIJA_RACUNI
                     ' in the response.
                     Result.XmlResolver = Nothing
                     Result.LoadXml(retval)
+                    answer.Close()
                 Else
                     Throw New Exception(fisk_msg_Error_ReceiveResponse)
                 End If
@@ -859,6 +860,7 @@ Public Class frm_Pub_WAIT_FISKALIZACIJA_RACUNI
                     tmpResult.Load(reader)
                     Result = tmpResult
                 End Using
+                httpResponse.Close()
             Else
                 Throw New Exception(fisk_msg_Error_SOAP_Send & " - " & ex.Status & " - " & ex.Message)
             End If

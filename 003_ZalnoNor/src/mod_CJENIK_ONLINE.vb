@@ -439,7 +439,7 @@ Public Module mod_CJENIK_ONLINE
         Try
 
             Dim soapHttpRequest As Net.HttpWebRequest
-            Dim soapApiUri As Uri = New Uri(v_HOST)
+            Dim soapApiUri As Uri = New Uri(mod_service_Get_WEB_ADDRESS(v_HOST, str_QR_CJENIK_SETTING_WEB_ADDRESS))
 
 
             soapHttpRequest = Net.HttpWebRequest.Create(soapApiUri)
@@ -477,6 +477,7 @@ Public Module mod_CJENIK_ONLINE
                     Dim reader As System.IO.StreamReader = New System.IO.StreamReader(soapResponseStream, enc)
 
                     Dim soapResult As String = reader.ReadToEnd()
+                    soapResponse.Close()
 
                     Dim SOAPResponseXML As New Xml.XmlDocument
                     SOAPResponseXML.XmlResolver = Nothing

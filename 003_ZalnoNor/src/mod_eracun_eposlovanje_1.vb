@@ -38,6 +38,10 @@ Public Module mod_eracun_eposlovanje_1
     Public var_Eposlovanje_API_TOKEN_2 As String = "YOUR_API_TOKEN_2"
 
 
+    ''' <summary>appSettings keys of ZalnoNor.exe.config that point an intermediary at another host (mod_SERVICE_ADDRESS; empty: the address above stands).</summary>
+    Public Const str_ERACUN_SETTING_EPOSLOVANJE_WEB_ADDRESS As String = "ERACUN_EPOSLOVANJE_WEB_ADDRESS"
+    Public Const str_ERACUN_SETTING_MOJ_ERACUN_WEB_ADDRESS As String = "ERACUN_MOJ_ERACUN_WEB_ADDRESS"
+
     Public Function mod_ERacun_EPoslovanje_PING() As cls_eracun_eposlovanje_Racun_Ping
         Dim vRezultat As New cls_eracun_eposlovanje_Racun_Ping
 
@@ -60,7 +64,7 @@ Public Module mod_eracun_eposlovanje_1
             End If
 
 
-            Dim request As WebRequest = WebRequest.Create(vApiEndpoint)
+            Dim request As WebRequest = WebRequest.Create(mod_service_Get_WEB_ADDRESS(vApiEndpoint, str_ERACUN_SETTING_EPOSLOVANJE_WEB_ADDRESS))
             request.ContentType = "application/json"
             ' The token goes into Authorization as the raw value, with no scheme prefix.
             request.Headers.Add("Authorization", var_Eposlovanje_API_TOKEN)
@@ -70,6 +74,7 @@ Public Module mod_eracun_eposlovanje_1
             Dim dataStream As Stream = response.GetResponseStream()
             Dim reader As New StreamReader(dataStream)
             Dim responseFromServer As String = reader.ReadToEnd()
+            response.Close()
 
             ' On success var_status comes only from Fill_With_JSON. This function writes
             ' var_status only on failure, as "ERROR".
@@ -129,7 +134,7 @@ Public Module mod_eracun_eposlovanje_1
             ' digits, '-', 'T' and ':'.
             vApiEndpoint = vApiEndpoint & "?insertedFrom=" & vDatumStart & "&insertedTo=" & vDatumEnd
 
-            Dim request As WebRequest = WebRequest.Create(vApiEndpoint)
+            Dim request As WebRequest = WebRequest.Create(mod_service_Get_WEB_ADDRESS(vApiEndpoint, str_ERACUN_SETTING_EPOSLOVANJE_WEB_ADDRESS))
             request.ContentType = "application/json"
             request.Headers.Add("Authorization", var_Eposlovanje_API_TOKEN)
             request.Method = "GET"
@@ -138,6 +143,7 @@ Public Module mod_eracun_eposlovanje_1
             Dim dataStream As Stream = response.GetResponseStream()
             Dim reader As New StreamReader(dataStream)
             Dim responseFromServer As String = reader.ReadToEnd()
+            response.Close()
 
             inObj.Fill_With_JSON(responseFromServer)
 
@@ -197,7 +203,7 @@ Public Module mod_eracun_eposlovanje_1
 
             vApiEndpoint = vApiEndpoint & "?insertedFrom=" & vDatumStart & "&insertedTo=" & vDatumEnd
 
-            Dim request As WebRequest = WebRequest.Create(vApiEndpoint)
+            Dim request As WebRequest = WebRequest.Create(mod_service_Get_WEB_ADDRESS(vApiEndpoint, str_ERACUN_SETTING_EPOSLOVANJE_WEB_ADDRESS))
             request.ContentType = "application/json"
             request.Headers.Add("Authorization", var_Eposlovanje_API_TOKEN)
             request.Method = "GET"
@@ -206,6 +212,7 @@ Public Module mod_eracun_eposlovanje_1
             Dim dataStream As Stream = response.GetResponseStream()
             Dim reader As New StreamReader(dataStream)
             Dim responseFromServer As String = reader.ReadToEnd()
+            response.Close()
 
             inObj.Fill_With_JSON(responseFromServer)
 
@@ -267,7 +274,7 @@ Public Module mod_eracun_eposlovanje_1
             End If
 
 
-            Dim request As WebRequest = WebRequest.Create(vApiEndpoint)
+            Dim request As WebRequest = WebRequest.Create(mod_service_Get_WEB_ADDRESS(vApiEndpoint, str_ERACUN_SETTING_EPOSLOVANJE_WEB_ADDRESS))
             request.ContentType = "application/json"
 
             request.Headers.Add("Authorization", var_Eposlovanje_API_TOKEN)
@@ -280,6 +287,7 @@ Public Module mod_eracun_eposlovanje_1
             Dim reader As New StreamReader(dataStream)
             ' Read the content.
             Dim responseFromServer As String = reader.ReadToEnd()
+            response.Close()
 
             vRezultat.Fill_With_JSON(responseFromServer)
 
@@ -327,7 +335,7 @@ Public Module mod_eracun_eposlovanje_1
             End If
 
 
-            Dim request As WebRequest = WebRequest.Create(vApiEndpoint)
+            Dim request As WebRequest = WebRequest.Create(mod_service_Get_WEB_ADDRESS(vApiEndpoint, str_ERACUN_SETTING_EPOSLOVANJE_WEB_ADDRESS))
             request.ContentType = "application/json"
             request.Headers.Add("Authorization", var_Eposlovanje_API_TOKEN)
             request.Method = "GET"
@@ -336,6 +344,7 @@ Public Module mod_eracun_eposlovanje_1
             Dim dataStream As Stream = response.GetResponseStream()
             Dim reader As New StreamReader(dataStream)
             Dim responseFromServer As String = reader.ReadToEnd()
+            response.Close()
 
             Dim jObj As JObject = JObject.Parse(responseFromServer)
 
@@ -413,7 +422,7 @@ Public Module mod_eracun_eposlovanje_1
             Dim vPostObjStr As String = JsonConvert.SerializeObject(vPostObj)
 
             'Post
-            Dim request As WebRequest = WebRequest.Create(vApiEndpoint)
+            Dim request As WebRequest = WebRequest.Create(mod_service_Get_WEB_ADDRESS(vApiEndpoint, str_ERACUN_SETTING_EPOSLOVANJE_WEB_ADDRESS))
             request.ContentType = "application/json"
             request.Headers.Add("Authorization", var_Eposlovanje_API_TOKEN)
             request.Method = "POST"
@@ -431,6 +440,7 @@ Public Module mod_eracun_eposlovanje_1
             Dim dataStreamResponse As Stream = response.GetResponseStream()
             Dim reader As New StreamReader(dataStreamResponse)
             Dim responseFromServer As String = reader.ReadToEnd()
+            response.Close()
 
             Dim jObj As JObject = JObject.Parse(responseFromServer)
 

@@ -505,7 +505,7 @@ Public Class TdsConnection
             Else
                 Dim proc As String = ProcedureName(name)
                 LogRequest("EXEC " & proc & If(params.Count > 0, " " & FormatParams(params), ""))
-                WriteOutcome(w, RunProcedure(proc), True, isLast, proc, params)
+                WriteOutcome(w, RunProcedure(proc, params), True, isLast, proc, params)
             End If
         End While
     End Sub
@@ -521,9 +521,15 @@ Public Class TdsConnection
     End Function
 
     ' The answer of a procedure from its data file; without a file: no rows, return value 0.
-    Public Shared Function RunProcedure(ByVal proc As String) As Outcome
+    ' A file "<proc>@<param>=<value>.txt" answers the calls that send that parameter with that
+    ' value (as logged), before "<proc>.txt".
+    Public Shared Function RunProcedure(ByVal proc As String, Optional ByVal params As List(Of RpcParam) = Nothing) As Outcome
         Dim o As New Outcome()
-        Dim f As String = FindFile(proc)
+        Dim f As String = Nothing
+        For Each p As RpcParam In If(params, New List(Of RpcParam)())
+            f = If(f, FindFile(proc & p.Name & "=" & FormatValue(p.Value)))
+        Next
+        f = If(f, FindFile(proc))
         If f Is Nothing Then Return o
         Try
             Dim a As AnswerFile = AnswerFile.Load(f)

@@ -1,0 +1,97 @@
+''' <summary>
+''' The report groups of the admin control (issue 20): each group's tools from the toolbar or button
+''' (StartOption_* -> DoWork_* -> EndOption_*), behind the licence, against the SQL Server stand-in with
+''' data/ and data_rep/. A procedure that several tools call with other flags answers from the variant
+''' folder of data_rep the test puts in place (the stand-in re-reads its files at each request).
+''' </summary>
+Public Class ReportGroupJobTests
+    Implements IClassFixture(Of ReportGroupJobTests.Program)
+
+    Public Class Program
+        Inherits ZalnoNorProgram
+        Public Sub New()
+            MyBase.New("data_rep")
+        End Sub
+    End Class
+
+    Private ReadOnly P As Program
+
+    Public Sub New(p As Program)
+        Me.P = p
+    End Sub
+
+    ''' <summary>The answers of data_rep/<name>/ put into the stand-in's data folder.</summary>
+    Private Sub Answers(ByVal name As String)
+        For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_rep", name))
+            File.Copy(f, Path.Combine(P.Sql.DataFolder, Path.GetFileName(f)), True)
+        Next
+    End Sub
+
+    Private Shared Function Day(ByVal d As Date) As Func(Of Form, Type)
+        Return ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_DAY)(Sub(f)
+                                                                 f.UltraCalendarMain.CalendarInfo.ActiveDay = f.UltraCalendarMain.CalendarInfo.GetDay(d)
+                                                                 f.UltraButton_OK.PerformClick()
+                                                             End Sub)
+    End Function
+
+    Private Shared Function Period(ByVal d1 As Date, ByVal d2 As Date) As Func(Of Form, Type)
+        Return ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f)
+                                                                    f.UltraCalendar_Start.CalendarInfo.ActiveDay = f.UltraCalendar_Start.CalendarInfo.GetDay(d1)
+                                                                    f.UltraCalendar_End.CalendarInfo.ActiveDay = f.UltraCalendar_End.CalendarInfo.GetDay(d2)
+                                                                    f.UltraButton_OK.PerformClick()
+                                                                End Sub)
+    End Function
+
+    ''' <summary>Asserts a call of proc whose logged line holds each part (the calls of proc shown otherwise).</summary>
+    Private Sub Called(ByVal proc As String, ByVal ParamArray parts As String())
+        Dim calls = P.Log().Where(Function(l) l.StartsWith("EXEC " & proc & " ") OrElse l = "EXEC " & proc).ToList()
+        Assert.True(calls.Any(Function(l) parts.All(Function(x) l.Contains(x))), proc & " " & String.Join(", ", parts) & " not in: " & String.Join(vbLf, calls) & vbLf & String.Join(vbLf, P.Log().Skip(Math.Max(0, P.Log().Count - 8))))
+    End Sub
+
+    Private Shared Function Money(ByVal v As Double) As String
+        Return v.ToString("####,##0.00")
+    End Function
+
+    Private Function PosPrint() As String
+        Dim f = Path.Combine(P.Dir, "log", "bcprint.txt")
+        Return If(File.Exists(f), File.ReadAllText(f), "")
+    End Function
+
+    Private Sub ClearPosPrint()
+        File.Delete(Path.Combine(P.Dir, "log", "bcprint.txt"))
+    End Sub
+
+    ' Financial, by article groups, day and period: totals and receipt range from the answer on the
+    ' form, the group without a name shown as "BEZ GRUPE"; Tisak > POS printer (FILE).
+    <Fact>
+    Public Sub Financial_by_article_groups_day_and_period_to_screen_and_POS_printer()
+        Answers("fin_grupe")
+        ClearPosPrint()
+        Dim total As String = Nothing, receipts As String = Nothing, periodText As String = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_fin_dnev_Po_Grupama_Artikala"),
+                 Day(New Date(2024, 3, 15)),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Fin_DETALJNO)(Sub(f)
+                                                                      total = f.lbl_ukupno.Text
+                                                                      receipts = f.lbl_uk_broj_racuna.Text
+                                                                      f.UltraButton_Tisak.PerformClick()
+                                                                      f.UltraButton_Cancel.PerformClick()
+                                                                  End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pos.PerformClick()))
+        Called("Izvjesca_Get_FINANCIJSKO", "@use_po_grupama_artikala=1", "@is_period_dnevni=", "@day_start=2024-03-15")
+        Assert.Equal(Money(175), total)
+        Assert.Equal("3", receipts)
+        Dim printed = PosPrint()
+        Assert.Contains("BEZ GRUPE", printed)
+        Assert.Contains(Money(175), printed)
+
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_fin_period_Po_Grupama_Artikala"),
+                 Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Fin_DETALJNO)(Sub(f)
+                                                                      periodText = f.lbl_period.Text
+                                                                      f.UltraButton_Cancel.PerformClick()
+                                                                  End Sub))
+        Assert.Contains("01.03.2024 - 31.03.2024", periodText)
+        Assert.Empty(P.Messages)
+    End Sub
+
+End Class

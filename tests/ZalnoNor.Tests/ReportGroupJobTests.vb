@@ -48,6 +48,25 @@ Public Class ReportGroupJobTests
         Assert.True(calls.Any(Function(l) parts.All(Function(x) l.Contains(x))), proc & " " & String.Join(", ", parts) & " not in: " & String.Join(vbLf, calls) & vbLf & String.Join(vbLf, P.Log().Skip(Math.Max(0, P.Log().Count - 8))))
     End Sub
 
+    ''' <summary>
+    ''' The save dialog (Mono's SaveFileDialog form) answered with a file name: its name box and its
+    ''' accept button.
+    ''' </summary>
+    Private Shared Function SaveAs(ByVal file As String) As Func(Of Form, Type)
+        Return Function(f)
+                   If f IsNot Nothing Then
+                       Dim box = AllControls(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                       box.Text = file
+                       DirectCast(f.AcceptButton, Button).PerformClick()
+                   End If
+                   Return GetType(Form).Assembly.GetType("System.Windows.Forms.CommonDialog+DialogForm")
+               End Function
+    End Function
+
+    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
     Private Shared Function Money(ByVal v As Double) As String
         Return v.ToString("####,##0.00")
     End Function
@@ -92,6 +111,32 @@ Public Class ReportGroupJobTests
                                                                   End Sub))
         Assert.Contains("01.03.2024 - 31.03.2024", periodText)
         Assert.Empty(P.Messages)
+    End Sub
+
+    ' Book of daily turnover by taxes: the period's days, each the day's financial answer (one row a day),
+    ' the totals from the period's own call (same answer here: 125.00); the Porezi form's joined Resize/AfterRowActivate handlers run as it shows;
+    ' Tisak > Excel saved to a file (a real workbook through the grid exporter).
+    <Fact>
+    Public Sub Book_of_daily_turnover_by_taxes_to_screen_and_Excel()
+        Dim xls = Path.Combine(P.Dir, "knjiga.xls")
+        Dim rows As Integer = -1, total As String = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_KnjigaDnevnihPrometa_PoPorezima"),
+                 Period(New Date(2024, 3, 1), New Date(2024, 3, 3)),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_List_DNEVNI_PROMETI_Porezi)(Sub(f)
+                                                                                    rows = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                                    total = f.lbl_total.Text
+                                                                                    f.UltraButton_Tisak.PerformClick()
+                                                                                    f.UltraButton_Cancel.PerformClick()
+                                                                                End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_excel.PerformClick()),
+                 SaveAs(xls))
+        Assert.Equal(3, P.Log().Where(Function(l) l.StartsWith("EXEC Izvjesca_Get_FINANCIJSKO @is_period_dnevni=")).Count())
+        Called("Izvjesca_Get_FINANCIJSKO", "@is_period_nadnevak=", "@day_start=2024-03-01 00:00:00", "@day_end=2024-03-03 23:59:59")
+        Assert.Equal(3, rows)
+        Assert.Equal(Money(125), total)
+        Assert.True(File.Exists(xls), String.Join(" | ", P.Messages))
+        Assert.Equal("PK", Text.Encoding.ASCII.GetString(File.ReadAllBytes(xls), 0, 2))
+        Assert.Contains(P.Messages, Function(m) m.Contains(xls))
     End Sub
 
 End Class

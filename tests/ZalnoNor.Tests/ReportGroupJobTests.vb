@@ -139,4 +139,27 @@ Public Class ReportGroupJobTests
         Assert.Contains(P.Messages, Function(m) m.Contains(xls))
     End Sub
 
+    ' Tips, day: the waiters' tips from the answer, their total on the form; Tisak > PDF saved to a file
+    ' (the report's A4 layout rendered by the ReportViewer stand-in).
+    <Fact>
+    Public Sub Tips_daily_report_to_screen_and_PDF()
+        Dim pdf = Path.Combine(P.Dir, "napojnice.pdf")
+        Dim total As String = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_Napojnice_DnevniIzvjestaj"),
+                 Day(New Date(2024, 3, 15)),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Fin_NAPOJNICE)(Sub(f)
+                                                                       total = f.lbl_ukupno.Text
+                                                                       f.UltraButton_Tisak.PerformClick()
+                                                                       f.UltraButton_Cancel.PerformClick()
+                                                                   End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pdf.PerformClick()),
+                 SaveAs(pdf))
+        Called("Izvjesca_Get_FINANCIJSKO_NAPOJNICE", "@is_period_dnevni=", "@day_start=2024-03-15")
+        Assert.Equal(Money(10), total)
+        Assert.True(File.Exists(pdf), String.Join(" | ", P.Messages))
+        Dim content = System.Text.Encoding.UTF8.GetString(File.ReadAllBytes(pdf))
+        Assert.StartsWith("%PDF", content)
+        Assert.Contains("Marko", content)
+    End Sub
+
 End Class

@@ -162,4 +162,31 @@ Public Class ReportGroupJobTests
         Assert.Contains("Marko", content)
     End Sub
 
+    ' Sold articles, day: the articles of the answer in the grid, the drinks/food/total figures from its
+    ' recap; Tisak > A4: the ReportViewer stand-in gets the food articles.
+    <Fact>
+    Public Sub Sold_articles_daily_to_screen_and_A4()
+        Dim rows As Integer = -1, total As String = Nothing, drinks As String = Nothing, food As DataView = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_dnev_ProdaniArtikli"),
+                 Day(New Date(2024, 3, 15)),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Osnovno)(Sub(f)
+                                                                                     rows = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                                     total = f.lbl_TOTAL.Text
+                                                                                     drinks = f.lbl_TOTAL_PICE.Text
+                                                                                     f.UltraButton_Tisak.PerformClick()
+                                                                                     f.UltraButton_Cancel.PerformClick()
+                                                                                 End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_a4.PerformClick()),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_A4)(Sub(f)
+                                                                 Dim rep = f.ReportViewerA4.LocalReport
+                                                                 food = CType(rep.DataSources("ds_izvj_mat_ProdaniArtikli_dt_izvj_mat_ProdaniArtikli_HRANA").Value, DataView)
+                                                                 f.UltraButton_CANCEL.PerformClick()
+                                                             End Sub))
+        Called("Izvjesca_Get_PRODANI_ARTIKLI", "@day_start=2024-03-15")
+        Assert.Equal(2, rows)
+        Assert.Equal(Money(70), total)
+        Assert.Equal(Money(20), drinks)
+        Assert.Equal("Pizza", CStr(food.Cast(Of DataRowView)().Single()("ar_naziv")))
+    End Sub
+
 End Class

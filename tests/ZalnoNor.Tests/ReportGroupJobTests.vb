@@ -189,4 +189,27 @@ Public Class ReportGroupJobTests
         Assert.Equal("Pizza", CStr(food.Cast(Of DataRowView)().Single()("ar_naziv")))
     End Sub
 
+    ' POS reports, turnover by months: the twelve months of the business year, the answer's months
+    ' filled in, the year's total; Tisak > POS printer (FILE).
+    <Fact>
+    Public Sub Monthly_turnover_to_screen_and_POS_printer()
+        ClearPosPrint()
+        Dim rows As Integer = -1, total As String = Nothing, march As Double = -1
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_mjesecni_prometi"),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Rest_PRODAJA_PO_MJESECIMA)(Sub(f)
+                                                                                   Dim g = ZalnoNorProgram.Grid(f)
+                                                                                   rows = g.Rows.Count
+                                                                                   march = CDbl(g.Rows(2).Cells("TOTAL").Value)
+                                                                                   total = f.lbl_total.Text
+                                                                                   f.UltraButton_Tisak.PerformClick()
+                                                                                   f.UltraButton_Cancel.PerformClick()
+                                                                               End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pos.PerformClick()))
+        Called("Izvjesca_Get_PROMET_PO_MESECIMA")
+        Assert.Equal(12, rows)
+        Assert.Equal(250.0, march)
+        Assert.Equal(Money(350), total)
+        Assert.Contains(Money(350), PosPrint())
+    End Sub
+
 End Class

@@ -212,4 +212,34 @@ Public Class ReportGroupJobTests
         Assert.Contains(Money(350), PosPrint())
     End Sub
 
+    ' Bill reviews, daily list: the day's bills from the answer and their total; a bill's details opened
+    ' (Pregledi_Get_RACUN_BY_ID with its id) show its number, company and item.
+    <Fact>
+    Public Sub Daily_bill_list_and_a_bills_details()
+        Dim rows As Integer = -1, total As String = Nothing, number As String = Nothing, company As String = Nothing, items As Integer = -1
+        P.RunJob(Sub(uc) uc.btn_preg_dnevna_lista.PerformClick(),
+                 Day(New Date(2024, 3, 15)),
+                 ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_List_Main)(Sub(f)
+                                                                             Dim g = ZalnoNorProgram.Grid(f)
+                                                                             rows = g.Rows.Count
+                                                                             total = f.lbl_TOTAL.Text
+                                                                             g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().First(Function(r) CStr(r.Cells("rz_broj_full").Value) = "8/PP1/1")
+                                                                             f.UltraButton_PregledSadrzaja.PerformClick()
+                                                                             f.UltraButton_Cancel.PerformClick()
+                                                                         End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_Item)(Sub(f)
+                                                                        number = f.lbl_broj.Text
+                                                                        company = f.lbl_tvrtka.Text
+                                                                        items = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                        f.UltraButton_Cancel.PerformClick()
+                                                                    End Sub))
+        Called("Pregledi_Get_RACUNI_ZAGLAVLJE", "@day_start=2024-03-15")
+        Called("Pregledi_Get_RACUN_BY_ID", "@rz_id_pk=8")
+        Assert.Equal(2, rows)
+        Assert.Equal(Money(70), total)
+        Assert.Equal("8/PP1/1", number)
+        Assert.Equal("Tvrtka d.o.o.", company)
+        Assert.Equal(1, items)
+    End Sub
+
 End Class

@@ -355,6 +355,11 @@ Namespace Infragistics.Win.UltraWinGrid
             If ds IsNot Nothing AndAlso String.IsNullOrEmpty(_dataMember) Then
                 Return If(ds.Tables.Count > 0, ds.Tables(0).DefaultView, Nothing)
             End If
+            ' A DataViewManager shows its DataSet's first table as that manager's view settings (sort, filter) give it.
+            Dim dvm = TryCast(_dataSource, DataViewManager)
+            If dvm IsNot Nothing AndAlso String.IsNullOrEmpty(_dataMember) AndAlso dvm.DataSet IsNot Nothing Then
+                Return If(dvm.DataSet.Tables.Count > 0, dvm.CreateDataView(dvm.DataSet.Tables(0)), Nothing)
+            End If
             Dim l = ListBindingHelper.GetList(_dataSource, _dataMember)
             If TypeOf l Is IList Then Return CType(l, IList)
             If TypeOf l Is IEnumerable AndAlso Not TypeOf l Is String Then

@@ -12,6 +12,14 @@ Public Class ReportGroupJobTests
         Public Sub New()
             MyBase.New("data_rep")
         End Sub
+
+        ' The norm reports need the warehouse feature of the licence: the licence file carries the flag
+        ' and stays unregistered (the check stays in force).
+        Protected Overrides Sub Prepare(ByVal programFolder As String)
+            Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
+            lic.var_PROGRAM_USE_SKLADISTE = True
+            mod_FILESYSTEM.modFile_SaveObject_Serialized(lic, programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Licence)
+        End Sub
     End Class
 
     Private ReadOnly P As Program
@@ -119,7 +127,7 @@ Public Class ReportGroupJobTests
     <Fact>
     Public Sub Book_of_daily_turnover_by_taxes_to_screen_and_Excel()
         Dim xls = Path.Combine(P.Dir, "knjiga.xls")
-        Dim rows As Integer = -1, total As String = Nothing
+        Dim rows As Integer = -1, total As String = Nothing, before = P.Log().Count
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_KnjigaDnevnihPrometa_PoPorezima"),
                  Period(New Date(2024, 3, 1), New Date(2024, 3, 3)),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_List_DNEVNI_PROMETI_Porezi)(Sub(f)
@@ -130,7 +138,7 @@ Public Class ReportGroupJobTests
                                                                                 End Sub),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_excel.PerformClick()),
                  SaveAs(xls))
-        Assert.Equal(3, P.Log().Where(Function(l) l.StartsWith("EXEC Izvjesca_Get_FINANCIJSKO @is_period_dnevni=")).Count())
+        Assert.Equal(3, P.Log().Skip(before).Where(Function(l) l.StartsWith("EXEC Izvjesca_Get_FINANCIJSKO @is_period_dnevni=")).Count())
         Called("Izvjesca_Get_FINANCIJSKO", "@is_period_nadnevak=", "@day_start=2024-03-01 00:00:00", "@day_end=2024-03-03 23:59:59")
         Assert.Equal(3, rows)
         Assert.Equal(Money(125), total)
@@ -240,6 +248,24 @@ Public Class ReportGroupJobTests
         Assert.Equal("8/PP1/1", number)
         Assert.Equal("Tvrtka d.o.o.", company)
         Assert.Equal(1, items)
+    End Sub
+
+    ' Raw materials in norms (licence feature warehouse, flag in the unregistered licence): the raw
+    ' materials of the answer listed, each with the articles whose norm uses it.
+    <Fact>
+    Public Sub Raw_materials_in_norms_behind_the_licence_feature()
+        Dim rows As Integer = -1, caption As String = Nothing
+        P.RunJob(Sub(uc) uc.btn_izvj_UdioSirovinaUNormativima.PerformClick(),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Rest_UDIO_SIROVINA_U_NORMATIVIMA)(Sub(f)
+                                                                                          rows = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                                          caption = ZalnoNorProgram.Grid(f).Text
+                                                                                          f.Close()
+                                                                                      End Sub))
+        Assert.False(mod_LICENCE.mod_lic_Is_licence_OK(mod_CONFIGURATION.varConfig_LICENCE_MAIN))
+        Called("Izvjesca_Get_UDIO_SIROVINA_NORMATIVI")
+        Assert.Empty(P.Messages)
+        Assert.Equal(2, rows)
+        Assert.EndsWith("2", caption)
     End Sub
 
 End Class

@@ -1,0 +1,62 @@
+''' <summary>
+''' Management jobs of the admin control (issue 22): open bills, offers, purchase orders, reservations,
+''' orders, consumption, tips, bill editing, daily float, each from its tool or button behind the
+''' licence, against the SQL Server stand-in with data/ and data_manag/.
+''' </summary>
+Public Class ManagementJobTests
+    Implements IClassFixture(Of ManagementJobTests.Program)
+
+    Public Class Program
+        Inherits ZalnoNorProgram
+        Public Sub New()
+            MyBase.New("data_manag")
+        End Sub
+    End Class
+
+    Private ReadOnly P As Program
+
+    Public Sub New(p As Program)
+        Me.P = p
+    End Sub
+
+    ''' <summary>Asserts a call of proc whose logged line holds each part (the calls of proc shown otherwise).</summary>
+    Private Sub Called(ByVal proc As String, ByVal ParamArray parts As String())
+        Dim calls = P.Log().Where(Function(l) l.StartsWith("EXEC " & proc & " ") OrElse l = "EXEC " & proc).ToList()
+        Assert.True(calls.Any(Function(l) parts.All(Function(x) l.Contains(x))), proc & " " & String.Join(", ", parts) & " not in: " & String.Join(vbLf, calls) & vbLf & String.Join(vbLf, P.Log().Skip(Math.Max(0, P.Log().Count - 8))))
+    End Sub
+
+    Private Shared Function Money(ByVal v As Double) As String
+        Return v.ToString("####,##0.00")
+    End Function
+
+    ' Open bills: the list with its total, a bill's items; "reset in use" on the bill in use is asked
+    ' (the one message) and written (Konobar_Update_OTVORENI_RACUN_ZAGLAVLJE with wks_is_used off), the
+    ' list read again.
+    <Fact>
+    Public Sub Open_bills_list_items_and_reset_in_use()
+        Dim rows As Integer = -1, total As String = Nothing, items As Integer = -1, before = P.Log().Count
+        Dim pick = Sub(f As frm_Manag_OTVORENI_RACUN_List, id As Integer)
+                       f.UltraGrid_Main.ActiveRow = f.UltraGrid_Main.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().First(Function(r) CInt(r.Cells("wks_id_pk").Value) = id)
+                   End Sub
+        P.RunJob(Sub(uc) uc.btn_manag_otvoreni_racuni.PerformClick(),
+                 ZalnoNorProgram.OnForm(Of frm_Manag_OTVORENI_RACUN_List)(Sub(f)
+                                                                              rows = f.UltraGrid_Main.Rows.Count
+                                                                              total = f.lbl_total.Text
+                                                                              pick(f, 11)
+                                                                              f.UltraButton_DetaljiRacuna.PerformClick()
+                                                                              f.UltraButton_Cancel.PerformClick()
+                                                                          End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Manag_OTVORENI_RACUN_Item)(Sub(f)
+                                                                              items = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                              f.StartOptions_RESET_IN_USE()
+                                                                          End Sub))
+        Assert.Equal(2, rows)
+        Assert.Equal(Money(37), total)
+        Assert.Equal(2, items)
+        Called("Management_Get_OTVORENI_RACUN_BY_ID", "@wks_id_pk=11")
+        Called("Konobar_Update_OTVORENI_RACUN_ZAGLAVLJE", "@wks_id_pk=11", "@wks_is_used=0")
+        Assert.Equal(2, P.Log().Skip(before).Where(Function(l) l.StartsWith("EXEC Management_Get_OTVORENI_RACUNI_ZAGLAVLJE")).Count())
+        Assert.Single(P.Messages)
+    End Sub
+
+End Class

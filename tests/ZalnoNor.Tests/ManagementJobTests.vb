@@ -59,4 +59,33 @@ Public Class ManagementJobTests
         Assert.Single(P.Messages)
     End Sub
 
+    ' Daily float: the floats listed; a new one entered (day and amount) is saved through
+    ' Servis_Update_DNEVNI_POLOG, listed with its new id, and printed to the POS printer (FILE).
+    <Fact>
+    Public Sub Daily_float_entered_listed_and_printed()
+        Dim printFile = Path.Combine(P.Dir, "log", "bcprint.txt")
+        File.Delete(printFile)
+        Dim before As Integer = -1, after As Integer = -1, activeId As Integer = -1
+        P.RunJob(Sub(uc) uc.btn_ser_dnevni_polog.PerformClick(),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Info_DNEVNI_POLOG_List)(Sub(f)
+                                                                                   Dim g = ZalnoNorProgram.Grid(f)
+                                                                                   before = g.Rows.Count
+                                                                                   f.UltraButton_Upis.PerformClick()
+                                                                                   after = g.Rows.Count
+                                                                                   activeId = CInt(g.ActiveRow.Cells("dp_id_pk").Value)
+                                                                                   f.UltraButton_Tisak.PerformClick()
+                                                                                   f.UltraButton_Cancel.PerformClick()
+                                                                               End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Info_DNEVNI_POLOG_Item)(Sub(f)
+                                                                                   f.UltraCalCombo_Datum.Value = New Date(2024, 3, 16)
+                                                                                   f.txt_ammount.Text = (150.0).ToString("0.00")
+                                                                                   f.UltraButton_OK.PerformClick()
+                                                                               End Sub))
+        Called("Servis_Update_DNEVNI_POLOG", "@dp_vrijeme=2024-03-16 00:00:00", "@dp_iznos=150")
+        Assert.Equal(2, before)
+        Assert.Equal(3, after)
+        Assert.Equal(3, activeId)
+        Assert.Contains(Money(150), File.ReadAllText(printFile))
+    End Sub
+
 End Class

@@ -88,4 +88,27 @@ Public Class ManagementJobTests
         Assert.Contains(Money(150), File.ReadAllText(printFile))
     End Sub
 
+    ' Orders, list: the query's days sent (from 00:00 to 23:59:59), the orders of the answer listed
+    ' with their total.
+    <Fact>
+    Public Sub Order_list_for_the_chosen_days()
+        Dim rows As Integer = -1, total As String = Nothing, days As String = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_manag_narudzbe_lista"),
+                 ZalnoNorProgram.OnForm(Of frm_Manag_NARUDZBA_List_Query)(Sub(f)
+                                                                              f.UltraCalCombo_Datum_START.Value = New Date(2024, 3, 15)
+                                                                              f.UltraCalCombo_Datum_END.Value = New Date(2024, 3, 15)
+                                                                              f.UltraButton_OK.PerformClick()
+                                                                          End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Manag_NARUDZBA_List)(Sub(f)
+                                                                        rows = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                        total = f.lbl_TOTAL.Text
+                                                                        days = f.lbl_dateStartEnd.Text
+                                                                        f.UltraButton_Cancel.PerformClick()
+                                                                    End Sub))
+        Called("Management_Get_NARUDZBE_ZAGLAVLJE", "@day_start=2024-03-15 00:00:00", "@day_end=2024-03-15 23:59:59")
+        Assert.Equal(2, rows)
+        Assert.Equal(Money(25), total)
+        Assert.Equal("15.03.2024 - 15.03.2024", days)
+    End Sub
+
 End Class

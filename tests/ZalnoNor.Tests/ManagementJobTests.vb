@@ -111,4 +111,24 @@ Public Class ManagementJobTests
         Assert.Equal("15.03.2024 - 15.03.2024", days)
     End Sub
 
+    ' Consumption accounts, list: the query's days sent, the accounts of the answer with their total.
+    <Fact>
+    Public Sub Consumption_account_list_for_the_chosen_days()
+        Dim rows As Integer = -1, total As String = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_manag_konzumacije_lista"),
+                 ZalnoNorProgram.OnForm(Of frm_Manag_KONZUMACIJA_Query)(Sub(f)
+                                                                            f.UltraCalCombo_Datum_START.Value = New Date(2024, 3, 15)
+                                                                            f.UltraCalCombo_Datum_END.Value = New Date(2024, 3, 15)
+                                                                            f.UltraButton_OK.PerformClick()
+                                                                        End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Manag_KONZUMACIJA_List)(Sub(f)
+                                                                           rows = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                           total = f.lbl_TOTAL.Text
+                                                                           f.UltraButton_Cancel.PerformClick()
+                                                                       End Sub))
+        Called("Management_Get_KONZUMACIJA_ZAGLAVLJE", "@day_start=2024-03-15 00:00:00", "@day_end=2024-03-15 23:59:59")
+        Assert.Equal(2, rows)
+        Assert.Equal(Money(75), total)
+    End Sub
+
 End Class

@@ -131,4 +131,27 @@ Public Class ManagementJobTests
         Assert.Equal(Money(75), total)
     End Sub
 
+    ' Reservations, period: the period sent, the reservations of the answer listed with their guest.
+    <Fact>
+    Public Sub Reservations_of_a_period_listed()
+        Dim rows As Integer = -1, period As String = Nothing, guest As String = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_manag_rezervacije_period"),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f)
+                                                                      f.UltraCalendar_Start.CalendarInfo.ActiveDay = f.UltraCalendar_Start.CalendarInfo.GetDay(New Date(2024, 3, 20))
+                                                                      f.UltraCalendar_End.CalendarInfo.ActiveDay = f.UltraCalendar_End.CalendarInfo.GetDay(New Date(2024, 3, 21))
+                                                                      f.UltraButton_OK.PerformClick()
+                                                                  End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Manag_REZERVACIJA_Lista)(Sub(f)
+                                                                            Dim g = ZalnoNorProgram.Grid(f)
+                                                                            rows = g.Rows.Count
+                                                                            guest = CStr(g.Rows(0).Cells("rzz_person_name").Value)
+                                                                            period = f.lbl_nadnevak.Text
+                                                                            f.UltraButton_Cancel.PerformClick()
+                                                                        End Sub))
+        Called("Management_Get_RESERVATION_ZAGLAVLJE", "@rzz_date_start=2024-03-20", "@rzz_date_end=2024-03-21")
+        Assert.Equal(2, rows)
+        Assert.Equal("Horvat", guest)
+        Assert.EndsWith("20.03.2024 - 21.03.2024", period)
+    End Sub
+
 End Class

@@ -154,4 +154,29 @@ Public Class ManagementJobTests
         Assert.EndsWith("20.03.2024 - 21.03.2024", period)
     End Sub
 
+    ' Purchase orders: the orders of the answer listed; a new one gets the next free number (3), is
+    ' saved through Management_Insert_NABAVNI_NALOG_ALL and listed under the id it answers (5).
+    <Fact>
+    Public Sub Purchase_order_new_saved_and_listed()
+        Dim before As Integer = -1, after As Integer = -1, number As String = Nothing, newId As Integer = -1
+        P.RunJob(Sub(uc) uc.btn_manag_nabavni_nalog.PerformClick(),
+                 ZalnoNorProgram.OnForm(Of frm_Manag_NABAVNI_NALOG_Lista)(Sub(f)
+                                                                              Dim g = ZalnoNorProgram.Grid(f)
+                                                                              before = g.Rows.Count
+                                                                              f.UltraButton_Unos.PerformClick()
+                                                                              after = g.Rows.Count
+                                                                              newId = CInt(g.ActiveRow.Cells("nnz_id_pk").Value)
+                                                                              f.UltraButton_Cancel.PerformClick()
+                                                                          End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Manag_NABAVNI_NALOG_Item)(Sub(f)
+                                                                             number = f.lbl_Broj_naloga.Text
+                                                                             f.UltraButton_SaveAndExit.PerformClick()
+                                                                         End Sub))
+        Called("Management_Insert_NABAVNI_NALOG_ALL", "@nnz_broj=3")
+        Assert.Equal("3", number)
+        Assert.Equal(2, before)
+        Assert.Equal(3, after)
+        Assert.Equal(5, newId)
+    End Sub
+
 End Class

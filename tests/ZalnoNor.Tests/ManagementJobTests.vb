@@ -179,4 +179,24 @@ Public Class ManagementJobTests
         Assert.Equal(5, newId)
     End Sub
 
+    ' Bill editing, cancel (storno): the closed bills listed (the table under st_name); cancelling bill
+    ' 8/PP1/1 reads it by its id and is refused while the fiscalization certificate is missing: no storno
+    ' bill is written.
+    <Fact>
+    Public Sub Cancelling_a_bill_is_refused_without_the_signing_certificate()
+        Dim rows As Integer = -1
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_manag_rac_uredivanje_storniranje"),
+                 ZalnoNorProgram.OnForm(Of frm_Manag_RACUN_List)(Sub(f)
+                                                                     Dim g = ZalnoNorProgram.Grid(f)
+                                                                     rows = g.Rows.Count
+                                                                     g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().First(Function(r) CStr(r.Cells("rz_broj_full").Value) = "8/PP1/1")
+                                                                     f.UltraButton_Akcija.PerformClick()
+                                                                     f.UltraButton_Cancel.PerformClick()
+                                                                 End Sub))
+        Assert.Equal(2, rows)
+        Called("Pregledi_Get_RACUN_BY_ID", "@rz_id_pk=8")
+        Assert.Contains(P.Messages, Function(m) m.StartsWith(mod_LANGUAGE.modPUB_CloseBill_ERR_EMPTY_CERTIFIKAT))
+        Assert.DoesNotContain(P.Log(), Function(l) l.StartsWith("EXEC Konobar_Insert_RACUN_ALL"))
+    End Sub
+
 End Class

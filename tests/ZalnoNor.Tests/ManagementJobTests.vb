@@ -195,8 +195,29 @@ Public Class ManagementJobTests
                                                                  End Sub))
         Assert.Equal(2, rows)
         Called("Pregledi_Get_RACUN_BY_ID", "@rz_id_pk=8")
-        Assert.Contains(P.Messages, Function(m) m.StartsWith(mod_LANGUAGE.modPUB_CloseBill_ERR_EMPTY_CERTIFIKAT))
+        Assert.StartsWith(mod_LANGUAGE.modPUB_CloseBill_ERR_EMPTY_CERTIFIKAT, Assert.Single(P.Messages))
         Assert.DoesNotContain(P.Log(), Function(l) l.StartsWith("EXEC Konobar_Insert_RACUN_ALL"))
+    End Sub
+
+    ' Tips: the closed bills listed with their tips; a tip on bill 8/PP1/1, closed more than 48 hours ago,
+    ' is refused (its bill read by id, nothing written).
+    <Fact>
+    Public Sub Tip_on_a_bill_older_than_48_hours_is_refused()
+        Dim rows As Integer = -1, total As String = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_manag_napojnice_izdavanje"),
+                 ZalnoNorProgram.OnForm(Of frm_Konobar_NAPOJNICA_LISTA_RACUNI)(Sub(f)
+                                                                                   Dim g = ZalnoNorProgram.Grid(f)
+                                                                                   rows = g.Rows.Count
+                                                                                   total = f.lbl_TOTAL_RACUNI.Text
+                                                                                   g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().First(Function(r) CStr(r.Cells("rz_broj_full").Value) = "8/PP1/1")
+                                                                                   f.UltraButton_IzdavanjeNapojnice.PerformClick()
+                                                                                   f.UltraButton_Cancel.PerformClick()
+                                                                               End Sub))
+        Assert.Equal(2, rows)
+        Assert.Equal(Money(70), total)
+        Called("Pregledi_Get_RACUN_BY_ID", "@rz_id_pk=8")
+        Assert.Equal({mod_LANGUAGE.frm_NapojniceList_MsgBox_Error_RacunIzdanViseOd48Sati}, P.Messages)
+        Assert.DoesNotContain(P.Log(), Function(l) l.StartsWith("EXEC Konobar_Update_RACUN_FISKAL_NAPOJNICA"))
     End Sub
 
 End Class

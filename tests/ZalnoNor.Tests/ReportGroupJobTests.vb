@@ -243,6 +243,7 @@ Public Class ReportGroupJobTests
                                                                     End Sub))
         Called("Pregledi_Get_RACUNI_ZAGLAVLJE", "@day_start=2024-03-15")
         Called("Pregledi_Get_RACUN_BY_ID", "@rz_id_pk=8")
+        Assert.Empty(P.Messages)
         Assert.Equal(2, rows)
         Assert.Equal(Money(70), total)
         Assert.Equal("8/PP1/1", number)

@@ -220,4 +220,29 @@ Public Class ManagementJobTests
         Assert.DoesNotContain(P.Log(), Function(l) l.StartsWith("EXEC Konobar_Update_RACUN_FISKAL_NAPOJNICA"))
     End Sub
 
+    ' Offers: the offers of the answer listed; a new one gets the next free number (3), is saved through
+    ' Management_Insert_PONUDA_ALL and listed under the id it answers (7).
+    <Fact>
+    Public Sub Offer_new_saved_and_listed()
+        Dim before As Integer = -1, after As Integer = -1, number As String = Nothing, newId As Integer = -1
+        P.RunJob(Sub(uc) uc.btn_manag_ponude.PerformClick(),
+                 ZalnoNorProgram.OnForm(Of frm_Manag_PONUDA_Lista)(Sub(f)
+                                                                       Dim g = ZalnoNorProgram.Grid(f)
+                                                                       before = g.Rows.Count
+                                                                       f.UltraButton_Unos.PerformClick()
+                                                                       after = g.Rows.Count
+                                                                       newId = CInt(g.ActiveRow.Cells("pnz_id_pk").Value)
+                                                                       f.UltraButton_Cancel.PerformClick()
+                                                                   End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Manag_PONUDA_Item)(Sub(f)
+                                                                      number = f.lbl_Broj_ponude.Text
+                                                                      f.UltraButton_SaveAndExit.PerformClick()
+                                                                  End Sub))
+        Called("Management_Insert_PONUDA_ALL", "@pnz_broj=3")
+        Assert.Equal("3", number)
+        Assert.Equal(2, before)
+        Assert.Equal(3, after)
+        Assert.Equal(7, newId)
+    End Sub
+
 End Class

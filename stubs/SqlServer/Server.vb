@@ -527,7 +527,8 @@ Public Class TdsConnection
         Dim o As New Outcome()
         Dim f As String = Nothing
         For Each p As RpcParam In If(params, New List(Of RpcParam)())
-            f = If(f, FindFile(proc & p.Name & "=" & FormatValue(p.Value)))
+            Dim name As String = proc & p.Name & "=" & FormatValue(p.Value)
+            If f Is Nothing AndAlso name.IndexOfAny(Path.GetInvalidFileNameChars()) < 0 Then f = FindFile(name)
         Next
         f = If(f, FindFile(proc))
         If f Is Nothing Then Return o

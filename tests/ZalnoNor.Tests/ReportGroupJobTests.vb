@@ -121,7 +121,7 @@ Public Class ReportGroupJobTests
         Assert.Empty(P.Messages)
     End Sub
 
-    ' Book of daily turnover by taxes: the period's days, each the day's financial answer (one row a day),
+    ' Book of daily turnover by taxes (then the basic book: one row a day): the period's days, each the day's financial answer (one row a day),
     ' the totals from the period's own call (same answer here: 125.00); the Porezi form's joined Resize/AfterRowActivate handlers run as it shows;
     ' Tisak > Excel saved to a file (a real workbook through the grid exporter).
     <Fact>
@@ -145,10 +145,18 @@ Public Class ReportGroupJobTests
         Assert.True(File.Exists(xls), String.Join(" | ", P.Messages))
         Assert.Equal("PK", Text.Encoding.ASCII.GetString(File.ReadAllBytes(xls), 0, 2))
         Assert.Contains(P.Messages, Function(m) m.Contains(xls))
+
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_KnjigaDnevnihPrometa_Osnovno"),
+                 Period(New Date(2024, 3, 1), New Date(2024, 3, 2)),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_List_DNEVNI_PROMETI_Osnovno)(Sub(f)
+                                                                                     rows = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                                     f.UltraButton_Cancel.PerformClick()
+                                                                                 End Sub))
+        Assert.Equal(2, rows)
     End Sub
 
-    ' Tips, day: the waiters' tips from the answer, their total on the form; Tisak > PDF saved to a file
-    ' (the report's A4 layout rendered by the ReportViewer stand-in).
+    ' Tips, day and period: the waiters' tips from the answer, their total on the form; Tisak > PDF saved to
+    ' a file (the report's A4 layout rendered by the ReportViewer stand-in).
     <Fact>
     Public Sub Tips_daily_report_to_screen_and_PDF()
         Dim pdf = Path.Combine(P.Dir, "napojnice.pdf")
@@ -168,9 +176,18 @@ Public Class ReportGroupJobTests
         Dim content = System.Text.Encoding.UTF8.GetString(File.ReadAllBytes(pdf))
         Assert.StartsWith("%PDF", content)
         Assert.Contains("Marko", content)
+
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_Napojnice_PeriodicniIzvjestaj"),
+                 Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Fin_NAPOJNICE)(Sub(f)
+                                                                       total = f.lbl_ukupno.Text
+                                                                       f.UltraButton_Cancel.PerformClick()
+                                                                   End Sub))
+        Called("Izvjesca_Get_FINANCIJSKO_NAPOJNICE", "@is_period_nadnevak=", "@day_start=2024-03-01")
+        Assert.Equal(Money(10), total)
     End Sub
 
-    ' Sold articles, day: the articles of the answer in the grid, the drinks/food/total figures from its
+    ' Sold articles, day and period: the articles of the answer in the grid, the drinks/food/total figures from its
     ' recap; Tisak > A4: the ReportViewer stand-in gets the food articles.
     <Fact>
     Public Sub Sold_articles_daily_to_screen_and_A4()
@@ -195,6 +212,15 @@ Public Class ReportGroupJobTests
         Assert.Equal(Money(70), total)
         Assert.Equal(Money(20), drinks)
         Assert.Equal("Pizza", CStr(food.Cast(Of DataRowView)().Single()("ar_naziv")))
+
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_period_ProdaniArtikli"),
+                 Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Osnovno)(Sub(f)
+                                                                                     total = f.lbl_TOTAL.Text
+                                                                                     f.UltraButton_Cancel.PerformClick()
+                                                                                 End Sub))
+        Called("Izvjesca_Get_PRODANI_ARTIKLI", "@day_start=2024-03-01", "@day_end=2024-03-31")
+        Assert.Equal(Money(70), total)
     End Sub
 
     ' POS reports, turnover by months: the twelve months of the business year, the answer's months
@@ -221,7 +247,7 @@ Public Class ReportGroupJobTests
     End Sub
 
     ' Bill reviews, daily list: the day's bills from the answer and their total; a bill's details opened
-    ' (Pregledi_Get_RACUN_BY_ID with its id) show its number, company and item.
+    ' (Pregledi_Get_RACUN_BY_ID with its id) show its number, company and item; then the list of all bills.
     <Fact>
     Public Sub Daily_bill_list_and_a_bills_details()
         Dim rows As Integer = -1, total As String = Nothing, number As String = Nothing, company As String = Nothing, items As Integer = -1
@@ -249,6 +275,15 @@ Public Class ReportGroupJobTests
         Assert.Equal("8/PP1/1", number)
         Assert.Equal("Tvrtka d.o.o.", company)
         Assert.Equal(1, items)
+
+        P.RunJob(Sub(uc) uc.btn_preg_svi_racuni.PerformClick(),
+                 ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_List_Main)(Sub(f)
+                                                                             rows = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                             total = f.lbl_TOTAL.Text
+                                                                             f.UltraButton_Cancel.PerformClick()
+                                                                         End Sub))
+        Assert.Equal(2, rows)
+        Assert.Equal(Money(70), total)
     End Sub
 
     ' Raw materials in norms (licence feature warehouse, flag in the unregistered licence): the raw

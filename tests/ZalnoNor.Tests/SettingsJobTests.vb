@@ -1,0 +1,119 @@
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>The program behind the licence for the settings, info and database jobs of Servis (issue 23):
+''' SQL answers from data_settings; the licence file names a PC edition (it stays unregistered).</summary>
+Public Class SettingsProgram
+    Inherits ZalnoNorProgram
+
+    Public Sub New()
+        MyBase.New("data_settings")
+    End Sub
+
+    Protected Overrides Sub Prepare(ByVal dir As String)
+        Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
+        lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
+        mod_FILESYSTEM.modFile_SaveObject_Serialized(lic, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Licence)
+    End Sub
+End Class
+
+''' <summary>
+''' Servis jobs from their tools of UserControl_ADMINISTRATOR, behind the licence, against the SQL Server
+''' stand-in: a setting changed is saved to its cnfg file, read again as the program's start reads it
+''' (mod_CONFIGURATION.Init_Config_*), shown when the tool opens again, and seen where the program applies it;
+''' a database tool's SQL is in the stand-in's log and its result shown.
+''' </summary>
+Public Class SettingsJobTests
+    Implements IClassFixture(Of SettingsProgram)
+
+    Private ReadOnly P As SettingsProgram
+
+    Public Sub New(p As SettingsProgram)
+        Me.P = p
+    End Sub
+
+    Private Shared Function Row(g As UltraGrid, id As Integer) As UltraGridRow
+        Return g.Rows.Cast(Of UltraGridRow).First(Function(r) CInt(r.Cells("Settings_ID").Value) = id)
+    End Function
+
+    Private Shared Function Keypad(digits As String) As Func(Of Form, Type)
+        Return ZalnoNorProgram.OnForm(Of frm_Input_NUMBER)(Sub(f)
+                                                               f.txt_value.Text = digits
+                                                               f.btn_OK.PerformClick()
+                                                           End Sub)
+    End Function
+
+    Private Shared Function YesNo(yes As Boolean) As Func(Of Form, Type)
+        Return ZalnoNorProgram.OnForm(Of frm_Input_DA_NE)(Sub(f) f.DialogResult = If(yes, DialogResult.Yes, DialogResult.No))
+    End Function
+
+    ''' <summary>A grid-settings tool (behind the steps before it, e.g. a password): the row of the setting's ID
+    ''' edited through Izmjena (the answer step), then the form closed (it saves on closing). Gives the value shown
+    ''' before.</summary>
+    Private Function Edit(Of T As Form)(tool As String, id As Integer, answer As Func(Of Form, Type), ParamArray before As Func(Of Form, Type)()) As Object
+        Dim shown As Object = Nothing
+        Dim steps As New List(Of Func(Of Form, Type))(before)
+        steps.Add(ZalnoNorProgram.OnForm(Of T)(Sub(f)
+                                                   Dim g = ZalnoNorProgram.Grid(f)
+                                                   g.ActiveRow = Row(g, id)
+                                                   shown = g.ActiveRow.Cells("Settings_Value").Value
+                                                   CType(f.Controls.Find("UltraButton_Izmjena", True)(0), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                   f.Close()
+                                               End Sub))
+        steps.Add(answer)
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick(tool), steps.ToArray())
+        Return shown
+    End Function
+
+    ''' <summary>The value a grid-settings tool shows for a setting when it opens.</summary>
+    Private Function Shown(Of T As Form)(tool As String, id As Integer, ParamArray before As Func(Of Form, Type)()) As Object
+        Dim value As Object = Nothing
+        Dim steps As New List(Of Func(Of Form, Type))(before)
+        steps.Add(ZalnoNorProgram.OnForm(Of T)(Sub(f)
+                                                   value = Row(ZalnoNorProgram.Grid(f), id).Cells("Settings_Value").Value
+                                                   f.Close()
+                                               End Sub))
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick(tool), steps.ToArray())
+        Return value
+    End Function
+
+    Private Function Saved(file As String) As Object
+        Return mod_FILESYSTEM.modFile_GetObject_Deserialized(P.Dir & "\" & file)
+    End Function
+
+    ' Servis > Podešavanja rada > Napojnice, Tablica računa, Prava konobara / voditelja: each setting changed is in its
+    ' cnfg file, read again by the start's Init_Config_*, and shown by the tool when it opens again.
+    <Fact>
+    Public Sub Work_settings_of_tips_bill_table_and_rights_saved_and_read_back()
+        Dim auto = mod_CONFIGURATION.varConfig_RAD_NAPOJNICE.var_CONFIG_NAPOJNICA_AUTO_PLACANJE
+        Assert.Equal(If(auto, str_DA, str_NE), Edit(Of frm_Service_Pod_Rada_NAPOJNICE)("tool_ser_pod_rada_napojnice", 79001, YesNo(Not auto)))
+        Edit(Of frm_Service_Pod_Rada_RACUNI_TABLICA)("tool_ser_pod_rada_tablica_racun", 14201, Keypad("17"))
+        Dim storno = mod_CONFIGURATION.varConfig_KONOBARSKI_DIO.var_CONFIG_Konobar_RACUN_STORNIRANJE
+        Edit(Of frm_Service_Pod_Rada_PRAVA_RADA)("tool_ser_pod_rada_prava_konobar", 2003, YesNo(Not storno))
+        Dim vStorno = mod_CONFIGURATION.varConfig_VODITELJSKI_DIO.var_CONFIG_Konobar_RACUN_STORNIRANJE
+        Edit(Of frm_Service_Pod_Rada_PRAVA_RADA)("tool_ser_pod_rada_prava_voditelj", 2003, YesNo(Not vStorno))
+
+        Assert.Equal(Not auto, CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_Rad_Napojnice), cls_settings_rad_napojnice).var_CONFIG_NAPOJNICA_AUTO_PLACANJE)
+        Assert.Equal(17, CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_TablicaRacun), cls_settings_rad_tablica_racun).var_CONFIG_TablicaRacun_FONT_SIZE_PC)
+        Assert.Equal(Not storno, CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_KonobarskiDio), cls_settings_konobar).var_CONFIG_Konobar_RACUN_STORNIRANJE)
+        Assert.Equal(Not vStorno, CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_VoditeljskiDio), cls_settings_konobar).var_CONFIG_Konobar_RACUN_STORNIRANJE)
+
+        P.Do(Sub(m)
+                 mod_CONFIGURATION.varConfig_RAD_NAPOJNICE = Nothing
+                 mod_CONFIGURATION.varConfig_TABLICA_RACUN = Nothing
+                 mod_CONFIGURATION.varConfig_KONOBARSKI_DIO = Nothing
+                 mod_CONFIGURATION.varConfig_VODITELJSKI_DIO = Nothing
+                 mod_CONFIGURATION.Init_Config_PODESAVANJE_RADA_NAPOJNICE()
+                 mod_CONFIGURATION.Init_Config_PODESAVANJE_RADA_TABLICA_RACUN()
+                 mod_CONFIGURATION.Init_Config_KONOBARSKI_DIO()
+                 mod_CONFIGURATION.Init_Config_VODITELJSKI_DIO()
+             End Sub)
+        Assert.Equal(Not auto, mod_CONFIGURATION.varConfig_RAD_NAPOJNICE.var_CONFIG_NAPOJNICA_AUTO_PLACANJE)
+        Assert.Equal(17, mod_CONFIGURATION.varConfig_TABLICA_RACUN.var_CONFIG_TablicaRacun_FONT_SIZE_PC)
+        Assert.Equal(Not storno, mod_CONFIGURATION.varConfig_KONOBARSKI_DIO.var_CONFIG_Konobar_RACUN_STORNIRANJE)
+        Assert.Equal(Not vStorno, mod_CONFIGURATION.varConfig_VODITELJSKI_DIO.var_CONFIG_Konobar_RACUN_STORNIRANJE)
+        Assert.Equal(If(auto, str_NE, str_DA), Shown(Of frm_Service_Pod_Rada_NAPOJNICE)("tool_ser_pod_rada_napojnice", 79001))
+        Assert.Equal(17, CInt(Shown(Of frm_Service_Pod_Rada_RACUNI_TABLICA)("tool_ser_pod_rada_tablica_racun", 14201)))
+        Assert.Equal(If(storno, str_NE, str_DA), Shown(Of frm_Service_Pod_Rada_PRAVA_RADA)("tool_ser_pod_rada_prava_konobar", 2003))
+    End Sub
+
+End Class

@@ -13,6 +13,9 @@ Public Class SettingsProgram
         Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
         lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
         mod_FILESYSTEM.modFile_SaveObject_Serialized(lic, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Licence)
+        Dim sadmin = mod_CONFIGURATION.Init_Config_Default_SUPER_ADMIN()
+        sadmin.SupAdm_KALKULACIJA_ARTIKLA_UKLJUCUJE_NEAKTIVNE_ARTIKLE = True
+        mod_FILESYSTEM.modFile_SaveObject_Serialized(sadmin, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Super_Admin)
     End Sub
 End Class
 
@@ -114,6 +117,70 @@ Public Class SettingsJobTests
         Assert.Equal(If(auto, str_NE, str_DA), Shown(Of frm_Service_Pod_Rada_NAPOJNICE)("tool_ser_pod_rada_napojnice", 79001))
         Assert.Equal(17, CInt(Shown(Of frm_Service_Pod_Rada_RACUNI_TABLICA)("tool_ser_pod_rada_tablica_racun", 14201)))
         Assert.Equal(If(storno, str_NE, str_DA), Shown(Of frm_Service_Pod_Rada_PRAVA_RADA)("tool_ser_pod_rada_prava_konobar", 2003))
+    End Sub
+
+    ' Servis > Sistemske postavke (behind the super-admin digits on the keypad): Osnovno shows the settings of sadmin.bps
+    ' as the start read them (a change there ends the program, as the form says, so it is only opened); Aktivnost
+    ' konobara: access to the activity log switched off and an activity's tracking turned over are saved, read by the
+    ' start, and the activity log tool refuses; switched on again, it lists the log of the period. Pokretanje programa
+    ' lists the program's starts.
+    <Fact>
+    Public Sub System_settings_behind_the_password_and_the_logs()
+        Dim gate = Keypad(mod_CONFIGURATION.str_CONFIG_SUPER_ADMIN_Password)
+        Assert.Equal(str_DA, Shown(Of frm_Service_Pod_Rada_SUPERADMIN_Osnovno)("tool_ser_pod_sys_osnovno", 12014, gate))
+
+        Dim login = mod_CONFIGURATION.varConfig_POVIJEST_AKTIVNOSTI.var_PovAkt_Use_KONOBAR_LOGIN
+        Dim logRows = -1
+        Dim activityLog = Sub() P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dod_izvj_povijest_aktivnosti"),
+                                         ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f) f.UltraButton_OK.PerformClick()),
+                                         ZalnoNorProgram.OnForm(Of frm_Service_Info_POVIJEST_AKTIVNOSTI)(Sub(f)
+                                                                                                           logRows = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                                                           f.Close()
+                                                                                                       End Sub))
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_sys_aktivnost_konobara"),
+                 Keypad(mod_CONFIGURATION.str_CONFIG_SUPER_ADMIN_Password),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_Rada_SUPERADMIN_Aktivnost)(Sub(f)
+                                                                                        Assert.Equal(str_DA, f.lbl_Pristup_DA_NE.Text)
+                                                                                        f.UltraButton_Pristup_DA_NE.PerformClick()
+                                                                                        ZalnoNorProgram.Grid(f).ActiveRow = Row(ZalnoNorProgram.Grid(f), 45000)
+                                                                                        f.UltraButton_Izmjena.PerformClick()
+                                                                                        f.UltraButton_Cancel.PerformClick()
+                                                                                    End Sub),
+                 YesNo(Not login))
+        Dim file = CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_PovijestAktivnosti), cls_settings_sys_povijest_aktivnosti)
+        Assert.False(file.var_PovAkt_Settings_PRISTUP_DA_NE)
+        Assert.Equal(Not login, file.var_PovAkt_Use_KONOBAR_LOGIN)
+        P.Do(Sub(m)
+                 mod_CONFIGURATION.varConfig_POVIJEST_AKTIVNOSTI = Nothing
+                 mod_CONFIGURATION.Init_Config_POVIJEST_AKTIVNOSTI()
+             End Sub)
+        Assert.False(mod_CONFIGURATION.varConfig_POVIJEST_AKTIVNOSTI.var_PovAkt_Settings_PRISTUP_DA_NE)
+        Assert.Equal(Not login, mod_CONFIGURATION.varConfig_POVIJEST_AKTIVNOSTI.var_PovAkt_Use_KONOBAR_LOGIN)
+        Assert.Equal(If(login, str_NE, str_DA), Shown(Of frm_Service_Pod_Rada_SUPERADMIN_Aktivnost)("tool_ser_pod_sys_aktivnost_konobara", 45000, Keypad(mod_CONFIGURATION.str_CONFIG_SUPER_ADMIN_Password)))
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dod_izvj_povijest_aktivnosti"),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f) f.UltraButton_OK.PerformClick()))
+        Assert.Equal({str_UC_Admin_MsgBox_ACTION_STOPPED_SUPERADMIN}, P.Messages)
+
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_sys_aktivnost_konobara"),
+                 Keypad(mod_CONFIGURATION.str_CONFIG_SUPER_ADMIN_Password),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_Rada_SUPERADMIN_Aktivnost)(Sub(f)
+                                                                                        f.UltraButton_Pristup_DA_NE.PerformClick()
+                                                                                        f.UltraButton_Cancel.PerformClick()
+                                                                                    End Sub))
+        Assert.True(mod_CONFIGURATION.varConfig_POVIJEST_AKTIVNOSTI.var_PovAkt_Settings_PRISTUP_DA_NE)
+        activityLog()
+        Assert.Equal(2, logRows)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Servis_Get_ACTIVITY_LOG"))
+
+        Dim starts = -1
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dod_izvj_pokretanje_programa"),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f) f.UltraButton_OK.PerformClick()),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Info_POKRETANJE_PROGRAMA)(Sub(f)
+                                                                                    starts = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                                    f.Close()
+                                                                                End Sub))
+        Assert.Equal(3, starts)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Management_Insert_START_LOG"))
     End Sub
 
 End Class

@@ -183,4 +183,77 @@ Public Class SettingsJobTests
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Management_Insert_START_LOG"))
     End Sub
 
+    Private Shared Function Text(value As String) As Func(Of Form, Type)
+        Return ZalnoNorProgram.OnForm(Of frm_Input_TEXT)(Sub(f)
+                                                             f.txt_value.Text = value
+                                                             f.btn_OK.PerformClick()
+                                                         End Sub)
+    End Function
+
+    ' Servis > Podešavanja ispisa: a setting of the bill, offer, order and consumption layouts and of the print options
+    ' changed is saved and read by the start; the bill printer set to a file (Izmjena, interface, blank lines, OK) is
+    ' saved, shown again, and its test print lands in the program's print file.
+    <Fact>
+    Public Sub Print_settings_layouts_options_and_the_bill_printer()
+        Dim header = mod_CONFIGURATION.varConfig_IZGLED_RACUNA.var_CONFIG_Printer_CENTERED_HEADER
+        Edit(Of frm_Service_Pod_Izgled_RACUN)("tool_ser_pod_ispisa_izgled_racuna", 3000, YesNo(Not header))
+        Edit(Of frm_Service_Pod_Izgled_PONUDA)("tool_ser_pod_ispisa_izgled_ponude", 9600, Text("Ponuda vrijedi 15 dana"))
+        Dim narudzba = mod_CONFIGURATION.varConfig_IZGLED_NARUDZBE.var_CONFIG_Print_NARUDZBA_HEADER_NORMAL
+        Edit(Of frm_Service_Pod_Izgled_NARUDZBA)("tool_ser_pod_ispisa_izgled_narudzbe", 4001, YesNo(Not narudzba))
+        Dim potpis = mod_CONFIGURATION.varConfig_IZGLED_KONZUMACIJE.var_CONFIG_Printer_KONZUMACIJA_SHOW_POTPIS
+        Edit(Of frm_Service_Pod_Izgled_KONZUMACIJA)("tool_ser_pod_ispisa_izgled_konzumacije", 5601, YesNo(Not potpis))
+        Dim vrijeme = mod_CONFIGURATION.varConfig_PRINT_OPTIONS.Config_SHOW_VRIJEME_ISPISA
+        Edit(Of frm_Service_Pod_Ispis_OPCIJE)("tool_ser_pod_ispisa_opcije_ispisa", 6000, YesNo(Not vrijeme))
+
+        Assert.Equal(Not header, CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_IzgledRacuna), cls_settings_print_izgled_racuna).var_CONFIG_Printer_CENTERED_HEADER)
+        P.Do(Sub(m)
+                 mod_CONFIGURATION.varConfig_IZGLED_RACUNA = Nothing
+                 mod_CONFIGURATION.varConfig_IZGLED_PONUDE = Nothing
+                 mod_CONFIGURATION.varConfig_IZGLED_NARUDZBE = Nothing
+                 mod_CONFIGURATION.varConfig_IZGLED_KONZUMACIJE = Nothing
+                 mod_CONFIGURATION.varConfig_PRINT_OPTIONS = Nothing
+                 mod_CONFIGURATION.Init_Config_IZGLED_RACUNA()
+                 mod_CONFIGURATION.Init_Config_IZGLED_PONUDE()
+                 mod_CONFIGURATION.Init_Config_IZGLED_NARUDZBE()
+                 mod_CONFIGURATION.Init_Config_IZGLED_KONZUMACIJE()
+                 mod_CONFIGURATION.Init_Config_PRINT_OPTIONS()
+             End Sub)
+        Assert.Equal(Not header, mod_CONFIGURATION.varConfig_IZGLED_RACUNA.var_CONFIG_Printer_CENTERED_HEADER)
+        Assert.Equal("Ponuda vrijedi 15 dana", mod_CONFIGURATION.varConfig_IZGLED_PONUDE.var_CONFIG_Printer_TEXT_ZAVRSNI_1)
+        Assert.Equal(Not narudzba, mod_CONFIGURATION.varConfig_IZGLED_NARUDZBE.var_CONFIG_Print_NARUDZBA_HEADER_NORMAL)
+        Assert.Equal(Not potpis, mod_CONFIGURATION.varConfig_IZGLED_KONZUMACIJE.var_CONFIG_Printer_KONZUMACIJA_SHOW_POTPIS)
+        Assert.Equal(Not vrijeme, mod_CONFIGURATION.varConfig_PRINT_OPTIONS.Config_SHOW_VRIJEME_ISPISA)
+        Assert.Equal("Ponuda vrijedi 15 dana", Shown(Of frm_Service_Pod_Izgled_PONUDA)("tool_ser_pod_ispisa_izgled_ponude", 9600))
+
+        Dim printFile = Path.Combine(P.Dir, "log", "bcprint.txt")
+        Dim shownInterface = ""
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ispisa_printer_racun"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_Ispis_PRINTER_RACUN_POS)(Sub(f)
+                                                                                      f.UltraButton_Izmjena.PerformClick()
+                                                                                      f.txt_sucelje.Text = str_DATOTEKA
+                                                                                      f.txt_BrojPraznihLinija.Text = "3"
+                                                                                      f.txt_SpecCharCorrection.Text = str_D
+                                                                                      f.UltraButton_OK.PerformClick()
+                                                                                      f.UltraButton_Cancel.PerformClick()
+                                                                                  End Sub))
+        Dim printer = CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_Printer_POS), cls_settings_printer_pos_racun)
+        Assert.Equal(Enum_PrintInterface.FILE, printer.CurrentPRINTER_INTERFACE)
+        Assert.Equal(3, printer.CurrentPRINTER_BR_PRAZNIH_LINIJA)
+        Assert.True(printer.CurrentPRINTER_CORRECT_CHARS)
+        P.Do(Sub(m)
+                 mod_CONFIGURATION.varConfig_PRINTER_POS = Nothing
+                 mod_CONFIGURATION.Init_Config_POS_printer_MAIN()
+             End Sub)
+        Assert.Equal(Enum_PrintInterface.FILE, mod_CONFIGURATION.varConfig_PRINTER_POS.CurrentPRINTER_INTERFACE)
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ispisa_printer_racun"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_Ispis_PRINTER_RACUN_POS)(Sub(f)
+                                                                                      shownInterface = f.txt_sucelje.Text
+                                                                                      f.UltraButton_TestPrint.PerformClick()
+                                                                                      f.UltraButton_Cancel.PerformClick()
+                                                                                  End Sub))
+        Assert.Equal(str_DATOTEKA, shownInterface)
+        Assert.True(File.Exists(printFile), "print file")
+        Assert.NotEmpty(File.ReadAllText(printFile).Trim())
+    End Sub
+
 End Class

@@ -256,4 +256,116 @@ Public Class SettingsJobTests
         Assert.NotEmpty(File.ReadAllText(printFile).Trim())
     End Sub
 
+    ' Servis > Podešavanja > Nivo cijena, Touch grupe, Dodatno (tables look, automatic tax, cash register, skins, language,
+    ' predefined order messages, custom options, filtered articles): each change saved, read by the start, and seen where
+    ' the program applies it (the skin's colours, the language's texts, the register in the start log's query).
+    <Fact>
+    Public Sub Price_levels_touch_groups_look_and_extra_settings()
+        Edit(Of frm_Service_Pod_Rest_NIVO_CIJENA_Nazivi)("tool_ser_pod_nivo_cijena_nazivi", 188501, Text("Happy hour"))
+        Edit(Of frm_Service_Pod_Rest_NIVO_CIJENA_Postavke)("tool_ser_pod_nivo_cijena_postavke", 188603, Keypad("15"))
+        Edit(Of frm_Service_Pod_Rest_TOUCH_GROUP_ARTIKLI_Main)("tool_ser_pod_touch_grupe_artikli_main", 32202, Keypad("14"))
+        Edit(Of frm_Service_Pod_Dod_STOLOVI)("tool_ser_pod_dod_Stolovi", 188802, Keypad("90"))
+        Edit(Of frm_Service_Pod_Dod_AUTO_SUGESTIJA_POREZ)("tool_ser_pod_dod_AutoPorez", 7208, Keypad("2"))
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_kasa"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_Dod_KASA_List)(Sub(f)
+                                                                             Dim g = ZalnoNorProgram.Grid(f)
+                                                                             g.ActiveRow = g.Rows(1)
+                                                                             f.UltraButton_Identifikacija.PerformClick()
+                                                                             f.UltraButton_Cancel.PerformClick()
+                                                                         End Sub))
+        Dim blue = mod_skin_colors_GetSkin_Forms(1).Form_BackColor
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_skins"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_Dod_SKINOVI)(Sub(f)
+                                                                           Dim g = ZalnoNorProgram.Grid(f)
+                                                                           g.ActiveRow = g.Rows.Cast(Of UltraGridRow).First(Function(r) CInt(r.Cells("SkinID").Value) = 4)
+                                                                           f.btn_izmjeni_skin.PerformClick()
+                                                                           f.btn_exit.PerformClick()
+                                                                       End Sub))
+        Dim english = ""
+        Dim pick = Sub(index As Integer) P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_Jezik"),
+                                                  ZalnoNorProgram.OnForm(Of frm_Service_Pod_Dod_JEZIK)(Sub(f)
+                                                                                                          f.UltraButton_IzmjenaJezika.PerformClick()
+                                                                                                          If index = 2 Then english = str_Btn_ODUSTANI
+                                                                                                          f.UltraButton_Cancel.PerformClick()
+                                                                                                      End Sub),
+                                                  ZalnoNorProgram.OnForm(Of frm_Pub_LIST_SELECT_SMALL)(Sub(f)
+                                                                                                          Dim g = ZalnoNorProgram.Grid(f)
+                                                                                                          g.ActiveRow = g.Rows.Cast(Of UltraGridRow).First(Function(r) CInt(r.Cells("LangIndex").Value) = index)
+                                                                                                          f.sel_SortByRow = g.ActiveRow
+                                                                                                          f.DialogResult = DialogResult.OK
+                                                                                                      End Sub))
+        Dim croatian = str_Btn_ODUSTANI
+        pick(2)
+        Assert.Equal(2, CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_Language), cls_settings_language).Language_Index)
+        pick(1)
+        Assert.NotEqual(croatian, english)
+        Assert.Equal(croatian, str_Btn_ODUSTANI)
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_nar_predef_poruke"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_Dod_NARUDZBA_PREDEFINIRANE_PORUKE)(Sub(f)
+                                                                                                 f.UltraButton_UPIS.PerformClick()
+                                                                                                 f.Close()
+                                                                                             End Sub),
+                 Text("Bez leda"))
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_prilagodene_opcije"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_Dod_PRILAGODENE_OPCIJE)(Sub(f)
+                                                                                      f.UltraButton_Opcija_1.PerformClick()
+                                                                                      f.Close()
+                                                                                  End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_LIST_SELECT_MEDIUM)(Sub(f)
+                                                                          Dim g = ZalnoNorProgram.Grid(f)
+                                                                          g.ActiveRow = g.Rows.Cast(Of UltraGridRow).First(Function(r) CInt(r.Cells("Index").Value) = 2)
+                                                                          f.sel_Row = g.ActiveRow
+                                                                          f.DialogResult = DialogResult.OK
+                                                                      End Sub))
+        Dim filter = mod_CONFIGURATION.varConfig_LISTA_ARTIKALA_FILTER.v_UKLJUCENO
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_filtrirani_artikli"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_Dod_ARTIKLI_FILTRIRANI)(Sub(f)
+                                                                                      f.UltraButton_Ukljuci_Iskljuci.PerformClick()
+                                                                                      f.UltraButton_Pocetna_sifra.PerformClick()
+                                                                                      f.Close()
+                                                                                  End Sub),
+                 Keypad("100"))
+
+        P.Do(Sub(m)
+                 mod_CONFIGURATION.varConfig_NIVO_CIJENA_OPIS = Nothing
+                 mod_CONFIGURATION.varConfig_NIVO_CIJENA_POSTAVKE = Nothing
+                 mod_CONFIGURATION.varConfig_TOUCH_GRUPE_ARTIKLI = Nothing
+                 mod_CONFIGURATION.varConfig_TABLES = Nothing
+                 mod_CONFIGURATION.varConfig_AUTOPOREZ = Nothing
+                 mod_CONFIGURATION.varConfig_KASA_INFO = Nothing
+                 mod_CONFIGURATION.varConfig_SKIN = Nothing
+                 mod_CONFIGURATION.varConfig_NARUDZBA_PREDEFINIRANE_PORUKE = Nothing
+                 mod_CONFIGURATION.varConfig_CUSTOM_OPTIONS = Nothing
+                 mod_CONFIGURATION.varConfig_LISTA_ARTIKALA_FILTER = Nothing
+                 mod_CONFIGURATION.Init_Config_NIVO_CIJENA_OPIS()
+                 mod_CONFIGURATION.Init_Config_NIVO_CIJENA_POSTAVKE()
+                 mod_CONFIGURATION.Init_Config_TOUCH_GRUPE_ARTIKLI()
+                 mod_CONFIGURATION.Init_Config_TABLE()
+                 mod_CONFIGURATION.Init_Config_AUTOPOREZ()
+                 mod_CONFIGURATION.Init_Config_KASA_INFO()
+                 mod_CONFIGURATION.Init_Config_SKIN()
+                 mod_CONFIGURATION.Init_Config_NARUDZBA_PREDEFINIRANE_PORUKE()
+                 mod_CONFIGURATION.Init_Config_CUSTOM_OPTIONS()
+                 mod_CONFIGURATION.Init_Config_LISTA_ARTIKALA_FILTER()
+             End Sub)
+        Assert.Equal("Happy hour", mod_CONFIGURATION.varConfig_NIVO_CIJENA_OPIS.Nivo_POPUST_1_Description)
+        Assert.Equal(15, mod_CONFIGURATION.varConfig_NIVO_CIJENA_POSTAVKE.varConfig_RACUN_REPREZENTACIJA_POPUST_POSTOTAK)
+        Assert.Equal(14, mod_CONFIGURATION.varConfig_TOUCH_GRUPE_ARTIKLI.varConfig_Touch_GRUPE_FONT_SIZE)
+        Assert.Equal(90, mod_CONFIGURATION.varConfig_TABLES.var_CONFIG_Stolovi_Dimenzija_KOCKA)
+        Assert.Equal(2, CInt(mod_CONFIGURATION.varConfig_AUTOPOREZ.Insert_Artikal_HRANA_PDV))
+        Assert.Equal(2, mod_CONFIGURATION.varConfig_KASA_INFO.Kasa_ID)
+        Assert.Equal("KASA 2", mod_CONFIGURATION.varConfig_KASA_INFO.Kasa_Name)
+        Assert.Equal(4, mod_CONFIGURATION.varConfig_SKIN.var_CONFIG_SkinIndex)
+        Assert.Equal(mod_skin_colors_GetSkin_Forms(4).Form_BackColor, mod_STARTUP.ObjSkin_FORMS.Form_BackColor)
+        Assert.Contains("Bez leda", mod_CONFIGURATION.varConfig_NARUDZBA_PREDEFINIRANE_PORUKE.Var_DataTable.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Nar_Poruka"))))
+        Assert.Equal(2, mod_CONFIGURATION.varConfig_CUSTOM_OPTIONS.CustomOption_1_Enum)
+        Assert.Equal(Not filter, mod_CONFIGURATION.varConfig_LISTA_ARTIKALA_FILTER.v_UKLJUCENO)
+        Assert.Equal(100, mod_CONFIGURATION.varConfig_LISTA_ARTIKALA_FILTER.v_Sifra_POCETNA)
+        ' The register identified is the one the start log asks for.
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dod_izvj_pokretanje_programa"),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f) f.UltraButton_OK.PerformClick()),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Info_POKRETANJE_PROGRAMA)(Sub(f) f.Close()))
+        Assert.Contains("@sp_ks_id_fk=2", P.Log().Last(Function(l) l.StartsWith("EXEC Management_Get_START_LOG")))
+    End Sub
+
 End Class

@@ -368,4 +368,77 @@ Public Class SettingsJobTests
         Assert.Contains("@sp_ks_id_fk=2", P.Log().Last(Function(l) l.StartsWith("EXEC Management_Get_START_LOG")))
     End Sub
 
+    ' Servis > Informacije: the licences show this machine's hardware ID and the unregistered state (the check still
+    ' refuses), about shows the version, the terms ask before closing, the calculator computes, the calendar shows
+    ' today; Administratori: one added with its password is saved through its procedure and listed.
+    <Fact>
+    Public Sub Info_tools_and_a_new_administrator()
+        Dim hw = "", status = "", version = "", workType = "", result As Decimal, today As Date
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_licenca_main"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Info_LICENCA_Main)(Sub(f)
+                                                                             hw = f.lbl_main_hardware_ID.Text
+                                                                             status = f.lbl_program_status.Text
+                                                                             f.Close()
+                                                                         End Sub))
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_licenca_work"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Info_LICENCA_Work)(Sub(f) f.Close()))
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_O_Programu"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Info_O_PROGRAMU)(Sub(f)
+                                                                           version = f.lab_prog_version.Text
+                                                                           f.Close()
+                                                                       End Sub))
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_EULA"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Info_UVJETI_KORISTENJA)(Sub(f)
+                                                                                  ' The terms scroll to their end before the form lets itself be closed.
+                                                                                  Dim until = Now.AddSeconds(20)
+                                                                                  While f.Timer_Scrool.Enabled AndAlso Now < until
+                                                                                      System.Windows.Forms.Application.DoEvents()
+                                                                                      Threading.Thread.Sleep(20)
+                                                                                  End While
+                                                                                  f.Close()
+                                                                              End Sub))
+        Assert.Equal({mod_LANGUAGE_NEW.str_FrmWarning_msgBox_Exit_ASK}, P.Messages)
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_Kalkulator"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Info_KALKULATOR)(Sub(f)
+                                                                           For Each key In {"7", "*", "6", "="}
+                                                                               f.UltraCalculator1.PushButton(key)
+                                                                           Next
+                                                                           result = f.UltraCalculator1.Value
+                                                                           f.UltraButton_Cancel.PerformClick()
+                                                                       End Sub))
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_Kalendar"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Info_KALENDAR)(Sub(f)
+                                                                         today = f.MonthCalendar1.SelectionStart
+                                                                         f.UltraButton_Cancel.PerformClick()
+                                                                     End Sub))
+        Assert.False(String.IsNullOrEmpty(hw))
+        Assert.Equal(mod_LICENCE.HW_ID_Short, hw)
+        Assert.Equal(str_NEAKTIVNO, status)
+        Assert.False(mod_LICENCE.mod_lic_Is_licence_OK(mod_CONFIGURATION.varConfig_LICENCE_MAIN))
+        Assert.Equal(varConfig_Version_PROGRAM.Get_Version_String(), version)
+        Assert.NotEmpty(version)
+        Assert.Equal(42D, result)
+        Assert.Equal(Today, today.Date)
+
+        Dim before = -1, after = -1
+        P.RunJob(Sub(a) a.btn_ser_administrators.PerformClick(),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Info_ADMIN_List)(Sub(f)
+                                                                           before = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                           f.UltraButton_UPIS.PerformClick()
+                                                                           after = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                           f.UltraButton_Cancel.PerformClick()
+                                                                       End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Info_ADMIN_Item)(Sub(f)
+                                                                           f.txt_name.Text = "Šef smjene"
+                                                                           f.txt_password.Text = "5678"
+                                                                           f.txt_password_repeat.Text = "5678"
+                                                                           f.UltraButton_OK.PerformClick()
+                                                                       End Sub))
+        Assert.Equal(1, before)
+        Assert.Equal(2, after)
+        Dim insert = P.Log().Single(Function(l) l.StartsWith("EXEC Servis_Insert_ADMINISTRATOR"))
+        Assert.Contains("@adm_name=Šef smjene", insert)
+        Assert.Contains("@adm_password=5678", insert)
+    End Sub
+
 End Class

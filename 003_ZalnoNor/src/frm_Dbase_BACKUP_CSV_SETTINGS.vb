@@ -443,9 +443,9 @@ Public Class frm_Dbase_BACKUP_CSV_SETTINGS
             If DBMain.Var_ErrorDescription = "" Then
 
                 'OCISTI STARE ZIP ARHIVE
-                Dim var_ZIP_ARHIVE_PATH As String = CStr(DBMain.v_ResultObj)
-                ' v_ResultObj is read as the archive path only after a successful run.
-                Call mod_backup_restore_csv_CLEAR_ZIP_ARCHIVES(var_ZIP_ARHIVE_PATH)
+                ' v_ResultObj holds the tables' CSV text after a successful run: it is written, zipped into the
+                ' year's folder of Backup_CSV, and the old archives there are cleared.
+                Call mod_backup_restore_csv_SAVE_XML_BACKUP(CStr(DBMain.v_ResultObj))
 
                 Dim FFMESSAG As New frm_Pub_MESSAGEBOX(str_Frm_CSVbackup_MsgBox_BackupDone_OK, Enum_MessageBox.MSG_INFO)
                 FFMESSAG.ShowDialog()

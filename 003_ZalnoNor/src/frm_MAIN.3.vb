@@ -272,7 +272,7 @@ Partial Public Class frm_MAIN
             ' never shown.
             Dim res As String = BackRest_CSV_Object.bw_main_DoWork_CSV_BACKREST_CSV_EXPORT(var_Config_DBASE)
 
-            mod_backup_restore_csv_CLEAR_ZIP_ARCHIVES(res)
+            mod_backup_restore_csv_SAVE_XML_BACKUP(res)
 
         Catch ex As Exception
 

@@ -16,6 +16,10 @@ Public Class SettingsProgram
         Dim sadmin = mod_CONFIGURATION.Init_Config_Default_SUPER_ADMIN()
         sadmin.SupAdm_KALKULACIJA_ARTIKLA_UKLJUCUJE_NEAKTIVNE_ARTIKLE = True
         mod_FILESYSTEM.modFile_SaveObject_Serialized(sadmin, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Super_Admin)
+        ' The .bak backups go to a folder of this machine.
+        Dim bak = mod_CONFIGURATION.Init_Config_Default_MDF_BACKUP()
+        bak.Directory_Destination = dir & "\backup\"
+        mod_FILESYSTEM.modFile_SaveObject_Serialized(bak, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_MDF_Backup)
     End Sub
 End Class
 
@@ -439,6 +443,57 @@ Public Class SettingsJobTests
         Dim insert = P.Log().Single(Function(l) l.StartsWith("EXEC Servis_Insert_ADMINISTRATOR"))
         Assert.Contains("@adm_name=Šef smjene", insert)
         Assert.Contains("@adm_password=5678", insert)
+    End Sub
+
+    ' Servis > Baza podataka: reindex runs its procedure; the .bak backup sends BACKUP DATABASE into the backup folder (the
+    ' stand-in writes the file) and the gzip backup gzips such a file beside it and removes the .bak; the format chosen is
+    ' saved; the CSV backup reads each table of the list and zips their CSV text into Backup_CSV\<year>.
+    <Fact>
+    Public Sub Database_tools_reindex_bak_gzip_and_csv_backups()
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dbase_reindex"))
+        Assert.Equal({str_UC_Admin_MsgBox_askDBase_Reindex, str_UC_Admin_MsgBox_Base_Reindex_OK}, P.Messages)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC System_DATABASE_REINDEX"))
+
+        Dim db = "BluePOS_" & Now.Year
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dbase_backup_mdf"),
+                 ZalnoNorProgram.OnForm(Of frm_Dbase_BACKUP_BAK_SETTINGS)(Sub(f)
+                                                                             f.UltraButton_IzradiKopiju_BAK.PerformClick()
+                                                                             f.UltraButton_IzradiKopiju_GZIP.PerformClick()
+                                                                             f.UltraButton_Change_Format.PerformClick()
+                                                                             f.UltraButton_Cancel.PerformClick()
+                                                                         End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Input_TWO_OPTIONS)(Sub(f) f.DialogResult = DialogResult.No))
+        Assert.Equal(2, P.Messages.Where(Function(m) m = str_Frm_BAKbackup_MsgBox_BackupDone_OK).Count())
+        Dim backups = P.Log().Where(Function(l) l.StartsWith("BACKUP DATABASE [" & db & "] TO DISK")).ToList()
+        Assert.Equal(2, backups.Count)
+        Dim bak = Directory.GetFiles(Path.Combine(P.Dir, "backup", "BluePOS_Backup"))
+        Assert.Single(bak)
+        Assert.Matches(db & "_\d{8}_\d{6}\.bak$", bak(0))
+        Assert.Contains(db, File.ReadAllText(bak(0)))
+        Dim gz = Directory.GetFiles(Path.Combine(P.Dir, "backup", "BluePOS_GZIP"))
+        Assert.Single(gz)
+        Using reader As New StreamReader(New IO.Compression.GZipStream(File.OpenRead(gz(0)), IO.Compression.CompressionMode.Decompress))
+            Assert.Contains(db, reader.ReadToEnd())
+        End Using
+        Assert.Empty(Directory.GetFiles(Path.Combine(P.Dir, "backup", "BluePOS_temp")))
+        Assert.Equal(Enum_DB_Backup_Format.GZIP, CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_MDF_Backup), cls_settings_backup_bak).OutputFormat)
+
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dbase_backup_csv"),
+                 ZalnoNorProgram.OnForm(Of frm_Dbase_BACKUP_CSV_SETTINGS)(Sub(f)
+                                                                             f.UltraButton_IzradiKopiju_CSV.PerformClick()
+                                                                             f.UltraButton_Cancel.PerformClick()
+                                                                         End Sub))
+        Assert.Contains(str_Frm_CSVbackup_MsgBox_BackupDone_OK, P.Messages)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("SELECT * FROM RACUNI_STAVKE"))
+        Dim zip = Directory.GetFiles(Path.Combine(P.Dir, "Backup_CSV", CStr(Now.Year)), "*.zip").Single()
+        Dim csv As String
+        Using archive = Ionic.Zip.ZipFile.Read(zip), text As New MemoryStream()
+            archive.Entries.Single().Extract(text)
+            csv = System.Text.Encoding.Unicode.GetString(text.ToArray())
+        End Using
+        Assert.Contains("TBL#", csv)
+        Assert.Contains("Mineralna voda", csv)
+        Assert.Contains("Voditelj", csv)
     End Sub
 
 End Class

@@ -496,4 +496,91 @@ Public Class SettingsJobTests
         Assert.Contains("Voditelj", csv)
     End Sub
 
+    ''' <summary>A step for the save-file dialog (Mono's form of it): the file name typed and Save pressed.</summary>
+    Private Shared Function SaveAs(file As String) As Func(Of Form, Type)
+        Return Function(f)
+                   If f Is Nothing Then Return GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
+                   Dim controls As New List(Of Control)
+                   Dim walk As Action(Of Control) = Sub(c)
+                                                        controls.Add(c)
+                                                        For Each child As Control In c.Controls
+                                                            walk(child)
+                                                        Next
+                                                    End Sub
+                   walk(f)
+                   controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                   CType(f.AcceptButton, Button).PerformClick()
+                   Return Nothing
+               End Function
+    End Function
+
+    ' Servis > Vanjski sustavi: the Blue POS XML export of the active articles saved to the file chosen; the list of
+    ' other ZalnoNor databases gets one (saved on closing, read by the start) and its connection test reaches the
+    ' stand-in; an accountant's report setting changed is saved and read by the start.
+    <Fact>
+    Public Sub Exports_xml_database_list_and_accountant_settings()
+        Dim xml = Path.Combine(P.Dir, "izvoz", "artikli.xml")
+        Directory.CreateDirectory(Path.GetDirectoryName(xml))
+        Dim shownXml = ""
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_blue_pos_export"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Ext_BluePOS_MAIN)(Sub(f)
+                                                                            f.UltraButton_Export_XML_Artikli.PerformClick()
+                                                                            f.UltraButton_Cancel.PerformClick()
+                                                                        End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Ext_BluePOS_EXPORT_XML_ARTIKLI)(Sub(f)
+                                                                                          shownXml = f.txt_xml.Text
+                                                                                          f.UltraButton_save_XML.PerformClick()
+                                                                                          f.UltraButton_Cancel.PerformClick()
+                                                                                      End Sub),
+                 SaveAs(xml))
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Osnovno_Get_ARTIKLI"))
+        Assert.True(File.Exists(xml), "xml: " & String.Join(" | ", P.Messages))
+        Dim written = File.ReadAllText(xml, System.Text.Encoding.GetEncoding(1250))
+        Assert.Equal(shownXml, written)
+        Assert.NotEmpty(System.Xml.Linq.XDocument.Parse(written).Descendants())
+
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_blue_pos_lista_baza"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_ExtSus_BLUEPOS_List)(Sub(f)
+                                                                                   f.UltraButton_Upis.PerformClick()
+                                                                                   Dim g = ZalnoNorProgram.Grid(f)
+                                                                                   g.ActiveRow = g.Rows(g.Rows.Count - 1)
+                                                                                   f.UltraButton_Test.PerformClick()
+                                                                                   f.UltraButton_Cancel.PerformClick()
+                                                                               End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_ExtSus_ZALNONOR_Item)(Sub(f)
+                                                                                    f.txt_name.Text = "Podružnica"
+                                                                                    f.txt_db_adresa.Text = P.Sql.ServerName
+                                                                                    f.txt_db_name.Text = "BluePOS_" & Now.Year
+                                                                                    f.txt_db_user.Text = "sa"
+                                                                                    f.txt_db_pswd.Text = "x"
+                                                                                    f.txt_index.Text = "1"
+                                                                                    f.UltraButton_OK.PerformClick()
+                                                                                End Sub))
+        Dim listMessages = P.Messages.ToList()
+        P.Do(Sub(m)
+                 mod_CONFIGURATION.varConfig_EXTERNAL_BLUEPOS = Nothing
+                 mod_CONFIGURATION.Init_Config_EXTERNAL_BLUEPOS()
+             End Sub)
+        Assert.Equal({str_Ser_ExtDBlist_Msgbox_AskTest, str_Ser_ExtDBlist_Msgbox_OK}, listMessages)
+        Dim db = mod_CONFIGURATION.varConfig_EXTERNAL_BLUEPOS.var_DataTable.Rows.Cast(Of DataRow).Single()
+        Assert.Equal("Podružnica", db("ext_name"))
+        Assert.Equal(P.Sql.ServerName, db("ext_db_host"))
+
+        Dim fin = mod_CONFIGURATION.varConfig_IZVJESCA_KNJIGOVODJA.UseReport_IZVJ_FIN_OSNOVNO
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_knjigovodstvo_izvjestaji"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_ExtKnj_KNJIG_IZVJESTAJI_MAIN)(Sub(f)
+                                                                                            Dim g = ZalnoNorProgram.Grid(f)
+                                                                                            g.ActiveRow = Row(g, 34000)
+                                                                                            f.UltraButton_Izmjeni_Postavku.PerformClick()
+                                                                                            f.Close()
+                                                                                        End Sub),
+                 YesNo(Not fin))
+        Assert.Equal(Not fin, CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_IzvjescaKnjigovodja), cls_settings_ext_sust_knjig_izvjestaji).UseReport_IZVJ_FIN_OSNOVNO)
+        P.Do(Sub(m)
+                 mod_CONFIGURATION.varConfig_IZVJESCA_KNJIGOVODJA = Nothing
+                 mod_CONFIGURATION.Init_Config_IZVJESCA_KNJIGOVODJA()
+             End Sub)
+        Assert.Equal(Not fin, mod_CONFIGURATION.varConfig_IZVJESCA_KNJIGOVODJA.UseReport_IZVJ_FIN_OSNOVNO)
+    End Sub
+
 End Class

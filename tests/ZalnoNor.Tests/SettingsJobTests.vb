@@ -583,4 +583,54 @@ Public Class SettingsJobTests
         Assert.Equal(Not fin, mod_CONFIGURATION.varConfig_IZVJESCA_KNJIGOVODJA.UseReport_IZVJ_FIN_OSNOVNO)
     End Sub
 
+    ' Servis > Automatski zadaci > Sistemski popust: a discount on the whole bill (its percentage on the keypad) is saved,
+    ' read by the start and described when the task opens again; switched off again. Zamjena sirovine: two raw
+    ' materials chosen, the old one's stock documents shown (12 kg received) and moved to the new one by its procedure.
+    <Fact>
+    Public Sub Auto_tasks_system_discount_and_raw_material_replacement()
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_auto_zadaci_sys_popust"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_AutoZadaci_SISTEMSKI_POPUST)(Sub(f) f.btn_POPUST_NA_CIJELI_RACUN.PerformClick()),
+                 Keypad("10"))
+        Dim discount = CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_Discount), cls_settings_popust)
+        Assert.Equal(Enum_SISTEMSKI_POPUST_TYPE.POPUST_NA_CIJELI_RACUN, discount.EnumPopustType)
+        Assert.Equal(10.0, discount.PopustPostotak)
+        P.Do(Sub(m)
+                 mod_CONFIGURATION.varConfig_DISCOUNT = Nothing
+                 mod_CONFIGURATION.Init_Config_DISCOUNT()
+             End Sub)
+        Assert.Equal(10.0, mod_CONFIGURATION.varConfig_DISCOUNT.PopustPostotak)
+        Dim described = ""
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_auto_zadaci_sys_popust"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_AutoZadaci_SISTEMSKI_POPUST)(Sub(f)
+                                                                                       described = f.lbl_description.Text
+                                                                                       f.btn_PONISTI_POPUST.PerformClick()
+                                                                                   End Sub))
+        Assert.Equal(str_UC_Konobar_LblStat_Popust_EntireBill & " (" & (10.0).ToString("####,##0.00") & "%)", described)
+        Assert.Equal(Enum_SISTEMSKI_POPUST_TYPE.ISKLJUCENO, mod_CONFIGURATION.varConfig_DISCOUNT.EnumPopustType)
+
+        Dim pickRaw = Function(id As Integer) ZalnoNorProgram.OnForm(Of frm_Pub_LIST_SELECT_MEDIUM)(Sub(f)
+                                                                                                       Dim g = ZalnoNorProgram.Grid(f)
+                                                                                                       g.ActiveRow = g.Rows.Cast(Of UltraGridRow).First(Function(r) CInt(r.Cells("si_id_pk").Value) = id)
+                                                                                                       f.sel_Row = g.ActiveRow
+                                                                                                       f.DialogResult = DialogResult.OK
+                                                                                                   End Sub)
+        Dim received = ""
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_auto_zadaci_zamjena_sirovine"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_AutoZadaci_ZAMJENA_SIROVINE_Query)(Sub(f)
+                                                                                             f.btn_cur_sirovina_select.PerformClick()
+                                                                                             f.btn_new_sirovina_select.PerformClick()
+                                                                                             f.UltraButton_OK.PerformClick()
+                                                                                         End Sub),
+                 pickRaw(7), pickRaw(8),
+                 ZalnoNorProgram.OnForm(Of frm_Service_AutoZadaci_ZAMJENA_SIROVINE_Main)(Sub(f)
+                                                                                            received = f.lbl_kolicina_primke.Text
+                                                                                            f.UltraButton_OK.PerformClick()
+                                                                                        End Sub))
+        Assert.Equal((12.0).ToString("###,##0.000"), received)
+        Assert.Contains(str_frm_ZamjenaSirovina_msgInfo_ZamjenaDoneOK, P.Messages)
+        Dim replace = P.Log().Single(Function(l) l.StartsWith("EXEC Skladiste_Set_ZAMJENA_SIROVINE_SKLAD_DOKUMENTI"))
+        Assert.Contains("@sirovina_id_old=7", replace)
+        Assert.Contains("@sirovina_id_new=8", replace)
+    End Sub
+
 End Class

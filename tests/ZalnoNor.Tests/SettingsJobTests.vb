@@ -16,6 +16,8 @@ Public Class SettingsProgram
         Dim sadmin = mod_CONFIGURATION.Init_Config_Default_SUPER_ADMIN()
         sadmin.SupAdm_KALKULACIJA_ARTIKLA_UKLJUCUJE_NEAKTIVNE_ARTIKLE = True
         mod_FILESYSTEM.modFile_SaveObject_Serialized(sadmin, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Super_Admin)
+        ' Last year's database is on the server too.
+        File.AppendAllText(Path.Combine(Sql.DataFolder, "databases.txt"), "BluePOS_" & (Now.Year - 1) & vbLf)
         ' The .bak backups go to a folder of this machine.
         Dim bak = mod_CONFIGURATION.Init_Config_Default_MDF_BACKUP()
         bak.Directory_Destination = dir & "\backup\"
@@ -631,6 +633,30 @@ Public Class SettingsJobTests
         Dim replace = P.Log().Single(Function(l) l.StartsWith("EXEC Skladiste_Set_ZAMJENA_SIROVINE_SKLAD_DOKUMENTI"))
         Assert.Contains("@sirovina_id_old=7", replace)
         Assert.Contains("@sirovina_id_new=8", replace)
+    End Sub
+
+    ' Servis > Poslovna godina: the server's year databases listed; last year's chosen, the program works on it (its
+    ' settings, its database object, the year shown), and back on this year's.
+    <Fact>
+    Public Sub Business_year_switch()
+        Dim years As New List(Of Integer)
+        Dim choose = Sub(year As Integer) P.RunJob(Sub(a) a.btn_ser_poslovna_godina.PerformClick(),
+                                                   ZalnoNorProgram.OnForm(Of frm_Dbase_DATABASE_List)(Sub(f)
+                                                                                                         Dim g = ZalnoNorProgram.Grid(f)
+                                                                                                         years = g.Rows.Cast(Of UltraGridRow).Select(Function(r) CInt(r.Cells("DbaseYear").Value)).ToList()
+                                                                                                         g.ActiveRow = g.Rows.Cast(Of UltraGridRow).First(Function(r) CInt(r.Cells("DbaseYear").Value) = year)
+                                                                                                         f.UltraButton_OK.PerformClick()
+                                                                                                     End Sub))
+        Dim shownYear = ""
+        choose(Now.Year - 1)
+        P.Do(Sub(m) shownYear = m.UC_Admin.lbl_BUSS_year.Text)
+        Assert.Equal({Now.Year - 1, Now.Year}, years.OrderBy(Function(y) y).ToArray())
+        Assert.Equal("BluePOS_" & (Now.Year - 1), mod_CONFIGURATION.var_Config_DBASE.DBase_DBASE_NAME)
+        Assert.Equal(Now.Year - 1, mod_CONFIGURATION.var_Config_DBASE.CurrentBussinessYear)
+        Assert.Contains("BluePOS_" & (Now.Year - 1), mod_CONFIGURATION.var_Config_DBASE.v_CONNECTION_STRING)
+        Assert.Equal(CStr(Now.Year - 1), shownYear)
+        choose(Now.Year)
+        Assert.Equal("BluePOS_" & Now.Year, mod_CONFIGURATION.var_Config_DBASE.DBase_DBASE_NAME)
     End Sub
 
 End Class

@@ -40,6 +40,19 @@ Public Class SettingsJobTests
         Me.P = p
     End Sub
 
+    ''' <summary>P.RunJob, then waits until the admin control takes clicks again: a tool run by its worker clears its
+    ''' wait flag only after its end option returns, and that option pumps messages after its form closed.</summary>
+    Private Sub RunJob(start As Action(Of UserControl_ADMINISTRATOR), ParamArray steps As Func(Of Form, Type)())
+        P.RunJob(start, steps)
+        Dim flag = GetType(UserControl_ADMINISTRATOR).GetField("var_IsPleaseWaitActive", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim busy = True
+        Dim until = Now.AddSeconds(10)
+        While busy AndAlso Now < until
+            P.Do(Sub(m) busy = CBool(flag.GetValue(m.UC_Admin)))
+            If busy Then Threading.Thread.Sleep(50)
+        End While
+    End Sub
+
     Private Shared Function Row(g As UltraGrid, id As Integer) As UltraGridRow
         Return g.Rows.Cast(Of UltraGridRow).First(Function(r) CInt(r.Cells("Settings_ID").Value) = id)
     End Function
@@ -69,7 +82,7 @@ Public Class SettingsJobTests
                                                    f.Close()
                                                End Sub))
         steps.Add(answer)
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick(tool), steps.ToArray())
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick(tool), steps.ToArray())
         Return shown
     End Function
 
@@ -81,7 +94,7 @@ Public Class SettingsJobTests
                                                    value = Row(ZalnoNorProgram.Grid(f), id).Cells("Settings_Value").Value
                                                    f.Close()
                                                End Sub))
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick(tool), steps.ToArray())
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick(tool), steps.ToArray())
         Return value
     End Function
 
@@ -137,13 +150,13 @@ Public Class SettingsJobTests
 
         Dim login = mod_CONFIGURATION.varConfig_POVIJEST_AKTIVNOSTI.var_PovAkt_Use_KONOBAR_LOGIN
         Dim logRows = -1
-        Dim activityLog = Sub() P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dod_izvj_povijest_aktivnosti"),
+        Dim activityLog = Sub() RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dod_izvj_povijest_aktivnosti"),
                                          ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f) f.UltraButton_OK.PerformClick()),
                                          ZalnoNorProgram.OnForm(Of frm_Service_Info_POVIJEST_AKTIVNOSTI)(Sub(f)
                                                                                                            logRows = ZalnoNorProgram.Grid(f).Rows.Count
                                                                                                            f.Close()
                                                                                                        End Sub))
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_sys_aktivnost_konobara"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_sys_aktivnost_konobara"),
                  Keypad(mod_CONFIGURATION.str_CONFIG_SUPER_ADMIN_Password),
                  ZalnoNorProgram.OnForm(Of frm_Service_Pod_Rada_SUPERADMIN_Aktivnost)(Sub(f)
                                                                                         Assert.Equal(str_DA, f.lbl_Pristup_DA_NE.Text)
@@ -163,11 +176,11 @@ Public Class SettingsJobTests
         Assert.False(mod_CONFIGURATION.varConfig_POVIJEST_AKTIVNOSTI.var_PovAkt_Settings_PRISTUP_DA_NE)
         Assert.Equal(Not login, mod_CONFIGURATION.varConfig_POVIJEST_AKTIVNOSTI.var_PovAkt_Use_KONOBAR_LOGIN)
         Assert.Equal(If(login, str_NE, str_DA), Shown(Of frm_Service_Pod_Rada_SUPERADMIN_Aktivnost)("tool_ser_pod_sys_aktivnost_konobara", 45000, Keypad(mod_CONFIGURATION.str_CONFIG_SUPER_ADMIN_Password)))
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dod_izvj_povijest_aktivnosti"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dod_izvj_povijest_aktivnosti"),
                  ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f) f.UltraButton_OK.PerformClick()))
         Assert.Equal({str_UC_Admin_MsgBox_ACTION_STOPPED_SUPERADMIN}, P.Messages)
 
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_sys_aktivnost_konobara"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_sys_aktivnost_konobara"),
                  Keypad(mod_CONFIGURATION.str_CONFIG_SUPER_ADMIN_Password),
                  ZalnoNorProgram.OnForm(Of frm_Service_Pod_Rada_SUPERADMIN_Aktivnost)(Sub(f)
                                                                                         f.UltraButton_Pristup_DA_NE.PerformClick()
@@ -179,7 +192,7 @@ Public Class SettingsJobTests
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Servis_Get_ACTIVITY_LOG"))
 
         Dim starts = -1
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dod_izvj_pokretanje_programa"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dod_izvj_pokretanje_programa"),
                  ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f) f.UltraButton_OK.PerformClick()),
                  ZalnoNorProgram.OnForm(Of frm_Service_Info_POKRETANJE_PROGRAMA)(Sub(f)
                                                                                     starts = ZalnoNorProgram.Grid(f).Rows.Count
@@ -233,7 +246,7 @@ Public Class SettingsJobTests
 
         Dim printFile = Path.Combine(P.Dir, "log", "bcprint.txt")
         Dim shownInterface = ""
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ispisa_printer_racun"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ispisa_printer_racun"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Pod_Ispis_PRINTER_RACUN_POS)(Sub(f)
                                                                                       f.UltraButton_Izmjena.PerformClick()
                                                                                       f.txt_sucelje.Text = str_DATOTEKA
@@ -251,7 +264,7 @@ Public Class SettingsJobTests
                  mod_CONFIGURATION.Init_Config_POS_printer_MAIN()
              End Sub)
         Assert.Equal(Enum_PrintInterface.FILE, mod_CONFIGURATION.varConfig_PRINTER_POS.CurrentPRINTER_INTERFACE)
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ispisa_printer_racun"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ispisa_printer_racun"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Pod_Ispis_PRINTER_RACUN_POS)(Sub(f)
                                                                                       shownInterface = f.txt_sucelje.Text
                                                                                       f.UltraButton_TestPrint.PerformClick()
@@ -272,7 +285,7 @@ Public Class SettingsJobTests
         Edit(Of frm_Service_Pod_Rest_TOUCH_GROUP_ARTIKLI_Main)("tool_ser_pod_touch_grupe_artikli_main", 32202, Keypad("14"))
         Edit(Of frm_Service_Pod_Dod_STOLOVI)("tool_ser_pod_dod_Stolovi", 188802, Keypad("90"))
         Edit(Of frm_Service_Pod_Dod_AUTO_SUGESTIJA_POREZ)("tool_ser_pod_dod_AutoPorez", 7208, Keypad("2"))
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_kasa"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_kasa"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Pod_Dod_KASA_List)(Sub(f)
                                                                              Dim g = ZalnoNorProgram.Grid(f)
                                                                              g.ActiveRow = g.Rows(1)
@@ -280,7 +293,7 @@ Public Class SettingsJobTests
                                                                              f.UltraButton_Cancel.PerformClick()
                                                                          End Sub))
         Dim blue = mod_skin_colors_GetSkin_Forms(1).Form_BackColor
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_skins"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_skins"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Pod_Dod_SKINOVI)(Sub(f)
                                                                            Dim g = ZalnoNorProgram.Grid(f)
                                                                            g.ActiveRow = g.Rows.Cast(Of UltraGridRow).First(Function(r) CInt(r.Cells("SkinID").Value) = 4)
@@ -288,7 +301,7 @@ Public Class SettingsJobTests
                                                                            f.btn_exit.PerformClick()
                                                                        End Sub))
         Dim english = ""
-        Dim pick = Sub(index As Integer) P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_Jezik"),
+        Dim pick = Sub(index As Integer) RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_Jezik"),
                                                   ZalnoNorProgram.OnForm(Of frm_Service_Pod_Dod_JEZIK)(Sub(f)
                                                                                                           f.UltraButton_IzmjenaJezika.PerformClick()
                                                                                                           If index = 2 Then english = str_Btn_ODUSTANI
@@ -306,13 +319,13 @@ Public Class SettingsJobTests
         pick(1)
         Assert.NotEqual(croatian, english)
         Assert.Equal(croatian, str_Btn_ODUSTANI)
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_nar_predef_poruke"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_nar_predef_poruke"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Pod_Dod_NARUDZBA_PREDEFINIRANE_PORUKE)(Sub(f)
                                                                                                  f.UltraButton_UPIS.PerformClick()
                                                                                                  f.Close()
                                                                                              End Sub),
                  Text("Bez leda"))
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_prilagodene_opcije"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_prilagodene_opcije"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Pod_Dod_PRILAGODENE_OPCIJE)(Sub(f)
                                                                                       f.UltraButton_Opcija_1.PerformClick()
                                                                                       f.Close()
@@ -324,7 +337,7 @@ Public Class SettingsJobTests
                                                                           f.DialogResult = DialogResult.OK
                                                                       End Sub))
         Dim filter = mod_CONFIGURATION.varConfig_LISTA_ARTIKALA_FILTER.v_UKLJUCENO
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_filtrirani_artikli"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_filtrirani_artikli"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Pod_Dod_ARTIKLI_FILTRIRANI)(Sub(f)
                                                                                       f.UltraButton_Ukljuci_Iskljuci.PerformClick()
                                                                                       f.UltraButton_Pocetna_sifra.PerformClick()
@@ -368,7 +381,7 @@ Public Class SettingsJobTests
         Assert.Equal(Not filter, mod_CONFIGURATION.varConfig_LISTA_ARTIKALA_FILTER.v_UKLJUCENO)
         Assert.Equal(100, mod_CONFIGURATION.varConfig_LISTA_ARTIKALA_FILTER.v_Sifra_POCETNA)
         ' The register identified is the one the start log asks for.
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dod_izvj_pokretanje_programa"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dod_izvj_pokretanje_programa"),
                  ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f) f.UltraButton_OK.PerformClick()),
                  ZalnoNorProgram.OnForm(Of frm_Service_Info_POKRETANJE_PROGRAMA)(Sub(f) f.Close()))
         Assert.Contains("@sp_ks_id_fk=2", P.Log().Last(Function(l) l.StartsWith("EXEC Management_Get_START_LOG")))
@@ -380,20 +393,20 @@ Public Class SettingsJobTests
     <Fact>
     Public Sub Info_tools_and_a_new_administrator()
         Dim hw = "", status = "", version = "", workType = "", result As Decimal, today As Date
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_licenca_main"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_licenca_main"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Info_LICENCA_Main)(Sub(f)
                                                                              hw = f.lbl_main_hardware_ID.Text
                                                                              status = f.lbl_program_status.Text
                                                                              f.Close()
                                                                          End Sub))
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_licenca_work"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_licenca_work"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Info_LICENCA_Work)(Sub(f) f.Close()))
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_O_Programu"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_O_Programu"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Info_O_PROGRAMU)(Sub(f)
                                                                            version = f.lab_prog_version.Text
                                                                            f.Close()
                                                                        End Sub))
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_EULA"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_EULA"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Info_UVJETI_KORISTENJA)(Sub(f)
                                                                                   ' The terms scroll to their end before the form lets itself be closed.
                                                                                   Dim until = Now.AddSeconds(20)
@@ -404,7 +417,7 @@ Public Class SettingsJobTests
                                                                                   f.Close()
                                                                               End Sub))
         Assert.Equal({mod_LANGUAGE_NEW.str_FrmWarning_msgBox_Exit_ASK}, P.Messages)
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_Kalkulator"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_Kalkulator"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Info_KALKULATOR)(Sub(f)
                                                                            For Each key In {"7", "*", "6", "="}
                                                                                f.UltraCalculator1.PushButton(key)
@@ -412,7 +425,7 @@ Public Class SettingsJobTests
                                                                            result = f.UltraCalculator1.Value
                                                                            f.UltraButton_Cancel.PerformClick()
                                                                        End Sub))
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_Kalendar"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_Kalendar"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Info_KALENDAR)(Sub(f)
                                                                          today = f.MonthCalendar1.SelectionStart
                                                                          f.UltraButton_Cancel.PerformClick()
@@ -427,7 +440,7 @@ Public Class SettingsJobTests
         Assert.Equal(Today, today.Date)
 
         Dim before = -1, after = -1
-        P.RunJob(Sub(a) a.btn_ser_administrators.PerformClick(),
+        RunJob(Sub(a) a.btn_ser_administrators.PerformClick(),
                  ZalnoNorProgram.OnForm(Of frm_Service_Info_ADMIN_List)(Sub(f)
                                                                            before = ZalnoNorProgram.Grid(f).Rows.Count
                                                                            f.UltraButton_UPIS.PerformClick()
@@ -452,12 +465,12 @@ Public Class SettingsJobTests
     ' saved; the CSV backup reads each table of the list and zips their CSV text into Backup_CSV\<year>.
     <Fact>
     Public Sub Database_tools_reindex_bak_gzip_and_csv_backups()
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dbase_reindex"))
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dbase_reindex"))
         Assert.Equal({str_UC_Admin_MsgBox_askDBase_Reindex, str_UC_Admin_MsgBox_Base_Reindex_OK}, P.Messages)
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC System_DATABASE_REINDEX"))
 
         Dim db = "BluePOS_" & Now.Year
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dbase_backup_mdf"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dbase_backup_mdf"),
                  ZalnoNorProgram.OnForm(Of frm_Dbase_BACKUP_BAK_SETTINGS)(Sub(f)
                                                                              f.UltraButton_IzradiKopiju_BAK.PerformClick()
                                                                              f.UltraButton_IzradiKopiju_GZIP.PerformClick()
@@ -480,7 +493,7 @@ Public Class SettingsJobTests
         Assert.Empty(Directory.GetFiles(Path.Combine(P.Dir, "backup", "BluePOS_temp")))
         Assert.Equal(Enum_DB_Backup_Format.GZIP, CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_MDF_Backup), cls_settings_backup_bak).OutputFormat)
 
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dbase_backup_csv"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dbase_backup_csv"),
                  ZalnoNorProgram.OnForm(Of frm_Dbase_BACKUP_CSV_SETTINGS)(Sub(f)
                                                                              f.UltraButton_IzradiKopiju_CSV.PerformClick()
                                                                              f.UltraButton_Cancel.PerformClick()
@@ -524,7 +537,7 @@ Public Class SettingsJobTests
         Dim xml = Path.Combine(P.Dir, "izvoz", "artikli.xml")
         Directory.CreateDirectory(Path.GetDirectoryName(xml))
         Dim shownXml = ""
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_blue_pos_export"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_blue_pos_export"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Ext_BluePOS_MAIN)(Sub(f)
                                                                             f.UltraButton_Export_XML_Artikli.PerformClick()
                                                                             f.UltraButton_Cancel.PerformClick()
@@ -541,7 +554,7 @@ Public Class SettingsJobTests
         Assert.Equal(shownXml, written)
         Assert.NotEmpty(System.Xml.Linq.XDocument.Parse(written).Descendants())
 
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_blue_pos_lista_baza"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_blue_pos_lista_baza"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Pod_ExtSus_BLUEPOS_List)(Sub(f)
                                                                                    f.UltraButton_Upis.PerformClick()
                                                                                    Dim g = ZalnoNorProgram.Grid(f)
@@ -569,7 +582,7 @@ Public Class SettingsJobTests
         Assert.Equal(P.Sql.ServerName, db("ext_db_host"))
 
         Dim fin = mod_CONFIGURATION.varConfig_IZVJESCA_KNJIGOVODJA.UseReport_IZVJ_FIN_OSNOVNO
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_knjigovodstvo_izvjestaji"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_knjigovodstvo_izvjestaji"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Pod_ExtKnj_KNJIG_IZVJESTAJI_MAIN)(Sub(f)
                                                                                             Dim g = ZalnoNorProgram.Grid(f)
                                                                                             g.ActiveRow = Row(g, 34000)
@@ -590,7 +603,7 @@ Public Class SettingsJobTests
     ' materials chosen, the old one's stock documents shown (12 kg received) and moved to the new one by its procedure.
     <Fact>
     Public Sub Auto_tasks_system_discount_and_raw_material_replacement()
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_auto_zadaci_sys_popust"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_auto_zadaci_sys_popust"),
                  ZalnoNorProgram.OnForm(Of frm_Service_AutoZadaci_SISTEMSKI_POPUST)(Sub(f) f.btn_POPUST_NA_CIJELI_RACUN.PerformClick()),
                  Keypad("10"))
         Dim discount = CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_Discount), cls_settings_popust)
@@ -602,7 +615,7 @@ Public Class SettingsJobTests
              End Sub)
         Assert.Equal(10.0, mod_CONFIGURATION.varConfig_DISCOUNT.PopustPostotak)
         Dim described = ""
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_auto_zadaci_sys_popust"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_auto_zadaci_sys_popust"),
                  ZalnoNorProgram.OnForm(Of frm_Service_AutoZadaci_SISTEMSKI_POPUST)(Sub(f)
                                                                                        described = f.lbl_description.Text
                                                                                        f.btn_PONISTI_POPUST.PerformClick()
@@ -617,7 +630,7 @@ Public Class SettingsJobTests
                                                                                                        f.DialogResult = DialogResult.OK
                                                                                                    End Sub)
         Dim received = ""
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_auto_zadaci_zamjena_sirovine"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_auto_zadaci_zamjena_sirovine"),
                  ZalnoNorProgram.OnForm(Of frm_Service_AutoZadaci_ZAMJENA_SIROVINE_Query)(Sub(f)
                                                                                              f.btn_cur_sirovina_select.PerformClick()
                                                                                              f.btn_new_sirovina_select.PerformClick()
@@ -640,7 +653,7 @@ Public Class SettingsJobTests
     <Fact>
     Public Sub Business_year_switch()
         Dim years As New List(Of Integer)
-        Dim choose = Sub(year As Integer) P.RunJob(Sub(a) a.btn_ser_poslovna_godina.PerformClick(),
+        Dim choose = Sub(year As Integer) RunJob(Sub(a) a.btn_ser_poslovna_godina.PerformClick(),
                                                    ZalnoNorProgram.OnForm(Of frm_Dbase_DATABASE_List)(Sub(f)
                                                                                                          Dim g = ZalnoNorProgram.Grid(f)
                                                                                                          years = g.Rows.Cast(Of UltraGridRow).Select(Function(r) CInt(r.Cells("DbaseYear").Value)).ToList()

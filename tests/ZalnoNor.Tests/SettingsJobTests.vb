@@ -673,3 +673,62 @@ Public Class SettingsJobTests
     End Sub
 
 End Class
+
+''' <summary>The program started on last year's database settings, this year's database not yet on the server (the
+''' database scripts beside the exe as the build leaves them); the stock of the old year is not carried over.</summary>
+Public Class NewYearProgram
+    Inherits ZalnoNorProgram
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    Protected Overrides Sub Prepare(ByVal dir As String)
+        Dim lastYear = Now.Year - 1
+        mod_FILESYSTEM.modFile_SaveObject_Serialized(New cls_settings_dbase(Sql.ServerName, "BluePOS_" & lastYear, "sa", "x", lastYear), dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_DataBaseSettings)
+        File.WriteAllText(Path.Combine(Sql.DataFolder, "databases.txt"), "BluePOS_" & lastYear & vbLf)
+        For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "db_scripts"), "*.sql")
+            File.Copy(f, Path.Combine(dir, "db_scripts", Path.GetFileName(f)), True)
+        Next
+        Dim noStock As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler noStock.Tick, Sub()
+                                     For Each f In System.Windows.Forms.Application.OpenForms.OfType(Of frm_Input_TWO_OPTIONS)().ToList()
+                                         If f.Visible Then
+                                             f.DialogResult = DialogResult.No
+                                             noStock.Stop()
+                                         End If
+                                     Next
+                                 End Sub
+        noStock.Start()
+    End Sub
+End Class
+
+''' <summary>The new business year at the program's start (mod_DATABASE_YEAR_CURRENT): behind the licence, on the SQL
+''' Server stand-in.</summary>
+Public Class NewBusinessYearTests
+    Implements IClassFixture(Of NewYearProgram)
+
+    Private ReadOnly P As NewYearProgram
+
+    Public Sub New(p As NewYearProgram)
+        Me.P = p
+    End Sub
+
+    ' Started in a new year on last year's database: the question answered, this year's database is made (CREATE
+    ' DATABASE, the tables, types, procedures and system data of db_scripts, the copy from last year's), and the program
+    ' goes on with it; its settings file names it.
+    <Fact>
+    Public Sub New_year_database_made_at_the_start()
+        Dim db = "BluePOS_" & Now.Year
+        Dim log = P.Log()
+        Assert.Contains(log, Function(l) l.StartsWith("CREATE DATABASE [" & db & "]"))
+        Assert.Contains(log, Function(l) l.StartsWith("CREATE TABLE SYS_VERSION"))
+        Assert.Contains(db, File.ReadAllLines(Path.Combine(P.Sql.DataFolder, "databases.txt")))
+        Assert.Equal(db, mod_CONFIGURATION.var_Config_DBASE.DBase_DBASE_NAME)
+        Assert.Equal(Now.Year, mod_CONFIGURATION.var_Config_DBASE.CurrentBussinessYear)
+        Dim saved = CType(mod_FILESYSTEM.modFile_GetObject_Deserialized(P.Dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_DataBaseSettings), cls_settings_dbase)
+        Assert.Equal(db, saved.DBase_DBASE_NAME)
+        Dim errors = P.Dir & "\" & mod_UPDATE.str_CONFIG_FILE_NAME_Errors
+        Assert.False(File.Exists(errors), "program error log: " & If(File.Exists(errors), File.ReadAllText(errors), ""))
+    End Sub
+End Class

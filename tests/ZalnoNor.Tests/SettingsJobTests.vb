@@ -462,7 +462,8 @@ Public Class SettingsJobTests
 
     ' Servis > Baza podataka: reindex runs its procedure; the .bak backup sends BACKUP DATABASE into the backup folder (the
     ' stand-in writes the file) and the gzip backup gzips such a file beside it and removes the .bak; the format chosen is
-    ' saved; the CSV backup reads each table of the list and zips their CSV text into Backup_CSV\<year>.
+    ' saved; the CSV backup reads each table of the list and zips their CSV text into Backup_CSV\<year>; the SQL service's
+    ' manual start is saved.
     <Fact>
     Public Sub Database_tools_reindex_bak_gzip_and_csv_backups()
         RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dbase_reindex"))
@@ -509,6 +510,21 @@ Public Class SettingsJobTests
         Assert.Contains("TBL#", csv)
         Assert.Contains("Mineralna voda", csv)
         Assert.Contains("Voditelj", csv)
+
+        ' Servis > Baza podataka > SQL servis: its manual start turned over is saved and read by the start (choosing the
+        ' service lists Windows services through ServiceController, which Mono does not implement: see README).
+        Dim manual = mod_CONFIGURATION.varConfig_SQL_SERVER_SERVICE.USE_MANUAL_START
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dbase_service"),
+               ZalnoNorProgram.OnForm(Of frm_Dbase_SQL_SERVER_SERVICE_Item)(Sub(f)
+                                                                               f.UltraButton_Ukljuci_Iskljuci.PerformClick()
+                                                                               f.UltraButton_Cancel.PerformClick()
+                                                                           End Sub))
+        Assert.Equal(Not manual, CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_SQL_Server_Service), cls_settings_sql_service).USE_MANUAL_START)
+        P.Do(Sub(m)
+                 mod_CONFIGURATION.varConfig_SQL_SERVER_SERVICE = Nothing
+                 mod_CONFIGURATION.Init_Config_SQL_SERVER_SERVICE()
+             End Sub)
+        Assert.Equal(Not manual, mod_CONFIGURATION.varConfig_SQL_SERVER_SERVICE.USE_MANUAL_START)
     End Sub
 
     ''' <summary>A step for the save-file dialog (Mono's form of it): the file name typed and Save pressed.</summary>

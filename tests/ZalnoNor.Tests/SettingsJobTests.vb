@@ -688,6 +688,32 @@ Public Class SettingsJobTests
         Assert.Equal("BluePOS_" & Now.Year, mod_CONFIGURATION.var_Config_DBASE.DBase_DBASE_NAME)
     End Sub
 
+    ' Servis > Vanjski sustavi > Belnerio: the financial report without cigarettes of a period read from its procedure
+    ' (the cigarette group of the settings sent), shown, and saved as PDF to the file chosen.
+    <Fact>
+    Public Sub Belnerio_report_to_pdf()
+        Dim pdf = Path.Combine(P.Dir, "izvoz", "belnerio.pdf")
+        Directory.CreateDirectory(Path.GetDirectoryName(pdf))
+        Dim total = ""
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_sustavi_belnerio"),
+               ZalnoNorProgram.OnForm(Of Frm_Custom_Belnerio_MAIN)(Sub(f)
+                                                                      f.UltraButton_FIN_IZVJ_BEZ_CIGARETA.PerformClick()
+                                                                      f.Close()
+                                                                  End Sub),
+               ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f) f.UltraButton_OK.PerformClick()),
+               ZalnoNorProgram.OnForm(Of Frm_Custom_Belnerio_IZVJESTAJ_FIN_BEZ_CIGARETA)(Sub(f)
+                                                                                            total = f.lbl_ukupno.Text
+                                                                                            f.UltraButton_Tisak_PDF.PerformClick()
+                                                                                            f.Close()
+                                                                                        End Sub),
+               SaveAs(pdf))
+        Dim report = P.Log().Single(Function(l) l.StartsWith("EXEC xxx_Custom_BELNERIO_Izvjesca_Get_FIN_PLACANJA_BEZ_CIGARETA"))
+        Assert.Contains("@CIGARETE_GRUPA_ID=" & mod_custom_BELNERIO_GRUPA_ARTIKALA_CIGARETE_ID, report)
+        Assert.Equal((192.0).ToString("####,##0.00"), total)
+        Assert.True(File.Exists(pdf), "pdf: " & String.Join(" | ", P.Messages))
+        Assert.StartsWith("%PDF", File.ReadAllText(pdf))
+    End Sub
+
 End Class
 
 ''' <summary>The program started on last year's database settings, this year's database not yet on the server (the

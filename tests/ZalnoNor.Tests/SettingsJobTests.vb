@@ -387,6 +387,35 @@ Public Class SettingsJobTests
         Assert.Contains("@sp_ks_id_fk=2", P.Log().Last(Function(l) l.StartsWith("EXEC Management_Get_START_LOG")))
     End Sub
 
+    ' Servis > Podešavanja > Dodatno > Radno vrijeme: a period ending before it starts is refused with the program's
+    ' message and not saved; 9 to 17 is saved and read by the start, and the working-hours check follows it.
+    <Fact>
+    Public Sub Working_hours_checked_and_saved()
+        Dim edit = Sub(start As String, [end] As String) RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_radno_vrijeme"),
+                                                                ZalnoNorProgram.OnForm(Of frm_Service_Pod_Dod_RADNO_VRIJEME)(Sub(f)
+                                                                                                                                f.UltraButton_Izmjena.PerformClick()
+                                                                                                                                f.btn_active_DA.PerformClick()
+                                                                                                                                f.txt_period_1_start.Text = start
+                                                                                                                                f.txt_period_1_end.Text = [end]
+                                                                                                                                f.UltraButton_OK.PerformClick()
+                                                                                                                                f.UltraButton_Cancel.PerformClick()
+                                                                                                                            End Sub))
+        edit("17", "9")
+        Assert.Equal({str_Podes_RadnoVrijeme_Msgbox_ERROR_WRONG_HOURS}, P.Messages)
+        Assert.False(File.Exists(P.Dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_RadnoVrijeme))
+        edit("9", "17")
+        Assert.Empty(P.Messages)
+        P.Do(Sub(m)
+                 mod_CONFIGURATION.varConfig_RADNO_VRIJEME = Nothing
+                 mod_CONFIGURATION.Init_Config_RADNO_VRIJEME()
+             End Sub)
+        Dim hours = mod_CONFIGURATION.varConfig_RADNO_VRIJEME
+        Assert.True(hours.Is_Used)
+        Assert.Equal(9, hours.Period_1_Hours_START)
+        Assert.Equal(17, hours.Period_1_Hours_END)
+        Assert.Equal(Now.Hour >= 9 AndAlso Now.Hour < 17, mod_public_Check_RadnoVrijeme_Errors() = "")
+    End Sub
+
     ' Servis > Informacije: the licences show this machine's hardware ID and the unregistered state (the check still
     ' refuses), about shows the version, the terms ask before closing, the calculator computes, the calendar shows
     ' today; Administratori: one added with its password is saved through its procedure and listed.

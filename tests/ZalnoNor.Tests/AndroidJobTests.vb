@@ -23,10 +23,6 @@ Public Class AndroidJobTests
 
         ''' <summary>A PC edition with tables (unregistered), the server's address and port, one known device.</summary>
         Protected Overrides Sub Prepare(ByVal dir As String)
-            Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
-            lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
-            lic.var_PROGRAM_USE_TABLES = True
-            mod_FILESYSTEM.modFile_SaveObject_Serialized(lic, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Licence)
             Dim l As New TcpListener(IPAddress.Loopback, 0)
             l.Start()
             Port = CType(l.LocalEndpoint, IPEndPoint).Port
@@ -38,6 +34,14 @@ Public Class AndroidJobTests
             Dim users = mod_CONFIGURATION.Init_Config_Default_BLUEPOS_SERVER_USERS()
             users.Var_DataTable.Rows.Add("DEV-1", "Terasa", True, True, True, True, 1, True, True, True, True, True, "")
             mod_FILESYSTEM.modFile_SaveObject_Serialized(users, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_bluepos_server_users)
+        End Sub
+
+        ' The licence stays unregistered; its features are set in memory, as a registered copy has them.
+        Protected Overrides Sub Licensed()
+            For Each lic In {mod_CONFIGURATION.varConfig_LICENCE_MAIN, mod_CONFIGURATION.varConfig_LICENCE_WORK}
+                lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
+                lic.var_PROGRAM_USE_TABLES = True
+            Next
         End Sub
     End Class
 

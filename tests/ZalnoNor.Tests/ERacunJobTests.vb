@@ -20,10 +20,6 @@ Public NotInheritable Class ERacunProgram
 
     Protected Overrides Sub Prepare(ByVal programFolder As String)
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_sales", "certifikat.pfx"), programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Certifikat)
-        Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
-        lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
-        lic.var_PROGRAM_USE_TABLES = True
-        mod_FILESYSTEM.modFile_SaveObject_Serialized(lic, programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Licence)
         Dim posrednik = mod_CONFIGURATION.Init_Config_Default_EXTERNAL_ERACUN_POSREDNIK()
         posrednik.v_ERacun_Provider_Index = Enum_ERACUN_PROVIDERI.E_POSLOVANJE
         posrednik.v_ERacun_Provider = "ePoslovanje"
@@ -43,6 +39,14 @@ Public NotInheritable Class ERacunProgram
         Service = New HttpStandIn("ERacun.exe", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_eracun", "service"))
         ZalnoNorProgram.SetAppSetting("ERACUN_EPOSLOVANJE_WEB_ADDRESS", Service.Address)
         ZalnoNorProgram.SetAppSetting("ERACUN_MOJ_ERACUN_WEB_ADDRESS", Service.Address)
+    End Sub
+
+    ' The licence stays unregistered; its features are set in memory, as a registered copy has them.
+    Protected Overrides Sub Licensed()
+        For Each lic In {mod_CONFIGURATION.varConfig_LICENCE_MAIN, mod_CONFIGURATION.varConfig_LICENCE_WORK}
+            lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
+            lic.var_PROGRAM_USE_TABLES = True
+        Next
     End Sub
 
     Private Sub DisposeAll() Implements IDisposable.Dispose

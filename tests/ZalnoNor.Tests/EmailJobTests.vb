@@ -26,9 +26,6 @@ Public Class EmailJobTests
 
         ''' <summary>A PC edition (unregistered), the SMTP stand-in started, the custom sender and two recipients.</summary>
         Protected Overrides Sub Prepare(ByVal dir As String)
-            Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
-            lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
-            mod_FILESYSTEM.modFile_SaveObject_Serialized(lic, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Licence)
             Dim l As New TcpListener(IPAddress.Loopback, 0)
             l.Start()
             SmtpPort = CType(l.LocalEndpoint, IPEndPoint).Port
@@ -48,6 +45,13 @@ Public Class EmailJobTests
                 f.SetValue(knjig, f.Name = "UseReport_IZVJ_FIN_OSNOVNO")
             Next
             mod_FILESYSTEM.modFile_SaveObject_Serialized(knjig, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_IzvjescaKnjigovodja)
+        End Sub
+
+        ' The licence stays unregistered; its features are set in memory, as a registered copy has them.
+        Protected Overrides Sub Licensed()
+            For Each lic In {mod_CONFIGURATION.varConfig_LICENCE_MAIN, mod_CONFIGURATION.varConfig_LICENCE_WORK}
+                lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
+            Next
         End Sub
 
         Public Function Mails() As String()

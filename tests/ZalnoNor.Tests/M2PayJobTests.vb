@@ -19,13 +19,17 @@ Public NotInheritable Class M2PayProgram
 
     Protected Overrides Sub Prepare(ByVal programFolder As String)
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_sales", "certifikat.pfx"), programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Certifikat)
-        Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
-        lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
-        lic.var_PROGRAM_USE_TABLES = True
-        mod_FILESYSTEM.modFile_SaveObject_Serialized(lic, programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Licence)
         mod_FILESYSTEM.modFile_SaveObject_Serialized(ShopSettings(), programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_m2pay)
         Service = New HttpStandIn("M2Pay.exe", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_m2pay", "service"))
         ZalnoNorProgram.SetAppSetting("M2PAY_WEB_ADDRESS", Service.Address)
+    End Sub
+
+    ' The licence stays unregistered; its features are set in memory, as a registered copy has them.
+    Protected Overrides Sub Licensed()
+        For Each lic In {mod_CONFIGURATION.varConfig_LICENCE_MAIN, mod_CONFIGURATION.varConfig_LICENCE_WORK}
+            lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
+            lic.var_PROGRAM_USE_TABLES = True
+        Next
     End Sub
 
     Public Shared Function ShopSettings() As cls_settings_ext_sust_kartice_m2pay_main

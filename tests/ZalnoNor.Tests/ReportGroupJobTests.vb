@@ -13,12 +13,12 @@ Public Class ReportGroupJobTests
             MyBase.New("data_rep")
         End Sub
 
-        ' The norm reports need the warehouse feature of the licence: the licence file carries the flag
-        ' and stays unregistered (the check stays in force).
-        Protected Overrides Sub Prepare(ByVal programFolder As String)
-            Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
-            lic.var_PROGRAM_USE_SKLADISTE = True
-            mod_FILESYSTEM.modFile_SaveObject_Serialized(lic, programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Licence)
+        ' The norm reports need the warehouse feature of the licence: the licence stays unregistered (the
+        ' check stays in force); the feature is set in memory, as a registered copy has it.
+        Protected Overrides Sub Licensed()
+            For Each lic In {mod_CONFIGURATION.varConfig_LICENCE_MAIN, mod_CONFIGURATION.varConfig_LICENCE_WORK}
+                lic.var_PROGRAM_USE_SKLADISTE = True
+            Next
         End Sub
     End Class
 
@@ -26,13 +26,6 @@ Public Class ReportGroupJobTests
 
     Public Sub New(p As Program)
         Me.P = p
-    End Sub
-
-    ''' <summary>The answers of data_rep/<name>/ put into the stand-in's data folder.</summary>
-    Private Sub Answers(ByVal name As String)
-        For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_rep", name))
-            File.Copy(f, Path.Combine(P.Sql.DataFolder, Path.GetFileName(f)), True)
-        Next
     End Sub
 
     Private Shared Function Day(ByVal d As Date) As Func(Of Form, Type)
@@ -92,7 +85,6 @@ Public Class ReportGroupJobTests
     ' form, the group without a name shown as "BEZ GRUPE"; Tisak > POS printer (FILE).
     <Fact>
     Public Sub Financial_by_article_groups_day_and_period_to_screen_and_POS_printer()
-        Answers("fin_grupe")
         ClearPosPrint()
         Dim total As String = Nothing, receipts As String = Nothing, periodText As String = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_fin_dnev_Po_Grupama_Artikala"),

@@ -5,7 +5,7 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' The program behind its licence (the shared fixture, ZalnoNorProgram) on the stand-in with data_sales.
-''' The licence file names a PC edition with tables (it stays unregistered); the fiscalization server
+''' The licence stays unregistered; a PC edition with tables is set in memory; the fiscalization server
 ''' setting points at 127.0.0.1 (business premises PP1, a self-signed test signing certificate in
 ''' cert\certifikat.pfx, password 1234).
 ''' </summary>
@@ -18,10 +18,14 @@ Public NotInheritable Class SalesProgram
 
     Protected Overrides Sub Prepare(ByVal programFolder As String)
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_sales", "certifikat.pfx"), programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Certifikat)
-        Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
-        lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
-        lic.var_PROGRAM_USE_TABLES = True
-        mod_FILESYSTEM.modFile_SaveObject_Serialized(lic, programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Licence)
+    End Sub
+
+    ' The licence stays unregistered; its features are set in memory, as a registered copy has them.
+    Protected Overrides Sub Licensed()
+        For Each lic In {mod_CONFIGURATION.varConfig_LICENCE_MAIN, mod_CONFIGURATION.varConfig_LICENCE_WORK}
+            lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
+            lic.var_PROGRAM_USE_TABLES = True
+        Next
     End Sub
 End Class
 

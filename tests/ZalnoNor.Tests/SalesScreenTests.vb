@@ -31,10 +31,14 @@ Public Class SalesScreenProgram
 
     Protected Overrides Sub Prepare(ByVal programFolder As String)
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_screens", "certifikat.pfx"), programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Certifikat)
-        Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
-        lic.var_PROGRAM_TYPE_ENUM = Edition
-        lic.var_PROGRAM_USE_TABLES = True
-        mod_FILESYSTEM.modFile_SaveObject_Serialized(lic, programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Licence)
+    End Sub
+
+    ' The licence stays unregistered; its features are set in memory, as a registered copy has them.
+    Protected Overrides Sub Licensed()
+        For Each lic In {mod_CONFIGURATION.varConfig_LICENCE_MAIN, mod_CONFIGURATION.varConfig_LICENCE_WORK}
+            lic.var_PROGRAM_TYPE_ENUM = Edition
+            lic.var_PROGRAM_USE_TABLES = True
+        Next
     End Sub
 End Class
 

@@ -29,10 +29,6 @@ Public Class SerialDeviceTests
         ''' <summary>A PC edition with tables (unregistered); the scale on COM7 (request "W" and Enter);
         ''' the program's folder is the working directory.</summary>
         Protected Overrides Sub Prepare(ByVal dir As String)
-            Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
-            lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
-            lic.var_PROGRAM_USE_TABLES = True
-            mod_FILESYSTEM.modFile_SaveObject_Serialized(lic, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Licence)
             Dim vaga = mod_CONFIGURATION.Init_Config_Default_VAGA()
             vaga.USE_VAGA = True
             vaga.com_port_NUMBER = 7
@@ -51,6 +47,14 @@ Public Class SerialDeviceTests
             mod_FILESYSTEM.modFile_SaveObject_Serialized(disp, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_display_kupac)
             Display = New Device(dir, 8, "display", Path.Combine(dir, "display.out"))
             Environment.CurrentDirectory = dir
+        End Sub
+
+        ' The licence stays unregistered; its features are set in memory, as a registered copy has them.
+        Protected Overrides Sub Licensed()
+            For Each lic In {mod_CONFIGURATION.varConfig_LICENCE_MAIN, mod_CONFIGURATION.varConfig_LICENCE_WORK}
+                lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
+                lic.var_PROGRAM_USE_TABLES = True
+            Next
         End Sub
     End Class
 

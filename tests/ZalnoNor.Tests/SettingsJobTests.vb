@@ -1,7 +1,7 @@
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>The program behind the licence for the settings, info and database jobs of Servis (issue 23):
-''' SQL answers from data_settings; the licence file names a PC edition (it stays unregistered).</summary>
+''' SQL answers from data_settings; a PC edition set in memory (the licence stays unregistered).</summary>
 Public Class SettingsProgram
     Inherits ZalnoNorProgram
 
@@ -10,9 +10,6 @@ Public Class SettingsProgram
     End Sub
 
     Protected Overrides Sub Prepare(ByVal dir As String)
-        Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
-        lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
-        mod_FILESYSTEM.modFile_SaveObject_Serialized(lic, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Licence)
         Dim sadmin = mod_CONFIGURATION.Init_Config_Default_SUPER_ADMIN()
         sadmin.SupAdm_KALKULACIJA_ARTIKLA_UKLJUCUJE_NEAKTIVNE_ARTIKLE = True
         mod_FILESYSTEM.modFile_SaveObject_Serialized(sadmin, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Super_Admin)
@@ -22,6 +19,13 @@ Public Class SettingsProgram
         Dim bak = mod_CONFIGURATION.Init_Config_Default_MDF_BACKUP()
         bak.Directory_Destination = dir & "\backup\"
         mod_FILESYSTEM.modFile_SaveObject_Serialized(bak, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_MDF_Backup)
+    End Sub
+
+    ' The licence stays unregistered; its features are set in memory, as a registered copy has them.
+    Protected Overrides Sub Licensed()
+        For Each lic In {mod_CONFIGURATION.varConfig_LICENCE_MAIN, mod_CONFIGURATION.varConfig_LICENCE_WORK}
+            lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
+        Next
     End Sub
 End Class
 

@@ -9,7 +9,7 @@ Imports Xunit
 Public Class SuperAdminGateTests
     Implements IClassFixture(Of SuperAdminGateTests.Program)
 
-    ''' <summary>The program behind the licence; its licence file names a PC edition (it stays unregistered).</summary>
+    ''' <summary>The program behind the licence; a PC edition set in memory (the licence stays unregistered).</summary>
     Public Class Program
         Inherits ZalnoNorProgram
         Public Sub New()
@@ -17,9 +17,13 @@ Public Class SuperAdminGateTests
         End Sub
 
         Protected Overrides Sub Prepare(ByVal programFolder As String)
-            Dim lic = mod_CONFIGURATION.Init_Config_Default_LICENCE()
-            lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
-            mod_FILESYSTEM.modFile_SaveObject_Serialized(lic, programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Licence)
+        End Sub
+
+        ' The licence stays unregistered; its features are set in memory, as a registered copy has them.
+        Protected Overrides Sub Licensed()
+            For Each lic In {mod_CONFIGURATION.varConfig_LICENCE_MAIN, mod_CONFIGURATION.varConfig_LICENCE_WORK}
+                lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
+            Next
         End Sub
     End Class
 

@@ -1,0 +1,108 @@
+Imports System.IO
+Imports Xunit
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' The program behind its licence (the shared fixture, ZalnoNorProgram) on the stand-in with data_management:
+''' the unregistered licence as a new copy has it (till, touch screen); a test needing a licence feature sets its
+''' flag in memory, as a registered copy has it.
+''' </summary>
+Public NotInheritable Class ManagementProgram
+    Inherits ZalnoNorProgram
+
+    Public Sub New()
+        MyBase.New("data_management")
+    End Sub
+End Class
+
+''' <summary>
+''' 003's management jobs, each from its button or tool on UserControl_ADMINISTRATOR (UltraButton_Click /
+''' UltraToolbarsManager_ToolClick -> StartOption_MANAGEMENT_* -> DoWork_MANAGEMENT_* -> EndOption_MANAGEMENT_*).
+''' </summary>
+Public Class ManagementJobTests
+    Implements IClassFixture(Of ManagementProgram)
+
+    Private ReadOnly P As ManagementProgram
+
+    Public Sub New(ByVal program As ManagementProgram)
+        P = program
+    End Sub
+
+    Private Shared Function OnForm(Of T As Form)(action As Action(Of T)) As Func(Of Form, Type)
+        Return ZalnoNorProgram.OnForm(action)
+    End Function
+
+    Private Shared Function Grid(c As Control) As UltraGrid
+        Return ZalnoNorProgram.Grid(c)
+    End Function
+
+    ' Open bills: the button lists the open bills (table, waiter, time, amount, in use) with their total; a bill's
+    ' items open from "Detalji". An item deleted (asked) and the table freed from its device (asked) save the
+    ' bill's items and its header as the form closes, and the list is read again. Freeing a bill that is not in
+    ' use says it is not needed.
+    <Fact>
+    Public Sub Open_bills_listed_an_item_deleted_and_the_table_freed()
+        Dim answer = Path.Combine(P.Sql.DataFolder, "Management_Get_OTVORENI_RACUN_BY_ID.txt")
+        Dim before = File.ReadAllText(answer)
+        Dim rows As Integer, total As String = Nothing, table As String = Nothing, waiter As String = Nothing, status As String = Nothing
+        Dim items, itemsAfter As Integer, billTotal As String = Nothing, billTotalAfter As String = Nothing
+        Dim messages As New List(Of String)
+        Try
+            P.RunJob(Sub(a) a.btn_manag_otvoreni_racuni.PerformClick(),
+                     OnForm(Of frm_Manag_OTVORENI_RACUN_List)(Sub(f)
+                                                                  Dim g = f.UltraGrid_Main
+                                                                  rows = g.Rows.Count
+                                                                  total = f.lbl_total.Text
+                                                                  table = CStr(g.Rows(0).Cells("st_description").Value)
+                                                                  waiter = CStr(g.Rows(0).Cells("kn_name").Value)
+                                                                  status = CStr(g.Rows(0).Cells("wks_is_used_string").Value)
+                                                                  g.ActiveRow = g.Rows(0)
+                                                                  f.UltraButton_DetaljiRacuna.PerformClick()
+                                                                  f.UltraButton_Cancel.PerformClick()
+                                                              End Sub),
+                     OnForm(Of frm_Manag_OTVORENI_RACUN_Item)(Sub(f)
+                                                                  items = Grid(f).Rows.Count
+                                                                  billTotal = f.lbl_ukupno.Text
+                                                                  Grid(f).ActiveRow = Grid(f).Rows(1)
+                                                                  f.UltraButton_Delete_Stavka.PerformClick()
+                                                                  itemsAfter = Grid(f).Rows.Count
+                                                                  billTotalAfter = f.lbl_ukupno.Text
+                                                                  f.UltraButton_Reset_InUse.PerformClick()
+                                                              End Sub))
+            ' The stand-in's database holds the bill freed.
+            File.WriteAllText(answer, before.Replace("ROW 41|2025-03-01 12:30:00|1|", "ROW 41|2025-03-01 12:30:00|0|"))
+            messages.AddRange(P.Messages)
+            P.RunJob(Sub(a) a.btn_manag_otvoreni_racuni.PerformClick(),
+                     OnForm(Of frm_Manag_OTVORENI_RACUN_List)(Sub(f)
+                                                                  f.UltraGrid_Main.ActiveRow = f.UltraGrid_Main.Rows(0)
+                                                                  f.UltraButton_DetaljiRacuna.PerformClick()
+                                                                  f.UltraButton_Cancel.PerformClick()
+                                                              End Sub),
+                     OnForm(Of frm_Manag_OTVORENI_RACUN_Item)(Sub(f)
+                                                                  f.UltraButton_Reset_InUse.PerformClick()
+                                                                  f.UltraButton_Cancel.PerformClick()
+                                                              End Sub))
+            messages.AddRange(P.Messages)
+        Finally
+            File.WriteAllText(answer, before)
+        End Try
+        Assert.Equal({mod_LANGUAGE.frmMan_OpenTablesDetail_msgBox_DELETE_STAVKA, mod_LANGUAGE.frmMan_OpenTablesDetail_msgBox_RESET_IN_USE_ASK, mod_LANGUAGE.frmMan_OpenTablesDetail_msgBox_RESET_IN_USE_NOT_NECESSARY}, messages)
+        Assert.Equal(2, rows)
+        Assert.Equal(33.5.ToString("####,##0.00"), total)
+        Assert.Equal("Stol 5", table)
+        Assert.Equal("Ana", waiter)
+        Assert.Equal(mod_LANGUAGE.str_TABLE_IS_USED, status)
+        Assert.Equal(2, items)
+        Assert.Equal(23.5.ToString("####,##0.00"), billTotal)
+        Assert.Equal(1, itemsAfter)
+        Assert.Equal(20.0.ToString("####,##0.00"), billTotalAfter)
+        Dim log = P.Log()
+        Assert.Contains(log, Function(l) l.StartsWith("EXEC Management_Get_OTVORENI_RACUN_BY_ID") AndAlso l.Contains("@wks_id_pk=41"))
+        Dim update = log.Single(Function(l) l.StartsWith("EXEC Konobar_Update_OTVORENI_RACUN_ALL"))
+        Assert.Contains("@wks_id_pk=41", update)
+        Assert.Contains("TABLE(501|41|55|", update)
+        Assert.DoesNotContain("502|41|56|", update)
+        Assert.Single(log, Function(l) l.StartsWith("EXEC Konobar_Update_OTVORENI_RACUN_ZAGLAVLJE") AndAlso l.Contains("@wks_id_pk=41") AndAlso l.Contains("@wks_is_used=0"))
+    End Sub
+
+End Class

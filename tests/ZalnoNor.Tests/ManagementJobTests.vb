@@ -105,4 +105,65 @@ Public Class ManagementJobTests
         Assert.Single(log, Function(l) l.StartsWith("EXEC Konobar_Update_OTVORENI_RACUN_ZAGLAVLJE") AndAlso l.Contains("@wks_id_pk=41") AndAlso l.Contains("@wks_is_used=0"))
     End Sub
 
+    ''' <summary>A key pressed on a form (its KeyPreview handlers see it first, as when typed).</summary>
+    Private Shared Sub Press(ByVal f As Form, ByVal key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {New KeyEventArgs(key)})
+    End Sub
+
+    ''' <summary>A step picking the article of the given code in the article picker (typed, Enter).</summary>
+    Private Shared Function PickArticle(ByVal code As String) As Func(Of Form, Type)
+        Return OnForm(Of frm_Konobar_LISTA_ARTIKLI)(Sub(f)
+                                                        f.txt_Search.Text = code
+                                                        Press(f, Keys.Enter)
+                                                    End Sub)
+    End Function
+
+    ' Offers: the button lists the offers with their total; from the admin side an offer is not turned into a
+    ' bill (the waiter's side does it), and the form says so. A new offer gets the next number, two articles
+    ' from the picker, is printed on A4 and saved with its items; the list shows it and its amount.
+    <Fact>
+    Public Sub Offer_listed_a_new_one_with_two_items_printed_and_saved()
+        Dim rows, rowsAfter As Integer, total As String = Nothing, totalAfter As String = Nothing
+        Dim number As String = Nothing, items As Integer, offerTotal As String = Nothing, printed As Boolean
+        P.RunJob(Sub(a) a.btn_manag_ponude.PerformClick(),
+                 OnForm(Of frm_Manag_PONUDA_Lista)(Sub(f)
+                                                       rows = Grid(f).Rows.Count
+                                                       total = f.lbl_TOTAL.Text
+                                                       Grid(f).ActiveRow = Grid(f).Rows(0)
+                                                       f.UltraButton_Import_Racun.PerformClick()
+                                                       f.UltraButton_Unos.PerformClick()
+                                                       rowsAfter = Grid(f).Rows.Count
+                                                       totalAfter = f.lbl_TOTAL.Text
+                                                       f.UltraButton_Cancel.PerformClick()
+                                                   End Sub),
+                 OnForm(Of frm_Manag_PONUDA_Item)(Sub(f)
+                                                      number = f.lbl_Broj_ponude.Text
+                                                      f.UltraButton_Unos.PerformClick()
+                                                      f.UltraButton_Unos.PerformClick()
+                                                      items = Grid(f).Rows.Count
+                                                      offerTotal = f.lbl_Count_TOTAL.Text
+                                                      f.UltraButton_Tisak.PerformClick()
+                                                      f.UltraButton_SaveAndExit.PerformClick()
+                                                  End Sub),
+                 PickArticle("101"),
+                 PickArticle("102"),
+                 OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_a4.PerformClick()),
+                 OnForm(Of frm_Pub_PRINT_A4)(Sub(f)
+                                                 printed = f.ReportViewerA4.LocalReport.DataSources.Count > 0
+                                                 f.UltraButton_CANCEL.PerformClick()
+                                             End Sub))
+        Assert.Equal({mod_LANGUAGE.frm_Ponuda_List_MsgBox_ImportToRacunNotAlowed}, P.Messages)
+        Assert.Equal(2, rows)
+        Assert.Equal(125.0.ToString("####,##0.00"), total)
+        Assert.Equal("3", number)
+        Assert.Equal(2, items)
+        Assert.Equal(13.5.ToString("####,##0.00"), offerTotal)
+        Assert.True(printed, "A4 report with its data")
+        Assert.Equal(3, rowsAfter)
+        Assert.Equal(138.5.ToString("####,##0.00"), totalAfter)
+        Dim insert = P.Log().Single(Function(l) l.StartsWith("EXEC Management_Insert_PONUDA_ALL"))
+        Assert.Contains("@pnz_broj=3", insert)
+        Assert.Contains("TABLE(-1|-1|55|10|10|1|10|10|2|0|1|NULL|0; -1|-1|56|3.5|3.5|1|3.5|3.5|0.7|0|1|NULL|0)", insert)
+    End Sub
+
 End Class

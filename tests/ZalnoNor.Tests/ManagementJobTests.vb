@@ -166,4 +166,42 @@ Public Class ManagementJobTests
         Assert.Contains("TABLE(-1|-1|55|10|10|1|10|10|2|0|1|NULL|0; -1|-1|56|3.5|3.5|1|3.5|3.5|0.7|0|1|NULL|0)", insert)
     End Sub
 
+    ' Purchase orders: the button lists the orders; a new one gets the next number, deleting an item from the
+    ' empty order says there is none, it is printed to the POS printer (FILE: the program's print file) and saved;
+    ' the list shows it.
+    <Fact>
+    Public Sub Purchase_order_listed_a_new_one_printed_and_saved()
+        Dim printFile = Path.Combine(P.Dir, "log", "bcprint.txt")
+        Dim rows, rowsAfter As Integer, number As String = Nothing, printed As String = Nothing
+        Dim printer = mod_CONFIGURATION.varConfig_PRINTER_POS
+        mod_CONFIGURATION.varConfig_PRINTER_POS = mod_CONFIGURATION.Init_Config_Default_PrintInfoObj()
+        If File.Exists(printFile) Then File.Delete(printFile)
+        Try
+            P.RunJob(Sub(a) a.btn_manag_nabavni_nalog.PerformClick(),
+                     OnForm(Of frm_Manag_NABAVNI_NALOG_Lista)(Sub(f)
+                                                                  rows = Grid(f).Rows.Count
+                                                                  f.UltraButton_Unos.PerformClick()
+                                                                  rowsAfter = Grid(f).Rows.Count
+                                                                  f.UltraButton_Cancel.PerformClick()
+                                                              End Sub),
+                     OnForm(Of frm_Manag_NABAVNI_NALOG_Item)(Sub(f)
+                                                                 number = f.lbl_Broj_naloga.Text
+                                                                 f.UltraButton_Brisi.PerformClick()
+                                                                 f.UltraButton_Tisak.PerformClick()
+                                                                 f.UltraButton_SaveAndExit.PerformClick()
+                                                             End Sub),
+                     OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pos.PerformClick()))
+        Finally
+            mod_CONFIGURATION.varConfig_PRINTER_POS = printer
+        End Try
+        printed = File.ReadAllText(printFile)
+        Assert.Equal({mod_LANGUAGE.frm_NabNalog_msgBox_NoSirovina}, P.Messages)
+        Assert.Equal(2, rows)
+        Assert.Equal("3", number)
+        Assert.Equal(3, rowsAfter)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Management_Insert_NABAVNI_NALOG_ALL") AndAlso l.Contains("@nnz_broj=3"))
+        Assert.Contains(mod_LANGUAGE.str_PRINT_Caption_NABAVNI_NALOG & ": 3", printed)
+        Assert.Contains(mod_LANGUAGE.str_PRINT_BR_SIROVINA_U_LISTI & " 0", printed)
+    End Sub
+
 End Class

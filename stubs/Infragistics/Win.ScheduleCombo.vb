@@ -140,7 +140,9 @@ Namespace Infragistics.Win.UltraWinSchedule
             Dim d As Date
             If _text.Text.Trim() = "" OrElse _text.Text = NullDateLabel Then
                 Value = Nothing
-            ElseIf Date.TryParse(_text.Text, d) Then
+            ElseIf TypeOf _value Is Date AndAlso _text.Text = CDate(_value).ToString(_format) Then
+                ' The text shows the value as it is (not edited): the value stays, with its time.
+            ElseIf Date.TryParseExact(_text.Text, _format, Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.None, d) OrElse Date.TryParse(_text.Text, d) Then
                 Value = d
             Else
                 ShowValue()

@@ -105,8 +105,8 @@ Public Class ManagementJobTests
         Assert.Single(log, Function(l) l.StartsWith("EXEC Konobar_Update_OTVORENI_RACUN_ZAGLAVLJE") AndAlso l.Contains("@wks_id_pk=41") AndAlso l.Contains("@wks_is_used=0"))
     End Sub
 
-    ''' <summary>A key pressed on a form (its KeyPreview handlers see it first, as when typed).</summary>
-    Private Shared Sub Press(ByVal f As Form, ByVal key As Keys)
+    ''' <summary>A key pressed on a control or form (a form's KeyPreview handlers see it first, as when typed).</summary>
+    Private Shared Sub Press(ByVal f As Control, ByVal key As Keys)
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {New KeyEventArgs(key)})
     End Sub
 
@@ -202,6 +202,91 @@ Public Class ManagementJobTests
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Management_Insert_NABAVNI_NALOG_ALL") AndAlso l.Contains("@nnz_broj=3"))
         Assert.Contains(mod_LANGUAGE.str_PRINT_Caption_NABAVNI_NALOG & ": 3", printed)
         Assert.Contains(mod_LANGUAGE.str_PRINT_BR_SIROVINA_U_LISTI & " 0", printed)
+    End Sub
+
+    ' Reservations (tables are a licence feature: set in memory as a registered copy has it): the daily plan
+    ' of a chosen day shows its reservations; a table typed that does not exist is refused; table 5 typed
+    ' offers a new reservation (asked), saving it without a time is refused, its header (time, guest, waiter
+    ' from the picker) entered and saved; the plan then counts it and its list shows the day's reservations by
+    ' time. The period list shows the period's reservations.
+    <Fact>
+    Public Sub Reservation_entered_for_a_table_and_shown_on_its_day()
+        Dim answer = Path.Combine(P.Sql.DataFolder, "Management_Get_RESERVATION_ZAGLAVLJE.txt")
+        Dim before = File.ReadAllText(answer)
+        Dim day As String = Nothing, countBefore As String = Nothing, countAfter As String = Nothing
+        Dim dayGuests As String() = Nothing
+        Dim listRows As Integer, listPeriod As String = Nothing
+        Dim tables = mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_TABLES
+        mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_TABLES = True
+        Dim messages As New List(Of String)
+        Try
+            P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_rezervacije_dnevni_prikaz"),
+                     OnForm(Of frm_Pub_SELECT_DAY)(Sub(f)
+                                                       f.UltraCalendarMain.CalendarInfo.ActiveDay = f.UltraCalendarMain.CalendarInfo.GetDay(New Date(2025, 3, 8), True)
+                                                       f.UltraButton_OK.PerformClick()
+                                                   End Sub),
+                     OnForm(Of frm_Manag_REZERVACIJA_Shema)(Sub(f)
+                                                                day = f.lbl_day.Text
+                                                                countBefore = f.lbl_nr_of.Text
+                                                                f.txt_table.Text = "Stol 9"
+                                                                Press(f.txt_table, Keys.Enter)
+                                                                f.txt_table.Text = "Stol 5"
+                                                                Press(f.txt_table, Keys.Enter)
+                                                                countAfter = f.lbl_nr_of.Text
+                                                                f.UltraButton_ReservationList_ALL.PerformClick()
+                                                                f.UltraButton_Cancel.PerformClick()
+                                                            End Sub),
+                     OnForm(Of frm_Manag_REZERVACIJA_Item)(Sub(f)
+                                                               f.UltraButton_SaveAndExit.PerformClick()
+                                                               f.UltraButton_IzmjenaZaglavlja.PerformClick()
+                                                               ' The stand-in's database holds the reservation once it is inserted.
+                                                               File.WriteAllText(answer, before & "ROW 31|1|3|2025-03-08 00:00:00|2025-03-08 19:30:00|2025-03-01 10:00:00|0.00||Marija|0922222222|0|NE|Marko|69435151530|1|5|Stol 5|1" & vbLf)
+                                                               f.UltraButton_SaveAndExit.PerformClick()
+                                                           End Sub),
+                     OnForm(Of frm_Manag_REZERVACIJA_Zaglavlje)(Sub(f)
+                                                                    f.txt_hour.Text = "19"
+                                                                    f.txt_minute.Text = "30"
+                                                                    f.txt_osoba.Text = "Marija"
+                                                                    f.txt_mob.Text = "0922222222"
+                                                                    f.btn_konobar_select.PerformClick()
+                                                                    f.UltraButton_OK.PerformClick()
+                                                                End Sub),
+                     OnForm(Of frm_Pub_LIST_SELECT_MEDIUM)(Sub(f)
+                                                               Grid(f).ActiveRow = Grid(f).Rows(0)
+                                                               Press(f, Keys.Enter)
+                                                           End Sub),
+                     OnForm(Of frm_Manag_REZERVACIJA_Lista)(Sub(f)
+                                                                dayGuests = Enumerable.Range(0, Grid(f).Rows.Count).Select(Function(i) CStr(Grid(f).Rows(i).Cells("st_description").Value) & ": " & CStr(Grid(f).Rows(i).Cells("rzz_person_name").Value)).ToArray()
+                                                                f.UltraButton_Cancel.PerformClick()
+                                                            End Sub))
+            messages.AddRange(P.Messages)
+            P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_rezervacije_period"),
+                     OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f) f.UltraButton_OK.PerformClick()),
+                     OnForm(Of frm_Manag_REZERVACIJA_Lista)(Sub(f)
+                                                                listRows = Grid(f).Rows.Count
+                                                                listPeriod = f.lbl_nadnevak.Text
+                                                                f.UltraButton_Cancel.PerformClick()
+                                                            End Sub))
+        Finally
+            File.WriteAllText(answer, before)
+            mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_TABLES = tables
+        End Try
+        Assert.Equal({mod_LANGUAGE.str_ResListSchema_MsgBox_Table_NotExists, mod_LANGUAGE.str_ResListSchema_MsgBox_New_Ask, mod_LANGUAGE.frm_Reservation_Msg_EMPTY_DATUM_REZERVACIJE}, messages)
+        Assert.Empty(P.Messages)
+        Assert.Equal(mod_LANGUAGE.str_PT_ZA_DAN & " 08.03.2025", day)
+        Assert.StartsWith(mod_LANGUAGE.str_ResListSchema_BrRez_ALL & " 1 ", countBefore)
+        Assert.StartsWith(mod_LANGUAGE.str_ResListSchema_BrRez_ALL & " 2 ", countAfter)
+        Assert.Equal({"Stol 5: Marija", "Stol 7: Ivan"}, dayGuests)
+        Dim log = P.Log()
+        Assert.Contains(log, Function(l) l.StartsWith("EXEC Management_Get_RESERVATION_ZAGLAVLJE @rzz_date=2025-03-08 00:00:00"))
+        Dim insert = log.Single(Function(l) l.StartsWith("EXEC Management_Insert_RESERVATION_ALL"))
+        Assert.Contains("@rzz_kn_id_fk=1,", insert)
+        Assert.Contains("@rzz_st_id_fk=3,", insert)
+        Assert.Contains("@rzz_date=2025-03-08 00:00:00,", insert)
+        Assert.Contains("@rzz_date_time=2025-03-08 19:30:00,", insert)
+        Assert.Contains("@rzz_person_name=Marija,", insert)
+        Assert.Equal(2, listRows)
+        Assert.StartsWith(mod_LANGUAGE.str_PT_PERIOD, listPeriod)
     End Sub
 
 End Class

@@ -289,4 +289,53 @@ Public Class ManagementJobTests
         Assert.StartsWith(mod_LANGUAGE.str_PT_PERIOD, listPeriod)
     End Sub
 
+    ' Orders (a licence feature: set in memory as a registered copy has it): the list of the chosen period shows
+    ' the kitchen/bar orders and their total; an order's details show its lines; an order deleted (asked) goes to
+    ' its procedure and the list is read again.
+    <Fact>
+    Public Sub Orders_listed_with_details_and_one_deleted()
+        Dim rows As Integer, total As String = Nothing, period As String = Nothing
+        Dim number As String = Nothing, lines As Integer, lineName As String = Nothing
+        Dim orders = mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA
+        mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = True
+        Try
+            P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_narudzbe_lista"),
+                     OnForm(Of frm_Manag_NARUDZBA_List_Query)(Sub(f)
+                                                                  f.UltraCalCombo_Datum_START.Value = New Date(2025, 3, 1)
+                                                                  f.UltraCalCombo_Datum_END.Value = New Date(2025, 3, 31)
+                                                                  f.UltraButton_OK.PerformClick()
+                                                              End Sub),
+                     OnForm(Of frm_Manag_NARUDZBA_List)(Sub(f)
+                                                            rows = Grid(f).Rows.Count
+                                                            total = f.lbl_TOTAL.Text
+                                                            period = f.lbl_dateStartEnd.Text
+                                                            Grid(f).ActiveRow = Grid(f).Rows(0)
+                                                            f.UltraButton_Details.PerformClick()
+                                                            Grid(f).ActiveRow = Grid(f).Rows(0)
+                                                            f.UltraButton_Delete.PerformClick()
+                                                            f.UltraButton_Cancel.PerformClick()
+                                                        End Sub),
+                     OnForm(Of frm_Manag_NARUDZBA_Item)(Sub(f)
+                                                            number = f.lbl_sys_broj.Text
+                                                            lines = Grid(f).Rows.Count
+                                                            lineName = CStr(Grid(f).Rows(0).Cells("ar_naziv").Value)
+                                                            f.UltraButton_Cancel.PerformClick()
+                                                        End Sub))
+        Finally
+            mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = orders
+        End Try
+        Assert.Equal({mod_LANGUAGE.frmListaNarudzbi_AskDelete}, P.Messages)
+        Assert.Equal(2, rows)
+        Assert.Equal(23.5.ToString("####,##0.00"), total)
+        Assert.Equal("01.03.2025 - 31.03.2025", period)
+        Assert.Equal("120", number)
+        Assert.Equal(1, lines)
+        Assert.Equal("Kava", lineName)
+        Dim log = P.Log()
+        Assert.Contains(log, Function(l) l.StartsWith("EXEC Management_Get_NARUDZBE_ZAGLAVLJE @day_start=2025-03-01 00:00:00, @day_end=2025-03-31 23:59:59"))
+        Assert.Contains(log, Function(l) l.StartsWith("EXEC Management_Get_NARUDZBA_BY_ID") AndAlso l.Contains("=9"))
+        Assert.Contains(log, Function(l) l.StartsWith("EXEC Management_Delete_NARUDZBA") AndAlso l.Contains("=9"))
+        Assert.Equal(2, log.Where(Function(l) l.StartsWith("EXEC Management_Get_NARUDZBE_ZAGLAVLJE")).Count())
+    End Sub
+
 End Class

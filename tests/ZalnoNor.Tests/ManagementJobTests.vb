@@ -338,4 +338,42 @@ Public Class ManagementJobTests
         Assert.Equal(2, log.Where(Function(l) l.StartsWith("EXEC Management_Get_NARUDZBE_ZAGLAVLJE")).Count())
     End Sub
 
+    ' Daily float: the button lists the floats by day; a new one entered for a day is written through its
+    ' procedure (day at midnight, amount) and lands in the list, and printed (asked) to the POS printer (FILE: the
+    ' program's print file).
+    <Fact>
+    Public Sub Daily_float_entered_listed_and_printed()
+        Dim printFile = Path.Combine(P.Dir, "log", "bcprint.txt")
+        Dim rows, rowsAfter As Integer, selected As Object = Nothing
+        Dim printer = mod_CONFIGURATION.varConfig_PRINTER_POS
+        mod_CONFIGURATION.varConfig_PRINTER_POS = mod_CONFIGURATION.Init_Config_Default_PrintInfoObj()
+        If File.Exists(printFile) Then File.Delete(printFile)
+        Try
+            P.RunJob(Sub(a) a.btn_ser_dnevni_polog.PerformClick(),
+                     OnForm(Of frm_Service_Info_DNEVNI_POLOG_List)(Sub(f)
+                                                                       rows = Grid(f).Rows.Count
+                                                                       f.UltraButton_Upis.PerformClick()
+                                                                       rowsAfter = Grid(f).Rows.Count
+                                                                       selected = Grid(f).ActiveRow.Cells("dp_id_pk").Value
+                                                                       f.UltraButton_Tisak.PerformClick()
+                                                                       f.UltraButton_Cancel.PerformClick()
+                                                                   End Sub),
+                     OnForm(Of frm_Service_Info_DNEVNI_POLOG_Item)(Sub(f)
+                                                                       f.UltraCalCombo_Datum.Value = New Date(2025, 3, 8, 14, 20, 0)
+                                                                       f.txt_ammount.Text = "200"
+                                                                       f.UltraButton_OK.PerformClick()
+                                                                   End Sub))
+        Finally
+            mod_CONFIGURATION.varConfig_PRINTER_POS = printer
+        End Try
+        Assert.Equal({mod_LANGUAGE.frmMan_DnevniPologList_MsgBox_AskPrint}, P.Messages)
+        Assert.Equal(2, rows)
+        Assert.Equal(3, rowsAfter)
+        Assert.Equal(6, CInt(selected))
+        Assert.Contains(P.Log(), Function(l) l = "EXEC Servis_Update_DNEVNI_POLOG @dp_vrijeme=2025-03-08 00:00:00, @dp_iznos=200")
+        Dim printed = File.ReadAllText(printFile)
+        Assert.Contains(mod_LANGUAGE.str_PRINT_Caption_POLOG_GOTOVINE, printed)
+        Assert.Contains("08.03.2025", printed)
+    End Sub
+
 End Class

@@ -12,6 +12,10 @@ Public NotInheritable Class ManagementProgram
 
     Public Sub New()
         MyBase.New("data_management")
+        ' The closed bills' answers carry the time of the run ({NOW}, {TODAY}).
+        For Each f In Directory.GetFiles(Sql.DataFolder, "Pregledi_*.txt")
+            File.WriteAllText(f, File.ReadAllText(f).Replace("{NOW}", Now.ToString("yyyy-MM-dd HH:mm:ss")).Replace("{TODAY}", Today.ToString("yyyy-MM-dd HH:mm:ss")))
+        Next
     End Sub
 End Class
 
@@ -374,6 +378,54 @@ Public Class ManagementJobTests
         Dim printed = File.ReadAllText(printFile)
         Assert.Contains(mod_LANGUAGE.str_PRINT_Caption_POLOG_GOTOVINE, printed)
         Assert.Contains("08.03.2025", printed)
+    End Sub
+
+    ' Tips: the tool lists the closed bills; a tip on a bill older than 48 hours is refused; on today's bill the
+    ' amount is typed, the payment type picked and the tip confirmed (asked); its sending to the fiscalization
+    ' service (unreachable here) fails and says so, and the tip is saved on the bill, not signed.
+    <Fact>
+    Public Sub Tip_added_to_a_closed_bill_and_saved()
+        Dim answer = Path.Combine(P.Sql.DataFolder, "Pregledi_Get_RACUN_BY_ID.txt")
+        Dim before = File.ReadAllText(answer)
+        Dim bills As Integer, fiskError As String = Nothing, ask As String = Nothing
+        Try
+            P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_napojnice_izdavanje"),
+                     OnForm(Of frm_Konobar_NAPOJNICA_LISTA_RACUNI)(Sub(f)
+                                                                       bills = Grid(f).Rows.Count
+                                                                       ask = f.frm_NapojniceList_MsgBox_Izdavanje_ASK
+                                                                       ' The bill as it stands three days later.
+                                                                       File.WriteAllText(answer, before.Replace("ROW 70|12|12/PP1/1|" & Now.ToString("yyyy-MM-dd"), "ROW 70|12|12/PP1/1|" & Now.AddDays(-3).ToString("yyyy-MM-dd")))
+                                                                       f.UltraButton_IzdavanjeNapojnice.PerformClick()
+                                                                       File.WriteAllText(answer, before)
+                                                                       f.UltraButton_IzdavanjeNapojnice.PerformClick()
+                                                                       f.UltraButton_Cancel.PerformClick()
+                                                                   End Sub),
+                     OnForm(Of frm_Input_NUMBER_Touch)(Sub(f)
+                                                           f.text_keyboard.Text = "2.5"
+                                                           f.btn_OK.PerformClick()
+                                                       End Sub),
+                     OnForm(Of frm_Konobar_OPCIJE_NACINI_PLACANJA)(Sub(f)
+                                                                       Grid(f).ActiveRow = Grid(f).Rows(1)
+                                                                       f.UltraButton_Odaberi.PerformClick()
+                                                                   End Sub),
+                     OnForm(Of frm_Pub_MESSAGEBOX_ERROR_FISKALIZACIJA)(Sub(f)
+                                                                           fiskError = f.lbl_err_description.Text
+                                                                           f.UltraButton_OK.PerformClick()
+                                                                       End Sub))
+        Finally
+            File.WriteAllText(answer, before)
+        End Try
+        Assert.Equal(1, bills)
+        Assert.Equal(2, P.Messages.Count)
+        Assert.Equal(mod_LANGUAGE.frm_NapojniceList_MsgBox_Error_RacunIzdanViseOd48Sati, P.Messages(0))
+        Assert.StartsWith(ask, P.Messages(1))
+        Assert.False(String.IsNullOrEmpty(fiskError), "fiscalization error shown")
+        Dim update = P.Log().Single(Function(l) l.StartsWith("EXEC Konobar_Update_RACUN_FISKAL_NAPOJNICA"))
+        Assert.Contains("@rz_id_pk=70,", update)
+        Assert.Contains("@rz_fis_nap_iznos=2.5,", update)
+        Assert.Contains("@rz_fis_nap_pl_id_fk=2,", update)
+        Assert.Contains("@rz_fis_nap_fiskalizirano=0,", update)
+        Assert.Contains("@rz_fis_nap_np=K", update)
     End Sub
 
 End Class

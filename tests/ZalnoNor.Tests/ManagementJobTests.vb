@@ -32,6 +32,22 @@ Public Class ManagementJobTests
         P = program
     End Sub
 
+    ''' <summary>
+    ''' P.RunJob once the admin control has ended its previous job: a job's end (EndOption_*, then the busy flag
+    ''' cleared) can still be on the program's thread when the fixture sees its forms closed, and a tool or button
+    ''' pressed before that is ignored by the control's own busy check.
+    ''' </summary>
+    Private Sub RunJob(ByVal start As Action(Of UserControl_ADMINISTRATOR), ByVal ParamArray steps As Func(Of Form, Type)())
+        Dim busy = GetType(UserControl_ADMINISTRATOR).GetField("var_IsPleaseWaitActive", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Dim deadline = Now.AddSeconds(10)
+        Dim isBusy As Boolean = True
+        While isBusy AndAlso Now < deadline
+            P.Do(Sub(m) isBusy = CBool(busy.GetValue(m.UC_Admin)))
+            If isBusy Then Threading.Thread.Sleep(100)
+        End While
+        P.RunJob(start, steps)
+    End Sub
+
     Private Shared Function OnForm(Of T As Form)(action As Action(Of T)) As Func(Of Form, Type)
         Return ZalnoNorProgram.OnForm(action)
     End Function
@@ -52,7 +68,7 @@ Public Class ManagementJobTests
         Dim items, itemsAfter As Integer, billTotal As String = Nothing, billTotalAfter As String = Nothing
         Dim messages As New List(Of String)
         Try
-            P.RunJob(Sub(a) a.btn_manag_otvoreni_racuni.PerformClick(),
+            RunJob(Sub(a) a.btn_manag_otvoreni_racuni.PerformClick(),
                      OnForm(Of frm_Manag_OTVORENI_RACUN_List)(Sub(f)
                                                                   Dim g = f.UltraGrid_Main
                                                                   rows = g.Rows.Count
@@ -76,7 +92,7 @@ Public Class ManagementJobTests
             ' The stand-in's database holds the bill freed.
             File.WriteAllText(answer, before.Replace("ROW 41|2025-03-01 12:30:00|1|", "ROW 41|2025-03-01 12:30:00|0|"))
             messages.AddRange(P.Messages)
-            P.RunJob(Sub(a) a.btn_manag_otvoreni_racuni.PerformClick(),
+            RunJob(Sub(a) a.btn_manag_otvoreni_racuni.PerformClick(),
                      OnForm(Of frm_Manag_OTVORENI_RACUN_List)(Sub(f)
                                                                   f.UltraGrid_Main.ActiveRow = f.UltraGrid_Main.Rows(0)
                                                                   f.UltraButton_DetaljiRacuna.PerformClick()
@@ -129,7 +145,7 @@ Public Class ManagementJobTests
     Public Sub Offer_listed_a_new_one_with_two_items_printed_and_saved()
         Dim rows, rowsAfter As Integer, total As String = Nothing, totalAfter As String = Nothing
         Dim number As String = Nothing, items As Integer, offerTotal As String = Nothing, printed As Boolean
-        P.RunJob(Sub(a) a.btn_manag_ponude.PerformClick(),
+        RunJob(Sub(a) a.btn_manag_ponude.PerformClick(),
                  OnForm(Of frm_Manag_PONUDA_Lista)(Sub(f)
                                                        rows = Grid(f).Rows.Count
                                                        total = f.lbl_TOTAL.Text
@@ -181,7 +197,7 @@ Public Class ManagementJobTests
         mod_CONFIGURATION.varConfig_PRINTER_POS = mod_CONFIGURATION.Init_Config_Default_PrintInfoObj()
         If File.Exists(printFile) Then File.Delete(printFile)
         Try
-            P.RunJob(Sub(a) a.btn_manag_nabavni_nalog.PerformClick(),
+            RunJob(Sub(a) a.btn_manag_nabavni_nalog.PerformClick(),
                      OnForm(Of frm_Manag_NABAVNI_NALOG_Lista)(Sub(f)
                                                                   rows = Grid(f).Rows.Count
                                                                   f.UltraButton_Unos.PerformClick()
@@ -224,7 +240,7 @@ Public Class ManagementJobTests
         mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_TABLES = True
         Dim messages As New List(Of String)
         Try
-            P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_rezervacije_dnevni_prikaz"),
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_rezervacije_dnevni_prikaz"),
                      OnForm(Of frm_Pub_SELECT_DAY)(Sub(f)
                                                        f.UltraCalendarMain.CalendarInfo.ActiveDay = f.UltraCalendarMain.CalendarInfo.GetDay(New Date(2025, 3, 8), True)
                                                        f.UltraButton_OK.PerformClick()
@@ -264,7 +280,7 @@ Public Class ManagementJobTests
                                                                 f.UltraButton_Cancel.PerformClick()
                                                             End Sub))
             messages.AddRange(P.Messages)
-            P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_rezervacije_period"),
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_rezervacije_period"),
                      OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f) f.UltraButton_OK.PerformClick()),
                      OnForm(Of frm_Manag_REZERVACIJA_Lista)(Sub(f)
                                                                 listRows = Grid(f).Rows.Count
@@ -303,7 +319,7 @@ Public Class ManagementJobTests
         Dim orders = mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA
         mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = True
         Try
-            P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_narudzbe_lista"),
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_narudzbe_lista"),
                      OnForm(Of frm_Manag_NARUDZBA_List_Query)(Sub(f)
                                                                   f.UltraCalCombo_Datum_START.Value = New Date(2025, 3, 1)
                                                                   f.UltraCalCombo_Datum_END.Value = New Date(2025, 3, 31)
@@ -353,7 +369,7 @@ Public Class ManagementJobTests
         mod_CONFIGURATION.varConfig_PRINTER_POS = mod_CONFIGURATION.Init_Config_Default_PrintInfoObj()
         If File.Exists(printFile) Then File.Delete(printFile)
         Try
-            P.RunJob(Sub(a) a.btn_ser_dnevni_polog.PerformClick(),
+            RunJob(Sub(a) a.btn_ser_dnevni_polog.PerformClick(),
                      OnForm(Of frm_Service_Info_DNEVNI_POLOG_List)(Sub(f)
                                                                        rows = Grid(f).Rows.Count
                                                                        f.UltraButton_Upis.PerformClick()
@@ -389,7 +405,7 @@ Public Class ManagementJobTests
         Dim before = File.ReadAllText(answer)
         Dim bills As Integer, fiskError As String = Nothing, ask As String = Nothing
         Try
-            P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_napojnice_izdavanje"),
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_napojnice_izdavanje"),
                      OnForm(Of frm_Konobar_NAPOJNICA_LISTA_RACUNI)(Sub(f)
                                                                        bills = Grid(f).Rows.Count
                                                                        ask = f.frm_NapojniceList_MsgBox_Izdavanje_ASK

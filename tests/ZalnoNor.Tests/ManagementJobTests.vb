@@ -17,6 +17,11 @@ Public NotInheritable Class ManagementProgram
             File.WriteAllText(f, File.ReadAllText(f).Replace("{NOW}", Now.ToString("yyyy-MM-dd HH:mm:ss")).Replace("{TODAY}", Today.ToString("yyyy-MM-dd HH:mm:ss")))
         Next
     End Sub
+
+    ''' <summary>The signing certificate of the sales jobs' data (bill editing issues bills).</summary>
+    Protected Overrides Sub Prepare(ByVal programFolder As String)
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_sales", "certifikat.pfx"), programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Certifikat)
+    End Sub
 End Class
 
 ''' <summary>
@@ -442,6 +447,100 @@ Public Class ManagementJobTests
         Assert.Contains("@rz_fis_nap_pl_id_fk=2,", update)
         Assert.Contains("@rz_fis_nap_fiskalizirano=0,", update)
         Assert.Contains("@rz_fis_nap_np=K", update)
+    End Sub
+
+    ''' <summary>
+    ''' Runs a job with the fiscalization error boxes (the service at 127.0.0.1 is unreachable) answered as they
+    ''' come; returns their texts.
+    ''' </summary>
+    Private Function RunJobAnsweringFiscalErrors(ByVal start As Action(Of UserControl_ADMINISTRATOR), ByVal ParamArray steps As Func(Of Form, Type)()) As List(Of String)
+        Dim errors As New List(Of String)
+        Dim answer As System.Windows.Forms.Timer = Nothing
+        P.Do(Sub(m)
+                 answer = New System.Windows.Forms.Timer With {.Interval = 100}
+                 AddHandler answer.Tick, Sub()
+                                             For Each f In Application.OpenForms.OfType(Of frm_Pub_MESSAGEBOX_ERROR_FISKALIZACIJA)().Where(Function(x) x.Visible AndAlso x.Tag Is Nothing).ToList()
+                                                 f.Tag = "answered"
+                                                 errors.Add(f.lbl_err_description.Text)
+                                                 f.UltraButton_OK.PerformClick()
+                                             Next
+                                         End Sub
+                 answer.Start()
+             End Sub)
+        Dim printer = mod_CONFIGURATION.varConfig_PRINTER_POS
+        mod_CONFIGURATION.varConfig_PRINTER_POS = mod_CONFIGURATION.Init_Config_Default_PrintInfoObj()
+        Try
+            RunJob(start, steps)
+        Finally
+            mod_CONFIGURATION.varConfig_PRINTER_POS = printer
+            P.Do(Sub(m) answer.Dispose())
+        End Try
+        Return errors
+    End Function
+
+    ' Bill editing, cancel: the tool lists the closed bills; the bill chosen is cancelled (asked): the storno bill
+    ' (negative amount, sign S, linked to the bill) is written, its signing fails on the unreachable service and
+    ' says so, it is printed (FILE: the program's print file) and linked; cancelling it again is refused.
+    <Fact>
+    Public Sub Closed_bill_cancelled_with_a_storno_bill_written_and_printed()
+        Dim printFile = Path.Combine(P.Dir, "log", "bcprint.txt")
+        If File.Exists(printFile) Then File.Delete(printFile)
+        Dim bills, billsAfter As Integer
+        Dim logBefore = P.Log().Count
+        Dim fiscal = RunJobAnsweringFiscalErrors(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_rac_uredivanje_storniranje"),
+                                                 OnForm(Of frm_Manag_RACUN_List)(Sub(f)
+                                                                                     bills = Grid(f).Rows.Count
+                                                                                     Grid(f).ActiveRow = Grid(f).Rows(0)
+                                                                                     f.UltraButton_Akcija.PerformClick()
+                                                                                     billsAfter = Grid(f).Rows.Count
+                                                                                     Grid(f).ActiveRow = Grid(f).Rows(0)
+                                                                                     f.UltraButton_Akcija.PerformClick()
+                                                                                     f.UltraButton_Cancel.PerformClick()
+                                                                                 End Sub))
+        Assert.Equal(1, bills)
+        Assert.Equal(2, billsAfter)
+        Assert.Single(fiscal)
+        Assert.Equal({mod_LANGUAGE.frmManag_ChPayType_MsgBox_Storno_ASK, mod_LANGUAGE.frmManag_ChPayType_MsgBox_StornoOK, mod_LANGUAGE.frmManag_ChPayType_MsgBox_StorniranjeStorniranogRacuna}, P.Messages)
+        Dim log = P.Log().Skip(logBefore).ToList()
+        Dim insert = log.Single(Function(l) l.StartsWith("EXEC Konobar_Insert_RACUN_ALL"))
+        Assert.Contains("@rz_iznos=-23.5,", insert)
+        Assert.Contains("@rz_fis_storno_sign=S,", insert)
+        Assert.Contains("@rz_fis_racun_source_id=70,", insert)
+        Assert.Contains(log, Function(l) l = "EXEC Management_Update_RACUN_ARCHIVE_POVEZNICA @rz_id_pk=71, @rz_fis_racun_source_id=70")
+        Dim printed = File.ReadAllText(printFile)
+        Assert.Contains("13/PP1/1", printed)
+        Assert.Matches("Kava +10[.,]00 +-2[.,]00 +-20[.,]00", printed)
+    End Sub
+
+    ' Bill editing, payment type: the bill chosen gets another payment type (card, picked; asked): it is cancelled
+    ' with a storno bill and issued again with the card (both written, their signing failing on the unreachable
+    ' service); changing it again is refused as the bill is cancelled.
+    <Fact>
+    Public Sub Closed_bill_payment_type_changed()
+        Dim logBefore = P.Log().Count
+        Dim fiscal = RunJobAnsweringFiscalErrors(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_rac_uredivanje_izmjena_placanja"),
+                                                 OnForm(Of frm_Manag_RACUN_List)(Sub(f)
+                                                                                     Grid(f).ActiveRow = Grid(f).Rows(0)
+                                                                                     f.UltraButton_Akcija.PerformClick()
+                                                                                     Grid(f).ActiveRow = Grid(f).Rows(0)
+                                                                                     f.UltraButton_Akcija.PerformClick()
+                                                                                     f.UltraButton_Cancel.PerformClick()
+                                                                                 End Sub),
+                                                 OnForm(Of frm_Konobar_OPCIJE_NACINI_PLACANJA)(Sub(f)
+                                                                                                   Grid(f).ActiveRow = Grid(f).Rows(1)
+                                                                                                   f.UltraButton_Odaberi.PerformClick()
+                                                                                               End Sub))
+        Assert.Equal(2, fiscal.Count)
+        Assert.Equal({mod_LANGUAGE.frmManag_ChPayType_MsgBox_IzmjenaPlacanja_ASK, mod_LANGUAGE.frmManag_ChPayType_MsgBox_IzmjenaPlacanja_OK, mod_LANGUAGE.frmManag_ChPayType_MsgBox_RacunJeVecStorniran}, P.Messages)
+        Dim inserts = P.Log().Skip(logBefore).Where(Function(l) l.StartsWith("EXEC Konobar_Insert_RACUN_ALL")).ToList()
+        Assert.Equal(2, inserts.Count)
+        Assert.Contains("@rz_iznos=-23.5,", inserts(0))
+        Assert.Contains("@rz_fis_storno_sign=S,", inserts(0))
+        Assert.Contains("@rz_iznos=23.5,", inserts(1))
+        Assert.Contains("@rz_placanje_id_fk=2,", inserts(1))
+        Assert.Contains("@rz_fis_np=K,", inserts(1))
+        Assert.Contains("@rz_fis_storno_sign=NULL,", inserts(1))
+        Assert.Contains("@rz_fis_racun_source_id=NULL,", inserts(1))
     End Sub
 
 End Class

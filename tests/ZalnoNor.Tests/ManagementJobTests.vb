@@ -543,4 +543,32 @@ Public Class ManagementJobTests
         Assert.Contains("@rz_fis_racun_source_id=NULL,", inserts(1))
     End Sub
 
+    ' Consumption accounts: the list of the chosen period shows the accounts and their total; one deleted (asked)
+    ' goes to its procedure.
+    <Fact>
+    Public Sub Consumption_accounts_listed_and_one_deleted()
+        Dim rows As Integer, total As String = Nothing, period As String = Nothing
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_konzumacije_lista"),
+               OnForm(Of frm_Manag_KONZUMACIJA_Query)(Sub(f)
+                                                          f.UltraCalCombo_Datum_START.Value = New Date(2025, 3, 1)
+                                                          f.UltraCalCombo_Datum_END.Value = New Date(2025, 3, 31)
+                                                          f.UltraButton_OK.PerformClick()
+                                                      End Sub),
+               OnForm(Of frm_Manag_KONZUMACIJA_List)(Sub(f)
+                                                         rows = Grid(f).Rows.Count
+                                                         total = f.lbl_TOTAL.Text
+                                                         period = f.lbl_dateStartEnd.Text
+                                                         Grid(f).ActiveRow = Grid(f).Rows(0)
+                                                         f.UltraButton_Delete.PerformClick()
+                                                         f.UltraButton_Cancel.PerformClick()
+                                                     End Sub))
+        Assert.Equal({mod_LANGUAGE.frmListaKonzumacija_AskDelete}, P.Messages)
+        Assert.Equal(2, rows)
+        Assert.Equal(27.0.ToString("####,##0.00"), total)
+        Assert.Equal("01.03.2025 - 31.03.2025", period)
+        Dim log = P.Log()
+        Assert.Contains(log, Function(l) l.StartsWith("EXEC Management_Get_KONZUMACIJA_ZAGLAVLJE @day_start=2025-03-01 00:00:00, @day_end=2025-03-31 23:59:59"))
+        Assert.Contains("EXEC Management_Delete_KONZUMACIJA_ALL @kzz_id_pk=80", log)
+    End Sub
+
 End Class

@@ -571,4 +571,32 @@ Public Class ManagementJobTests
         Assert.Contains("EXEC Management_Delete_KONZUMACIJA_ALL @kzz_id_pk=80", log)
     End Sub
 
+    ' Orders, articles used: the report of the chosen period lists the ordered articles by name with their
+    ' quantities and amounts.
+    <Fact>
+    Public Sub Articles_used_in_the_orders_of_a_period()
+        Dim names As String() = Nothing, period As String = Nothing
+        Dim orders = mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA
+        mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = True
+        Try
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_narudzbe_utrosak_artikala"),
+                   OnForm(Of frm_Manag_NARUDZBA_Utrosak_Artikala_Query)(Sub(f)
+                                                                            f.UltraCalCombo_Datum_START.Value = New Date(2025, 3, 1)
+                                                                            f.UltraCalCombo_Datum_END.Value = New Date(2025, 3, 31)
+                                                                            f.UltraButton_OK.PerformClick()
+                                                                        End Sub),
+                   OnForm(Of frm_Manag_NARUDZBA_Utrosak_Artikala)(Sub(f)
+                                                                      period = f.lbl_date.Text
+                                                                      names = Enumerable.Range(0, Grid(f).Rows.Count).Select(Function(i) CStr(Grid(f).Rows(i).Cells("ar_naziv").Value) & " " & CDbl(Grid(f).Rows(i).Cells("Kolicina").Value) & " " & CDbl(Grid(f).Rows(i).Cells("Total").Value)).ToArray()
+                                                                      f.UltraButton_Cancel.PerformClick()
+                                                                  End Sub))
+        Finally
+            mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = orders
+        End Try
+        Assert.Empty(P.Messages)
+        Assert.Equal("01.03.2025 - 31.03.2025", period)
+        Assert.Equal({"Kava 2 20", "Sok 1 3.5"}, names.Select(Function(n) n.Replace(",", ".")).ToArray())
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Management_Get_NARUDZBE_PRODANI_ARTIKLI @day_start=2025-03-01 00:00:00, @day_end=2025-03-31 23:59:59"))
+    End Sub
+
 End Class

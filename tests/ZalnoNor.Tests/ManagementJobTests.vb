@@ -599,4 +599,42 @@ Public Class ManagementJobTests
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Management_Get_NARUDZBE_PRODANI_ARTIKLI @day_start=2025-03-01 00:00:00, @day_end=2025-03-31 23:59:59"))
     End Sub
 
+    ' Orders against bills: for the chosen period the difference report puts each ordered article beside what was
+    ' billed (the juice ordered and not billed), with the totals; the full variant shows the same totals.
+    <Fact>
+    Public Sub Orders_against_bills_of_a_period()
+        Dim rows As String() = Nothing, ordered As String = Nothing, billed As String = Nothing, difference As String = Nothing
+        Dim fullOrdered As String = Nothing, fullBilled As String = Nothing
+        Dim orders = mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA
+        mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = True
+        Try
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_narudzbe_utrosak_artikala_razlika"),
+                   OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f) f.UltraButton_OK.PerformClick()),
+                   OnForm(Of frm_Manag_NARUDZBA_Utrosak_Artikala_Razlika)(Sub(f)
+                                                                              rows = Enumerable.Range(0, Grid(f).Rows.Count).Select(Function(i) CStr(Grid(f).Rows(i).Cells("ar_naziv").Value) & " " & CDbl(Grid(f).Rows(i).Cells("Kolicina_RAZLIKA").Value)).ToArray()
+                                                                              ordered = f.lbl_ukupno_narudzba.Text
+                                                                              billed = f.lbl_ukupno_racuni.Text
+                                                                              difference = f.lbl_RAZLIKA.Text
+                                                                              f.UltraButton_Cancel.PerformClick()
+                                                                          End Sub))
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_narudzbe_utrosak_artikala_razlika_full"),
+                   OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f) f.UltraButton_OK.PerformClick()),
+                   OnForm(Of frm_Manag_NARUDZBA_Utrosak_Artikala_Razlika_Full)(Sub(f)
+                                                                                   fullOrdered = f.lbl_ukupno_narudzba.Text
+                                                                                   fullBilled = f.lbl_ukupno_racuni.Text
+                                                                                   f.UltraButton_Cancel.PerformClick()
+                                                                               End Sub))
+        Finally
+            mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = orders
+        End Try
+        Assert.Empty(P.Messages)
+        Assert.Contains("Sok 1", rows)
+        Assert.Contains("Kava 0", rows)
+        Assert.Equal(23.5.ToString("####,##0.00"), ordered)
+        Assert.Equal(20.0.ToString("####,##0.00"), billed)
+        Assert.Equal(3.5.ToString("####,##0.00"), difference)
+        Assert.Equal(ordered, fullOrdered)
+        Assert.Equal(billed, fullBilled)
+    End Sub
+
 End Class

@@ -637,4 +637,39 @@ Public Class ManagementJobTests
         Assert.Equal(billed, fullBilled)
     End Sub
 
+    ' Orders, raw materials: the report of the chosen period lists the raw materials of the ordered articles by
+    ' name; the difference report puts the orders' raw materials beside the bills' (the juice ordered, not billed).
+    <Fact>
+    Public Sub Raw_materials_of_the_orders_and_against_the_bills()
+        Dim used As String() = Nothing, period As String = Nothing, difference As String() = Nothing
+        Dim orders = mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA
+        mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = True
+        Try
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_narudzbe_utrosak_sirovina"),
+                   OnForm(Of frm_Manag_NARUDZBA_Utrosak_Sirovina_Query)(Sub(f)
+                                                                            f.UltraCalCombo_Datum_START.Value = New Date(2025, 3, 1)
+                                                                            f.UltraCalCombo_Datum_END.Value = New Date(2025, 3, 31)
+                                                                            f.UltraButton_OK.PerformClick()
+                                                                        End Sub),
+                   OnForm(Of frm_Manag_NARUDZBA_Utrosak_Sirovina)(Sub(f)
+                                                                      period = f.lbl_date.Text
+                                                                      used = Enumerable.Range(0, Grid(f).Rows.Count).Select(Function(i) CStr(Grid(f).Rows(i).Cells("si_ime").Value) & " " & CDbl(Grid(f).Rows(i).Cells("KOLICINA").Value)).ToArray()
+                                                                      f.UltraButton_Cancel.PerformClick()
+                                                                  End Sub))
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_narudzbe_utrosak_sirovina_razlika"),
+                   OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f) f.UltraButton_OK.PerformClick()),
+                   OnForm(Of frm_Manag_NARUDZBA_Utrosak_Sirovina_Racuni_Razlika)(Sub(f)
+                                                                                     difference = Enumerable.Range(0, Grid(f).Rows.Count).Select(Function(i) CStr(Grid(f).Rows(i).Cells("si_ime").Value) & " " & CDbl(Grid(f).Rows(i).Cells("KOLICINA_RAZLIKA").Value)).ToArray()
+                                                                                     f.UltraButton_Cancel.PerformClick()
+                                                                                 End Sub))
+        Finally
+            mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = orders
+        End Try
+        Assert.Empty(P.Messages)
+        Assert.Equal("01.03.2025 - 31.03.2025", period)
+        Assert.Equal({"Kava zrno 0.014", "Sok od naranče 0.2"}, used.Select(Function(n) n.Replace(",", ".")).ToArray())
+        Assert.Contains("Kava zrno 0", difference)
+        Assert.Contains("Sok od naranče -0.2", difference.Select(Function(n) n.Replace(",", ".")))
+    End Sub
+
 End Class

@@ -672,4 +672,29 @@ Public Class ManagementJobTests
         Assert.Contains("Sok od naranče -0.2", difference.Select(Function(n) n.Replace(",", ".")))
     End Sub
 
+    ' Consumption accounts, use: for the chosen period the articles on the accounts are listed by name with their
+    ' quantities and amounts, and the raw materials they used by name.
+    <Fact>
+    Public Sub Articles_and_raw_materials_used_on_consumption_accounts()
+        Dim articles As String() = Nothing, materials As String() = Nothing
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_konzumacije_utrosak_artikala"),
+               OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f) f.UltraButton_OK.PerformClick()),
+               OnForm(Of frm_Manag_KONZUMACIJA_Utrosak_Artikala)(Sub(f)
+                                                                     articles = Enumerable.Range(0, Grid(f).Rows.Count).Select(Function(i) CStr(Grid(f).Rows(i).Cells("ar_naziv").Value) & " " & CDbl(Grid(f).Rows(i).Cells("Kolicina").Value) & " " & CDbl(Grid(f).Rows(i).Cells("Total").Value)).ToArray()
+                                                                     f.UltraButton_Cancel.PerformClick()
+                                                                 End Sub))
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_konzumacije_utrosak_sirovina"),
+               OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f) f.UltraButton_OK.PerformClick()),
+               OnForm(Of frm_Manag_KONZUMACIJA_Utrosak_Sirovina)(Sub(f)
+                                                                     materials = Enumerable.Range(0, Grid(f).Rows.Count).Select(Function(i) CStr(Grid(f).Rows(i).Cells("si_ime").Value) & " " & CDbl(Grid(f).Rows(i).Cells("KOLICINA").Value)).ToArray()
+                                                                     f.UltraButton_Cancel.PerformClick()
+                                                                 End Sub))
+        Assert.Empty(P.Messages)
+        Assert.Equal({"Kava 2 20", "Sok 2 7"}, articles)
+        Assert.Equal({"Kava zrno 0.014", "Sok od naranče 0.4"}, materials.Select(Function(n) n.Replace(",", ".")).ToArray())
+        Dim log = P.Log()
+        Assert.Contains(log, Function(l) l.StartsWith("EXEC Management_Get_KONZUMACIJA_PRODANI_ARTIKLI @day_start="))
+        Assert.Contains(log, Function(l) l.StartsWith("EXEC Management_Get_KONZUMACIJA_UTROSAK_SIROVINE @day_start="))
+    End Sub
+
 End Class

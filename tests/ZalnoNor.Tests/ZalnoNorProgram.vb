@@ -45,6 +45,11 @@ Public Class ZalnoNorProgram
     Protected Overridable Sub Prepare(ByVal programFolder As String)
     End Sub
 
+    ''' <summary>Runs once the licence is read (unregistered) and before the main form is built: a class may
+    ''' set the licence's feature flags in memory here, as a registered copy has them.</summary>
+    Protected Overridable Sub Licensed()
+    End Sub
+
     Private Sub Run()
         Try
             ' The program's folder as the installer leaves it.
@@ -72,6 +77,7 @@ Public Class ZalnoNorProgram
             splash.mod_startup_Init_REMOTE_USERS()
             splash.mod_startup_Init_TEST_DATABASE()
             If mod_LICENCE.mod_lic_Is_licence_OK(mod_CONFIGURATION.varConfig_LICENCE_MAIN) Then Throw New InvalidOperationException("licence")
+            Licensed()
             splash.mod_startup_Init_MEMORY_OBJECTS()
             splash.mod_startup_Init_DATABASE()
             splash.mod_startup_Init_INSERT_START_LOG()
@@ -139,6 +145,13 @@ Public Class ZalnoNorProgram
             Messages.Clear()
         End SyncLock
         Dim main = mod_STARTUP.memfrm_frmMain
+        ' The previous job's end (EndOption_*, then the admin control's busy flag cleared) can still be on the
+        ' program's thread when its forms are seen closed; a tool or button pressed before is ignored.
+        Dim busy = GetType(UserControl_ADMINISTRATOR).GetField("var_IsPleaseWaitActive", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Dim idleBy = Now.AddSeconds(10)
+        While CBool(main.Invoke(New Func(Of Object)(Function() busy.GetValue(main.UC_Admin)))) AndAlso Now < idleBy
+            Thread.Sleep(100)
+        End While
         Dim pending As New List(Of Func(Of Form, Type))(steps)
         Dim running As Integer = 0
         Dim post = Sub(a As Action)

@@ -145,6 +145,13 @@ Public Class ZalnoNorProgram
             Messages.Clear()
         End SyncLock
         Dim main = mod_STARTUP.memfrm_frmMain
+        ' The previous job's end (EndOption_*, then the admin control's busy flag cleared) can still be on the
+        ' program's thread when its forms are seen closed; a tool or button pressed before is ignored.
+        Dim busy = GetType(UserControl_ADMINISTRATOR).GetField("var_IsPleaseWaitActive", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Dim idleBy = Now.AddSeconds(10)
+        While CBool(main.Invoke(New Func(Of Object)(Function() busy.GetValue(main.UC_Admin)))) AndAlso Now < idleBy
+            Thread.Sleep(100)
+        End While
         Dim pending As New List(Of Func(Of Form, Type))(steps)
         Dim running As Integer = 0
         Dim post = Sub(a As Action)

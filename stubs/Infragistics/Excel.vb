@@ -296,7 +296,11 @@ Namespace Infragistics.Excel
         End Property
         Public Sub Save(fileName As String)
             If _sheets.Count = 0 Then _sheets.Add("Sheet1")
-            Book.SaveAs(fileName)
+            ' ClosedXML takes only the .xlsx family of names; a workbook saved under another name
+            ' (the code's .xls) is the same .xlsx content under that name.
+            Using f = IO.File.Create(fileName)
+                Book.SaveAs(f)
+            End Using
         End Sub
         Public Sub Save(stream As IO.Stream)
             If _sheets.Count = 0 Then _sheets.Add("Sheet1")

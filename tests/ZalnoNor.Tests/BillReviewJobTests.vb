@@ -136,4 +136,89 @@ Public Class BillReviewJobTests
         End Using
     End Sub
 
+    ''' <summary>A list of the bill list form for a period: its header text, total and bill numbers.</summary>
+    Private Function ListOf(ByVal shown As Dictionary(Of String, String), Optional ByVal print As Boolean = False) As Func(Of Form, Type)
+        Return ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_List_Main)(Sub(f)
+                                                                           shown("header") = f.lbl_rest_description.Text
+                                                                           shown("total") = f.lbl_TOTAL.Text
+                                                                           shown("numbers") = String.Join(",", Column(ZalnoNorProgram.Grid(f), "rz_broj_full"))
+                                                                           If print Then f.UltraButton_Tisak.PerformClick()
+                                                                           f.UltraButton_Cancel.PerformClick()
+                                                                       End Sub)
+    End Function
+
+    ' Pregledi for a period, each through its filter of Pregledi_Get_RACUNI_ZAGLAVLJE (the stand-in
+    ' answers every filter alike, so the list and total come from the answer and the filter from the
+    ' log): bills for companies, for credit cards (Tisak > A4: the list and total rendered by the
+    ' ReportViewer stand-in), by a payment type picked from its list, for one company picked from its
+    ' list (Tisak > PDF saved), cancelled bills.
+    <Fact>
+    Public Sub Period_bill_lists_by_filter_with_A4_and_PDF()
+        Dim d1 = New Date(2024, 3, 15), d2 = New Date(2024, 3, 16)
+        Dim span = "@day_start=2024-03-15 00:00:00, @day_end=2024-03-16 23:59:59"
+        Dim all = "21/PP1/1,22/PP1/1,23/PP1/1"
+
+        Dim before = P.Log().Count
+        Dim shown As New Dictionary(Of String, String)
+        P.RunJob(Sub(uc) uc.btn_preg_racuni_za_tvrtke.PerformClick(), Period(d1, d2), ListOf(shown))
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @use_sve_tvrtke=1", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
+        Assert.EndsWith("( 15.03.2024 - 16.03.2024 )", shown("header"))
+        Assert.Equal(Money(120), shown("total"))
+        Assert.Equal(all, shown("numbers"))
+
+        before = P.Log().Count
+        Dim a4 As String = Nothing, printed As DataView = Nothing
+        P.RunJob(Sub(uc) uc.btn_preg_racuni_za_kred_kartice.PerformClick(), Period(d1, d2), ListOf(shown, True),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_a4.PerformClick()),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_A4)(Sub(f)
+                                                                 Dim rep = f.ReportViewerA4.LocalReport
+                                                                 printed = CType(rep.DataSources("ds_preg_Racuni_lista_dt_preg_Racuni_lista").Value, DataView)
+                                                                 a4 = Text.Encoding.UTF8.GetString(rep.Render("PDF"))
+                                                                 f.UltraButton_CANCEL.PerformClick()
+                                                             End Sub))
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @use_kartice=1", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
+        Assert.Equal(Money(120), shown("total"))
+        Assert.Equal(3, printed.Count)
+        Assert.StartsWith("%PDF", a4)
+        Assert.Contains(Money(120), a4)
+        Assert.Contains("22/PP1/1", a4)
+
+        before = P.Log().Count
+        P.RunJob(Sub(uc) uc.btn_preg_racuni_za_nacin_placanja.PerformClick(), Period(d1, d2),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_LIST_SELECT_SMALL)(Sub(f)
+                                                                         Dim g = ZalnoNorProgram.Grid(f)
+                                                                         g.ActiveRow = g.Rows.Cast(Of UltraGridRow)().First(Function(r) CStr(r.Cells("np_name").Value) = "Kartice")
+                                                                         PressKey(f, Keys.Enter)
+                                                                     End Sub),
+                 ListOf(shown))
+        Assert.Contains(Calls("Osnovno_Get_NACINI_PLACANJA", before), Function(l) l.Contains("@np_active=1"))
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @pay_type_id=2", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
+        Assert.Contains("Kartice  ( 15.03.2024 - 16.03.2024 )", shown("header"))
+        Assert.Equal(Money(120), shown("total"))
+
+        Dim pdf = Path.Combine(P.Dir, "racuni_tvrtka.pdf")
+        before = P.Log().Count
+        P.RunJob(Sub(uc) uc.btn_preg_racuni_za_pojed_tvrtke.PerformClick(), Period(d1, d2),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_LIST_SELECT_MEDIUM)(Sub(f)
+                                                                          Dim g = ZalnoNorProgram.Grid(f)
+                                                                          g.ActiveRow = g.Rows.Cast(Of UltraGridRow)().First(Function(r) CStr(r.Cells("tv_ime").Value) = "Lorem d.o.o.")
+                                                                          PressKey(f, Keys.Enter)
+                                                                      End Sub),
+                 ListOf(shown, True),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pdf.PerformClick()),
+                 SaveAs(pdf))
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @tvrtka_id=3", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
+        Assert.Contains("Lorem d.o.o.  ( 15.03.2024 - 16.03.2024 )", shown("header"))
+        Assert.True(File.Exists(pdf), String.Join(" | ", P.Messages))
+        Dim content = Text.Encoding.UTF8.GetString(File.ReadAllBytes(pdf))
+        Assert.StartsWith("%PDF", content)
+        Assert.Contains(Money(120), content)
+        Assert.Contains("23/PP1/1", content)
+
+        before = P.Log().Count
+        P.RunJob(Sub(uc) uc.btn_preg_stornirani_racuni.PerformClick(), Period(d1, d2), ListOf(shown))
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @use_storno=1", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
+        Assert.Equal(all, shown("numbers"))
+    End Sub
+
 End Class

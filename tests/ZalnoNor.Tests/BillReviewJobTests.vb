@@ -67,56 +67,40 @@ Public Class BillReviewJobTests
         Return g.Rows.Cast(Of UltraGridRow)().Select(Function(r) CStr(r.Cells(key).Value)).ToArray()
     End Function
 
+    ''' <summary>
+    ''' P.RunJob once the admin control has ended its last job: the worker's completion clears its
+    ''' wait flag only after the report form it showed has closed, and until then it ignores clicks.
+    ''' </summary>
+    Private Sub Run(ByVal start As Action(Of UserControl_ADMINISTRATOR), ByVal ParamArray steps As Func(Of Form, Type)())
+        Dim wait = GetType(UserControl_ADMINISTRATOR).GetField("var_IsPleaseWaitActive", BindingFlags.NonPublic Or BindingFlags.Instance)
+        For i = 1 To 100
+            Dim busy As Boolean
+            P.Do(Sub(m) busy = CBool(wait.GetValue(m.UC_Admin)))
+            If Not busy Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        P.RunJob(start, steps)
+    End Sub
+
     ''' <summary>The calls of proc logged since the index given.</summary>
     Private Function Calls(ByVal proc As String, ByVal since As Integer) As List(Of String)
         Return P.Log().Skip(since).Where(Function(l) l.StartsWith("EXEC " & proc & " ")).ToList()
     End Function
 
-    ' Pregledi > Svi računi: the list and its total from the answer (the whole span of dates asked), a
-    ' bill picked and its details opened (Pregledi_Get_RACUN_BY_ID with its id); Dnevna lista: the
-    ' day's list, then Tisak > Excel saved as a real workbook holding the bills.
+    ' Pregledi > Dnevna lista: the day's bills (both days' bounds the chosen day) with their tables
+    ' (st_description; frm_Manag_RACUN_List reads st_name of the same answer) and total, then Tisak >
+    ' Excel saved as a real workbook holding the bills. (The list of all bills and a bill's details
+    ' from this list: ReportGroupJobTests.)
     <Fact>
-    Public Sub All_bills_and_a_days_bills_with_a_bills_details_and_Excel()
-        Dim before = P.Log().Count
-        Dim numbers As String() = Nothing, tables As String() = Nothing, total As String = Nothing
-        Dim detail As New Dictionary(Of String, String)
-        P.RunJob(Sub(uc) uc.btn_preg_svi_racuni.PerformClick(),
-                 ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_List_Main)(Sub(f)
-                                                                             Dim g = ZalnoNorProgram.Grid(f)
-                                                                             numbers = Column(g, "rz_broj_full")
-                                                                             tables = Column(g, "st_description")
-                                                                             total = f.lbl_TOTAL.Text
-                                                                             g.ActiveRow = g.Rows.Cast(Of UltraGridRow)().First(Function(r) CInt(r.Cells("rz_id_pk").Value) = 102)
-                                                                             f.UltraButton_PregledSadrzaja.PerformClick()
-                                                                             f.UltraButton_Cancel.PerformClick()
-                                                                         End Sub),
-                 ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_Item)(Sub(f)
-                                                                        detail("broj") = f.lbl_broj.Text
-                                                                        detail("iznos") = f.lbl_iznos.Text
-                                                                        detail("tvrtka") = f.lbl_tvrtka.Text
-                                                                        detail("stol") = f.lbl_stol.Text
-                                                                        detail("placanje") = f.lbl_placanje.Text
-                                                                        f.UltraButton_Cancel.PerformClick()
-                                                                    End Sub))
-        Assert.Empty(P.Messages)
-        Assert.Equal({"21/PP1/1", "22/PP1/1", "23/PP1/1"}, numbers)
-        Assert.Equal({"Stol 1", "Stol 2", "Stol 3"}, tables)
-        Assert.Equal(Money(120), total)
-        Assert.Contains("@day_start=2000-01-01 00:00:00, @day_end=2100-01-01 00:00:00", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
-        Assert.Equal("EXEC Pregledi_Get_RACUN_BY_ID @rz_id_pk=102", Calls("Pregledi_Get_RACUN_BY_ID", before).Single())
-        Assert.Equal("22/PP1/1", detail("broj"))
-        Assert.Equal(Money(62.5), detail("iznos"))
-        Assert.Equal("Lorem d.o.o.", detail("tvrtka"))
-        Assert.Equal("Stol 2", detail("stol"))
-        Assert.Equal("Kartice", detail("placanje"))
-
+    Public Sub Days_bill_list_to_Excel()
         Dim xls = Path.Combine(P.Dir, "racuni_dan.xls")
-        before = P.Log().Count
-        Dim caption As String = Nothing
-        P.RunJob(Sub(uc) uc.btn_preg_dnevna_lista.PerformClick(),
+        Dim before = P.Log().Count
+        Dim caption As String = Nothing, total As String = Nothing, tables As String() = Nothing
+        Run(Sub(uc) uc.btn_preg_dnevna_lista.PerformClick(),
                  Day(New Date(2024, 3, 15)),
                  ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_List_Main)(Sub(f)
                                                                              caption = f.lbl_rest_description.Text
+                                                                             tables = Column(ZalnoNorProgram.Grid(f), "st_description")
                                                                              total = f.lbl_TOTAL.Text
                                                                              f.UltraButton_Tisak.PerformClick()
                                                                              f.UltraButton_Cancel.PerformClick()
@@ -125,6 +109,7 @@ Public Class BillReviewJobTests
                  SaveAs(xls))
         Assert.Contains("@day_start=2024-03-15 00:00:00, @day_end=2024-03-15 00:00:00", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
         Assert.EndsWith("15.03.2024", caption)
+        Assert.Equal({"Stol 1", "Stol 2", "Stol 3"}, tables)
         Assert.Equal(Money(120), total)
         Assert.True(File.Exists(xls), String.Join(" | ", P.Messages))
         Assert.Contains(P.Messages, Function(m) m.Contains(xls))
@@ -160,7 +145,7 @@ Public Class BillReviewJobTests
 
         Dim before = P.Log().Count
         Dim shown As New Dictionary(Of String, String)
-        P.RunJob(Sub(uc) uc.btn_preg_racuni_za_tvrtke.PerformClick(), Period(d1, d2), ListOf(shown))
+        Run(Sub(uc) uc.btn_preg_racuni_za_tvrtke.PerformClick(), Period(d1, d2), ListOf(shown))
         Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @use_sve_tvrtke=1", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
         Assert.EndsWith("( 15.03.2024 - 16.03.2024 )", shown("header"))
         Assert.Equal(Money(120), shown("total"))
@@ -168,7 +153,7 @@ Public Class BillReviewJobTests
 
         before = P.Log().Count
         Dim a4 As String = Nothing, printed As DataView = Nothing
-        P.RunJob(Sub(uc) uc.btn_preg_racuni_za_kred_kartice.PerformClick(), Period(d1, d2), ListOf(shown, True),
+        Run(Sub(uc) uc.btn_preg_racuni_za_kred_kartice.PerformClick(), Period(d1, d2), ListOf(shown, True),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_a4.PerformClick()),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_A4)(Sub(f)
                                                                  Dim rep = f.ReportViewerA4.LocalReport
@@ -184,7 +169,7 @@ Public Class BillReviewJobTests
         Assert.Contains("22/PP1/1", a4)
 
         before = P.Log().Count
-        P.RunJob(Sub(uc) uc.btn_preg_racuni_za_nacin_placanja.PerformClick(), Period(d1, d2),
+        Run(Sub(uc) uc.btn_preg_racuni_za_nacin_placanja.PerformClick(), Period(d1, d2),
                  ZalnoNorProgram.OnForm(Of frm_Pub_LIST_SELECT_SMALL)(Sub(f)
                                                                          Dim g = ZalnoNorProgram.Grid(f)
                                                                          g.ActiveRow = g.Rows.Cast(Of UltraGridRow)().First(Function(r) CStr(r.Cells("np_name").Value) = "Kartice")
@@ -198,7 +183,7 @@ Public Class BillReviewJobTests
 
         Dim pdf = Path.Combine(P.Dir, "racuni_tvrtka.pdf")
         before = P.Log().Count
-        P.RunJob(Sub(uc) uc.btn_preg_racuni_za_pojed_tvrtke.PerformClick(), Period(d1, d2),
+        Run(Sub(uc) uc.btn_preg_racuni_za_pojed_tvrtke.PerformClick(), Period(d1, d2),
                  ZalnoNorProgram.OnForm(Of frm_Pub_LIST_SELECT_MEDIUM)(Sub(f)
                                                                           Dim g = ZalnoNorProgram.Grid(f)
                                                                           g.ActiveRow = g.Rows.Cast(Of UltraGridRow)().First(Function(r) CStr(r.Cells("tv_ime").Value) = "Lorem d.o.o.")
@@ -216,9 +201,147 @@ Public Class BillReviewJobTests
         Assert.Contains("23/PP1/1", content)
 
         before = P.Log().Count
-        P.RunJob(Sub(uc) uc.btn_preg_stornirani_racuni.PerformClick(), Period(d1, d2), ListOf(shown))
+        Run(Sub(uc) uc.btn_preg_stornirani_racuni.PerformClick(), Period(d1, d2), ListOf(shown))
         Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @use_storno=1", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
         Assert.Equal(all, shown("numbers"))
+    End Sub
+
+    ' Pregledi > Posebna lista: the query form with its dates and a payment type picked from its list;
+    ' Pregledi_Get_RACUNI_ZAGLAVLJE_DISTINCT gets the dates (the end day to 23:59:59), the payment type
+    ' and NULL for every filter left empty; the list shows the query and the answer's bills and total; a
+    ' bill picked there has its details opened (Pregledi_Get_RACUN_BY_ID with its id).
+    <Fact>
+    Public Sub Special_query_sends_the_chosen_filters_and_lists_the_answer()
+        Dim before = P.Log().Count
+        Dim shown As New Dictionary(Of String, String)
+        Run(Sub(uc) uc.btn_preg_posebna_lista.PerformClick(),
+                 ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_List_Special_Query)(Sub(f)
+                                                                                      f.UltraCalCombo_Datum_START.Value = New Date(2024, 3, 15, 14, 30, 0)
+                                                                                      f.UltraCalCombo_Datum_END.Value = New Date(2024, 3, 16)
+                                                                                      f.UltraButton_Placanje_SELECT.PerformClick()
+                                                                                      shown("placanje") = f.txt_placanje.Text
+                                                                                      f.UltraButton_OK.PerformClick()
+                                                                                  End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_LIST_SELECT_SMALL)(Sub(f)
+                                                                         Dim g = ZalnoNorProgram.Grid(f)
+                                                                         g.ActiveRow = g.Rows.Cast(Of UltraGridRow)().First(Function(r) CStr(r.Cells("np_name").Value) = "Gotovina")
+                                                                         PressKey(f, Keys.Enter)
+                                                                     End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_List_Special)(Sub(f)
+                                                                                shown("dates") = f.lbl_dateStartEnd.Text
+                                                                                shown("query") = f.lbl_nacin_placanja_name.Text
+                                                                                shown("total") = f.lbl_TOTAL.Text
+                                                                                Dim g = ZalnoNorProgram.Grid(f)
+                                                                                shown("numbers") = String.Join(",", Column(g, "rz_broj_full"))
+                                                                                g.ActiveRow = g.Rows.Cast(Of UltraGridRow)().First(Function(r) CInt(r.Cells("rz_id_pk").Value) = 102)
+                                                                                f.UltraButton_PregledSadrzaja.PerformClick()
+                                                                                f.UltraButton_Cancel.PerformClick()
+                                                                            End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_Item)(Sub(f)
+                                                                        shown("bill") = String.Join("|", f.lbl_broj.Text, f.lbl_iznos.Text, f.lbl_tvrtka.Text, f.lbl_stol.Text, f.lbl_placanje.Text)
+                                                                        f.UltraButton_Cancel.PerformClick()
+                                                                    End Sub))
+        Assert.Empty(P.Messages)
+        Assert.Equal("Gotovina", shown("placanje"))
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE_DISTINCT @day_start=2024-03-15 00:00:00, @day_end=2024-03-16 23:59:59, @KonobarID=NULL, @pay_type_id=1, @tvrtka_id=NULL, @NaruciteljID=NULL, @StolID=NULL, @KasaID=NULL, @ArtikalID=NULL",
+                     Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DISTINCT", before).Single())
+        Assert.Equal("15.03.2024 - 16.03.2024", shown("dates"))
+        Assert.Equal("Gotovina", shown("query"))
+        Assert.Equal(Money(102.5), shown("total"))
+        Assert.Equal("21/PP1/1,22/PP1/1", shown("numbers"))
+        Assert.Equal("EXEC Pregledi_Get_RACUN_BY_ID @rz_id_pk=102", Calls("Pregledi_Get_RACUN_BY_ID", before).Single())
+        Assert.Equal(String.Join("|", "22/PP1/1", Money(62.5), "Lorem d.o.o.", "Stol 2", "Kartice"), shown("bill"))
+    End Sub
+
+    ''' <summary>The detailed bill list: its header text, bills, totals from the tax recap.</summary>
+    Private Function DetailOf(ByVal shown As Dictionary(Of String, String)) As Func(Of Form, Type)
+        Return ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_List_Detaljno)(Sub(f)
+                                                                               Dim g = ZalnoNorProgram.Grid(f)
+                                                                               shown("header") = f.lbl_rest_description.Text
+                                                                               shown("numbers") = String.Join(",", Column(g, "rz_broj_full"))
+                                                                               shown("items") = String.Join(",", g.Rows.Cast(Of UltraGridRow)().Select(Function(r) r.ChildBands(0).Rows.Count))
+                                                                               shown("totals") = String.Join("|", f.lbl_OSNOVICA.Text, f.lbl_PDV.Text, f.lbl_TOTAL.Text)
+                                                                               f.UltraButton_Cancel.PerformClick()
+                                                                           End Sub)
+    End Function
+
+    ' Pregledi > Detaljna lista by bill numbers (a start above the end refused with its message, then
+    ' 21 to 22), by day, by period and by time: Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO gets each one's
+    ' bounds; the list shows the answer's bills with their items and the totals of its tax recap
+    ' (base = total - VAT - PNP).
+    <Fact>
+    Public Sub Detailed_bill_lists_by_numbers_day_period_and_time()
+        Dim totals = String.Join("|", Money(82), Money(20.5), Money(102.5))
+        Dim before = P.Log().Count
+        Dim shown As New Dictionary(Of String, String)
+        Run(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_racuni_detail_brojevi"),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD_BROJEVI_RACUNA)(Sub(f)
+                                                                                     f.txt_pocetni_racun.Text = "23"
+                                                                                     f.txt_zavrsni_racun.Text = "21"
+                                                                                     f.UltraButton_OK.PerformClick()
+                                                                                     f.txt_pocetni_racun.Text = "21"
+                                                                                     f.txt_zavrsni_racun.Text = "22"
+                                                                                     f.UltraButton_OK.PerformClick()
+                                                                                 End Sub),
+                 DetailOf(shown))
+        Assert.Equal({mod_LANGUAGE.str_frmSelect_Brojeviracuna_Msg_ERROR_ZAVRSNI_VECI_OD_POCETNOG}, P.Messages.ToArray())
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO @broj_start=21, @broj_end=22", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO", before).Single())
+        Assert.EndsWith("21 - 22", shown("header"))
+        Assert.Equal("21/PP1/1,22/PP1/1", shown("numbers"))
+        Assert.Equal("2,1", shown("items"))
+        Assert.Equal(totals, shown("totals"))
+
+        before = P.Log().Count
+        Run(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_racuni_detail_dnevno"), Day(New Date(2024, 3, 15)), DetailOf(shown))
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO @day_start=2024-03-15 00:00:00, @day_end=2024-03-15 00:00:00", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO", before).Single())
+        Assert.EndsWith(" 15.03.2024", shown("header"))
+        Assert.Equal(totals, shown("totals"))
+
+        before = P.Log().Count
+        Run(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_racuni_detail_period"), Period(New Date(2024, 3, 15), New Date(2024, 3, 16)), DetailOf(shown))
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO @day_start=2024-03-15 00:00:00, @day_end=2024-03-16 23:59:59", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO", before).Single())
+        Assert.EndsWith("15.03.2024 - 16.03.2024", shown("header"))
+        Assert.Equal(totals, shown("totals"))
+
+        before = P.Log().Count
+        Run(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_racuni_detail_vrijeme"),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD_WITH_TIME)(Sub(f)
+                                                                                f.UltraCalCombo_DatumStart.Value = New Date(2024, 3, 15)
+                                                                                f.UltraCalCombo_DatumEnd.Value = New Date(2024, 3, 15)
+                                                                                f.txt_hour_start.Text = "10"
+                                                                                f.txt_minute_start.Text = "00"
+                                                                                f.txt_hour_End.Text = "12"
+                                                                                f.txt_minute_End.Text = "45"
+                                                                                f.UltraButton_OK.PerformClick()
+                                                                            End Sub),
+                 DetailOf(shown))
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO @vrijeme_start=2024-03-15 10:00:00, @vrijeme_end=2024-03-15 12:45:59", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO", before).Single())
+        Assert.EndsWith("15.03.2024 10:00 - 15.03.2024 12:45", shown("header"))
+        Assert.Equal("21/PP1/1,22/PP1/1", shown("numbers"))
+        Assert.Equal(totals, shown("totals"))
+    End Sub
+
+    ' Pregledi > Fiskalizacija: unsigned bills, bills delivered late and paragon bills of a period, each
+    ' through its flag of Pregledi_Get_RACUNI_ZAGLAVLJE; the list and total from the answer.
+    <Fact>
+    Public Sub Fiscalization_lists_unsigned_late_and_paragon_bills()
+        For Each t In {"tool_racuni_fis_nepotpisani|@use_nepotpisani=1", "tool_racuni_fis_naknadno_dostavljeni|@use_naknadno_potpisani=1", "tool_racuni_fis_paragon|@use_paragon=1"}
+            Dim tool = t.Split("|"c)
+            Dim before = P.Log().Count
+            Dim numbers As String = Nothing, total As String = Nothing, header As String = Nothing
+            Run(Sub(uc) uc.UltraToolbarsManager.PerformToolClick(tool(0)),
+                     Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
+                     ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_List_Fiskalizacija)(Sub(f)
+                                                                                          numbers = String.Join(",", Column(ZalnoNorProgram.Grid(f), "rz_broj_full"))
+                                                                                          total = f.lbl_TOTAL.Text
+                                                                                          header = f.lbl_rest_description.Text
+                                                                                          f.UltraButton_Cancel.PerformClick()
+                                                                                      End Sub))
+            Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE @day_start=2024-03-01 00:00:00, @day_end=2024-03-31 23:59:59, " & tool(1), Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
+            Assert.Equal("21/PP1/1,22/PP1/1,23/PP1/1", numbers)
+            Assert.Equal(Money(120), total)
+            Assert.Contains("01.03.2024 - 31.03.2024", header)
+        Next
     End Sub
 
 End Class

@@ -322,25 +322,50 @@ Public Class BillReviewJobTests
     End Sub
 
     ' Pregledi > Fiskalizacija: unsigned bills, bills delivered late and paragon bills of a period, each
-    ' through its flag of Pregledi_Get_RACUNI_ZAGLAVLJE; the list and total from the answer.
+    ' through its flag of Pregledi_Get_RACUNI_ZAGLAVLJE; the list and total from the answer. A bill
+    ' searched by its number is found and its details opened (Pregledi_Get_RACUN_BY_ID with its id); a
+    ' number not in the list gets its message.
     <Fact>
-    Public Sub Fiscalization_lists_unsigned_late_and_paragon_bills()
-        For Each t In {"tool_racuni_fis_nepotpisani|@use_nepotpisani=1", "tool_racuni_fis_naknadno_dostavljeni|@use_naknadno_potpisani=1", "tool_racuni_fis_paragon|@use_paragon=1"}
+    Public Sub Fiscalization_lists_unsigned_late_and_paragon_bills_with_a_search()
+        For Each t In {"tool_racuni_fis_nepotpisani|@use_nepotpisani=1|22/PP1/1", "tool_racuni_fis_naknadno_dostavljeni|@use_naknadno_potpisani=1|", "tool_racuni_fis_paragon|@use_paragon=1|99"}
             Dim tool = t.Split("|"c)
+            Dim search = tool(2)
             Dim before = P.Log().Count
-            Dim numbers As String = Nothing, total As String = Nothing, header As String = Nothing
-            Run(Sub(uc) uc.UltraToolbarsManager.PerformToolClick(tool(0)),
-                     Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
-                     ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_List_Fiskalizacija)(Sub(f)
-                                                                                          numbers = String.Join(",", Column(ZalnoNorProgram.Grid(f), "rz_broj_full"))
-                                                                                          total = f.lbl_TOTAL.Text
-                                                                                          header = f.lbl_rest_description.Text
-                                                                                          f.UltraButton_Cancel.PerformClick()
-                                                                                      End Sub))
+            Dim numbers As String = Nothing, total As String = Nothing, header As String = Nothing, bill As String = Nothing
+            Dim steps As New List(Of Func(Of Form, Type)) From {
+                Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
+                ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_List_Fiskalizacija)(Sub(f)
+                                                                                     numbers = String.Join(",", Column(ZalnoNorProgram.Grid(f), "rz_broj_full"))
+                                                                                     total = f.lbl_TOTAL.Text
+                                                                                     header = f.lbl_rest_description.Text
+                                                                                     If search <> "" Then f.UltraButton_Search.PerformClick()
+                                                                                     f.UltraButton_Cancel.PerformClick()
+                                                                                 End Sub)}
+            If search <> "" Then
+                steps.Add(ZalnoNorProgram.OnForm(Of frm_Input_TEXT_Touch)(Sub(f)
+                                                                              f.text_keyboard.Text = search
+                                                                              f.btn_OK.PerformClick()
+                                                                          End Sub))
+            End If
+            If search = "22/PP1/1" Then
+                steps.Add(ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_Item)(Sub(f)
+                                                                                 bill = f.lbl_broj.Text & "|" & f.lbl_iznos.Text
+                                                                                 f.UltraButton_Cancel.PerformClick()
+                                                                             End Sub))
+            End If
+            Run(Sub(uc) uc.UltraToolbarsManager.PerformToolClick(tool(0)), steps.ToArray())
             Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE @day_start=2024-03-01 00:00:00, @day_end=2024-03-31 23:59:59, " & tool(1), Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
             Assert.Equal("21/PP1/1,22/PP1/1,23/PP1/1", numbers)
             Assert.Equal(Money(120), total)
             Assert.Contains("01.03.2024 - 31.03.2024", header)
+            If search = "22/PP1/1" Then
+                Assert.Equal("EXEC Pregledi_Get_RACUN_BY_ID @rz_id_pk=102", Calls("Pregledi_Get_RACUN_BY_ID", before).Single())
+                Assert.Equal("22/PP1/1|" & Money(62.5), bill)
+                Assert.Empty(P.Messages)
+            ElseIf search = "99" Then
+                Assert.Empty(Calls("Pregledi_Get_RACUN_BY_ID", before))
+                Assert.Equal({mod_LANGUAGE.str_frmSearchBill_Msg_NO_BILL_PRESENT}, P.Messages.ToArray())
+            End If
         Next
     End Sub
 

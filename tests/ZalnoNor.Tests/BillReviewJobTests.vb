@@ -15,6 +15,11 @@ Public Class BillReviewJobTests
         Public Sub New()
             MyBase.New("data_reviews")
         End Sub
+
+        ' The norm book needs the licence's warehouse feature: set in memory, as a registered copy has it.
+        Protected Overrides Sub Licensed()
+            mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_SKLADISTE = True
+        End Sub
     End Class
 
     Private ReadOnly P As Program
@@ -369,59 +374,39 @@ Public Class BillReviewJobTests
         Next
     End Sub
 
-    ' Izvješća > Knjiga normativa, a feature of the licence (warehouse). With the unregistered
-    ' licence's flag the button is locked: its message and no call. With the flag set in memory, as a
-    ' registered copy has it when the admin control sets its buttons (its own UltraButton_SET_ENABLED
-    ' from the flag): the filter picked (active articles) is sent, the form shows the answer's articles
-    ' with their norms, and Tisak > A4 prints one row per raw material of a norm and one for the
-    ' article without a norm.
+    ' Izvješća > Knjiga normativa, behind the licence's warehouse feature (the flag set in memory, the
+    ' licence unregistered; AdminJobTests keeps the locked case): the filter picked (active articles)
+    ' is sent, the form shows the answer's articles with their norms, and Tisak > A4 (no POS printer
+    ' offered) prints one row per raw material of a norm and one for the article without a norm.
     <Fact>
     Public Sub Book_of_norms_behind_the_licence_feature_to_A4()
-        Dim lic = mod_CONFIGURATION.varConfig_LICENCE_WORK
-        Dim setEnabled = GetType(UserControl_ADMINISTRATOR).GetMethod("UltraButton_SET_ENABLED", BindingFlags.NonPublic Or BindingFlags.Instance)
         Assert.False(mod_LICENCE.mod_lic_Is_licence_OK(mod_CONFIGURATION.varConfig_LICENCE_MAIN))
-        Assert.False(lic.var_PROGRAM_USE_SKLADISTE)
         Dim before = P.Log().Count
-        Run(Sub(uc) uc.btn_izvj_knjiga_normativa.PerformClick())
-        Assert.Equal({mod_LANGUAGE.str_UC_Admin_MsgBox_OPTION_NOT_ACCESSIBLE}, P.Messages.ToArray())
-        Assert.Empty(Calls("Izvjesca_Get_KNJIGA_NORMATIVA", before))
-
         Dim shown As New Dictionary(Of String, String)
         Dim printed As DataView = Nothing
-        P.Do(Sub(m)
-                 lic.var_PROGRAM_USE_SKLADISTE = True
-                 setEnabled.Invoke(m.UC_Admin, {m.UC_Admin.btn_izvj_knjiga_normativa, lic.var_PROGRAM_USE_SKLADISTE})
-             End Sub)
-        Try
-            Run(Sub(uc) uc.btn_izvj_knjiga_normativa.PerformClick(),
-                ZalnoNorProgram.OnForm(Of frm_Pub_LIST_SELECT_SMALL)(Sub(f)
-                                                                        Dim g = ZalnoNorProgram.Grid(f)
-                                                                        g.ActiveRow = g.Rows.Cast(Of UltraGridRow)().First(Function(r) CInt(r.Cells("FilterIndex").Value) = 1)
-                                                                        PressKey(f, Keys.Enter)
-                                                                    End Sub),
-                ZalnoNorProgram.OnForm(Of frm_Izvj_Rest_KNJIGA_NORMATIVA)(Sub(f)
-                                                                              Dim g = ZalnoNorProgram.Grid(f)
-                                                                              shown("count") = f.lbl_nr.Text
-                                                                              shown("filter") = f.lbl_filter.Text
-                                                                              shown("articles") = String.Join(",", Column(g, "ar_naziv"))
-                                                                              shown("norms") = String.Join(",", g.Rows.Cast(Of UltraGridRow)().Select(Function(r) r.ChildBands(0).Rows.Count))
-                                                                              f.UltraButton_Tisak.PerformClick()
-                                                                              f.UltraButton_Cancel.PerformClick()
-                                                                          End Sub),
-                ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f)
-                                                                    shown("pos") = f.btn_print_pos.Enabled.ToString()
-                                                                    f.btn_print_a4.PerformClick()
-                                                                End Sub),
-                ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_A4)(Sub(f)
-                                                                printed = CType(f.ReportViewerA4.LocalReport.DataSources("ds_izvj_pos_KnjigaNormativa_dt_izvj_pos_KnjigaNormativa").Value, DataView)
-                                                                f.UltraButton_CANCEL.PerformClick()
-                                                            End Sub))
-        Finally
-            P.Do(Sub(m)
-                     lic.var_PROGRAM_USE_SKLADISTE = False
-                     setEnabled.Invoke(m.UC_Admin, {m.UC_Admin.btn_izvj_knjiga_normativa, lic.var_PROGRAM_USE_SKLADISTE})
-                 End Sub)
-        End Try
+        Run(Sub(uc) uc.btn_izvj_knjiga_normativa.PerformClick(),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_LIST_SELECT_SMALL)(Sub(f)
+                                                                         Dim g = ZalnoNorProgram.Grid(f)
+                                                                         g.ActiveRow = g.Rows.Cast(Of UltraGridRow)().First(Function(r) CInt(r.Cells("FilterIndex").Value) = 1)
+                                                                         PressKey(f, Keys.Enter)
+                                                                     End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Rest_KNJIGA_NORMATIVA)(Sub(f)
+                                                                               Dim g = ZalnoNorProgram.Grid(f)
+                                                                               shown("count") = f.lbl_nr.Text
+                                                                               shown("filter") = f.lbl_filter.Text
+                                                                               shown("articles") = String.Join(",", Column(g, "ar_naziv"))
+                                                                               shown("norms") = String.Join(",", g.Rows.Cast(Of UltraGridRow)().Select(Function(r) r.ChildBands(0).Rows.Count))
+                                                                               f.UltraButton_Tisak.PerformClick()
+                                                                               f.UltraButton_Cancel.PerformClick()
+                                                                           End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f)
+                                                                     shown("pos") = f.btn_print_pos.Enabled.ToString()
+                                                                     f.btn_print_a4.PerformClick()
+                                                                 End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_A4)(Sub(f)
+                                                                 printed = CType(f.ReportViewerA4.LocalReport.DataSources("ds_izvj_pos_KnjigaNormativa_dt_izvj_pos_KnjigaNormativa").Value, DataView)
+                                                                 f.UltraButton_CANCEL.PerformClick()
+                                                             End Sub))
         Assert.Empty(P.Messages)
         Assert.Equal("EXEC Izvjesca_Get_KNJIGA_NORMATIVA @use_aktivni_artikli=1", Calls("Izvjesca_Get_KNJIGA_NORMATIVA", before).Single())
         Assert.EndsWith(" 2", shown("count"))

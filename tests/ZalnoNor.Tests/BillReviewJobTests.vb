@@ -259,13 +259,14 @@ Public Class BillReviewJobTests
     End Sub
 
     ''' <summary>The detailed bill list: its header text, bills, totals from the tax recap.</summary>
-    Private Function DetailOf(ByVal shown As Dictionary(Of String, String)) As Func(Of Form, Type)
+    Private Function DetailOf(ByVal shown As Dictionary(Of String, String), Optional ByVal print As Boolean = False) As Func(Of Form, Type)
         Return ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_List_Detaljno)(Sub(f)
                                                                                Dim g = ZalnoNorProgram.Grid(f)
                                                                                shown("header") = f.lbl_rest_description.Text
                                                                                shown("numbers") = String.Join(",", Column(g, "rz_broj_full"))
                                                                                shown("items") = String.Join(",", g.Rows.Cast(Of UltraGridRow)().Select(Function(r) r.ChildBands(0).Rows.Count))
                                                                                shown("totals") = String.Join("|", f.lbl_OSNOVICA.Text, f.lbl_PDV.Text, f.lbl_TOTAL.Text)
+                                                                               If print Then f.UltraButton_Tisak.PerformClick()
                                                                                f.UltraButton_Cancel.PerformClick()
                                                                            End Sub)
     End Function
@@ -273,12 +274,14 @@ Public Class BillReviewJobTests
     ' Pregledi > Detaljna lista by bill numbers (a start above the end refused with its message, then
     ' 21 to 22), by day, by period and by time: Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO gets each one's
     ' bounds; the list shows the answer's bills with their items and the totals of its tax recap
-    ' (base = total - VAT - PNP).
+    ' (base = total - VAT - PNP); by numbers, Tisak (without items) > POS printer (FILE).
     <Fact>
     Public Sub Detailed_bill_lists_by_numbers_day_period_and_time()
         Dim totals = String.Join("|", Money(82), Money(20.5), Money(102.5))
         Dim before = P.Log().Count
         Dim shown As New Dictionary(Of String, String)
+        Dim pos = Path.Combine(P.Dir, "log", "bcprint.txt")
+        If File.Exists(pos) Then File.Delete(pos)
         Run(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_racuni_detail_brojevi"),
                  ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD_BROJEVI_RACUNA)(Sub(f)
                                                                                      f.txt_pocetni_racun.Text = "23"
@@ -288,13 +291,24 @@ Public Class BillReviewJobTests
                                                                                      f.txt_zavrsni_racun.Text = "22"
                                                                                      f.UltraButton_OK.PerformClick()
                                                                                  End Sub),
-                 DetailOf(shown))
+                 DetailOf(shown, True),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_LIST_SELECT_SMALL)(Sub(f)
+                                                                         Dim g = ZalnoNorProgram.Grid(f)
+                                                                         g.ActiveRow = g.Rows.Cast(Of UltraGridRow)().First(Function(r) CInt(r.Cells("PrintOptionID").Value) = 1)
+                                                                         PressKey(f, Keys.Enter)
+                                                                     End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pos.PerformClick()))
         Assert.Equal({mod_LANGUAGE.str_frmSelect_Brojeviracuna_Msg_ERROR_ZAVRSNI_VECI_OD_POCETNOG}, P.Messages.ToArray())
         Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO @broj_start=21, @broj_end=22", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO", before).Single())
         Assert.EndsWith("21 - 22", shown("header"))
         Assert.Equal("21/PP1/1,22/PP1/1", shown("numbers"))
         Assert.Equal("2,1", shown("items"))
         Assert.Equal(totals, shown("totals"))
+        Assert.True(File.Exists(pos))
+        Dim printed = File.ReadAllText(pos)
+        Assert.Contains(Money(102.5), printed)
+        Assert.Contains(Money(20.5), printed)
+        Assert.Contains("22/PP1/1", printed)
 
         before = P.Log().Count
         Run(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_racuni_detail_dnevno"), Day(New Date(2024, 3, 15)), DetailOf(shown))

@@ -4,7 +4,7 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' Bill reviews of the admin control (Pregledi: the btn_preg_* buttons, the tool_racuni_detail_* and
-''' tool_racuni_fis_* tools) and the licence-locked normative reports, behind the licence (nothing here
+''' tool_racuni_fis_* tools) and the book of norms (a licence feature), behind the licence (nothing here
 ''' makes or passes a key), against the SQL Server stand-in with data/ and data_reviews/.
 ''' </summary>
 Public Class BillReviewJobTests

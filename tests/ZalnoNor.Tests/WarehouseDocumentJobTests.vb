@@ -1,0 +1,151 @@
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' The warehouse jobs of the POS (Skladište): documents entered on their forms and saved, stock reports and
+''' warehouse tools, each from its tool or button on UserControl_ADMINISTRATOR, behind the licence (as
+''' StartTests: nothing makes or passes a key), against the SQL Server stand-in with data_warehouse_docs.
+''' </summary>
+Public Class WarehouseDocumentJobTests
+    Implements IClassFixture(Of WarehouseDocumentJobTests.Program)
+
+    ''' <summary>The program behind the licence, once for the class, on the stand-in with data_warehouse_docs.</summary>
+    Public Class Program
+        Inherits ZalnoNorProgram
+        Public Sub New()
+            MyBase.New("data_warehouse_docs")
+        End Sub
+    End Class
+
+    Private ReadOnly P As Program
+
+    Public Sub New(p As Program)
+        Me.P = p
+    End Sub
+
+    Private Shared Function OnForm(Of T As Form)(action As Action(Of T)) As Func(Of Form, Type)
+        Return ZalnoNorProgram.OnForm(action)
+    End Function
+
+    ''' <summary>A step choosing the row of the first picker shown whose column has the value.</summary>
+    Private Shared Function Pick(column As String, value As String) As Func(Of Form, Type)
+        Return OnForm(Of frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT)(Sub(f)
+                                                                    Dim g = ZalnoNorProgram.Grid(f)
+                                                                    g.ActiveRow = g.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells(column).Value) = value)
+                                                                    f.UltraButton_OK.PerformClick()
+                                                                End Sub)
+    End Function
+
+    ''' <summary>Types into a box as a user does: focus in, text, focus out (the form reckons on leaving it).</summary>
+    Private Shared Sub Type(box As TextBox, text As String, leaveTo As Control)
+        box.Focus()
+        box.Text = text
+        leaveTo.Focus()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>An answer file of the stand-in, replaced for the duration of a test (what its database holds then).</summary>
+    Private Function Answer(name As String) As String
+        Return Path.Combine(P.Sql.DataFolder, name & ".txt")
+    End Function
+
+    ' Goods receipts (Skladište > Primke): "Upis" opens the receipt being entered; its header takes a supplier,
+    ' number and dates; posting it without items is refused; two raw materials are entered on the item form
+    ' (totals as the form reckons them) and posting saves the receipt with its items as a table-valued
+    ' parameter. "Lista (sve)" lists it, "Pregled" opens it again, "Ispravak" puts it back into write mode and
+    ' the corrected item is saved by the update procedure.
+    <Fact>
+    Public Sub Goods_receipt_entered_saved_listed_opened_and_edited()
+        Dim init = Answer("Skladiste_Get_INIT_PRIMKA"), list = Answer("Skladiste_Get_PRIMKE_LIST")
+        Dim initBefore = File.ReadAllText(init), listBefore = File.ReadAllText(list)
+        Dim sysNr As String = Nothing, refused As New List(Of String)
+        Dim netto, pdv, total As String
+        Dim listed, viewedRows As Integer
+        Dim viewedTotal As String = Nothing
+        Dim edited As String = Nothing
+        Try
+            P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_primke_upis"),
+                     OnForm(Of frm_Skladiste_PRIMKA_MAIN_Item)(Sub(f)
+                                                                   sysNr = f.lbl_sys_broj.Text
+                                                                   f.UltraButton_IzmjenaZaglavlja.PerformClick()
+                                                                   f.UltraButton_KnjizenjePrimke.PerformClick()
+                                                                   refused.AddRange(P.Messages)
+                                                                   f.UltraButton_UpisStavke.PerformClick()
+                                                                   f.UltraButton_UpisStavke.PerformClick()
+                                                                   netto = f.lbl_Count_NETTO.Text : pdv = f.lbl_Count_PDV.Text : total = f.lbl_Count_TOTAL.Text
+                                                                   ' The supplier's amounts taken over from the items.
+                                                                   f.UltraButton_CopyTotal.PerformClick()
+                                                                   f.UltraButton_KnjizenjePrimke.PerformClick()
+                                                               End Sub),
+                     OnForm(Of frm_Skladiste_PRIMKA_MAIN_Zaglavlje)(Sub(f)
+                                                                        f.txt_broj_primke.Text = "102/25"
+                                                                        f.UltraButton_Select_Dobavljac.PerformClick()
+                                                                        f.UltraCalCombo_DatumPrimke.Value = New Date(2025, 3, 10)
+                                                                        f.UltraCalCombo_DatumKnjizenja.Value = New Date(2025, 3, 10)
+                                                                        f.UltraButton_OK.PerformClick()
+                                                                    End Sub),
+                     Pick("do_name", "Pivovara Sjever"),
+                     Pick("si_ime", "Pivo točeno"),
+                     OnForm(Of frm_Skladiste_PRIMKA_MAIN_Stavka)(Sub(f)
+                                                                     Type(f.txt_osnovna_nab_cijena, "1.20", f.txt_kupljena_kolicina)
+                                                                     Type(f.txt_kupljena_kolicina, "50", f.txt_kup_rabat_posto)
+                                                                     f.UltraButton_OK.PerformClick()
+                                                                 End Sub),
+                     Pick("si_ime", "Limun"),
+                     OnForm(Of frm_Skladiste_PRIMKA_MAIN_Stavka)(Sub(f)
+                                                                     Type(f.txt_osnovna_nab_cijena, "2.50", f.txt_kup_rabat_posto)
+                                                                     Type(f.txt_kup_rabat_posto, "10", f.txt_kupljena_kolicina)
+                                                                     Type(f.txt_kupljena_kolicina, "3", f.txt_osnovna_nab_cijena)
+                                                                     f.UltraButton_OK.PerformClick()
+                                                                 End Sub))
+            Assert.Equal("2", sysNr)
+            Assert.Equal({mod_LANGUAGE.frm_Primka_NeKnjizi_NEMA_STAVKI}, refused)
+            Assert.Equal({"66.75", "15.88", "82.63"}, {netto, pdv, total})
+            Dim insert = P.Log().Last(Function(l) l.StartsWith("EXEC Skladiste_Insert_PRIMKA_ALL"))
+            Assert.Contains("@pr_broj=102/25", insert)
+            Assert.Contains("@pr_dobavljac_id_fk=1", insert)
+            Assert.Contains("@pr_proknjizeno=1", insert)
+            Assert.Contains("@pr_ukupno=82.63", insert)
+            Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|1|50|1.2|0|1|60|15|75|0|0; NULL|NULL|2|3|2.5|10|2|6.75|0.88|7.63|0|0)", insert)
+
+            ' The stand-in's database holds the receipt once it is saved.
+            File.AppendAllText(list, "ROW 2|2|102/25|1|Pivovara Sjever|2025-03-10 00:00:00|2025-03-10 00:00:00|NULL|0.00|66.75|15.88|82.63|1|2|0.00|66.75|15.88|82.63" & vbLf)
+            P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_primke_list_all"),
+                     OnForm(Of frm_Skladiste_PRIMKA_MAIN_List)(Sub(f)
+                                                                   Dim g = ZalnoNorProgram.Grid(f)
+                                                                   listed = g.Rows.Count
+                                                                   g.ActiveRow = g.Rows(1)
+                                                                   f.UltraButton_PregledPodataka.PerformClick()
+                                                                   ' Correction: the receipt is put back into write mode and entered again.
+                                                                   File.WriteAllText(init, File.ReadAllText(Answer("Skladiste_Get_PRIMKA_BY_ID")).Replace("||1" & vbLf, "||0" & vbLf))
+                                                                   f.UltraButton_Ispravak.PerformClick()
+                                                               End Sub),
+                     OnForm(Of frm_Skladiste_PRIMKA_MAIN_Item)(Sub(f)
+                                                                   viewedRows = f.UltraGrid_Main.Rows.Count
+                                                                   viewedTotal = f.lbl_Count_TOTAL.Text
+                                                                   f.UltraButton_Cancel.PerformClick()
+                                                               End Sub),
+                     OnForm(Of frm_Skladiste_PRIMKA_MAIN_Item)(Sub(f)
+                                                                   f.UltraGrid_Main.ActiveRow = f.UltraGrid_Main.Rows(1)
+                                                                   f.UltraButton_IzmjenaStavke.PerformClick()
+                                                                   edited = f.lbl_Count_TOTAL.Text
+                                                                   f.UltraButton_KnjizenjePrimke.PerformClick()
+                                                               End Sub),
+                     OnForm(Of frm_Skladiste_PRIMKA_MAIN_Stavka)(Sub(f)
+                                                                     Type(f.txt_kupljena_kolicina, "4", f.txt_osnovna_nab_cijena)
+                                                                     f.UltraButton_OK.PerformClick()
+                                                                 End Sub))
+        Finally
+            File.WriteAllText(init, initBefore)
+            File.WriteAllText(list, listBefore)
+        End Try
+        Assert.Equal(2, listed)
+        Assert.Equal(2, viewedRows)
+        Assert.Equal("82.63", viewedTotal)
+        ' Limun 4 kg at 2.25 net: 9.00 + 1.17 VAT; the receipt 75.00 + 10.17.
+        Assert.Equal("85.17", edited)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Set_PRIMKA_WRITE_MODE") AndAlso l.Contains("@pr_id_pk=2"))
+        Dim update = P.Log().Last(Function(l) l.StartsWith("EXEC Skladiste_Update_PRIMKA_ALL"))
+        Assert.Contains("@pr_id_pk=2", update)
+        Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|1|50|1.2|0|1|60|15|75|0|0; NULL|NULL|2|4|2.5|10|2|9|1.17|10.17|0|0)", update)
+    End Sub
+End Class

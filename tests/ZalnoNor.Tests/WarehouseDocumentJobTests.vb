@@ -148,4 +148,73 @@ Public Class WarehouseDocumentJobTests
         Assert.Contains("@pr_id_pk=2", update)
         Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|1|50|1.2|0|1|60|15|75|0|0; NULL|NULL|2|4|2.5|10|2|9|1.17|10.17|0|0)", update)
     End Sub
+    ' Issues (Skladište > Izdatnice > Upis): an item before the note's date is refused; the header takes the
+    ' date and description, a raw material is issued at its average purchase price from its card (50 l received
+    ' at 1.20) and posting saves the note with its items as a table-valued parameter.
+    <Fact>
+    Public Sub Issue_note_entered_and_saved()
+        Dim refused As New List(Of String)
+        Dim price As String = Nothing, total As String = Nothing
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_izdatnice_upis"),
+                 OnForm(Of frm_Skladiste_IZDATNICA_Item)(Sub(f)
+                                                             f.UltraButton_UpisStavke.PerformClick()
+                                                             refused.AddRange(P.Messages)
+                                                             f.UltraButton_IzmjenaZaglavlja.PerformClick()
+                                                             f.UltraButton_UpisStavke.PerformClick()
+                                                             total = f.lbl_Count_TOTAL.Text
+                                                             f.UltraButton_KnjizenjeIzdatnice.PerformClick()
+                                                         End Sub),
+                 OnForm(Of frm_Skladiste_Izdatnica_Zaglavlje)(Sub(f)
+                                                                  f.UltraCalCombo_Datum.Value = New Date(2025, 3, 12)
+                                                                  f.txt_opis.Text = "Kuhinja"
+                                                                  f.UltraButton_OK.PerformClick()
+                                                              End Sub),
+                 Pick("si_ime", "Pivo točeno"),
+                 OnForm(Of frm_Skladiste_IZDATNICA_Stavka)(Sub(f)
+                                                               price = f.txt_osnovna_cijena.Text
+                                                               Type(f.txt_kolicina, "5", f.txt_osnovna_cijena)
+                                                               f.UltraButton_OK.PerformClick()
+                                                           End Sub))
+        Assert.Equal({mod_LANGUAGE.frm_Izdatnica_AddSirovinaNorAlowed_EmptyData}, refused)
+        Assert.Equal("1.20", price)
+        Assert.Equal("7.50", total)
+        Dim insert = P.Log().Last(Function(l) l.StartsWith("EXEC Skladiste_Insert_IZDATNICA_ALL"))
+        Assert.Contains("@iz_datum=2025-03-12 00:00:00", insert)
+        Assert.Contains("@iz_opis=Kuhinja", insert)
+        Assert.Contains("@iz_proknjizeno=1", insert)
+        Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|1|1|1.2|5|6|1.5|7.5|0)", insert)
+    End Sub
+
+    ' Write-offs (Skladište > Otpis > Upis): posting a write-off without items is refused; a raw material is
+    ' written off at its average purchase price and posting saves it with its items as a table-valued parameter.
+    <Fact>
+    Public Sub Write_off_entered_and_saved()
+        Dim refused As New List(Of String)
+        Dim total As String = Nothing
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_otpis_upis"),
+                 OnForm(Of frm_Skladiste_OTPIS_Item)(Sub(f)
+                                                         f.UltraButton_IzmjenaZaglavlja.PerformClick()
+                                                         f.UltraButton_KnjizenjeOtpisa.PerformClick()
+                                                         refused.AddRange(P.Messages)
+                                                         f.UltraButton_UpisStavke.PerformClick()
+                                                         total = f.lbl_Count_TOTAL.Text
+                                                         f.UltraButton_KnjizenjeOtpisa.PerformClick()
+                                                     End Sub),
+                 OnForm(Of frm_Skladiste_OTPIS_Zaglavlje)(Sub(f)
+                                                              f.UltraCalCombo_Datum.Value = New Date(2025, 3, 12)
+                                                              f.txt_opis.Text = "Razbijena bačva"
+                                                              f.UltraButton_OK.PerformClick()
+                                                          End Sub),
+                 Pick("si_ime", "Pivo točeno"),
+                 OnForm(Of frm_Skladiste_OTPIS_Stavka)(Sub(f)
+                                                           Type(f.txt_kolicina, "2", f.txt_osnovna_cijena)
+                                                           f.UltraButton_OK.PerformClick()
+                                                       End Sub))
+        Assert.Equal({mod_LANGUAGE.frm_Otpis_Knjizenje_NemaStavki}, refused)
+        Assert.Equal("3.00", total)
+        Dim insert = P.Log().Last(Function(l) l.StartsWith("EXEC Skladiste_Insert_OTPIS_ALL"))
+        Assert.Contains("@ot_datum=2025-03-12 00:00:00", insert)
+        Assert.Contains("@ot_opis=Razbijena bačva", insert)
+        Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|1|1|1.2|2|2.4|0.6|3|0)", insert)
+    End Sub
 End Class

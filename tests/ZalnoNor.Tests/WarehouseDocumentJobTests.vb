@@ -183,6 +183,24 @@ Public Class WarehouseDocumentJobTests
         Assert.Contains("@iz_opis=Kuhinja", insert)
         Assert.Contains("@iz_proknjizeno=1", insert)
         Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|1|1|1.2|5|6|1.5|7.5|0)", insert)
+
+        ' "Lista (sve)" lists it and "Pregled" opens it again.
+        Dim listed As Integer, viewed As String = Nothing
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_izdatnice_list_all"),
+                 OnForm(Of frm_Skladiste_IZDATNICA_List)(Sub(f)
+                                                             Dim g = ZalnoNorProgram.Grid(f)
+                                                             listed = g.Rows.Count
+                                                             g.ActiveRow = g.Rows(0)
+                                                             f.UltraButton_PregledPodataka.PerformClick()
+                                                             f.UltraButton_Cancel.PerformClick()
+                                                         End Sub),
+                 OnForm(Of frm_Skladiste_IZDATNICA_Item)(Sub(f)
+                                                             viewed = f.lbl_opis.Text & " " & f.lbl_Count_TOTAL.Text
+                                                             f.UltraButton_Cancel.PerformClick()
+                                                         End Sub))
+        Assert.Equal(1, listed)
+        Assert.Equal("Kuhinja 7.50", viewed)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_IZDATNICA_BY_ID @iz_id_pk=4"))
     End Sub
 
     ' Write-offs (Skladište > Otpis > Upis): posting a write-off without items is refused; a raw material is
@@ -216,5 +234,23 @@ Public Class WarehouseDocumentJobTests
         Assert.Contains("@ot_datum=2025-03-12 00:00:00", insert)
         Assert.Contains("@ot_opis=Razbijena bačva", insert)
         Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|1|1|1.2|2|2.4|0.6|3|0)", insert)
+
+        ' "Lista (sve)" lists it and "Pregled" opens it again.
+        Dim listed As Integer, viewed As String = Nothing
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_otpis_list_all"),
+                 OnForm(Of frm_Skladiste_OTPIS_List)(Sub(f)
+                                                         Dim g = ZalnoNorProgram.Grid(f)
+                                                         listed = g.Rows.Count
+                                                         g.ActiveRow = g.Rows(0)
+                                                         f.UltraButton_PregledPodataka.PerformClick()
+                                                         f.UltraButton_Cancel.PerformClick()
+                                                     End Sub),
+                 OnForm(Of frm_Skladiste_OTPIS_Item)(Sub(f)
+                                                         viewed = f.lbl_opis.Text & " " & f.lbl_Count_TOTAL.Text
+                                                         f.UltraButton_Cancel.PerformClick()
+                                                     End Sub))
+        Assert.Equal(1, listed)
+        Assert.Equal("Razbijena bačva 3.00", viewed)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_OTPIS_BY_ID @ot_id_pk=3"))
     End Sub
 End Class

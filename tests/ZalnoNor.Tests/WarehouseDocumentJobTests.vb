@@ -253,4 +253,39 @@ Public Class WarehouseDocumentJobTests
         Assert.Equal("Razbijena bačva 3.00", viewed)
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_OTPIS_BY_ID @ot_id_pk=3"))
     End Sub
+    ' Inventory (Skladište > Inventure > Upis): posting an inventory without items is refused; the raw materials are
+    ' taken in with the stock their cards give (50 l received, 10 l sold, 2 l written off: 38 l at 1.20), the
+    ' counted quantity is entered on the item form and posting saves the inventory with its items as a
+    ' table-valued parameter.
+    <Fact>
+    Public Sub Inventory_counted_quantities_entered_and_saved()
+        Dim refused As New List(Of String)
+        Dim items As Integer, difference As String = Nothing
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_inventure_upis"),
+                 OnForm(Of frm_Skladiste_INVENTURA_Item)(Sub(f)
+                                                             f.UltraButton_KnjizenjeInventure.PerformClick()
+                                                             refused.AddRange(P.Messages)
+                                                             f.UltraButton_UpisStavke.PerformClick()
+                                                             items = f.UltraGrid_Main.Rows.Count
+                                                             f.UltraGrid_Main.ActiveRow = f.UltraGrid_Main.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("si_ime").Value) = "Pivo točeno")
+                                                             f.UltraButton_IzmjenaStavke.PerformClick()
+                                                             difference = f.lbl_UK_FIN_RAZLIKA.Text
+                                                             f.UltraButton_KnjizenjeInventure.PerformClick()
+                                                         End Sub),
+                 OnForm(Of frm_Pub_LIST_SELECT_MULTISELECT)(Sub(f)
+                                                                f.UltraButton_OznaciSve.PerformClick()
+                                                                f.UltraButton_OK.PerformClick()
+                                                            End Sub),
+                 OnForm(Of frm_Skladiste_INVENTURA_Stavka)(Sub(f)
+                                                               Type(f.txt_zatecena_kolicina, "36", f.txt_nab_cijena)
+                                                               f.UltraButton_OK.PerformClick()
+                                                           End Sub))
+        Assert.Equal({mod_LANGUAGE_NEW.frm_Inventura_Knjizenje_NemaStavki}, refused)
+        Assert.Equal(2, items)
+        ' Limun's count is left as the register's (no difference); Pivo: 2 l short at 1.20.
+        Assert.Equal("-2.40", difference)
+        Dim insert = P.Log().Last(Function(l) l.StartsWith("EXEC Skladiste_Insert_INVENTURA_ALL"))
+        Assert.Contains("@in_proknjizeno=1", insert)
+        Assert.Contains("|1|36|38|-2|1.2|43.2|45.6|-2.4|0", insert)
+    End Sub
 End Class

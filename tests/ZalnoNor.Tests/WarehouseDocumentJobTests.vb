@@ -288,4 +288,39 @@ Public Class WarehouseDocumentJobTests
         Assert.Contains("@in_proknjizeno=1", insert)
         Assert.Contains("|1|36|38|-2|1.2|43.2|45.6|-2.4|0", insert)
     End Sub
+    ' Calculation (Skladište > Kalkulacija artikla): the chosen article's normative priced at its raw material's
+    ' average purchase price (0.5 l at 1.20) against its price without VAT (2.40); "Kalkulacija artikala"
+    ' reckons every article in a list, whose details open the same calculation (this version has no button of its own
+    ' for it: btn_sklad_kalkulacija_artikala is only a Case of the admin control's button handler).
+    <Fact>
+    Public Sub Article_calculation_one_and_all()
+        Dim one As String = Nothing, all As String = Nothing, detail As String = Nothing
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_kalkulacija_artikla"),
+                 OnForm(Of frm_Pub_LIST_SELECT_MEDIUM)(Sub(f)
+                                                           Dim g = ZalnoNorProgram.Grid(f)
+                                                           g.ActiveRow = g.Rows(0)
+                                                           f.UltraButton_OK.PerformClick()
+                                                       End Sub),
+                 OnForm(Of frm_Skladiste_Report_KALKULACIJA_ARTIKLA_Item)(Sub(f)
+                                                                              one = String.Join(" ", f.lbl_prod_VPC.Text, f.lbl_uk_nab_VPC.Text, f.lbl_marza.Text, f.lbl_marza_postotak.Text)
+                                                                              f.Close()
+                                                                          End Sub))
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_kalkulacija_artikala"),
+                 OnForm(Of frm_Skladiste_Report_KALKULACIJA_ARTIKLA_List)(Sub(f)
+                                                                              Dim g = ZalnoNorProgram.Grid(f)
+                                                                              Dim r = g.Rows(0)
+                                                                              all = String.Join(" ", r.Cells("ar_naziv").Value, r.Cells("Cijena_VPC").Value, r.Cells("UkupnoNab_VPC").Value, r.Cells("Marza").Value, r.Cells("Marza_Postotak").Value)
+                                                                              g.ActiveRow = r
+                                                                              f.UltraButton_Detalji_Kalkulacije.PerformClick()
+                                                                              f.Close()
+                                                                          End Sub),
+                 OnForm(Of frm_Skladiste_Report_KALKULACIJA_ARTIKLA_Item)(Sub(f)
+                                                                              detail = f.lbl_marza.Text
+                                                                              f.Close()
+                                                                          End Sub))
+        Assert.Empty(P.Messages)
+        Assert.StartsWith("2.40 0.60 1.80 300", one)
+        Assert.Equal("Pivo 0,5 l 2.4 0.6 1.8 300", all)
+        Assert.StartsWith("1.80", detail)
+    End Sub
 End Class

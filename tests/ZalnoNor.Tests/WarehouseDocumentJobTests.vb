@@ -323,4 +323,59 @@ Public Class WarehouseDocumentJobTests
         Assert.Equal("Pivo 0,5 l 2.4 0.6 1.8 300", all)
         Assert.StartsWith("1.80", detail)
     End Sub
+
+    ''' <summary>The rows of a report grid as "name quantity [price value]".</summary>
+    Private Shared Function Rows(f As Form, ParamArray columns As String()) As List(Of String)
+        Return ZalnoNorProgram.Grid(f).Rows.Cast(Of UltraGridRow).Select(Function(r) String.Join(" ", columns.Select(Function(c) Convert.ToString(r.Cells(c).Value, Globalization.CultureInfo.InvariantCulture)))).ToList()
+    End Function
+
+    ''' <summary>Steps choosing a past day and time (the "povijest" options).</summary>
+    Private Shared Function PastDay(day As Date) As Func(Of Form, Type)()
+        Return {OnForm(Of frm_Pub_SELECT_DAY)(Sub(f)
+                                                  f.UltraCalendarMain.CalendarInfo.ActiveDay = f.UltraCalendarMain.CalendarInfo.GetDay(day)
+                                                  f.UltraButton_OK.PerformClick()
+                                              End Sub),
+                OnForm(Of frm_Pub_SELECT_TIME)(Sub(f)
+                                                   f.txt_hour.Text = "20"
+                                                   f.txt_minute.Text = "00"
+                                                   f.UltraButton_OK.PerformClick()
+                                               End Sub)}
+    End Function
+
+    ' Stock state (Skladište > Stanje skladišta): the basic state reckons each raw material's quantity from its
+    ' receipts, issues, write-offs, usage and inventories (now, and at a past day and time); the detailed state
+    ' takes each raw material's card (quantity, average purchase price and value).
+    <Fact>
+    Public Sub Stock_state_basic_and_detailed_now_and_in_the_past()
+        Dim basicNow, basicPast, detailedNow, detailedPast As List(Of String)
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_osnovno_trenutno"),
+                 OnForm(Of frm_Skladiste_Report_SKLADISTE_OSNOVNO)(Sub(f)
+                                                                       basicNow = Rows(f, "SirName", "KolicinaNaSkladistu")
+                                                                       f.Close()
+                                                                   End Sub))
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_osnovno_povijest"),
+                 PastDay(New Date(2025, 3, 31)).Concat({OnForm(Of frm_Skladiste_Report_SKLADISTE_OSNOVNO)(Sub(f)
+                                                                                                             basicPast = Rows(f, "SirName", "KolicinaNaSkladistu")
+                                                                                                             f.Close()
+                                                                                                         End Sub)}).ToArray())
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_detaljno_trenutno"),
+                 OnForm(Of frm_Skladiste_Report_SKLADISTE_DETALJNO)(Sub(f)
+                                                                        detailedNow = Rows(f, "SirName", "KolicinaNaSkladistu", "ProsjNabCijena", "VrijednostZalihe")
+                                                                        f.Close()
+                                                                    End Sub))
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_detaljno_povijest"),
+                 PastDay(New Date(2025, 3, 31)).Concat({OnForm(Of frm_Skladiste_Report_SKLADISTE_DETALJNO)(Sub(f)
+                                                                                                              detailedPast = Rows(f, "SirName", "KolicinaNaSkladistu")
+                                                                                                              f.Close()
+                                                                                                          End Sub)}).ToArray())
+        Assert.Empty(P.Messages)
+        Assert.Equal({"Limun 2.5", "Pivo točeno 38"}, basicNow.OrderBy(Function(x) x))
+        Assert.Equal(basicNow.OrderBy(Function(x) x), basicPast.OrderBy(Function(x) x))
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_STANJE_SKLADISTA_KOLICINE @dateStart=2000-01-01 00:00:00, @dateEnd=2025-03-31 20:00:00"))
+        ' The stand-in answers every raw material's card with Pivo točeno's: 50 l in, 10 sold, 2 written off.
+        Assert.Equal(2, detailedNow.Count)
+        Assert.Equal("Pivo točeno 38 1.2 45.6", detailedNow(0))
+        Assert.Equal(2, detailedPast.Count)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_SIROVINA_INFO @si_id_pk=2") AndAlso l.Contains("@dateEnd=2025-03-31 20:00:00"))
+    End Sub
 End Class

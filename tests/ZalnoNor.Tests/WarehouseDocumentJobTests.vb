@@ -378,4 +378,49 @@ Public Class WarehouseDocumentJobTests
         Assert.Equal(2, detailedPast.Count)
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_SIROVINA_INFO @si_id_pk=2") AndAlso l.Contains("@dateEnd=2025-03-31 20:00:00"))
     End Sub
+
+    ''' <summary>A step choosing a period on the period form.</summary>
+    Private Shared Function Period(d1 As Date, d2 As Date) As Func(Of Form, Type)
+        Return OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f)
+                                                    f.UltraCalendar_Start.CalendarInfo.ActiveDay = f.UltraCalendar_Start.CalendarInfo.GetDay(d1)
+                                                    f.UltraCalendar_End.CalendarInfo.ActiveDay = f.UltraCalendar_End.CalendarInfo.GetDay(d2)
+                                                    f.UltraButton_OK.PerformClick()
+                                                End Sub)
+    End Function
+
+    ' Raw-material card (Skladište > Kartica sirovine): a raw material and a period chosen, its card shows what came in
+    ' and went out in the period (50 l at 1.20; 10 l sold and 2 l written off at the average price) and the stock at
+    ' its end; purchase and usage (Nabava i utrošak) lists the chosen raw materials' purchases and usage in a period.
+    <Fact>
+    Public Sub Raw_material_card_and_purchase_and_usage()
+        Dim card As String = Nothing, usage As List(Of String) = Nothing, usageTotal As String = Nothing
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_kartica_sirovine"),
+                 OnForm(Of frm_Pub_LIST_SELECT_MEDIUM)(Sub(f)
+                                                           Dim g = ZalnoNorProgram.Grid(f)
+                                                           g.ActiveRow = g.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("si_ime").Value) = "Pivo točeno")
+                                                           f.UltraButton_OK.PerformClick()
+                                                       End Sub),
+                 Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
+                 OnForm(Of frm_Skladiste_Report_KARTICA_SIROVINE)(Sub(f)
+                                                                      card = String.Join(" ", f.lbl_primke_kol.Text, f.lbl_primke_fin.Text, f.lbl_ukupan_utrosak_kol.Text, f.lbl_ukupan_utrosak_fin.Text, f.lbl_end_stanje_kol.Text, f.lbl_end_srednja_cijena.Text, f.lbl_end_stanje_fin.Text)
+                                                                      f.Close()
+                                                                  End Sub))
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_nabava_utrosak"),
+                 Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
+                 OnForm(Of frm_Pub_LIST_SELECT_MULTISELECT)(Sub(f)
+                                                                f.UltraButton_OznaciSve.PerformClick()
+                                                                f.UltraButton_OK.PerformClick()
+                                                            End Sub),
+                 OnForm(Of frm_Skladiste_Report_NABAVA_UTROSAK_SIROVINE)(Sub(f)
+                                                                             usage = Rows(f, "si_ime", "kol_nabavljeno", "vrijednost_nabavljeno", "kol_utroseno", "vrijednost_utroseno")
+                                                                             usageTotal = f.lbl_uk_fin_vrijednost_nabave.Text & " " & f.lbl_uk_utrosena_fin_vrijednost.Text
+                                                                             f.Close()
+                                                                         End Sub))
+        Assert.Empty(P.Messages)
+        Assert.Equal("50.000 60.00 12.000 14.40 38.000 1.20 45.60", card)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_SIROVINA_INFO @si_id_pk=1") AndAlso l.Contains("@dateEnd=2025-03-31 23:59:59"))
+        Assert.Equal(2, usage.Count)
+        Assert.Equal("Pivo točeno 50 60 12 14.4", usage(0))
+        Assert.Equal("120.00 28.80", usageTotal)
+    End Sub
 End Class

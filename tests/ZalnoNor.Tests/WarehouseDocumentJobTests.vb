@@ -3,16 +3,22 @@ Imports Infragistics.Win.UltraWinGrid
 ''' <summary>
 ''' The warehouse jobs of the POS (Skladište): documents entered on their forms and saved, stock reports and
 ''' warehouse tools, each from its tool or button on UserControl_ADMINISTRATOR, behind the licence (as
-''' StartTests: nothing makes or passes a key), against the SQL Server stand-in with data_warehouse_docs.
+''' StartTests: nothing makes or passes a key; the warehouse feature flag set in memory, as a registered copy has
+''' it), against the SQL Server stand-in with data_warehouse_docs; between jobs the admin control's wait is let end.
 ''' </summary>
 Public Class WarehouseDocumentJobTests
     Implements IClassFixture(Of WarehouseDocumentJobTests.Program)
 
-    ''' <summary>The program behind the licence, once for the class, on the stand-in with data_warehouse_docs.</summary>
+    ''' <summary>The program behind the licence, once for the class, on the stand-in with data_warehouse_docs; stock is
+    ''' a licence feature: set in memory, as a registered copy with the warehouse has it.</summary>
     Public Class Program
         Inherits ZalnoNorProgram
         Public Sub New()
             MyBase.New("data_warehouse_docs")
+        End Sub
+
+        Protected Overrides Sub Licensed()
+            mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_SKLADISTE = True
         End Sub
     End Class
 
@@ -20,6 +26,18 @@ Public Class WarehouseDocumentJobTests
 
     Public Sub New(p As Program)
         Me.P = p
+    End Sub
+
+    ''' <summary>A job as the fixture runs it, once the admin control has left the wait of its last job.</summary>
+    Private Sub RunJob(start As Action(Of UserControl_ADMINISTRATOR), ParamArray steps As Func(Of Form, Type)())
+        Dim waiting = GetType(UserControl_ADMINISTRATOR).GetField("var_IsPleaseWaitActive", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim busy As Boolean = True
+        For i = 1 To 100
+            P.Do(Sub(m) busy = CBool(waiting.GetValue(m.UC_Admin)))
+            If Not busy Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        P.RunJob(start, steps)
     End Sub
 
     Private Shared Function OnForm(Of T As Form)(action As Action(Of T)) As Func(Of Form, Type)
@@ -63,7 +81,7 @@ Public Class WarehouseDocumentJobTests
         Dim viewedTotal As String = Nothing
         Dim edited As String = Nothing
         Try
-            P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_primke_upis"),
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_primke_upis"),
                      OnForm(Of frm_Skladiste_PRIMKA_MAIN_Item)(Sub(f)
                                                                    sysNr = f.lbl_sys_broj.Text
                                                                    f.UltraButton_IzmjenaZaglavlja.PerformClick()
@@ -109,7 +127,7 @@ Public Class WarehouseDocumentJobTests
 
             ' The stand-in's database holds the receipt once it is saved.
             File.AppendAllText(list, "ROW 2|2|102/25|1|Pivovara Sjever|2025-03-10 00:00:00|2025-03-10 00:00:00|NULL|0.00|66.75|15.88|82.63|1|2|0.00|66.75|15.88|82.63" & vbLf)
-            P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_primke_list_all"),
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_primke_list_all"),
                      OnForm(Of frm_Skladiste_PRIMKA_MAIN_List)(Sub(f)
                                                                    Dim g = ZalnoNorProgram.Grid(f)
                                                                    listed = g.Rows.Count
@@ -155,7 +173,7 @@ Public Class WarehouseDocumentJobTests
     Public Sub Issue_note_entered_and_saved()
         Dim refused As New List(Of String)
         Dim price As String = Nothing, total As String = Nothing
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_izdatnice_upis"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_izdatnice_upis"),
                  OnForm(Of frm_Skladiste_IZDATNICA_Item)(Sub(f)
                                                              f.UltraButton_UpisStavke.PerformClick()
                                                              refused.AddRange(P.Messages)
@@ -186,7 +204,7 @@ Public Class WarehouseDocumentJobTests
 
         ' "Lista (sve)" lists it and "Pregled" opens it again.
         Dim listed As Integer, viewed As String = Nothing
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_izdatnice_list_all"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_izdatnice_list_all"),
                  OnForm(Of frm_Skladiste_IZDATNICA_List)(Sub(f)
                                                              Dim g = ZalnoNorProgram.Grid(f)
                                                              listed = g.Rows.Count
@@ -209,7 +227,7 @@ Public Class WarehouseDocumentJobTests
     Public Sub Write_off_entered_and_saved()
         Dim refused As New List(Of String)
         Dim total As String = Nothing
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_otpis_upis"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_otpis_upis"),
                  OnForm(Of frm_Skladiste_OTPIS_Item)(Sub(f)
                                                          f.UltraButton_IzmjenaZaglavlja.PerformClick()
                                                          f.UltraButton_KnjizenjeOtpisa.PerformClick()
@@ -237,7 +255,7 @@ Public Class WarehouseDocumentJobTests
 
         ' "Lista (sve)" lists it and "Pregled" opens it again.
         Dim listed As Integer, viewed As String = Nothing
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_otpis_list_all"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_otpis_list_all"),
                  OnForm(Of frm_Skladiste_OTPIS_List)(Sub(f)
                                                          Dim g = ZalnoNorProgram.Grid(f)
                                                          listed = g.Rows.Count
@@ -261,7 +279,7 @@ Public Class WarehouseDocumentJobTests
     Public Sub Inventory_counted_quantities_entered_and_saved()
         Dim refused As New List(Of String)
         Dim items As Integer, difference As String = Nothing
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_inventure_upis"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_inventure_upis"),
                  OnForm(Of frm_Skladiste_INVENTURA_Item)(Sub(f)
                                                              f.UltraButton_KnjizenjeInventure.PerformClick()
                                                              refused.AddRange(P.Messages)
@@ -295,7 +313,7 @@ Public Class WarehouseDocumentJobTests
     <Fact>
     Public Sub Article_calculation_one_and_all()
         Dim one As String = Nothing, all As String = Nothing, detail As String = Nothing
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_kalkulacija_artikla"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_kalkulacija_artikla"),
                  OnForm(Of frm_Pub_LIST_SELECT_MEDIUM)(Sub(f)
                                                            Dim g = ZalnoNorProgram.Grid(f)
                                                            g.ActiveRow = g.Rows(0)
@@ -305,7 +323,7 @@ Public Class WarehouseDocumentJobTests
                                                                               one = String.Join(" ", f.lbl_prod_VPC.Text, f.lbl_uk_nab_VPC.Text, f.lbl_marza.Text, f.lbl_marza_postotak.Text)
                                                                               f.Close()
                                                                           End Sub))
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_kalkulacija_artikala"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_kalkulacija_artikala"),
                  OnForm(Of frm_Skladiste_Report_KALKULACIJA_ARTIKLA_List)(Sub(f)
                                                                               Dim g = ZalnoNorProgram.Grid(f)
                                                                               Dim r = g.Rows(0)
@@ -348,22 +366,22 @@ Public Class WarehouseDocumentJobTests
     <Fact>
     Public Sub Stock_state_basic_and_detailed_now_and_in_the_past()
         Dim basicNow, basicPast, detailedNow, detailedPast As List(Of String)
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_osnovno_trenutno"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_osnovno_trenutno"),
                  OnForm(Of frm_Skladiste_Report_SKLADISTE_OSNOVNO)(Sub(f)
                                                                        basicNow = Rows(f, "SirName", "KolicinaNaSkladistu")
                                                                        f.Close()
                                                                    End Sub))
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_osnovno_povijest"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_osnovno_povijest"),
                  PastDay(New Date(2025, 3, 31)).Concat({OnForm(Of frm_Skladiste_Report_SKLADISTE_OSNOVNO)(Sub(f)
                                                                                                              basicPast = Rows(f, "SirName", "KolicinaNaSkladistu")
                                                                                                              f.Close()
                                                                                                          End Sub)}).ToArray())
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_detaljno_trenutno"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_detaljno_trenutno"),
                  OnForm(Of frm_Skladiste_Report_SKLADISTE_DETALJNO)(Sub(f)
                                                                         detailedNow = Rows(f, "SirName", "KolicinaNaSkladistu", "ProsjNabCijena", "VrijednostZalihe")
                                                                         f.Close()
                                                                     End Sub))
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_detaljno_povijest"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_detaljno_povijest"),
                  PastDay(New Date(2025, 3, 31)).Concat({OnForm(Of frm_Skladiste_Report_SKLADISTE_DETALJNO)(Sub(f)
                                                                                                               detailedPast = Rows(f, "SirName", "KolicinaNaSkladistu")
                                                                                                               f.Close()
@@ -394,7 +412,7 @@ Public Class WarehouseDocumentJobTests
     <Fact>
     Public Sub Raw_material_card_and_purchase_and_usage()
         Dim card As String = Nothing, usage As List(Of String) = Nothing, usageTotal As String = Nothing
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_kartica_sirovine"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_kartica_sirovine"),
                  OnForm(Of frm_Pub_LIST_SELECT_MEDIUM)(Sub(f)
                                                            Dim g = ZalnoNorProgram.Grid(f)
                                                            g.ActiveRow = g.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("si_ime").Value) = "Pivo točeno")
@@ -405,7 +423,7 @@ Public Class WarehouseDocumentJobTests
                                                                       card = String.Join(" ", f.lbl_primke_kol.Text, f.lbl_primke_fin.Text, f.lbl_ukupan_utrosak_kol.Text, f.lbl_ukupan_utrosak_fin.Text, f.lbl_end_stanje_kol.Text, f.lbl_end_srednja_cijena.Text, f.lbl_end_stanje_fin.Text)
                                                                       f.Close()
                                                                   End Sub))
-        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_nabava_utrosak"),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_nabava_utrosak"),
                  Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
                  OnForm(Of frm_Pub_LIST_SELECT_MULTISELECT)(Sub(f)
                                                                 f.UltraButton_OznaciSve.PerformClick()

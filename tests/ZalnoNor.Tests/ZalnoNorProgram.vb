@@ -45,6 +45,11 @@ Public Class ZalnoNorProgram
     Protected Overridable Sub Prepare(ByVal programFolder As String)
     End Sub
 
+    ''' <summary>Runs once the licence is read (unregistered) and before the main form is built: a class may
+    ''' set the licence's feature flags in memory here, as a registered copy has them.</summary>
+    Protected Overridable Sub Licensed()
+    End Sub
+
     Private Sub Run()
         Try
             ' The program's folder as the installer leaves it.
@@ -72,6 +77,7 @@ Public Class ZalnoNorProgram
             splash.mod_startup_Init_REMOTE_USERS()
             splash.mod_startup_Init_TEST_DATABASE()
             If mod_LICENCE.mod_lic_Is_licence_OK(mod_CONFIGURATION.varConfig_LICENCE_MAIN) Then Throw New InvalidOperationException("licence")
+            Licensed()
             splash.mod_startup_Init_MEMORY_OBJECTS()
             splash.mod_startup_Init_DATABASE()
             splash.mod_startup_Init_INSERT_START_LOG()

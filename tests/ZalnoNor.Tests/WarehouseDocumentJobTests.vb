@@ -441,4 +441,71 @@ Public Class WarehouseDocumentJobTests
         Assert.Equal("Pivo točeno 50 60 12 14.4", usage(0))
         Assert.Equal("120.00 28.80", usageTotal)
     End Sub
+
+    ' External receipts (Skladište > Eksterne primke, a licence feature): the supplier's delivery is listed, opened
+    ' for import; taking it in with an item not linked to a raw material is refused; the item is linked (a new
+    ' external raw material, its raw material chosen from the list) and the delivery is taken in as a posted goods
+    ' receipt (items in raw-material units: the keg is 50 l) and marked processed. With the warehouse flag off in
+    ' memory, as on this unregistered copy, the admin control's setup locks the button and it says so.
+    <Fact>
+    Public Sub External_receipt_linked_and_taken_in_as_a_goods_receipt_locked_without_the_licence()
+        Dim list = Answer("Skladiste_Get_PRIMKE_LIST")
+        Dim listBefore = File.ReadAllText(list)
+        Dim refused As New List(Of String)
+        Dim status As String = Nothing, linked As String = Nothing
+        Try
+            RunJob(Sub(a) a.btn_sklad_Eksterne_Primke.PerformClick(),
+                   OnForm(Of frm_Skladiste_PRIMKA_EXT_Query)(Sub(f) f.UltraButton_OK.PerformClick()),
+                   OnForm(Of frm_Skladiste_PRIMKA_EXT_List)(Sub(f)
+                                                                Dim g = ZalnoNorProgram.Grid(f)
+                                                                g.ActiveRow = g.Rows(0)
+                                                                f.UltraButton_Uvoz_BluePOS.PerformClick()
+                                                                status = CStr(g.Rows(0).Cells("pez_status").Value)
+                                                                f.UltraButton_Cancel.PerformClick()
+                                                            End Sub),
+                   OnForm(Of frm_Skladiste_PRIMKA_EXT_Import)(Sub(f)
+                                                                  Dim g = ZalnoNorProgram.Grid(f)
+                                                                  f.UltraButton_Uvoz_BluePOS.PerformClick()
+                                                                  refused.AddRange(P.Messages)
+                                                                  g.ActiveRow = g.Rows(1)
+                                                                  f.UltraButton_Povezi.PerformClick()
+                                                                  linked = CStr(g.Rows(1).Cells("pes_add_STATUS").Value) & " " & CStr(g.Rows(1).Cells("si_ime").Value)
+                                                                  ' The database holds no goods receipt of this supplier with this number.
+                                                                  File.WriteAllText(list, listBefore.Substring(0, listBefore.IndexOf(vbLf & "ROW ")) & vbLf)
+                                                                  f.UltraButton_Uvoz_BluePOS.PerformClick()
+                                                              End Sub),
+                   OnForm(Of frm_Osnovno_SIROVINEEXT_Item)(Sub(f)
+                                                               f.txt_KolPaketa.Text = "3"
+                                                               f.UltraButton_Select_SIROVINA.PerformClick()
+                                                               f.UltraButton_OK.PerformClick()
+                                                           End Sub),
+                   Pick("si_ime", "Limun"))
+        Finally
+            File.WriteAllText(list, listBefore)
+        End Try
+        Assert.Equal({frm_Primka_Ext_Import_Msg_Error_NepovezaneSirovineExists}, refused)
+        Assert.Equal(mod_LANGUAGE_NEW.str_POVEZANO_SIROVINA & " Limun", linked)
+        Assert.Equal(mod_LANGUAGE_NEW.str_OBRADENO, status)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Osnovno_Insert_SIROVINE_EXTERNAL") AndAlso l.Contains("LM-3"))
+        Dim insert = P.Log().Last(Function(l) l.StartsWith("EXEC Skladiste_Insert_PRIMKA_ALL"))
+        Assert.Contains("@pr_broj=R-77,", insert)
+        Assert.Contains("@pr_dobavljac_id_fk=1", insert)
+        Assert.Contains("@pr_proknjizeno=1", insert)
+        ' The keg: 1 x 50 l; the lemon net: 1 x 3 kg; amounts as the supplier's document gives them.
+        Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|1|50|60|0|1|60|15|75|0|0; NULL|NULL|2|3|7.5|0|2|7.5|0.98|8.48|0|0)", insert)
+        Assert.Contains("@pr_ukupno=83.48", insert)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Update_PRIMKA_EXTERNAL_ALL @pez_id_pk=7") AndAlso l.Contains("@pez_status=" & mod_LANGUAGE_NEW.str_OBRADENO & ","))
+
+        ' The unregistered copy: the admin control's setup from the licence's flags locks the button.
+        Try
+            P.Do(Sub(m)
+                     mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_SKLADISTE = False
+                     m.UC_Admin.MainToolBar_Set_DropDownButtonsToolItems_BasedOnConfig()
+                 End Sub)
+            RunJob(Sub(a) a.btn_sklad_Eksterne_Primke.PerformClick())
+            Assert.Equal({mod_LANGUAGE.str_UC_Admin_MsgBox_OPTION_NOT_ACCESSIBLE}, P.Messages)
+        Finally
+            mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_SKLADISTE = True
+        End Try
+    End Sub
 End Class

@@ -508,4 +508,55 @@ Public Class WarehouseDocumentJobTests
             mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_SKLADISTE = True
         End Try
     End Sub
+
+    ' Warehouse tools (Skladište > Alati): the warehouse analysis (goods articles without a normative, raw materials in
+    ' no normative, documents outside the business year), the raw materials whose purchases, usage and stock disagree (each card: 60.00 bought,
+    ' 14.40 used, 45.60 left: no difference), the purchase/usage/stock analysis of a period (day by day), and the recalculation
+    ' of the warehouse documents (each issue, write-off and inventory re-priced from the cards and updated).
+    <Fact>
+    Public Sub Warehouse_analyses_and_recalculation_of_documents()
+        Dim analysis As List(Of String) = Nothing
+        Dim mismatched As Integer, mismatch As String = Nothing, periodRows As Integer, documents As Integer
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_alati_analiza_skladista"),
+               OnForm(Of frm_Skladiste_Servis_ANALIZA_SKLADISTA)(Sub(f)
+                                                                     analysis = Rows(f, "Objekt", "Description")
+                                                                     f.Close()
+                                                                 End Sub))
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_alati_neuskladjene_sirovine"),
+               OnForm(Of frm_Skladiste_Servis_NEUSKLADENE_SIROVINE)(Sub(f)
+                                                                        mismatched = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                        mismatch = String.Join(" ", f.lbl_count_ukupna_nabava.Text, f.lbl_count_ukupni_utrosak.Text, f.lbl_count_stanje_skladista.Text, f.lbl_count_neuskladena_razlika.Text)
+                                                                        f.Close()
+                                                                    End Sub))
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_alati_analiza_nabutr_skladiste"),
+               Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
+               OnForm(Of frm_Skladiste_Servis_RAZLIKA_NAB_UTR_SKLADISTE)(Sub(f)
+                                                                             periodRows = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                             f.Close()
+                                                                         End Sub))
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_alati_rekalk_sklad_dok"),
+               OnForm(Of frm_Skladiste_Servis_REKALKULACIJA_SVIH_SKLAD_DOK)(Sub(f)
+                                                                                documents = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                                f.UltraButton_Rekalkulacija.PerformClick()
+                                                                                f.Close()
+                                                                            End Sub))
+        ' The documents are of 2025: outside another business year (the database's is the clock's) they are listed.
+        If Now.Year = 2025 Then
+            Assert.Empty(analysis)
+        Else
+            Assert.Equal({"INVENTURA INVENTURA NIJE U POSL. GODINI", "IZDATNICA IZDATNICA NIJE U POSL. GODINI", "OTPIS OTPIS NIJE U POSL. GODINI", "PRIMKA PRIMKA NIJE U POSL. GODINI"}, analysis.OrderBy(Function(x) x))
+        End If
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Osnovno_Get_NORMATIVI @ARTICAL_ID=1"))
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Izvjesca_Get_UDIO_SIROVINA_NORMATIVI @si_id_pk=2"))
+        Assert.Equal(2, mismatched)
+        Assert.Equal("120.00 28.80 91.20 0.00", mismatch)
+        ' One row a day of the period, each from the cards up to that day.
+        Assert.Equal(31, periodRows)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_SIROVINA_INFO @si_id_pk=2") AndAlso l.Contains("@dateEnd=2025-03-17 23:59:59"))
+        Assert.Equal(3, documents)
+        Assert.Equal({frm_Sklad_Rekalkulacija_StartAsk, frm_Sklad_Rekalkulacija_Msg_Finished}, P.Messages)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Update_IZDATNICA_ALL @iz_id_pk=4"))
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Update_OTPIS_ALL @ot_id_pk=3"))
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Update_INVENTURA_ALL @in_id_pk=1"))
+    End Sub
 End Class

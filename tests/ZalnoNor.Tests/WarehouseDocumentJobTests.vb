@@ -20,6 +20,11 @@ Public Class WarehouseDocumentJobTests
         Protected Overrides Sub Licensed()
             mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_SKLADISTE = True
         End Sub
+
+        ' The server also holds last year's database (the opening stock's source), listed at the program's start.
+        Protected Overrides Sub Prepare(programFolder As String)
+            File.AppendAllText(Path.Combine(Sql.DataFolder, "databases.txt"), "BluePOS_" & (Now.Year - 1) & vbLf)
+        End Sub
     End Class
 
     Private ReadOnly P As Program
@@ -558,5 +563,32 @@ Public Class WarehouseDocumentJobTests
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Update_IZDATNICA_ALL @iz_id_pk=4"))
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Update_OTPIS_ALL @ot_id_pk=3"))
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Update_INVENTURA_ALL @in_id_pk=1"))
+    End Sub
+
+    ' Opening stock (Skladište > Alati > Početno stanje iz arhive): last year's database is chosen, its stock at the
+    ' year's end is reckoned from its cards (38 l of Pivo točeno at 1.20 per raw material, the stand-in's cards being
+    ' of 2025) and taken in as a posted opening goods receipt of this year, dated 1 January.
+    <Fact>
+    Public Sub Opening_stock_from_last_years_database()
+        Dim databases As List(Of String) = Nothing, items As Integer
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_alati_pocetno_stanje_arhiva"),
+               OnForm(Of frm_Dbase_DATABASE_List)(Sub(f)
+                                                      Dim g = ZalnoNorProgram.Grid(f)
+                                                      databases = Rows(f, "DbaseName")
+                                                      g.ActiveRow = g.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("DbaseName").Value) = "BluePOS_" & (Now.Year - 1))
+                                                      f.UltraButton_OK.PerformClick()
+                                                  End Sub),
+               OnForm(Of frm_Manag_SKLADISTE_POCETNA_PRIMKA_Item)(Sub(f)
+                                                                      items = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                      f.UltraButton_KreiranjePocetnePrimke.PerformClick()
+                                                                  End Sub))
+        Assert.Equal({"BluePOS_" & (Now.Year - 1), "BluePOS_" & Now.Year}, databases)
+        Assert.Equal(2, items)
+        Assert.Equal({frmPreg_stanjeSklad_Prebacivanje_MsgBox_Ask_KreiranjePocStanja, str_UC_Admin_MsgBox_Mat_PocetnoStanje_Kreirano}, P.Messages)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_SIROVINA_INFO") AndAlso l.Contains("@dateEnd=" & (Now.Year - 1) & "-12-31 23:59:59"))
+        Dim insert = P.Log().Last(Function(l) l.StartsWith("EXEC Skladiste_Insert_PRIMKA_ALL"))
+        Assert.Contains("@pr_datum=" & Now.Year & "-01-01 00:00:00", insert)
+        Assert.Contains("@pr_proknjizeno=1", insert)
+        Assert.Contains("|1|38|1.2|", insert)
     End Sub
 End Class

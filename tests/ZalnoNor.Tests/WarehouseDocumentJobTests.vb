@@ -591,4 +591,33 @@ Public Class WarehouseDocumentJobTests
         Assert.Contains("@pr_proknjizeno=1", insert)
         Assert.Contains("|1|38|1.2|", insert)
     End Sub
+
+    ' Automatic correction of normatives (Skladište > Alati): a raw material and a day chosen, its normatives are shown
+    ' with the articles sold (20 x Pivo 0,5 l at 0.5 l: 10 l through bills); the stock counted (36 l instead of the
+    ' card's 38 l) is entered and the normatives are reckoned again from it (50 received - 2 written off - 36 = 12 l
+    ' through bills: 0.6 l a glass) and saved.
+    <Fact>
+    Public Sub Automatic_correction_of_normatives_from_the_counted_stock()
+        Dim before As String = Nothing, after As String = Nothing
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_alati_auto_korekcija_normativa"),
+               OnForm(Of frm_Pub_LIST_SELECT_MEDIUM)(Sub(f)
+                                                         Dim g = ZalnoNorProgram.Grid(f)
+                                                         g.ActiveRow = g.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("si_ime").Value) = "Pivo točeno")
+                                                         f.UltraButton_OK.PerformClick()
+                                                     End Sub),
+               PastDay(New Date(2025, 3, 31))(0),
+               OnForm(Of frm_Skladiste_Servis_AUTO_IZMJENA_NORMATIVA)(Sub(f)
+                                                                          before = String.Join(" ", Rows(f, "ArticleID", "no_kolicina", "prodana_kolicina", "utrosena_sirovina"))
+                                                                          f.UltraButton_IZMJENA_STANJA_SKLADISTA.PerformClick()
+                                                                          after = String.Join(" ", Rows(f, "new_normativ", "new_utrosena_sirovina")) & " " & f.lbl_calc_stanje_skladista.Text
+                                                                          f.UltraButton_OK.PerformClick()
+                                                                      End Sub),
+               OnForm(Of frm_Input_NUMBER_Touch)(Sub(f)
+                                                     f.text_keyboard.Text = "36"
+                                                     f.btn_OK.PerformClick()
+                                                 End Sub))
+        Assert.Equal("1 0.5 20 10", before)
+        Assert.Equal("0.6 12 36.000", after)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Osnovno_Update_NORMATIVI @no_id_pk=1, @no_article_id_fk=1, @no_sirovina_id_fk=1, @no_kolicina=0.6"))
+    End Sub
 End Class

@@ -224,6 +224,17 @@ Public Class WarehouseDocumentJobTests
         Assert.Equal(1, listed)
         Assert.Equal("Kuhinja 7.50", viewed)
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_IZDATNICA_BY_ID @iz_id_pk=4"))
+
+        ' "Lista" asks for a period first.
+        Dim inPeriod As Integer
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_izdatnice_list"),
+               Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
+               OnForm(Of frm_Skladiste_IZDATNICA_List)(Sub(f)
+                                                           inPeriod = ZalnoNorProgram.Grid(f).Rows.Count
+                                                           f.UltraButton_Cancel.PerformClick()
+                                                       End Sub))
+        Assert.Equal(1, inPeriod)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_IZDATNICE_LIST") AndAlso l.Contains("2025-03-01 00:00:00") AndAlso l.Contains("2025-03-31 23:59:59"))
     End Sub
 
     ' Write-offs (Skladište > Otpis > Upis): posting a write-off without items is refused; a raw material is
@@ -275,11 +286,22 @@ Public Class WarehouseDocumentJobTests
         Assert.Equal(1, listed)
         Assert.Equal("Razbijena bačva 3.00", viewed)
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_OTPIS_BY_ID @ot_id_pk=3"))
+
+        ' "Lista" asks for a period first.
+        Dim inPeriod As Integer
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_otpis_list"),
+               Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
+               OnForm(Of frm_Skladiste_OTPIS_List)(Sub(f)
+                                                       inPeriod = ZalnoNorProgram.Grid(f).Rows.Count
+                                                       f.UltraButton_Cancel.PerformClick()
+                                                   End Sub))
+        Assert.Equal(1, inPeriod)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_OTPISI_LIST") AndAlso l.Contains("2025-03-01 00:00:00") AndAlso l.Contains("2025-03-31 23:59:59"))
     End Sub
-    ' Inventory (Skladište > Inventure > Upis): posting an inventory without items is refused; the raw materials are
+    ' Inventory (Skladište > Inventure > Upis, Lista): posting an inventory without items is refused; the raw materials are
     ' taken in with the stock their cards give (50 l received, 10 l sold, 2 l written off: 38 l at 1.20), the
     ' counted quantity is entered on the item form and posting saves the inventory with its items as a
-    ' table-valued parameter.
+    ' table-valued parameter; the list opens it again.
     <Fact>
     Public Sub Inventory_counted_quantities_entered_and_saved()
         Dim refused As New List(Of String)
@@ -310,6 +332,24 @@ Public Class WarehouseDocumentJobTests
         Dim insert = P.Log().Last(Function(l) l.StartsWith("EXEC Skladiste_Insert_INVENTURA_ALL"))
         Assert.Contains("@in_proknjizeno=1", insert)
         Assert.Contains("|1|36|38|-2|1.2|43.2|45.6|-2.4|0", insert)
+
+        ' "Lista" lists the inventories and "Pregled" opens one again.
+        Dim listed As Integer, viewed As String = Nothing
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_inventure_list"),
+               OnForm(Of frm_Skladiste_INVENTURA_List)(Sub(f)
+                                                           Dim g = ZalnoNorProgram.Grid(f)
+                                                           listed = g.Rows.Count
+                                                           g.ActiveRow = g.Rows(0)
+                                                           f.UltraButton_PregledPodataka.PerformClick()
+                                                           f.UltraButton_Cancel.PerformClick()
+                                                       End Sub),
+               OnForm(Of frm_Skladiste_INVENTURA_Item)(Sub(f)
+                                                           viewed = f.UltraGrid_Main.Rows.Count & " " & f.lbl_UK_FIN_RAZLIKA.Text
+                                                           f.UltraButton_Cancel.PerformClick()
+                                                       End Sub))
+        Assert.Equal(1, listed)
+        Assert.Equal("1 -2.40", viewed)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_INVENTURA_BY_ID @in_id_pk=1"))
     End Sub
     ' Calculation (Skladište > Kalkulacija artikla): the chosen article's normative priced at its raw material's
     ' average purchase price (0.5 l at 1.20) against its price without VAT (2.40); "Kalkulacija artikala"

@@ -660,4 +660,35 @@ Public Class WarehouseDocumentJobTests
         Assert.Equal("0.6 12 36.000", after)
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Osnovno_Update_NORMATIVI @no_id_pk=1, @no_article_id_fk=1, @no_sirovina_id_fk=1, @no_kolicina=0.6"))
     End Sub
+
+    ' Raw-material cards to PDF (Skladište > Kartice > više u PDF): a period and the raw materials chosen, then a folder
+    ' on the folder dialog; each raw material's card of the period is written there as a PDF file.
+    <Fact>
+    Public Sub Raw_material_cards_written_to_pdf_files()
+        Dim folder = Path.Combine(P.Dir, "kartice")
+        Directory.CreateDirectory(folder)
+        ' The folder dialog (Mono's form of CommonDialog): the folder chosen and confirmed.
+        Dim dialogForm = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
+        Dim chooseFolder As Func(Of Form, Type) =
+            Function(f)
+                If f IsNot Nothing Then
+                    Dim owner = dialogForm.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).First(Function(x) GetType(CommonDialog).IsAssignableFrom(x.FieldType))
+                    DirectCast(owner.GetValue(f), FolderBrowserDialog).SelectedPath = folder
+                    f.DialogResult = DialogResult.OK
+                End If
+                Return dialogForm
+            End Function
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_kartica_sirovina_multi_pdf"),
+               Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
+               OnForm(Of frm_Pub_LIST_SELECT_MULTISELECT)(Sub(f)
+                                                              f.UltraButton_OznaciSve.PerformClick()
+                                                              f.UltraButton_OK.PerformClick()
+                                                          End Sub),
+               chooseFolder)
+        Assert.Equal({str_UC_Admin_MsgBox_Mat_Kartica_PDF_Complete_OK}, P.Messages)
+        Dim files = Directory.GetFiles(folder).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x).ToList()
+        Assert.Equal(2, files.Count)
+        Assert.Contains(files, Function(x) x.StartsWith("Pp1_1_kartica_sirovine_limun_01.03.2025-31.03.2025") AndAlso x.EndsWith(".pdf"))
+        Assert.Contains(files, Function(x) x.StartsWith("Pp1_1_kartica_sirovine_pivo_toceno_01.03.2025-31.03.2025") AndAlso x.EndsWith(".pdf"))
+    End Sub
 End Class

@@ -685,6 +685,11 @@ Public Class WarehouseDocumentJobTests
                                                               f.UltraButton_OK.PerformClick()
                                                           End Sub),
                chooseFolder)
+        ' The cards are written after the dialog, on the wait form: its closing message ends the job.
+        For i = 1 To 100
+            If P.Messages.Count > 0 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
         Assert.Equal({str_UC_Admin_MsgBox_Mat_Kartica_PDF_Complete_OK}, P.Messages)
         Dim files = Directory.GetFiles(folder).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x).ToList()
         Assert.Equal(2, files.Count)

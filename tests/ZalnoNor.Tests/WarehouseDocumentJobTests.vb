@@ -75,7 +75,7 @@ Public Class WarehouseDocumentJobTests
     ' number and dates; posting it without items is refused; two raw materials are entered on the item form
     ' (totals as the form reckons them) and posting saves the receipt with its items as a table-valued
     ' parameter. "Lista (sve)" lists it, "Pregled" opens it again, "Ispravak" puts it back into write mode and
-    ' the corrected item is saved by the update procedure.
+    ' the corrected item is saved by the update procedure; "Lista" lists a period's receipts.
     <Fact>
     Public Sub Goods_receipt_entered_saved_listed_opened_and_edited()
         Dim init = Answer("Skladiste_Get_INIT_PRIMKA"), list = Answer("Skladiste_Get_PRIMKE_LIST")
@@ -170,6 +170,18 @@ Public Class WarehouseDocumentJobTests
         Dim update = P.Log().Last(Function(l) l.StartsWith("EXEC Skladiste_Update_PRIMKA_ALL"))
         Assert.Contains("@pr_id_pk=2", update)
         Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|1|50|1.2|0|1|60|15|75|0|0; NULL|NULL|2|4|2.5|10|2|9|1.17|10.17|0|0)", update)
+
+        ' "Lista" asks for a period and whether all receipts of it or one supplier's.
+        Dim inPeriod As Integer
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_primke_list"),
+               Period(New Date(2025, 2, 1), New Date(2025, 3, 31)),
+               OnForm(Of frm_Input_TWO_OPTIONS)(Sub(f) f.UltraButton_OPTION_1.PerformClick()),
+               OnForm(Of frm_Skladiste_PRIMKA_MAIN_List)(Sub(f)
+                                                             inPeriod = ZalnoNorProgram.Grid(f).Rows.Count
+                                                             f.UltraButton_Cancel.PerformClick()
+                                                         End Sub))
+        Assert.Equal(1, inPeriod)
+        Assert.Contains(P.Log(), Function(l) l = "EXEC Skladiste_Get_PRIMKE_LIST @day_start=2025-02-01 00:00:00, @day_end=2025-03-31 23:59:59")
     End Sub
     ' Issues (Skladište > Izdatnice > Upis): an item before the note's date is refused; the header takes the
     ' date and description, a raw material is issued at its average purchase price from its card (50 l received

@@ -73,6 +73,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Private _addEditCell As UltraGridCell
         Private _addCommitting As Boolean
         Private _pendingAddRow As UltraGridRow
+        Private _viewCommitting As Boolean
 
         Public Sub New()
             _layout.Grid = Me
@@ -100,6 +101,7 @@ Namespace Infragistics.Win.UltraWinGrid
             AddHandler _view.CellPainting, AddressOf View_CellPainting
             AddHandler _view.CellBeginEdit, AddressOf View_CellBeginEdit
             AddHandler _view.CellEndEdit, AddressOf View_CellEndEdit
+            AddHandler _view.EditingControlShowing, AddressOf View_EditingControlShowing
             AddHandler _view.DataError, AddressOf View_DataError
             AddHandler _view.ColumnWidthChanged, AddressOf View_ColumnWidthChanged
             AddHandler _view.KeyDown, Sub(s, e) OnKeyDown(e)
@@ -242,7 +244,7 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' <summary>Writes pending edits of the current cell to the data.</summary>
         Public Sub UpdateData()
             If _addEditCell IsNot Nothing AndAlso Not _addCommitting Then EndAddRowEdit(True)
-            If _view.IsCurrentCellInEditMode Then _view.EndEdit()
+            If _view.IsCurrentCellInEditMode AndAlso Not _viewCommitting Then _view.EndEdit()
             If _list IsNot Nothing Then
                 For Each r In _rows.Items
                     Dim eo = TryCast(r.ListObject_, IEditableObject)
@@ -354,6 +356,11 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim ds = TryCast(_dataSource, DataSet)
             If ds IsNot Nothing AndAlso String.IsNullOrEmpty(_dataMember) Then
                 Return If(ds.Tables.Count > 0, ds.Tables(0).DefaultView, Nothing)
+            End If
+            ' A DataViewManager shows its DataSet's first table as that manager's view settings (sort, filter) give it.
+            Dim dvm = TryCast(_dataSource, DataViewManager)
+            If dvm IsNot Nothing AndAlso String.IsNullOrEmpty(_dataMember) AndAlso dvm.DataSet IsNot Nothing Then
+                Return If(dvm.DataSet.Tables.Count > 0, dvm.CreateDataView(dvm.DataSet.Tables(0)), Nothing)
             End If
             Dim l = ListBindingHelper.GetList(_dataSource, _dataMember)
             If TypeOf l Is IList Then Return CType(l, IList)
@@ -663,8 +670,14 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim allowUpdate = Ov(Function(o) o.AllowUpdate, Function(v) v <> DefaultableBoolean.Default) <> DefaultableBoolean.False
             Dim click = Ov(Function(o) o.CellClickAction, Function(v) v <> CellClickAction.Default)
             If c.CellClickAction <> CellClickAction.Default Then click = c.CellClickAction
-            Return allowUpdate AndAlso click <> CellClickAction.RowSelect AndAlso c.CellActivation = Activation.AllowEdit
+            Return allowUpdate AndAlso click <> CellClickAction.RowSelect
         End Function
+
+        ''' <summary>A cell's own Activation changed: the editor of that cell in edit mode follows it.</summary>
+        Friend Sub CellActivationChanged(cell As UltraGridCell)
+            Dim box = EditingBox(cell)
+            If box IsNot Nothing Then box.ReadOnly = cell.Activation <> Activation.AllowEdit
+        End Sub
 
         Friend Function DeleteRows(rows As UltraGridRow(), displayPrompt As Boolean) As Boolean
             Dim e As New BeforeRowsDeletedEventArgs(rows, displayPrompt)
@@ -1056,9 +1069,24 @@ Namespace Infragistics.Win.UltraWinGrid
             Return fallback
         End Function
 
+        ''' <summary>A see-through colour shows what lies behind the grid: the first solid back colour of its parents.</summary>
+        Private Function Solid(c As Color) As Color
+            If c.A = 255 Then Return c
+            Dim p = Parent
+            While p IsNot Nothing AndAlso p.BackColor.A <> 255
+                p = p.Parent
+            End While
+            Return If(p Is Nothing, SystemColors.Window, p.BackColor)
+        End Function
+
+        Protected Overrides Sub OnParentBackColorChanged(e As EventArgs)
+            MyBase.OnParentBackColorChanged(e)
+            LayoutChanged()
+        End Sub
+
         Private Sub ApplyStyle(style As DataGridViewCellStyle, app As AppearanceBase, baseFont As Font)
             If app Is Nothing Then Return
-            If app.HasBackColor AndAlso app.BackColor.A = 255 Then style.BackColor = app.BackColor
+            If app.HasBackColor Then style.BackColor = Solid(app.BackColor)
             If app.HasForeColor Then style.ForeColor = app.ForeColor
             Dim f = app.FontData.CreateFont(If(style.Font, baseFont))
             If f IsNot Nothing Then style.Font = f
@@ -1072,7 +1100,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim band = _layout.Bands(0)
                 Dim baseApp = _layout.PeekApp("Appearance")
                 If baseApp IsNot Nothing Then
-                    If baseApp.HasBackColor AndAlso baseApp.BackColor.A = 255 Then _view.BackgroundColor = baseApp.BackColor : _view.DefaultCellStyle.BackColor = baseApp.BackColor
+                    If baseApp.HasBackColor Then _view.BackgroundColor = Solid(baseApp.BackColor) : _view.DefaultCellStyle.BackColor = Solid(baseApp.BackColor)
                     If baseApp.HasForeColor Then _view.DefaultCellStyle.ForeColor = baseApp.ForeColor
                     Dim f = baseApp.FontData.CreateFont(Font)
                     If f IsNot Nothing Then _view.Font = f
@@ -1100,7 +1128,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim multi = Ov(Function(o) o.CellMultiLine, Function(v) v <> DefaultableBoolean.Default)
                 Dim wrapHeaders = Ov(Function(o) o.WrapHeaderText, Function(v) v <> DefaultableBoolean.Default)
                 _view.ColumnHeadersDefaultCellStyle.WrapMode = If(wrapHeaders = DefaultableBoolean.True, DataGridViewTriState.True, DataGridViewTriState.False)
-                _view.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.AutoSize
                 Dim anyMulti = multi = DefaultableBoolean.True
                 Dim fit = _layout.AutoFitStyle
                 Dim lastVisible As DataGridViewColumn = Nothing
@@ -1129,6 +1156,13 @@ Namespace Infragistics.Win.UltraWinGrid
                     If dc.Visible AndAlso (lastVisible Is Nothing OrElse dc.DisplayIndex > lastVisible.DisplayIndex) Then lastVisible = dc
                 Next
                 If fit = AutoFitStyle.ExtendLastColumn AndAlso lastVisible IsNot Nothing Then lastVisible.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+                ' headers as high as their font (the view's own header sizing leaves them at its default height)
+                Dim headerHeight = If(_view.ColumnHeadersDefaultCellStyle.Font, _view.Font).Height
+                For Each dc As DataGridViewColumn In _view.Columns
+                    If dc.Visible AndAlso dc.HeaderCell.Style.Font IsNot Nothing Then headerHeight = Math.Max(headerHeight, dc.HeaderCell.Style.Font.Height)
+                Next
+                _view.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+                _view.ColumnHeadersHeight = headerHeight + 8
                 ' rows as high as the layout asks, and never lower than their largest font
                 Dim fontHeight = If(_view.DefaultCellStyle.Font, _view.Font).Height
                 For Each dc As DataGridViewColumn In _view.Columns
@@ -1247,12 +1281,28 @@ Namespace Infragistics.Win.UltraWinGrid
             If col IsNot Nothing Then RaiseEvent DoubleClickHeader(Me, New DoubleClickHeaderEventArgs(col.Header))
         End Sub
 
+        ''' <summary>
+        ''' Edit mode follows the cell's own Activation: AllowEdit edits, NoEdit enters edit mode with a read-only
+        ''' text, ActivateOnly and Disabled (and NoEdit outside a text cell) don't enter it.
+        ''' </summary>
         Private Sub View_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs)
+            Dim cell = CellAt(e.RowIndex, e.ColumnIndex)
+            If cell IsNot Nothing AndAlso cell.Activation <> Activation.AllowEdit AndAlso
+                Not (cell.Activation = Activation.NoEdit AndAlso TypeOf _view.Columns(e.ColumnIndex) Is DataGridViewTextBoxColumn) Then
+                e.Cancel = True
+                Return
+            End If
             If _syncing Then Return
             Dim ce As New CancelEventArgs()
             RaiseEvent BeforeEnterEditMode(Me, ce)
             If ce.Cancel Then e.Cancel = True : Return
             RaiseEvent AfterEnterEditMode(Me, EventArgs.Empty)
+        End Sub
+
+        Private Sub View_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs)
+            Dim cell = CellAt(_view.CurrentCell.RowIndex, _view.CurrentCell.ColumnIndex)
+            Dim box = TryCast(e.Control, TextBoxBase)
+            If cell IsNot Nothing AndAlso box IsNot Nothing Then box.ReadOnly = cell.Activation <> Activation.AllowEdit
         End Sub
 
         Private Sub View_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs)
@@ -1271,6 +1321,8 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim cell = CellAt(e.RowIndex, e.ColumnIndex)
             If cell Is Nothing Then Return
             RaiseEvent CellChange(Me, New CellEventArgs(cell))
+            ' The view's edit is being committed: handlers that commit the row meanwhile don't end it again.
+            _viewCommitting = True
             Try
                 cell.Row.SetCellValue(cell.Column, _view.Rows(e.RowIndex).Cells(e.ColumnIndex).Value, True)
                 RaiseEvent AfterRowUpdate(Me, New RowEventArgs(cell.Row))
@@ -1280,6 +1332,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 RaiseEvent [Error](Me, New ErrorEventArgs(ex, New DataErrorInfo(ex, cell, cell.Row)))
                 RefreshCellView(cell)
                 RaiseEvent AfterCellCancelUpdate(Me, New CellEventArgs(cell))
+            Finally
+                _viewCommitting = False
             End Try
         End Sub
 

@@ -183,7 +183,13 @@ Namespace Infragistics.Win.Misc
                 End If
                 Image = img
                 ImageAlign = AppearanceBase.ToContentAlignment(app.ImageHAlign, app.ImageVAlign, ContentAlignment.MiddleCenter)
-                If Not String.IsNullOrEmpty(Text) Then TextImageRelation = TextImageRelation.ImageBeforeText
+                ' Image and text placed alike (a table's picture with its name on it) lie over each other.
+                Dim placedAlike = app.ImageHAlign <> HAlign.Default AndAlso app.ImageHAlign = app.TextHAlign AndAlso app.ImageVAlign = app.TextVAlign
+                If placedAlike Then
+                    TextImageRelation = TextImageRelation.Overlay
+                ElseIf Not String.IsNullOrEmpty(Text) Then
+                    TextImageRelation = TextImageRelation.ImageBeforeText
+                End If
             End If
             TextAlign = AppearanceBase.ToContentAlignment(app.TextHAlign, app.TextVAlign, ContentAlignment.MiddleCenter)
         End Sub
@@ -341,6 +347,22 @@ Namespace Infragistics.Win.Misc
     ''' <summary>The area of an UltraPanel that holds its child controls.</summary>
     Public Class PanelClientArea
         Inherits Panel
+
+        ''' <summary>The panel's two-colour gradient (BackColor to BackColor2), drawn plain: across or down.</summary>
+        Protected Overrides Sub OnPaintBackground(e As PaintEventArgs)
+            Dim owner = TryCast(Parent, UltraPanel)
+            Dim app = If(owner Is Nothing, Nothing, owner.Appearance)
+            If app Is Nothing OrElse Not app.HasBackColor OrElse app.BackColor2.IsEmpty OrElse app.BackGradientStyle = GradientStyle.None OrElse
+                app.BackGradientStyle = GradientStyle.Default OrElse ClientRectangle.Width <= 0 OrElse ClientRectangle.Height <= 0 Then
+                MyBase.OnPaintBackground(e)
+                Return
+            End If
+            Dim across = app.BackGradientStyle = GradientStyle.Horizontal OrElse app.BackGradientStyle = GradientStyle.HorizontalBump
+            Using b As New Drawing2D.LinearGradientBrush(ClientRectangle, app.BackColor, app.BackColor2,
+                                                         If(across, Drawing2D.LinearGradientMode.Horizontal, Drawing2D.LinearGradientMode.Vertical))
+                e.Graphics.FillRectangle(b, ClientRectangle)
+            End Using
+        End Sub
     End Class
 
     Public Class UltraPanel
@@ -393,11 +415,21 @@ Namespace Infragistics.Win.Misc
             MyBase.OnFontChanged(e)
         End Sub
 
+        ''' <summary>
+        ''' The client area takes the panel's size at once, not at the next layout (which the designer code
+        ''' suspends): the controls anchored in it then keep the distances the designer gave them.
+        ''' </summary>
+        Protected Overrides Sub OnSizeChanged(e As EventArgs)
+            MyBase.OnSizeChanged(e)
+            If _client IsNot Nothing AndAlso _client.Dock = DockStyle.Fill Then _client.Bounds = DisplayRectangle
+        End Sub
+
         Private Sub ApplyAppearance()
             Dim app = _appearance.Peek
             If app Is Nothing Then Return
             _look.Apply(app)
             If app.ImageBackground IsNot Nothing Then BackgroundImage = app.ImageBackground
+            If _client IsNot Nothing Then _client.Invalidate()
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

@@ -71,118 +71,54 @@ Public Class WarehouseDocumentJobTests
         Return Path.Combine(P.Sql.DataFolder, name & ".txt")
     End Function
 
-    ' Goods receipts (Skladište > Primke): "Upis" opens the receipt being entered; its header takes a supplier,
-    ' number and dates; posting it without items is refused; two raw materials are entered on the item form
-    ' (totals as the form reckons them) and posting saves the receipt with its items as a table-valued
-    ' parameter. "Lista (sve)" lists it, "Pregled" opens it again, "Ispravak" puts it back into write mode and
-    ' the corrected item is saved by the update procedure; "Lista" lists a period's receipts.
+    ' Goods receipts (Skladište > Primke; entry, period list, viewing and correction are WarehouseJobTests'): a receipt
+    ' whose number another receipt of the supplier has is refused for posting; leaving the form, confirmed, saves it
+    ' unposted with its item (table-valued parameter); "Lista (sve)" lists all receipts.
     <Fact>
-    Public Sub Goods_receipt_entered_saved_listed_opened_and_edited()
-        Dim init = Answer("Skladiste_Get_INIT_PRIMKA"), list = Answer("Skladiste_Get_PRIMKE_LIST")
-        Dim initBefore = File.ReadAllText(init), listBefore = File.ReadAllText(list)
-        Dim sysNr As String = Nothing, refused As New List(Of String)
-        Dim netto, pdv, total As String
-        Dim listed, viewedRows As Integer
-        Dim viewedTotal As String = Nothing
-        Dim edited As String = Nothing
-        Try
-            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_primke_upis"),
-                     OnForm(Of frm_Skladiste_PRIMKA_MAIN_Item)(Sub(f)
-                                                                   sysNr = f.lbl_sys_broj.Text
-                                                                   f.UltraButton_IzmjenaZaglavlja.PerformClick()
-                                                                   f.UltraButton_KnjizenjePrimke.PerformClick()
-                                                                   refused.AddRange(P.Messages)
-                                                                   f.UltraButton_UpisStavke.PerformClick()
-                                                                   f.UltraButton_UpisStavke.PerformClick()
-                                                                   netto = f.lbl_Count_NETTO.Text : pdv = f.lbl_Count_PDV.Text : total = f.lbl_Count_TOTAL.Text
-                                                                   ' The supplier's amounts taken over from the items.
-                                                                   f.UltraButton_CopyTotal.PerformClick()
-                                                                   f.UltraButton_KnjizenjePrimke.PerformClick()
-                                                               End Sub),
-                     OnForm(Of frm_Skladiste_PRIMKA_MAIN_Zaglavlje)(Sub(f)
-                                                                        f.txt_broj_primke.Text = "102/25"
-                                                                        f.UltraButton_Select_Dobavljac.PerformClick()
-                                                                        f.UltraCalCombo_DatumPrimke.Value = New Date(2025, 3, 10)
-                                                                        f.UltraCalCombo_DatumKnjizenja.Value = New Date(2025, 3, 10)
-                                                                        f.UltraButton_OK.PerformClick()
-                                                                    End Sub),
-                     Pick("do_name", "Pivovara Sjever"),
-                     Pick("si_ime", "Pivo točeno"),
-                     OnForm(Of frm_Skladiste_PRIMKA_MAIN_Stavka)(Sub(f)
-                                                                     Type(f.txt_osnovna_nab_cijena, "1.20", f.txt_kupljena_kolicina)
-                                                                     Type(f.txt_kupljena_kolicina, "50", f.txt_kup_rabat_posto)
-                                                                     f.UltraButton_OK.PerformClick()
-                                                                 End Sub),
-                     Pick("si_ime", "Limun"),
-                     OnForm(Of frm_Skladiste_PRIMKA_MAIN_Stavka)(Sub(f)
-                                                                     Type(f.txt_osnovna_nab_cijena, "2.50", f.txt_kup_rabat_posto)
-                                                                     Type(f.txt_kup_rabat_posto, "10", f.txt_kupljena_kolicina)
-                                                                     Type(f.txt_kupljena_kolicina, "3", f.txt_osnovna_nab_cijena)
-                                                                     f.UltraButton_OK.PerformClick()
-                                                                 End Sub))
-            Assert.Equal("2", sysNr)
-            Assert.Equal({mod_LANGUAGE.frm_Primka_NeKnjizi_NEMA_STAVKI}, refused)
-            Assert.Equal({"66.75", "15.88", "82.63"}, {netto, pdv, total})
-            Dim insert = P.Log().Last(Function(l) l.StartsWith("EXEC Skladiste_Insert_PRIMKA_ALL"))
-            Assert.Contains("@pr_broj=102/25", insert)
-            Assert.Contains("@pr_dobavljac_id_fk=1", insert)
-            Assert.Contains("@pr_proknjizeno=1", insert)
-            Assert.Contains("@pr_ukupno=82.63", insert)
-            Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|1|50|1.2|0|1|60|15|75|0|0; NULL|NULL|2|3|2.5|10|2|6.75|0.88|7.63|0|0)", insert)
+    Public Sub Goods_receipt_with_a_used_number_refused_and_saved_unposted_all_receipts_listed()
+        Dim total As String = Nothing, listed As Integer
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_primke_upis"),
+               OnForm(Of frm_Skladiste_PRIMKA_MAIN_Item)(Sub(f)
+                                                             f.UltraButton_IzmjenaZaglavlja.PerformClick()
+                                                             f.UltraButton_UpisStavke.PerformClick()
+                                                             total = f.lbl_Count_TOTAL.Text
+                                                             f.UltraButton_KnjizenjePrimke.PerformClick()
+                                                             f.UltraButton_Cancel.PerformClick()
+                                                         End Sub),
+               OnForm(Of frm_Skladiste_PRIMKA_MAIN_Zaglavlje)(Sub(f)
+                                                                  f.txt_broj_primke.Text = "101/25"
+                                                                  f.UltraButton_Select_Dobavljac.PerformClick()
+                                                                  f.UltraCalCombo_DatumPrimke.Value = New Date(2025, 3, 10)
+                                                                  f.UltraCalCombo_DatumKnjizenja.Value = New Date(2025, 3, 10)
+                                                                  f.UltraButton_OK.PerformClick()
+                                                              End Sub),
+               Pick("do_name", "Mlin Jug"),
+               Pick("si_ime", "Limun"),
+               OnForm(Of frm_Skladiste_PRIMKA_MAIN_Stavka)(Sub(f)
+                                                               Type(f.txt_osnovna_nab_cijena, "2.50", f.txt_kup_rabat_posto)
+                                                               Type(f.txt_kup_rabat_posto, "10", f.txt_kupljena_kolicina)
+                                                               Type(f.txt_kupljena_kolicina, "3", f.txt_osnovna_nab_cijena)
+                                                               f.UltraButton_OK.PerformClick()
+                                                           End Sub))
+        ' Limun 3 kg at 2.50 less 10 %: 6.75 + 0.88 VAT (13 %).
+        Assert.Equal("7.63", total)
+        Assert.Equal({mod_LANGUAGE_NEW.frm_Primka_NeKnjizi_POSTOJI_BROJ_PRIMKE, mod_LANGUAGE_NEW.frm_Primka_AskToExit_PORUKA_SNIMANJE_ALI_NIJE_PROKNJIZENO}, P.Messages)
+        Assert.Contains(P.Log(), Function(l) l = "EXEC Skladiste_Get_PRIMKE_LIST @day_start=2000-01-01 00:00:00, @day_end=2100-01-01 00:00:00, @pr_dobavljac_id_fk=2, @pr_broj=101/25")
+        Dim insert = P.Log().Last(Function(l) l.StartsWith("EXEC Skladiste_Insert_PRIMKA_ALL"))
+        Assert.Contains("@pr_broj=101/25", insert)
+        Assert.Contains("@pr_dobavljac_id_fk=2", insert)
+        Assert.Contains("@pr_proknjizeno=0", insert)
+        Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|2|3|2.5|10|2|6.75|0.88|7.63|0|0)", insert)
 
-            ' The stand-in's database holds the receipt once it is saved.
-            File.AppendAllText(list, "ROW 2|2|102/25|1|Pivovara Sjever|2025-03-10 00:00:00|2025-03-10 00:00:00|NULL|0.00|66.75|15.88|82.63|1|2|0.00|66.75|15.88|82.63" & vbLf)
-            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_primke_list_all"),
-                     OnForm(Of frm_Skladiste_PRIMKA_MAIN_List)(Sub(f)
-                                                                   Dim g = ZalnoNorProgram.Grid(f)
-                                                                   listed = g.Rows.Count
-                                                                   g.ActiveRow = g.Rows(1)
-                                                                   f.UltraButton_PregledPodataka.PerformClick()
-                                                                   ' Correction: the receipt is put back into write mode and entered again.
-                                                                   File.WriteAllText(init, File.ReadAllText(Answer("Skladiste_Get_PRIMKA_BY_ID")).Replace("||1" & vbLf, "||0" & vbLf))
-                                                                   f.UltraButton_Ispravak.PerformClick()
-                                                               End Sub),
-                     OnForm(Of frm_Skladiste_PRIMKA_MAIN_Item)(Sub(f)
-                                                                   viewedRows = f.UltraGrid_Main.Rows.Count
-                                                                   viewedTotal = f.lbl_Count_TOTAL.Text
-                                                                   f.UltraButton_Cancel.PerformClick()
-                                                               End Sub),
-                     OnForm(Of frm_Skladiste_PRIMKA_MAIN_Item)(Sub(f)
-                                                                   f.UltraGrid_Main.ActiveRow = f.UltraGrid_Main.Rows(1)
-                                                                   f.UltraButton_IzmjenaStavke.PerformClick()
-                                                                   edited = f.lbl_Count_TOTAL.Text
-                                                                   f.UltraButton_KnjizenjePrimke.PerformClick()
-                                                               End Sub),
-                     OnForm(Of frm_Skladiste_PRIMKA_MAIN_Stavka)(Sub(f)
-                                                                     Type(f.txt_kupljena_kolicina, "4", f.txt_osnovna_nab_cijena)
-                                                                     f.UltraButton_OK.PerformClick()
-                                                                 End Sub))
-        Finally
-            File.WriteAllText(init, initBefore)
-            File.WriteAllText(list, listBefore)
-        End Try
-        Assert.Equal(2, listed)
-        Assert.Equal(2, viewedRows)
-        Assert.Equal("82.63", viewedTotal)
-        ' Limun 4 kg at 2.25 net: 9.00 + 1.17 VAT; the receipt 75.00 + 10.17.
-        Assert.Equal("85.17", edited)
-        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Set_PRIMKA_WRITE_MODE") AndAlso l.Contains("@pr_id_pk=2"))
-        Dim update = P.Log().Last(Function(l) l.StartsWith("EXEC Skladiste_Update_PRIMKA_ALL"))
-        Assert.Contains("@pr_id_pk=2", update)
-        Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|1|50|1.2|0|1|60|15|75|0|0; NULL|NULL|2|4|2.5|10|2|9|1.17|10.17|0|0)", update)
-
-        ' "Lista" asks for a period and whether all receipts of it or one supplier's.
-        Dim inPeriod As Integer
-        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_primke_list"),
-               Period(New Date(2025, 2, 1), New Date(2025, 3, 31)),
-               OnForm(Of frm_Input_TWO_OPTIONS)(Sub(f) f.UltraButton_OPTION_1.PerformClick()),
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_primke_list_all"),
                OnForm(Of frm_Skladiste_PRIMKA_MAIN_List)(Sub(f)
-                                                             inPeriod = ZalnoNorProgram.Grid(f).Rows.Count
+                                                             listed = ZalnoNorProgram.Grid(f).Rows.Count
                                                              f.UltraButton_Cancel.PerformClick()
                                                          End Sub))
-        Assert.Equal(1, inPeriod)
-        Assert.Contains(P.Log(), Function(l) l = "EXEC Skladiste_Get_PRIMKE_LIST @day_start=2025-02-01 00:00:00, @day_end=2025-03-31 23:59:59")
+        Assert.Equal(1, listed)
+        Assert.Contains(P.Log(), Function(l) l = "EXEC Skladiste_Get_PRIMKE_LIST @day_start=2000-01-01 00:00:00, @day_end=2100-01-01 00:00:00")
     End Sub
+
     ' Issues (Skladište > Izdatnice > Upis): an item before the note's date is refused; the header takes the
     ' date and description, a raw material is issued at its average purchase price from its card (50 l received
     ' at 1.20) and posting saves the note with its items as a table-valued parameter.
@@ -417,36 +353,22 @@ Public Class WarehouseDocumentJobTests
                                                End Sub)}
     End Function
 
-    ' Stock state (Skladište > Stanje skladišta): the basic state reckons each raw material's quantity from its
-    ' receipts, issues, write-offs, usage and inventories (now, and at a past day and time); the detailed state
-    ' takes each raw material's card (quantity, average purchase price and value).
+    ' Stock state, detailed (Skladište > Stanje detaljno; the basic state is WarehouseJobTests'): now, and at a past day
+    ' and time, each raw material's card gives its quantity, average purchase price and value.
     <Fact>
-    Public Sub Stock_state_basic_and_detailed_now_and_in_the_past()
-        Dim basicNow, basicPast, detailedNow, detailedPast As List(Of String)
-        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_osnovno_trenutno"),
-                 OnForm(Of frm_Skladiste_Report_SKLADISTE_OSNOVNO)(Sub(f)
-                                                                       basicNow = Rows(f, "SirName", "KolicinaNaSkladistu")
-                                                                       f.Close()
-                                                                   End Sub))
-        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_osnovno_povijest"),
-                 PastDay(New Date(2025, 3, 31)).Concat({OnForm(Of frm_Skladiste_Report_SKLADISTE_OSNOVNO)(Sub(f)
-                                                                                                             basicPast = Rows(f, "SirName", "KolicinaNaSkladistu")
-                                                                                                             f.Close()
-                                                                                                         End Sub)}).ToArray())
+    Public Sub Stock_state_detailed_now_and_in_the_past()
+        Dim detailedNow, detailedPast As List(Of String)
         RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_detaljno_trenutno"),
-                 OnForm(Of frm_Skladiste_Report_SKLADISTE_DETALJNO)(Sub(f)
-                                                                        detailedNow = Rows(f, "SirName", "KolicinaNaSkladistu", "ProsjNabCijena", "VrijednostZalihe")
-                                                                        f.Close()
-                                                                    End Sub))
+               OnForm(Of frm_Skladiste_Report_SKLADISTE_DETALJNO)(Sub(f)
+                                                                      detailedNow = Rows(f, "SirName", "KolicinaNaSkladistu", "ProsjNabCijena", "VrijednostZalihe")
+                                                                      f.Close()
+                                                                  End Sub))
         RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_stanje_detaljno_povijest"),
-                 PastDay(New Date(2025, 3, 31)).Concat({OnForm(Of frm_Skladiste_Report_SKLADISTE_DETALJNO)(Sub(f)
-                                                                                                              detailedPast = Rows(f, "SirName", "KolicinaNaSkladistu")
-                                                                                                              f.Close()
-                                                                                                          End Sub)}).ToArray())
+               PastDay(New Date(2025, 3, 31)).Concat({OnForm(Of frm_Skladiste_Report_SKLADISTE_DETALJNO)(Sub(f)
+                                                                                                            detailedPast = Rows(f, "SirName", "KolicinaNaSkladistu")
+                                                                                                            f.Close()
+                                                                                                        End Sub)}).ToArray())
         Assert.Empty(P.Messages)
-        Assert.Equal({"Limun 2.5", "Pivo točeno 38"}, basicNow.OrderBy(Function(x) x))
-        Assert.Equal(basicNow.OrderBy(Function(x) x), basicPast.OrderBy(Function(x) x))
-        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_STANJE_SKLADISTA_KOLICINE @dateStart=2000-01-01 00:00:00, @dateEnd=2025-03-31 20:00:00"))
         ' The stand-in answers every raw material's card with Pivo točeno's: 50 l in, 10 sold, 2 written off.
         Assert.Equal(2, detailedNow.Count)
         Assert.Equal("Pivo točeno 38 1.2 45.6", detailedNow(0))

@@ -72,18 +72,8 @@ Public Class BillReviewJobTests
         Return g.Rows.Cast(Of UltraGridRow)().Select(Function(r) CStr(r.Cells(key).Value)).ToArray()
     End Function
 
-    ''' <summary>
-    ''' P.RunJob once the admin control has ended its last job: the worker's completion clears its
-    ''' wait flag only after the report form it showed has closed, and until then it ignores clicks.
-    ''' </summary>
+    ''' <summary>A job as the fixture runs it (it waits for the admin control's last job to end).</summary>
     Private Sub Run(ByVal start As Action(Of UserControl_ADMINISTRATOR), ByVal ParamArray steps As Func(Of Form, Type)())
-        Dim wait = GetType(UserControl_ADMINISTRATOR).GetField("var_IsPleaseWaitActive", BindingFlags.NonPublic Or BindingFlags.Instance)
-        For i = 1 To 100
-            Dim busy As Boolean
-            P.Do(Sub(m) busy = CBool(wait.GetValue(m.UC_Admin)))
-            If Not busy Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
         P.RunJob(start, steps)
     End Sub
 

@@ -33,15 +33,8 @@ Public Class WarehouseDocumentJobTests
         Me.P = p
     End Sub
 
-    ''' <summary>A job as the fixture runs it, once the admin control has left the wait of its last job.</summary>
+    ''' <summary>A job as the fixture runs it (it waits for the admin control's last job to end).</summary>
     Private Sub RunJob(start As Action(Of UserControl_ADMINISTRATOR), ParamArray steps As Func(Of Form, Type)())
-        Dim waiting = GetType(UserControl_ADMINISTRATOR).GetField("var_IsPleaseWaitActive", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Dim busy As Boolean = True
-        For i = 1 To 100
-            P.Do(Sub(m) busy = CBool(waiting.GetValue(m.UC_Admin)))
-            If Not busy Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
         P.RunJob(start, steps)
     End Sub
 

@@ -555,6 +555,54 @@ Public Class ManagementJobFlowTests
         Assert.Contains("EXEC Management_Delete_KONZUMACIJA_ALL @kzz_id_pk=80", log)
     End Sub
 
+    ' Consumption accounts, charged: the waiter and the customer chosen, the customer's open accounts are put
+    ' together on one bill (their articles summed); closed with no discount and paid by the second payment type,
+    ' the bill is written through its procedure with the accounts' total (its signing fails on the unreachable
+    ' service and says so), each account is linked to it and the form says the bill was made.
+    <Fact>
+    Public Sub Consumption_account_charged()
+        Dim logBefore = P.Log().Count
+        Dim accounts, items As Integer, total As String = Nothing
+        Dim fiscal = RunJobAnsweringFiscalErrors(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_konzumacije_naplata"),
+                                                 OnForm(Of frm_Pub_LIST_SELECT_MEDIUM)(Sub(f)
+                                                                                           Grid(f).ActiveRow = Grid(f).Rows(0)
+                                                                                           Press(f, Keys.Enter)
+                                                                                       End Sub),
+                                                 OnForm(Of frm_Pub_SELECT_OSOBA)(Sub(f)
+                                                                                     f.UltraButton_OdabirOsobeIzListe.PerformClick()
+                                                                                     f.UltraButton_OK.PerformClick()
+                                                                                 End Sub),
+                                                 OnForm(Of frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT)(Sub(f)
+                                                                                                     Grid(f).ActiveRow = Grid(f).Rows(0)
+                                                                                                     f.UltraButton_OK.PerformClick()
+                                                                                                 End Sub),
+                                                 OnForm(Of frm_Manag_KONZUMACIJA_Naplata)(Sub(f)
+                                                                                              accounts = f.var_CurrentObj.KonzumacijeZaglavljeObj.Konzumacije_DView.Count
+                                                                                              items = f.var_CurrentObj.racun_archive.StavkeRacunaDTable.Rows.Count
+                                                                                              total = f.lbl_TOTAL.Text
+                                                                                              f.UltraButton_ZAKLJUCAK.PerformClick()
+                                                                                          End Sub),
+                                                 OnForm(Of frm_Pub_LIST_SELECT_SMALL)(Sub(f)
+                                                                                          Grid(f).ActiveRow = Grid(f).Rows(0)
+                                                                                          Press(f, Keys.Enter)
+                                                                                      End Sub),
+                                                 OnForm(Of frm_Konobar_OPCIJE_NACINI_PLACANJA)(Sub(f)
+                                                                                                   Grid(f).ActiveRow = Grid(f).Rows(1)
+                                                                                                   f.UltraButton_Odaberi.PerformClick()
+                                                                                               End Sub))
+        Assert.Equal(2, accounts)
+        Assert.Equal(2, items)
+        Assert.Equal(27.0.ToString("####,##0.00"), total)
+        Assert.Equal({mod_LANGUAGE.str_UC_Konobar_MsgBox_RacunIzKonzumacijaKreiran}, P.Messages)
+        Assert.Single(fiscal)
+        Dim log = P.Log().Skip(logBefore).ToList()
+        Dim insert = log.Single(Function(l) l.StartsWith("EXEC Konobar_Insert_RACUN_ALL"))
+        Assert.Contains("@rz_iznos=27,", insert)
+        Assert.Contains("@rz_placanje_id_fk=2,", insert)
+        Assert.Contains("EXEC Management_Update_KONZUMACIJA_RACUN_POVEZNICA @kzz_id_pk=80, @kzz_racun_id_fk=71", log)
+        Assert.Contains("EXEC Management_Update_KONZUMACIJA_RACUN_POVEZNICA @kzz_id_pk=81, @kzz_racun_id_fk=71", log)
+    End Sub
+
     ' Orders, articles used: the report of the chosen period lists the ordered articles by name with their
     ' quantities and amounts.
     <Fact>

@@ -161,7 +161,7 @@ Public Class JobTests
     ' Remote users list as the user keeps it: two entries added and saved, the list closed (Zatvori) and
     ' the file opened again (Otvori); the grid shows both under its captions and Izmjena opens the picked
     ' one. The entry forms and the file dialogs are answered as a user would; message boxes by Answerer.
-    <Fact(Skip:="Hangs now and then in Mono's save dialog (seen in the last full runs); to be found before it runs again")>
+    <Fact>
     Public Sub Remote_users_list_is_saved_closed_and_opened_again()
         Dim file As String = Path.Combine(Path.GetTempPath(), "solribex_" & Guid.NewGuid().ToString("N") & ".xml")
         Dim entries As New Queue(Of String)({"Caffe Bar|12345678903", "Bistro Mlin|69740213216"})

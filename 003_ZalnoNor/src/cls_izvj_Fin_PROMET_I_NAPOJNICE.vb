@@ -470,17 +470,17 @@ Public Class cls_izvj_Fin_PROMET_I_NAPOJNICE
             End If
         Next
         If bIsFound = False Then
-            ' Values are added by column position: the system payment name goes in first, then the
-            ' total.
+            ' Values are added by column position: the table name (the waiter name), then the system
+            ' payment name (in the np_name column) and the total.
             in_table.Rows.Add _
-                           (inRow("sypl_name_long"), inRow("TOTAL"))
+                           (in_table.TableName, inRow("sypl_name_long"), inRow("TOTAL"))
         End If
     End Sub
 
 
     ''' <summary>
     ''' Looks up one waiter's payment tables by name; in_konobar_ID is only stored on the result. It
-    ''' reads the sales-per-waiter sets copied in SetData_ALL, not the combined sets built by
+    ''' reads the combined sets (sales and tips) built by
     ''' FILL_Promet_I_Napojnice_KONOBARI_PLACANJA_DSet.
     ''' </summary>
     Public Function Get_Promet_Napojnice_By_Konobar_ID(ByVal in_konobar_ID As Integer, ByVal in_konobar_NAME As String) As cls_izvj_Fin_KONOBAR_PROMET_I_NAPOJNICE
@@ -498,7 +498,7 @@ Public Class cls_izvj_Fin_PROMET_I_NAPOJNICE
         oResult_Fin_KONOBAR_PROMET_I_NAPOJNICE.KONOBAR_NAME = in_konobar_NAME
 
         Dim DTable As DataTable
-        For Each DTable In Me.Promet_PO_KONOBARIMA_PLACANJIMA_DETAILS_DSet.Tables
+        For Each DTable In Me.Promet_I_Napojnice_PO_KONOBARIMA_PLACANJIMA_DETAILS_DSet.Tables
             If DTable.TableName = in_konobar_NAME Then
                 oResult_Fin_KONOBAR_PROMET_I_NAPOJNICE.PROMET_I_NAPOJNICE_PO_VRSTAMA_PLACANJA_OSNOVNO_DTable = DTable.Copy
                 ' tot_TOTAL is parsed from the Namespace text of the matched table.
@@ -506,7 +506,7 @@ Public Class cls_izvj_Fin_PROMET_I_NAPOJNICE
                 Exit For
             End If
         Next
-        For Each sysTable As DataTable In Me.Promet_PO_KONOBARIMA_PLACANJIMA_SYSTEM_DSet.Tables
+        For Each sysTable As DataTable In Me.Promet_I_Napojnice_PO_KONOBARIMA_PLACANJIMA_SYSTEM_DSet.Tables
             If sysTable.TableName = in_konobar_NAME Then
                 oResult_Fin_KONOBAR_PROMET_I_NAPOJNICE.PROMET_I_NAPOJNICE_PO_VRSTAMA_PLACANJA_SYS_DTable = sysTable.Copy
                 Exit For

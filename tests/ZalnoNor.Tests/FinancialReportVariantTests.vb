@@ -103,4 +103,86 @@ Public Class FinancialReportVariantTests
         Assert.StartsWith(Money(175) & "|", text)
     End Sub
 
+    ' Period basic report, then by article categories and by payment types with taxes: the basic answer's
+    ' 125.00 and the period on screen; the categories and their total; the payment types (their system
+    ' types summed) and Tisak > A4: the ReportViewer stand-in gets the payment types and renders them.
+    <Fact>
+    Public Sub Period_basic_by_categories_and_by_payment_types_with_taxes_to_A4()
+        Dim before = P.Log().Count
+        Dim text = Report(Of frm_Izvj_Fin_OSNOVNO)("tool_izv_fin_period_Osnovno", Function(f) f.rtxt.Text, Period())
+        Assert.Contains(Calls("Izvjesca_Get_FINANCIJSKO", before), Function(l) l.Contains("@is_period_nadnevak=") AndAlso l.Contains("@day_start=2024-03-01 00:00:00") AndAlso l.Contains("@day_end=2024-03-31 23:59:59"))
+        Assert.Contains("01.03.2024", text)
+        Assert.Contains(Money(125), text)
+
+        text = Report(Of frm_Izvj_Fin_DETALJNO)("tool_izv_fin_period_Po_Kateg_Artikala", Function(f) f.lbl_ukupno.Text & "|" & f.lbl_uk_broj_racuna.Text & "|" & f.rtxt.Text, Period())
+        Assert.StartsWith(Money(175) & "|5|", text)
+        Assert.Contains("Hrana", text)
+
+        Dim total As String = Nothing, screen As String = Nothing, payments As DataTable = Nothing, pdf As String = Nothing, a4Error As String = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_fin_period_Po_Vrstama_Placanja_Porezi"),
+                 Period(),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Fin_DETALJNO)(Sub(f)
+                                                                      total = f.lbl_ukupno.Text
+                                                                      screen = f.rtxt.Text
+                                                                      f.UltraButton_Tisak.PerformClick()
+                                                                      f.UltraButton_Cancel.PerformClick()
+                                                                  End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_a4.PerformClick()),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_A4)(Sub(f)
+                                                                 Try
+                                                                     Dim rep = f.ReportViewerA4.LocalReport
+                                                                     payments = AsTable(rep.DataSources("ds_izvj_fin_PoVrstamaPlacanja_dt_izvj_fin_Main_nacini_placanja").Value)
+                                                                     pdf = System.Text.Encoding.UTF8.GetString(rep.Render("PDF"))
+                                                                 Catch ex As Exception
+                                                                     a4Error = ex.ToString()
+                                                                 End Try
+                                                                 f.UltraButton_CANCEL.PerformClick()
+                                                             End Sub))
+        Assert.Empty(P.Messages)
+        Assert.Null(a4Error)
+        Assert.Equal(Money(175), total)
+        Assert.Contains("Gotovinsko plaćanje", screen)
+        Assert.Equal(2, payments.Rows.Count)
+        Assert.StartsWith("%PDF", pdf)
+        Assert.Contains("Kartica", pdf)
+    End Sub
+
+    ' Turnover with tips, day (all waiters) and period (one waiter chosen): the waiters' turnover from the
+    ' by-waiters answer, the tips from the tips answer, their sum; Tisak > POS printer (FILE) prints it. The
+    ' waiter's report shows his turnover with his tips (100.00 + 8.00), by payment type and by system type,
+    ' a tip paid by a system type he had no sales in on a line of its own.
+    <Fact>
+    Public Sub Turnover_with_tips_day_and_one_waiters_period_to_POS_printer()
+        Dim bc = Path.Combine(P.Dir, "log", "bcprint.txt")
+        File.Delete(bc)
+        Dim shown As String() = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_Promet_I_Napojnice_Dnevno"),
+                 Day(),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Fin_PROMET_I_NAPOJNICE)(Sub(f)
+                                                                                shown = {f.lbl_uk_PROMET.Text, f.lbl_uk_NAPOJNICE.Text, f.lbl_uk_PROMET_I_NAPOJNICE.Text}
+                                                                                f.UltraButton_Tisak.PerformClick()
+                                                                                f.UltraButton_Cancel.PerformClick()
+                                                                            End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pos.PerformClick()))
+        Assert.Empty(P.Messages)
+        Assert.Equal({Money(175), Money(10), Money(185)}, shown)
+        Dim printed = If(File.Exists(bc), File.ReadAllText(bc), "")
+        Assert.Contains("Promet i napojnice po konobarima", printed)
+        Assert.Contains("Ana" & Space(39) & Money(108), printed)
+
+        Dim before = P.Log().Count
+        Dim text = Report(Of frm_Izvj_Fin_PROMET_I_NAPOJNICE_Konobar)("tool_izv_Promet_I_Napojnice_Konobar_Period", Function(f) f.lbl_konobar.Text & "|" & f.lbl_ukupno.Text & "|" & f.rtxt_details.Text,
+                                                                       Pick(Of frm_Pub_LIST_SELECT_MEDIUM)("kn_name", "Ana"), Period())
+        Assert.Contains(Calls("Izvjesca_Get_FINANCIJSKO_NAPOJNICE", before), Function(l) l.Contains("@day_start=2024-03-01"))
+        Assert.StartsWith("Ana|" & Money(108) & "|", text)
+        Assert.Matches("Kartice\s+" & Money(43), text)
+        Assert.Matches("Gotovina\s+" & Money(5), text)
+        Assert.DoesNotContain("Marko", text)
+    End Sub
+
+    Private Shared Function AsTable(ByVal value As Object) As DataTable
+        If TypeOf value Is DataView Then Return DirectCast(value, DataView).ToTable()
+        Return DirectCast(value, DataTable)
+    End Function
+
 End Class

@@ -524,11 +524,7 @@ Public Class frm_Izvj_Fin_KASE_PLACANJA
 
                 '_________________________________________________________________________
                 'ALL WORK ITEMS
-                v_nr_Rows = varCurrentObj_Fin_Po_Kase_Placanja.RekapitulacijaPoreza_RAW_DTable.Rows.Count
-                ' The loop bound comes from RekapitulacijaPoreza_RAW_DTable on the main object,
-                ' but the rows are read from PoVrstamaPlacanjaObj.RekapitulacijaPoreza_DTable. The
-                ' second table needs at least as many rows as the first. The section is entered
-                ' only when the second table is non-empty.
+                v_nr_Rows = varCurrentObj_Fin_Po_Kase_Placanja.PoVrstamaPlacanjaObj.RekapitulacijaPoreza_DTable.Rows.Count
                 For intCurrRow = 0 To v_nr_Rows - 1
                     v_PostoPDV = mod_convert_data_DB_To_APP_Get_DOUBLE(varCurrentObj_Fin_Po_Kase_Placanja.PoVrstamaPlacanjaObj.RekapitulacijaPoreza_DTable.Rows(intCurrRow)("PDV"))
                     v_PostoPNP = mod_convert_data_DB_To_APP_Get_DOUBLE(varCurrentObj_Fin_Po_Kase_Placanja.PoVrstamaPlacanjaObj.RekapitulacijaPoreza_DTable.Rows(intCurrRow)("PNP"))

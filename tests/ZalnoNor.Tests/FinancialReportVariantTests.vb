@@ -89,8 +89,10 @@ Public Class FinancialReportVariantTests
         Assert.StartsWith(Money(175) & "|", text)
         Assert.Contains("Kasa 2", text)
 
-        text = Report(Of frm_Izvj_Fin_KASE_PLACANJA)("tool_izv_fin_dnev_Po_Kasama_Placanja", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt_detaljno.Text, Day())
+        text = Report(Of frm_Izvj_Fin_KASE_PLACANJA)("tool_izv_fin_dnev_Po_Kasama_Placanja", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt_detaljno.Text & "|" & f.rtxt_osnovno.Text, Day())
         Assert.StartsWith(Money(175) & "|", text)
+        Assert.Contains("Kasa 2", text)
+        Assert.Contains("PDV 25%", text)
 
         before = P.Log().Count
         text = Report(Of frm_Izvj_Fin_DETALJNO)("tool_izv_fin_dnev_Po_Smjenama", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt.Text, Day())

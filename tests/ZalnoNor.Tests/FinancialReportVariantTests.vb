@@ -130,16 +130,17 @@ Public Class FinancialReportVariantTests
                                                                       f.UltraButton_Cancel.PerformClick()
                                                                   End Sub),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_a4.PerformClick()),
-                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_A4)(Sub(f)
-                                                                 Try
-                                                                     Dim rep = f.ReportViewerA4.LocalReport
-                                                                     payments = AsTable(rep.DataSources("ds_izvj_fin_PoVrstamaPlacanja_dt_izvj_fin_Main_nacini_placanja").Value)
-                                                                     pdf = System.Text.Encoding.UTF8.GetString(rep.Render("PDF"))
-                                                                 Catch ex As Exception
-                                                                     a4Error = ex.ToString()
-                                                                 End Try
-                                                                 f.UltraButton_CANCEL.PerformClick()
-                                                             End Sub))
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_A4)(Sub(f) AfterLoad(f, Function() f.ReportViewerA4.LocalReport.DataSources.Count > 0,
+                                                                              Sub()
+                                                                                  Try
+                                                                                      Dim rep = f.ReportViewerA4.LocalReport
+                                                                                      payments = AsTable(rep.DataSources("ds_izvj_fin_PoVrstamaPlacanja_dt_izvj_fin_Main_nacini_placanja").Value)
+                                                                                      pdf = System.Text.Encoding.UTF8.GetString(rep.Render("PDF"))
+                                                                                  Catch ex As Exception
+                                                                                      a4Error = ex.ToString()
+                                                                                  End Try
+                                                                                  f.UltraButton_CANCEL.PerformClick()
+                                                                              End Sub)))
         Assert.Empty(P.Messages)
         Assert.Null(a4Error)
         Assert.Equal(Money(175), total)
@@ -180,6 +181,19 @@ Public Class FinancialReportVariantTests
         Assert.Matches("Kartice\s+" & Money(43), text)
         Assert.Matches("Gotovina\s+" & Money(5), text)
         Assert.DoesNotContain("Marko", text)
+    End Sub
+
+    ''' <summary>
+    ''' Runs action on the form's thread once ready holds: the A4 form is shown while its Load still pumps
+    ''' messages before it builds its report, so a step can come before the report's data (a retry is
+    ''' posted a little later, once that pumping is over).
+    ''' </summary>
+    Private Shared Sub AfterLoad(ByVal f As Form, ByVal ready As Func(Of Boolean), ByVal action As Action)
+        If ready() Then
+            action()
+        Else
+            Threading.Tasks.Task.Delay(100).ContinueWith(Sub(t) f.BeginInvoke(New Action(Sub() AfterLoad(f, ready, action))))
+        End If
     End Sub
 
     Private Shared Function AsTable(ByVal value As Object) As DataTable

@@ -28,37 +28,6 @@ Public Class BillReviewJobTests
         Me.P = p
     End Sub
 
-    Private Shared Function Day(ByVal d As Date) As Func(Of Form, Type)
-        Return ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_DAY)(Sub(f)
-                                                                 f.UltraCalendarMain.CalendarInfo.ActiveDay = f.UltraCalendarMain.CalendarInfo.GetDay(d)
-                                                                 f.UltraButton_OK.PerformClick()
-                                                             End Sub)
-    End Function
-
-    Private Shared Function Period(ByVal d1 As Date, ByVal d2 As Date) As Func(Of Form, Type)
-        Return ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f)
-                                                                    f.UltraCalendar_Start.CalendarInfo.ActiveDay = f.UltraCalendar_Start.CalendarInfo.GetDay(d1)
-                                                                    f.UltraCalendar_End.CalendarInfo.ActiveDay = f.UltraCalendar_End.CalendarInfo.GetDay(d2)
-                                                                    f.UltraButton_OK.PerformClick()
-                                                                End Sub)
-    End Function
-
-    ''' <summary>Mono's save dialog answered with a file name (its name box, its accept button).</summary>
-    Private Shared Function SaveAs(ByVal file As String) As Func(Of Form, Type)
-        Return Function(f)
-                   If f IsNot Nothing Then
-                       Dim box = AllControls(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-                       box.Text = file
-                       DirectCast(f.AcceptButton, Button).PerformClick()
-                   End If
-                   Return GetType(Form).Assembly.GetType("System.Windows.Forms.CommonDialog+DialogForm")
-               End Function
-    End Function
-
-    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
-    End Function
-
     ''' <summary>A key pressed on a control, as the keyboard gives it (the KeyDown handlers).</summary>
     Private Shared Sub PressKey(ByVal c As Control, ByVal key As Keys)
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New KeyEventArgs(key)})
@@ -92,7 +61,7 @@ Public Class BillReviewJobTests
         Dim before = P.Log().Count
         Dim caption As String = Nothing, total As String = Nothing, tables As String() = Nothing
         Run(Sub(uc) uc.btn_preg_dnevna_lista.PerformClick(),
-                 Day(New Date(2024, 3, 15)),
+                 ZalnoNorProgram.Day(New Date(2024, 3, 15)),
                  ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_List_Main)(Sub(f)
                                                                              caption = f.lbl_rest_description.Text
                                                                              tables = Column(ZalnoNorProgram.Grid(f), "st_description")
@@ -101,7 +70,7 @@ Public Class BillReviewJobTests
                                                                              f.UltraButton_Cancel.PerformClick()
                                                                          End Sub),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_excel.PerformClick()),
-                 SaveAs(xls))
+                 ZalnoNorProgram.SaveAs(xls))
         Assert.Contains("@day_start=2024-03-15 00:00:00, @day_end=2024-03-15 00:00:00", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
         Assert.EndsWith("15.03.2024", caption)
         Assert.Equal({"Stol 1", "Stol 2", "Stol 3"}, tables)
@@ -140,7 +109,7 @@ Public Class BillReviewJobTests
 
         Dim before = P.Log().Count
         Dim shown As New Dictionary(Of String, String)
-        Run(Sub(uc) uc.btn_preg_racuni_za_tvrtke.PerformClick(), Period(d1, d2), ListOf(shown))
+        Run(Sub(uc) uc.btn_preg_racuni_za_tvrtke.PerformClick(), ZalnoNorProgram.Period(d1, d2), ListOf(shown))
         Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @use_sve_tvrtke=1", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
         Assert.EndsWith("( 15.03.2024 - 16.03.2024 )", shown("header"))
         Assert.Equal(Money(120), shown("total"))
@@ -148,7 +117,7 @@ Public Class BillReviewJobTests
 
         before = P.Log().Count
         Dim a4 As String = Nothing, printed As DataView = Nothing
-        Run(Sub(uc) uc.btn_preg_racuni_za_kred_kartice.PerformClick(), Period(d1, d2), ListOf(shown, True),
+        Run(Sub(uc) uc.btn_preg_racuni_za_kred_kartice.PerformClick(), ZalnoNorProgram.Period(d1, d2), ListOf(shown, True),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_a4.PerformClick()),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_A4)(Sub(f)
                                                                  Dim rep = f.ReportViewerA4.LocalReport
@@ -164,7 +133,7 @@ Public Class BillReviewJobTests
         Assert.Contains("22/PP1/1", a4)
 
         before = P.Log().Count
-        Run(Sub(uc) uc.btn_preg_racuni_za_nacin_placanja.PerformClick(), Period(d1, d2),
+        Run(Sub(uc) uc.btn_preg_racuni_za_nacin_placanja.PerformClick(), ZalnoNorProgram.Period(d1, d2),
                  ZalnoNorProgram.OnForm(Of frm_Pub_LIST_SELECT_SMALL)(Sub(f)
                                                                          Dim g = ZalnoNorProgram.Grid(f)
                                                                          g.ActiveRow = g.Rows.Cast(Of UltraGridRow)().First(Function(r) CStr(r.Cells("np_name").Value) = "Kartice")
@@ -178,7 +147,7 @@ Public Class BillReviewJobTests
 
         Dim pdf = Path.Combine(P.Dir, "racuni_tvrtka.pdf")
         before = P.Log().Count
-        Run(Sub(uc) uc.btn_preg_racuni_za_pojed_tvrtke.PerformClick(), Period(d1, d2),
+        Run(Sub(uc) uc.btn_preg_racuni_za_pojed_tvrtke.PerformClick(), ZalnoNorProgram.Period(d1, d2),
                  ZalnoNorProgram.OnForm(Of frm_Pub_LIST_SELECT_MEDIUM)(Sub(f)
                                                                           Dim g = ZalnoNorProgram.Grid(f)
                                                                           g.ActiveRow = g.Rows.Cast(Of UltraGridRow)().First(Function(r) CStr(r.Cells("tv_ime").Value) = "Lorem d.o.o.")
@@ -186,7 +155,7 @@ Public Class BillReviewJobTests
                                                                       End Sub),
                  ListOf(shown, True),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pdf.PerformClick()),
-                 SaveAs(pdf))
+                 ZalnoNorProgram.SaveAs(pdf))
         Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @tvrtka_id=3", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
         Assert.Contains("Lorem d.o.o.  ( 15.03.2024 - 16.03.2024 )", shown("header"))
         Assert.True(File.Exists(pdf), String.Join(" | ", P.Messages))
@@ -196,7 +165,7 @@ Public Class BillReviewJobTests
         Assert.Contains("23/PP1/1", content)
 
         before = P.Log().Count
-        Run(Sub(uc) uc.btn_preg_stornirani_racuni.PerformClick(), Period(d1, d2), ListOf(shown))
+        Run(Sub(uc) uc.btn_preg_stornirani_racuni.PerformClick(), ZalnoNorProgram.Period(d1, d2), ListOf(shown))
         Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @use_storno=1", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
         Assert.Equal(all, shown("numbers"))
     End Sub
@@ -301,13 +270,13 @@ Public Class BillReviewJobTests
         Assert.Contains("22/PP1/1", printed)
 
         before = P.Log().Count
-        Run(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_racuni_detail_dnevno"), Day(New Date(2024, 3, 15)), DetailOf(shown))
+        Run(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_racuni_detail_dnevno"), ZalnoNorProgram.Day(New Date(2024, 3, 15)), DetailOf(shown))
         Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO @day_start=2024-03-15 00:00:00, @day_end=2024-03-15 00:00:00", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO", before).Single())
         Assert.EndsWith(" 15.03.2024", shown("header"))
         Assert.Equal(totals, shown("totals"))
 
         before = P.Log().Count
-        Run(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_racuni_detail_period"), Period(New Date(2024, 3, 15), New Date(2024, 3, 16)), DetailOf(shown))
+        Run(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_racuni_detail_period"), ZalnoNorProgram.Period(New Date(2024, 3, 15), New Date(2024, 3, 16)), DetailOf(shown))
         Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO @day_start=2024-03-15 00:00:00, @day_end=2024-03-16 23:59:59", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO", before).Single())
         Assert.EndsWith("15.03.2024 - 16.03.2024", shown("header"))
         Assert.Equal(totals, shown("totals"))
@@ -342,7 +311,7 @@ Public Class BillReviewJobTests
             Dim before = P.Log().Count
             Dim numbers As String = Nothing, total As String = Nothing, header As String = Nothing, bill As String = Nothing
             Dim steps As New List(Of Func(Of Form, Type)) From {
-                Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
+                ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
                 ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_List_Fiskalizacija)(Sub(f)
                                                                                      numbers = String.Join(",", Column(ZalnoNorProgram.Grid(f), "rz_broj_full"))
                                                                                      total = f.lbl_TOTAL.Text

@@ -28,45 +28,11 @@ Public Class ReportGroupJobTests
         Me.P = p
     End Sub
 
-    Private Shared Function Day(ByVal d As Date) As Func(Of Form, Type)
-        Return ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_DAY)(Sub(f)
-                                                                 f.UltraCalendarMain.CalendarInfo.ActiveDay = f.UltraCalendarMain.CalendarInfo.GetDay(d)
-                                                                 f.UltraButton_OK.PerformClick()
-                                                             End Sub)
-    End Function
-
-    Private Shared Function Period(ByVal d1 As Date, ByVal d2 As Date) As Func(Of Form, Type)
-        Return ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f)
-                                                                    f.UltraCalendar_Start.CalendarInfo.ActiveDay = f.UltraCalendar_Start.CalendarInfo.GetDay(d1)
-                                                                    f.UltraCalendar_End.CalendarInfo.ActiveDay = f.UltraCalendar_End.CalendarInfo.GetDay(d2)
-                                                                    f.UltraButton_OK.PerformClick()
-                                                                End Sub)
-    End Function
-
     ''' <summary>Asserts a call of proc whose logged line holds each part (the calls of proc shown otherwise).</summary>
     Private Sub Called(ByVal proc As String, ByVal ParamArray parts As String())
         Dim calls = P.Log().Where(Function(l) l.StartsWith("EXEC " & proc & " ") OrElse l = "EXEC " & proc).ToList()
         Assert.True(calls.Any(Function(l) parts.All(Function(x) l.Contains(x))), proc & " " & String.Join(", ", parts) & " not in: " & String.Join(vbLf, calls) & vbLf & String.Join(vbLf, P.Log().Skip(Math.Max(0, P.Log().Count - 8))))
     End Sub
-
-    ''' <summary>
-    ''' The save dialog (Mono's SaveFileDialog form) answered with a file name: its name box and its
-    ''' accept button.
-    ''' </summary>
-    Private Shared Function SaveAs(ByVal file As String) As Func(Of Form, Type)
-        Return Function(f)
-                   If f IsNot Nothing Then
-                       Dim box = AllControls(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-                       box.Text = file
-                       DirectCast(f.AcceptButton, Button).PerformClick()
-                   End If
-                   Return GetType(Form).Assembly.GetType("System.Windows.Forms.CommonDialog+DialogForm")
-               End Function
-    End Function
-
-    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
-    End Function
 
     Private Shared Function Money(ByVal v As Double) As String
         Return v.ToString("####,##0.00")
@@ -88,7 +54,7 @@ Public Class ReportGroupJobTests
         ClearPosPrint()
         Dim total As String = Nothing, receipts As String = Nothing, periodText As String = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_fin_dnev_Po_Grupama_Artikala"),
-                 Day(New Date(2024, 3, 15)),
+                 ZalnoNorProgram.Day(New Date(2024, 3, 15)),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Fin_DETALJNO)(Sub(f)
                                                                       total = f.lbl_ukupno.Text
                                                                       receipts = f.lbl_uk_broj_racuna.Text
@@ -104,7 +70,7 @@ Public Class ReportGroupJobTests
         Assert.Contains(Money(175), printed)
 
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_fin_period_Po_Grupama_Artikala"),
-                 Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
+                 ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Fin_DETALJNO)(Sub(f)
                                                                       periodText = f.lbl_period.Text
                                                                       f.UltraButton_Cancel.PerformClick()
@@ -121,7 +87,7 @@ Public Class ReportGroupJobTests
         Dim xls = Path.Combine(P.Dir, "knjiga.xls")
         Dim rows As Integer = -1, total As String = Nothing, before = P.Log().Count
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_KnjigaDnevnihPrometa_PoPorezima"),
-                 Period(New Date(2024, 3, 1), New Date(2024, 3, 3)),
+                 ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 3)),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_List_DNEVNI_PROMETI_Porezi)(Sub(f)
                                                                                     rows = ZalnoNorProgram.Grid(f).Rows.Count
                                                                                     total = f.lbl_total.Text
@@ -129,7 +95,7 @@ Public Class ReportGroupJobTests
                                                                                     f.UltraButton_Cancel.PerformClick()
                                                                                 End Sub),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_excel.PerformClick()),
-                 SaveAs(xls))
+                 ZalnoNorProgram.SaveAs(xls))
         Assert.Equal(3, P.Log().Skip(before).Where(Function(l) l.StartsWith("EXEC Izvjesca_Get_FINANCIJSKO @is_period_dnevni=")).Count())
         Called("Izvjesca_Get_FINANCIJSKO", "@is_period_nadnevak=", "@day_start=2024-03-01 00:00:00", "@day_end=2024-03-03 23:59:59")
         Assert.Equal(3, rows)
@@ -139,7 +105,7 @@ Public Class ReportGroupJobTests
         Assert.Contains(P.Messages, Function(m) m.Contains(xls))
 
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_KnjigaDnevnihPrometa_Osnovno"),
-                 Period(New Date(2024, 3, 1), New Date(2024, 3, 2)),
+                 ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 2)),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_List_DNEVNI_PROMETI_Osnovno)(Sub(f)
                                                                                      rows = ZalnoNorProgram.Grid(f).Rows.Count
                                                                                      f.UltraButton_Cancel.PerformClick()
@@ -154,14 +120,14 @@ Public Class ReportGroupJobTests
         Dim pdf = Path.Combine(P.Dir, "napojnice.pdf")
         Dim total As String = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_Napojnice_DnevniIzvjestaj"),
-                 Day(New Date(2024, 3, 15)),
+                 ZalnoNorProgram.Day(New Date(2024, 3, 15)),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Fin_NAPOJNICE)(Sub(f)
                                                                        total = f.lbl_ukupno.Text
                                                                        f.UltraButton_Tisak.PerformClick()
                                                                        f.UltraButton_Cancel.PerformClick()
                                                                    End Sub),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pdf.PerformClick()),
-                 SaveAs(pdf))
+                 ZalnoNorProgram.SaveAs(pdf))
         Called("Izvjesca_Get_FINANCIJSKO_NAPOJNICE", "@is_period_dnevni=", "@day_start=2024-03-15")
         Assert.Equal(Money(10), total)
         Assert.True(File.Exists(pdf), String.Join(" | ", P.Messages))
@@ -170,7 +136,7 @@ Public Class ReportGroupJobTests
         Assert.Contains("Marko", content)
 
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_Napojnice_PeriodicniIzvjestaj"),
-                 Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
+                 ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Fin_NAPOJNICE)(Sub(f)
                                                                        total = f.lbl_ukupno.Text
                                                                        f.UltraButton_Cancel.PerformClick()
@@ -185,7 +151,7 @@ Public Class ReportGroupJobTests
     Public Sub Sold_articles_daily_to_screen_and_A4()
         Dim rows As Integer = -1, total As String = Nothing, drinks As String = Nothing, food As DataView = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_dnev_ProdaniArtikli"),
-                 Day(New Date(2024, 3, 15)),
+                 ZalnoNorProgram.Day(New Date(2024, 3, 15)),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Osnovno)(Sub(f)
                                                                                      rows = ZalnoNorProgram.Grid(f).Rows.Count
                                                                                      total = f.lbl_TOTAL.Text
@@ -206,7 +172,7 @@ Public Class ReportGroupJobTests
         Assert.Equal("Pizza", CStr(food.Cast(Of DataRowView)().Single()("ar_naziv")))
 
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_period_ProdaniArtikli"),
-                 Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
+                 ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Osnovno)(Sub(f)
                                                                                      total = f.lbl_TOTAL.Text
                                                                                      f.UltraButton_Cancel.PerformClick()
@@ -244,7 +210,7 @@ Public Class ReportGroupJobTests
     Public Sub Daily_bill_list_and_a_bills_details()
         Dim rows As Integer = -1, total As String = Nothing, number As String = Nothing, company As String = Nothing, items As Integer = -1
         P.RunJob(Sub(uc) uc.btn_preg_dnevna_lista.PerformClick(),
-                 Day(New Date(2024, 3, 15)),
+                 ZalnoNorProgram.Day(New Date(2024, 3, 15)),
                  ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_List_Main)(Sub(f)
                                                                              Dim g = ZalnoNorProgram.Grid(f)
                                                                              rows = g.Rows.Count

@@ -560,24 +560,6 @@ Public Class SettingsJobTests
         Assert.Equal(Not manual, mod_CONFIGURATION.varConfig_SQL_SERVER_SERVICE.USE_MANUAL_START)
     End Sub
 
-    ''' <summary>A step for the save-file dialog (Mono's form of it): the file name typed and Save pressed.</summary>
-    Private Shared Function SaveAs(file As String) As Func(Of Form, Type)
-        Return Function(f)
-                   If f Is Nothing Then Return GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
-                   Dim controls As New List(Of Control)
-                   Dim walk As Action(Of Control) = Sub(c)
-                                                        controls.Add(c)
-                                                        For Each child As Control In c.Controls
-                                                            walk(child)
-                                                        Next
-                                                    End Sub
-                   walk(f)
-                   controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
-                   CType(f.AcceptButton, Button).PerformClick()
-                   Return Nothing
-               End Function
-    End Function
-
     ' Servis > Vanjski sustavi: the Blue POS XML export of the active articles saved to the file chosen; the list of
     ' other ZalnoNor databases gets one (saved on closing, read by the start) and its connection test reaches the
     ' stand-in; an accountant's report setting changed is saved and read by the start.
@@ -596,7 +578,7 @@ Public Class SettingsJobTests
                                                                                           f.UltraButton_save_XML.PerformClick()
                                                                                           f.UltraButton_Cancel.PerformClick()
                                                                                       End Sub),
-                 SaveAs(xml))
+                 ZalnoNorProgram.SaveAs(xml))
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Osnovno_Get_ARTIKLI"))
         Assert.True(File.Exists(xml), "xml: " & String.Join(" | ", P.Messages))
         Dim written = File.ReadAllText(xml, System.Text.Encoding.GetEncoding(1250))
@@ -739,7 +721,7 @@ Public Class SettingsJobTests
                                                                                             f.UltraButton_Tisak_PDF.PerformClick()
                                                                                             f.Close()
                                                                                         End Sub),
-               SaveAs(pdf))
+               ZalnoNorProgram.SaveAs(pdf))
         Dim report = P.Log().Single(Function(l) l.StartsWith("EXEC xxx_Custom_BELNERIO_Izvjesca_Get_FIN_PLACANJA_BEZ_CIGARETA"))
         Assert.Contains("@CIGARETE_GRUPA_ID=" & mod_custom_BELNERIO_GRUPA_ARTIKALA_CIGARETE_ID, report)
         Assert.Equal((192.0).ToString("####,##0.00"), total)

@@ -169,7 +169,7 @@ Public Class WarehouseDocumentJobTests
         ' "Lista" asks for a period first.
         Dim inPeriod As Integer
         RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_izdatnice_list"),
-               Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
+               ZalnoNorProgram.Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
                OnForm(Of frm_Skladiste_IZDATNICA_List)(Sub(f)
                                                            inPeriod = ZalnoNorProgram.Grid(f).Rows.Count
                                                            f.UltraButton_Cancel.PerformClick()
@@ -231,7 +231,7 @@ Public Class WarehouseDocumentJobTests
         ' "Lista" asks for a period first.
         Dim inPeriod As Integer
         RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_otpis_list"),
-               Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
+               ZalnoNorProgram.Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
                OnForm(Of frm_Skladiste_OTPIS_List)(Sub(f)
                                                        inPeriod = ZalnoNorProgram.Grid(f).Rows.Count
                                                        f.UltraButton_Cancel.PerformClick()
@@ -369,15 +369,6 @@ Public Class WarehouseDocumentJobTests
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_SIROVINA_INFO @si_id_pk=2") AndAlso l.Contains("@dateEnd=2025-03-31 20:00:00"))
     End Sub
 
-    ''' <summary>A step choosing a period on the period form.</summary>
-    Private Shared Function Period(d1 As Date, d2 As Date) As Func(Of Form, Type)
-        Return OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f)
-                                                    f.UltraCalendar_Start.CalendarInfo.ActiveDay = f.UltraCalendar_Start.CalendarInfo.GetDay(d1)
-                                                    f.UltraCalendar_End.CalendarInfo.ActiveDay = f.UltraCalendar_End.CalendarInfo.GetDay(d2)
-                                                    f.UltraButton_OK.PerformClick()
-                                                End Sub)
-    End Function
-
     ' Raw-material card (Skladište > Kartica sirovine): a raw material and a period chosen, its card shows what came in
     ' and went out in the period (50 l at 1.20; 10 l sold and 2 l written off at the average price) and the stock at
     ' its end; purchase and usage (Nabava i utrošak) lists the chosen raw materials' purchases and usage in a period.
@@ -390,13 +381,13 @@ Public Class WarehouseDocumentJobTests
                                                            g.ActiveRow = g.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("si_ime").Value) = "Pivo točeno")
                                                            f.UltraButton_OK.PerformClick()
                                                        End Sub),
-                 Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
+                 ZalnoNorProgram.Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
                  OnForm(Of frm_Skladiste_Report_KARTICA_SIROVINE)(Sub(f)
                                                                       card = String.Join(" ", f.lbl_primke_kol.Text, f.lbl_primke_fin.Text, f.lbl_ukupan_utrosak_kol.Text, f.lbl_ukupan_utrosak_fin.Text, f.lbl_end_stanje_kol.Text, f.lbl_end_srednja_cijena.Text, f.lbl_end_stanje_fin.Text)
                                                                       f.Close()
                                                                   End Sub))
         RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_nabava_utrosak"),
-                 Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
+                 ZalnoNorProgram.Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
                  OnForm(Of frm_Pub_LIST_SELECT_MULTISELECT)(Sub(f)
                                                                 f.UltraButton_OznaciSve.PerformClick()
                                                                 f.UltraButton_OK.PerformClick()
@@ -501,7 +492,7 @@ Public Class WarehouseDocumentJobTests
                                                                         f.Close()
                                                                     End Sub))
         RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_alati_analiza_nabutr_skladiste"),
-               Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
+               ZalnoNorProgram.Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
                OnForm(Of frm_Skladiste_Servis_RAZLIKA_NAB_UTR_SKLADISTE)(Sub(f)
                                                                              periodRows = ZalnoNorProgram.Grid(f).Rows.Count
                                                                              f.Close()
@@ -606,7 +597,7 @@ Public Class WarehouseDocumentJobTests
                 Return dialogForm
             End Function
         RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_kartica_sirovina_multi_pdf"),
-               Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
+               ZalnoNorProgram.Period(New Date(2025, 3, 1), New Date(2025, 3, 31)),
                OnForm(Of frm_Pub_LIST_SELECT_MULTISELECT)(Sub(f)
                                                               f.UltraButton_OznaciSve.PerformClick()
                                                               f.UltraButton_OK.PerformClick()

@@ -206,6 +206,39 @@ Public Class ZalnoNorProgram
                End Function
     End Function
 
+    ''' <summary>A step choosing a day on the day form.</summary>
+    Public Shared Function Day(ByVal d As Date) As Func(Of Form, Type)
+        Return OnForm(Of frm_Pub_SELECT_DAY)(Sub(f)
+                                                 f.UltraCalendarMain.CalendarInfo.ActiveDay = f.UltraCalendarMain.CalendarInfo.GetDay(d)
+                                                 f.UltraButton_OK.PerformClick()
+                                             End Sub)
+    End Function
+
+    ''' <summary>A step choosing a period on the period form.</summary>
+    Public Shared Function Period(ByVal d1 As Date, ByVal d2 As Date) As Func(Of Form, Type)
+        Return OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f)
+                                                    f.UltraCalendar_Start.CalendarInfo.ActiveDay = f.UltraCalendar_Start.CalendarInfo.GetDay(d1)
+                                                    f.UltraCalendar_End.CalendarInfo.ActiveDay = f.UltraCalendar_End.CalendarInfo.GetDay(d2)
+                                                    f.UltraButton_OK.PerformClick()
+                                                End Sub)
+    End Function
+
+    ''' <summary>A step for the save-file dialog (Mono's form of it): the file name typed and Save pressed.</summary>
+    Public Shared Function SaveAs(ByVal file As String) As Func(Of Form, Type)
+        Return Function(f)
+                   If f IsNot Nothing Then
+                       Dim box = AllControls(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                       box.Text = file
+                       DirectCast(f.AcceptButton, Button).PerformClick()
+                   End If
+                   Return GetType(Form).Assembly.GetType("System.Windows.Forms.CommonDialog+DialogForm")
+               End Function
+    End Function
+
+    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
     ''' <summary>The first grid inside a control (some forms keep theirs private).</summary>
     Public Shared Function Grid(ByVal c As Control) As UltraGrid
         If TypeOf c Is UltraGrid Then Return DirectCast(c, UltraGrid)

@@ -33,9 +33,7 @@ Public Module mod_Custom_M2PAY
 
     ''' <summary>The cloud service's address from the program's settings ("" when none is set).</summary>
     Public Function M2PAY_Get_WEB_ADDRESS() As String
-        Dim ret As String = System.Configuration.ConfigurationManager.AppSettings(str_M2PAY_SETTING_WEB_ADDRESS)
-        If ret Is Nothing Then Return ""
-        Return ret.Trim.TrimEnd("/"c)
+        Return mod_service_Get_SETTING(str_M2PAY_SETTING_WEB_ADDRESS).TrimEnd("/"c)
     End Function
 
     '====================================================================================================

@@ -34,6 +34,8 @@ Public Class AndroidJobTests
             Dim users = mod_CONFIGURATION.Init_Config_Default_BLUEPOS_SERVER_USERS()
             users.Var_DataTable.Rows.Add("DEV-1", "Terasa", True, True, True, True, 1, True, True, True, True, True, "")
             mod_FILESYSTEM.modFile_SaveObject_Serialized(users, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_bluepos_server_users)
+            ' The sales tests' signing certificate, which a bill's closing checks.
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_sales", "certifikat.pfx"), dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Certifikat)
         End Sub
 
         ' The licence stays unregistered; its features are set in memory, as a registered copy has them.
@@ -86,7 +88,7 @@ Public Class AndroidJobTests
         Assert.Equal("1234;Ana=", parts(0))
         Assert.Equal("2;Topli napitci;1=", parts(1))
         Assert.Equal("2;101;Kava;Kava;kom;10,00;_=", parts(2))
-        Assert.Equal("1;Terasa;1=", parts(3))
+        Assert.Equal("1;Terasa;2=", parts(3))
         Assert.StartsWith("1;5;Stol 5;", parts(4))
         Assert.Equal("101;Bez secera=", parts(5))
         Assert.Equal("Gotovina=Kartice=", parts(6))
@@ -136,6 +138,30 @@ Public Class AndroidJobTests
         Assert.Equal("TBLS#5", Send("ORDER_OPEN_TABLES#DEV-1#1234"))
         Assert.Equal("20,00#101;Kava;02,00;10,00;20,00", Send("ORDER_BILL_DETAILS#DEV-1#1234;5"))
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Management_Get_OTVORENI_RACUN_BY_ID @wks_id_pk=41"))
+    End Sub
+
+    ' ORDER_BILL_CLOSE: waiter 1234 closes table 6's open bill (two coffees) with cash, as from the PC screen:
+    ' the bill saved through Konobar_Insert_RACUN_ALL with its items' total, fiscalization tried at the
+    ' program's (unreachable) server, so the app is told it is unsigned ("0"), the open bill deleted and the
+    ' bill printed on the Android POS printer (FILE).
+    <Fact>
+    Public Sub Bill_of_a_table_closed_from_the_app()
+        Dim printFile = Path.Combine(P.Dir, "log", "bcprint.txt")
+        If File.Exists(printFile) Then File.Delete(printFile)
+        Dim answer = Send("ORDER_BILL_CLOSE#DEV-1#1234;6;Gotovina")
+        Assert.StartsWith("BILL_DETAILS#0#13/1/1#", answer)
+        Dim deadline = Now.AddSeconds(20)
+        While Not File.Exists(printFile) AndAlso Now < deadline
+            Threading.Thread.Sleep(200)
+        End While
+        Threading.Thread.Sleep(500)
+        Dim log = P.Log()
+        Assert.Contains(log, Function(l) l.StartsWith("EXEC Konobar_Insert_RACUN_ALL") AndAlso l.Contains("@rz_stol_id_fk=4") AndAlso
+                            l.Contains("@rz_placanje_id_fk=1,") AndAlso l.Contains("@rz_iznos=20,"))
+        Assert.Contains("EXEC Konobar_Delete_OTVORENI_RACUN_ALL @wks_id_pk=42", log)
+        Dim printed = File.ReadAllText(printFile)
+        Assert.Contains("Račun broj: 13/1/1", printed)
+        Assert.Matches("Kava +10[.,]00 +2[.,]00 +20[.,]00", printed)
     End Sub
 
 End Class

@@ -207,6 +207,42 @@ Public Class ServiceJobTests
         Assert.False(File.Exists(Path.Combine(P.Dir, "update", "BluePOS_Web_UGO.zip")))
     End Sub
 
+    ' Servis > Info > Ažuriranje, the download of a newer version that succeeds: the program saves the served package into
+    ' the launcher's update folder, says so and ends its process (End). So it runs in a child run of this test dll
+    ' (UpdateDownloadChild, discovered there only), pointed at this class's web stand-in serving a made-up package;
+    ' the child's program folder holds the package, byte for byte, after the child has ended.
+    <Fact>
+    Public Sub Update_package_downloaded_and_the_program_ended()
+        Dim served = Path.Combine(ServiceProgram.UpdateData, "BluePOS_Web_UGO.zip")
+        Dim result = Path.Combine(Path.GetTempPath(), "zalnonor_update_child_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(result)
+        Using zip = IO.Compression.ZipFile.Open(served, IO.Compression.ZipArchiveMode.Create)
+            Using w As New StreamWriter(zip.CreateEntry("ZalnoNor.exe").Open())
+                w.Write("made-up program " & Guid.NewGuid().ToString())
+            End Using
+        End Using
+        Dim sent = File.ReadAllBytes(served)
+        Dim q = Function(x As String) ChrW(34) & x & ChrW(34)
+        Try
+            ' The same runner (this process's program) on this test dll, the child's one method only.
+            Dim psi As New ProcessStartInfo("mono", String.Join(" ", {q(Environment.GetCommandLineArgs()(0)), q(GetType(UpdateDownloadChild).Assembly.Location), "-noshadow -parallel none -method", GetType(UpdateDownloadChild).FullName & ".Download"})) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+            psi.EnvironmentVariables(UpdateDownloadChild.Variable) = result
+            psi.EnvironmentVariables("HOME") = result
+            psi.EnvironmentVariables(mod_SERVICE_ADDRESS.str_UPDATE_SETTING_WEB_ADDRESS) = System.Configuration.ConfigurationManager.AppSettings(mod_SERVICE_ADDRESS.str_UPDATE_SETTING_WEB_ADDRESS)
+            Using child = Process.Start(psi)
+                Dim output = child.StandardOutput.ReadToEndAsync()
+                If Not child.WaitForExit(180000) Then child.Kill()
+                Assert.True(child.HasExited AndAlso File.Exists(Path.Combine(result, "child.txt")), output.Result)
+            End Using
+        Finally
+            File.Delete(served)
+        End Try
+        ' The child's program folder, then the message it showed before it ended.
+        Dim told = File.ReadAllText(Path.Combine(result, "child.txt")).Split({vbLf}, 2, StringSplitOptions.None)
+        Assert.Equal(mod_LANGUAGE.str_DownloadVersion_MsgBox_Download_Done, told(1))
+        Assert.Equal(sent, File.ReadAllBytes(Path.Combine(told(0), "update", "BluePOS_Web_UGO.zip")))
+    End Sub
+
     ''' <summary>Runs a work-settings tool: its first setting (a yes/no) turned over through frm_Input_DA_NE.</summary>
     Private Sub ToggleFirstSetting(Of T As Form)(tool As String, before As Boolean)
         P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick(tool),
@@ -277,4 +313,62 @@ Public Class ServiceJobTests
         Assert.Contains("ROW 5|3|1", File.ReadAllText(Path.Combine(P.Sql.DataFolder, "SYS_VERSION.txt")))
     End Sub
 
+End Class
+
+''' <summary>A Fact discovered only in the child run that ServiceJobTests starts (its variable set): no test in other runs.</summary>
+<Xunit.Sdk.XunitTestCaseDiscoverer("ZalnoNor.Tests.ChildFactDiscoverer", "ZalnoNor.Tests")>
+Public Class ChildFactAttribute
+    Inherits FactAttribute
+End Class
+
+Public Class ChildFactDiscoverer
+    Inherits Xunit.Sdk.FactDiscoverer
+    Public Sub New(ByVal sink As Xunit.Abstractions.IMessageSink)
+        MyBase.New(sink)
+    End Sub
+    Public Overrides Function Discover(ByVal options As Xunit.Abstractions.ITestFrameworkDiscoveryOptions, ByVal method As Xunit.Abstractions.ITestMethod, ByVal attribute As Xunit.Abstractions.IAttributeInfo) As IEnumerable(Of Xunit.Sdk.IXunitTestCase)
+        If Environment.GetEnvironmentVariable(UpdateDownloadChild.Variable) Is Nothing Then Return Enumerable.Empty(Of Xunit.Sdk.IXunitTestCase)()
+        Return MyBase.Discover(options, method, attribute)
+    End Function
+End Class
+
+''' <summary>The program behind its licence, its update address the parent's web stand-in (set before the program reads it).</summary>
+Public Class UpdateChildProgram
+    Inherits ZalnoNorProgram
+    Public Sub New()
+        MyBase.New(Address("data_service"))
+    End Sub
+    Private Shared Function Address(folder As String) As String
+        SetAppSetting(mod_SERVICE_ADDRESS.str_UPDATE_SETTING_WEB_ADDRESS, Environment.GetEnvironmentVariable(mod_SERVICE_ADDRESS.str_UPDATE_SETTING_WEB_ADDRESS))
+        Return folder
+    End Function
+End Class
+
+''' <summary>
+''' The child run of ServiceJobTests.Update_package_downloaded_and_the_program_ended: Servis > Info > Ažuriranje, a newer
+''' version announced, Preuzimanje (the question answered OK); on the program's "done" message it writes its program
+''' folder and the message to child.txt in the folder its variable names, then answers OK: the program ends the process.
+''' </summary>
+Public Class UpdateDownloadChild
+    Implements IClassFixture(Of UpdateChildProgram)
+    Public Const Variable As String = "ZALNONOR_UPDATE_CHILD"
+    Private ReadOnly P As UpdateChildProgram
+
+    Public Sub New(p As UpdateChildProgram)
+        Me.P = p
+    End Sub
+
+    <ChildFact>
+    Public Sub Download()
+        P.Do(Sub(m)
+                 mod_CONFIGURATION.varConfig_MASTER.v_master_Var_ACTUAL_VERSION = "5.3.2"
+                 mod_CONFIGURATION.varConfig_MASTER.v_master_Index_UPDATE = 1
+             End Sub)
+        P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_azuriranje"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Info_AZURIRANJE_Main)(Sub(f) f.UltraButton_Preuzimanje.PerformClick()),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_MESSAGEBOX_TIMER_END)(Sub(f)
+                                                                            File.WriteAllText(Path.Combine(Environment.GetEnvironmentVariable(Variable), "child.txt"), P.Dir & vbLf & f.lbl_message.Text)
+                                                                            f.UltraButton_OK.PerformClick()
+                                                                        End Sub))
+    End Sub
 End Class

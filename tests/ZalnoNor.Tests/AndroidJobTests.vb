@@ -6,7 +6,8 @@ Imports System.Net.Sockets
 ''' The waiters' Android clients (frm_MAIN's TCP server -> cls_rest_TCP_CLIENT_FULL -> RemoteOrder_StartOption_*),
 ''' behind the licence: the server is a licence feature, set in memory as a registered copy has it, and
 ''' started from Servis > Android > Server (F4). The app's part is played by stubs/AndroidClient. One
-''' device (DEV-1) is in the device list; the waiters, tables and articles are the sales data's.
+''' device (DEV-1) is in the device list; the waiters, tables and articles are the sales data's; bills closed from
+''' the app are signed at the fiscalization stand-in (stubs/Fiskalizacija) with the sales tests' certificate.
 ''' </summary>
 Public Class AndroidJobTests
     Implements IClassFixture(Of AndroidJobTests.Program)
@@ -14,8 +15,16 @@ Public Class AndroidJobTests
     Public Class Program
         Inherits ZalnoNorProgram
 
+        Implements IDisposable
+
         Public Shared Port As Integer
+        Public Shared Fiskal As FiskalStandIn
         Public Started As Boolean
+
+        Private Sub DisposeAll() Implements IDisposable.Dispose
+            Dispose()
+            If Fiskal IsNot Nothing Then Fiskal.Dispose()
+        End Sub
 
         Public Sub New()
             MyBase.New("data_android")
@@ -34,8 +43,13 @@ Public Class AndroidJobTests
             Dim users = mod_CONFIGURATION.Init_Config_Default_BLUEPOS_SERVER_USERS()
             users.Var_DataTable.Rows.Add("DEV-1", "Terasa", True, True, True, True, 1, True, True, True, True, True, "")
             mod_FILESYSTEM.modFile_SaveObject_Serialized(users, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_bluepos_server_users)
-            ' The sales tests' signing certificate, which a bill's closing checks.
+            ' A bill closed from the app is signed with the sales tests' certificate at the fiscalization stand-in.
             File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_sales", "certifikat.pfx"), dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Certifikat)
+            Fiskal = New FiskalStandIn()
+            Dim fiskal_ = mod_CONFIGURATION.Init_Config_Default_FISKALIZACIJA()
+            fiskal_.v_HostName = Fiskal.Url
+            fiskal_.v_PoslProstor = "PP1"
+            mod_FILESYSTEM.modFile_SaveObject_Serialized(fiskal_, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Fiskalizacija)
         End Sub
 
         ' The licence stays unregistered; its features are set in memory, as a registered copy has them.
@@ -43,6 +57,7 @@ Public Class AndroidJobTests
             For Each lic In {mod_CONFIGURATION.varConfig_LICENCE_MAIN, mod_CONFIGURATION.varConfig_LICENCE_WORK}
                 lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
                 lic.var_PROGRAM_USE_TABLES = True
+                lic.str_CONFIG_CompanyOIB = "12345678903"
             Next
         End Sub
     End Class
@@ -141,15 +156,15 @@ Public Class AndroidJobTests
     End Sub
 
     ' ORDER_BILL_CLOSE: waiter 1234 closes table 6's open bill (two coffees) with cash, as from the PC screen:
-    ' the bill saved through Konobar_Insert_RACUN_ALL with its items' total, fiscalization tried at the
-    ' program's (unreachable) server, so the app is told it is unsigned ("0"), the open bill deleted and the
-    ' bill printed on the Android POS printer (FILE).
+    ' the bill saved through Konobar_Insert_RACUN_ALL with its items' total and signed at the fiscalization
+    ' stand-in (the app told "1"), the open bill deleted and the bill printed with its JIR on the Android POS
+    ' printer (FILE).
     <Fact>
     Public Sub Bill_of_a_table_closed_from_the_app()
         Dim printFile = Path.Combine(P.Dir, "log", "bcprint.txt")
         If File.Exists(printFile) Then File.Delete(printFile)
         Dim answer = Send("ORDER_BILL_CLOSE#DEV-1#1234;6;Gotovina")
-        Assert.StartsWith("BILL_DETAILS#0#13/1/1#", answer)
+        Assert.StartsWith("BILL_DETAILS#1#13/1/1#", answer)
         Dim deadline = Now.AddSeconds(20)
         While Not File.Exists(printFile) AndAlso Now < deadline
             Threading.Thread.Sleep(200)
@@ -157,11 +172,13 @@ Public Class AndroidJobTests
         Threading.Thread.Sleep(500)
         Dim log = P.Log()
         Assert.Contains(log, Function(l) l.StartsWith("EXEC Konobar_Insert_RACUN_ALL") AndAlso l.Contains("@rz_stol_id_fk=4") AndAlso
-                            l.Contains("@rz_placanje_id_fk=1,") AndAlso l.Contains("@rz_iznos=20,"))
+                            l.Contains("@rz_placanje_id_fk=1,") AndAlso l.Contains("@rz_iznos=20,") AndAlso l.Contains("@rz_pdv=4,"))
         Assert.Contains("EXEC Konobar_Delete_OTVORENI_RACUN_ALL @wks_id_pk=42", log)
         Dim printed = File.ReadAllText(printFile)
         Assert.Contains("Račun broj: 13/1/1", printed)
         Assert.Matches("Kava +10[.,]00 +2[.,]00 +20[.,]00", printed)
+        Dim signed = Program.Fiskal.LogLines().Last(Function(l) l.StartsWith("RACUN 13/PP1/1 "))
+        Assert.Contains("JIR:" & signed.Split(" "c).Last(), printed)
     End Sub
 
 End Class

@@ -1,0 +1,153 @@
+Imports System.Reflection
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' The POS reports (tool_izv_pos_*), the material reports' variants (tool_izv_mat_*) and the book of daily
+''' turnover by payments (tool_izv_KnjigaDnevnihPrometa_PoPlacanjima*) from their tools, behind the licence,
+''' against the SQL Server stand-in with data/, data_rep/ (shared answers) and data_posrep/.
+''' </summary>
+Public Class PosAndMaterialReportTests
+    Implements IClassFixture(Of PosAndMaterialReportTests.Program)
+
+    Public Class Program
+        Inherits ZalnoNorProgram
+        Public Sub New()
+            MyBase.New("data_rep", "data_posrep")
+        End Sub
+    End Class
+
+    Private ReadOnly P As Program
+
+    Public Sub New(p As Program)
+        Me.P = p
+    End Sub
+
+    Private Shared ReadOnly Day15 As New Date(2024, 3, 15)
+
+    Private Shared Function Day(ByVal d As Date) As Func(Of Form, Type)
+        Return ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_DAY)(Sub(f)
+                                                                 f.UltraCalendarMain.CalendarInfo.ActiveDay = f.UltraCalendarMain.CalendarInfo.GetDay(d)
+                                                                 f.UltraButton_OK.PerformClick()
+                                                             End Sub)
+    End Function
+
+    Private Shared Function Period(ByVal d1 As Date, ByVal d2 As Date) As Func(Of Form, Type)
+        Return ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f)
+                                                                    f.UltraCalendar_Start.CalendarInfo.ActiveDay = f.UltraCalendar_Start.CalendarInfo.GetDay(d1)
+                                                                    f.UltraCalendar_End.CalendarInfo.ActiveDay = f.UltraCalendar_End.CalendarInfo.GetDay(d2)
+                                                                    f.UltraButton_OK.PerformClick()
+                                                                End Sub)
+    End Function
+
+    ''' <summary>A list choice (frm_Pub_LIST_SELECT_SMALL / _MEDIUM): the row whose cell key has value, Enter.</summary>
+    Private Shared Function Pick(Of T As Form)(ByVal key As String, ByVal value As String) As Func(Of Form, Type)
+        Return ZalnoNorProgram.OnForm(Of T)(Sub(f)
+                                                Dim g = ZalnoNorProgram.Grid(f)
+                                                g.ActiveRow = g.Rows.Cast(Of UltraGridRow)().First(Function(r) CStr(r.Cells(key).Value) = value)
+                                                GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {New KeyEventArgs(Keys.Enter)})
+                                            End Sub)
+    End Function
+
+    ''' <summary>Asserts a call of proc whose logged line holds each part.</summary>
+    Private Sub Called(ByVal proc As String, ByVal ParamArray parts As String())
+        Dim calls = P.Log().Where(Function(l) l.StartsWith("EXEC " & proc & " ") OrElse l = "EXEC " & proc).ToList()
+        Assert.True(calls.Any(Function(l) parts.All(Function(x) l.Contains(x))), proc & " " & String.Join(", ", parts) & " not in: " & String.Join(vbLf, calls))
+    End Sub
+
+    Private Shared Function Money(ByVal v As Double) As String
+        Return v.ToString("####,##0.00")
+    End Function
+
+    Private Function PosPrint() As String
+        Dim f = Path.Combine(P.Dir, "log", "bcprint.txt")
+        Return If(File.Exists(f), File.ReadAllText(f), "")
+    End Function
+
+    ' POS reports over 15.03.2024, each from its tool: consumption tax (drink categories and their total on screen,
+    ' then Tisak > POS printer FILE), sales by hours (the hours' shares), the book of issued bills (the day's turnover
+    ' and its transfer bill, the three recaps), an article's sales by days (the article chosen from the list), profit
+    ' (base without representation less the raw materials used) and the top list (the sold articles).
+    <Fact>
+    Public Sub POS_reports_from_their_tools()
+        File.Delete(Path.Combine(P.Dir, "log", "bcprint.txt"))
+        Dim text As String = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_PorezNaPotrosnju"),
+                 Period(Day15, Day15),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Fin_DETALJNO)(Sub(f)
+                                                                      text = f.rtxt.Text
+                                                                      f.UltraButton_Tisak.PerformClick()
+                                                                      f.UltraButton_Cancel.PerformClick()
+                                                                  End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pos.PerformClick()))
+        Called("Izvjesca_Get_FINANCIJSKO", "@use_po_kategorijama_pica=1", "@day_start=2024-03-15 00:00:00", "@day_end=2024-03-15 23:59:59")
+        Assert.Contains("Alkoholna pića", text)
+        Assert.Contains(Money(153), text)
+        Dim printed = PosPrint()
+        Assert.Contains("Bezalkoholna pića", printed)
+        Assert.Contains(Money(153), printed)
+
+        Dim hours As String() = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_Prodaja_Po_Satima"),
+                 Period(Day15, Day15),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Rest_PRODAJA_PO_SATIMA)(Sub(f)
+                                                                                hours = ZalnoNorProgram.Grid(f).Rows.Cast(Of UltraGridRow)().Select(Function(r) CStr(r.Cells("Hour_Period").Value) & " " & CStr(r.Cells("Percent_String").Value)).ToArray()
+                                                                                f.UltraButton_Cancel.PerformClick()
+                                                                            End Sub))
+        Called("Izvjesca_Get_PRODAJA_ARTIKALA_PO_SATIMA", "@day_start=2024-03-15 00:00:00")
+        Assert.Equal({"09 - 10 h " & Money(20) & " %", "12 - 13 h " & Money(80) & " %"}, hours)
+
+        Dim rows As Integer = -1, trans As String = Nothing, promet As String = Nothing, ukupno As String = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_knjiga_izlaznih_racuna"),
+                 Period(Day15, Day15),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Rest_KNJIGA_IZLAZNIH_RACUNA)(Sub(f)
+                                                                                     rows = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                                     trans = f.lbl_Tot_Trans_UKUPNO.Text
+                                                                                     promet = f.lbl_Tot_Promet_UKUPNO.Text
+                                                                                     ukupno = f.lbl_Tot_Ukupno_UKUPNO.Text
+                                                                                     f.UltraButton_Cancel.PerformClick()
+                                                                                 End Sub))
+        Called("Pregledi_Get_RACUNI_ZAGLAVLJE", "@use_virman=1")
+        Called("Pregledi_Get_RACUN_BY_ID", "@rz_id_pk=8")
+        Assert.Equal(2, rows)
+        Assert.Equal(Money(50), trans)
+        Assert.Equal(Money(75), promet)
+        Assert.Equal(Money(125), ukupno)
+
+        Dim article As String = Nothing, total As String = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_prodaja_artikla_po_danima"),
+                 Pick(Of frm_Pub_LIST_SELECT_MEDIUM)("ar_naziv", "Mineralna voda"),
+                 Period(New Date(2024, 3, 14), Day15),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Rest_PRODAJA_ARTIKLA_PO_DANIMA)(Sub(f)
+                                                                                       rows = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                                       article = f.lbl_ar_name.Text
+                                                                                       total = f.lbl_uk_financijsko.Text
+                                                                                       f.UltraButton_Cancel.PerformClick()
+                                                                                   End Sub))
+        Called("Izvjesca_Get_PRODAJA_ARTIKLA_PO_DANIMA", "@ar_id_pk=1", "@day_start=2024-03-14 00:00:00")
+        Assert.Equal(2, rows)
+        Assert.Equal("Mineralna voda", article)
+        Assert.Equal(Money(10), total)
+
+        Dim profit As String = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_profit"),
+                 Period(Day15, Day15),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Rest_PROFIT)(Sub(f)
+                                                                    profit = f.lbl_profit.Text
+                                                                    f.UltraButton_Cancel.PerformClick()
+                                                                End Sub))
+        Called("Izvjesca_Get_FINANCIJSKO", "@use_po_vrstama_placanja=1", "@day_start=2024-03-15 00:00:00")
+        Called("Skladiste_Get_SIROVINA_INFO")
+        Assert.Equal(Money(100 - 12), profit)
+
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_rang_lista_prodaje"),
+                 Period(Day15, Day15),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Rest_PRODAJA_TOP_LISTA_ARTIKALA)(Sub(f)
+                                                                                        rows = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                                        f.UltraButton_Cancel.PerformClick()
+                                                                                    End Sub))
+        Called("Izvjesca_Get_PRODANI_ARTIKLI", "@day_start=2024-03-15 00:00:00")
+        Assert.Equal(2, rows)
+        Assert.Empty(P.Messages)
+    End Sub
+
+End Class

@@ -58,6 +58,19 @@ Public Class PosAndMaterialReportTests
         Return v.ToString("####,##0.00")
     End Function
 
+    ''' <summary>A raw-material consumption report from its tool: its total and payment line; the card read.</summary>
+    Private Function Used(ByVal tool As String, ByVal ParamArray steps As Func(Of Form, Type)()) As String()
+        Dim r As String() = Nothing
+        Dim before = P.Log().Count
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick(tool),
+                 steps.Concat({ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_UTROSAK_SIROVINA)(Sub(f)
+                                                                                          r = {f.lbl_TOTAL.Text, f.lbl_pay_type.Text}
+                                                                                          f.UltraButton_Cancel.PerformClick()
+                                                                                      End Sub)}).ToArray())
+        Assert.Contains(P.Log().Skip(before), Function(l) l.StartsWith("EXEC Skladiste_Get_SIROVINA_INFO "))
+        Return r
+    End Function
+
     Private Function PosPrint() As String
         Dim f = Path.Combine(P.Dir, "log", "bcprint.txt")
         Return If(File.Exists(f), File.ReadAllText(f), "")
@@ -148,6 +161,71 @@ Public Class PosAndMaterialReportTests
         Called("Izvjesca_Get_PRODANI_ARTIKLI", "@day_start=2024-03-15 00:00:00")
         Assert.Equal(2, rows)
         Assert.Empty(P.Messages)
+    End Sub
+
+    ' Material reports, each from its tool: sold articles by article groups (the day's total, then Tisak > A4: the
+    ' ReportViewer stand-in renders the groups' articles), by groups for one waiter (the waiter chosen, the call with
+    ' his id, his articles only), filtered (the query form confirmed without filters), the raw materials used (all
+    ' payments, one payment, all payments but one, all warehouse documents: the raw material's card read for each) and
+    ' the sold articles printed day by day to the POS printer (FILE) by the auto-print form.
+    <Fact>
+    Public Sub Material_report_variants_from_their_tools()
+        Dim total As String = Nothing, pdf As String = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_dnev_ProdaniArtikli_PoGrupama"),
+                 Day(Day15),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Po_Grupama)(Sub(f)
+                                                                                       total = f.lbl_TOTAL.Text
+                                                                                       f.UltraButton_Tisak.PerformClick()
+                                                                                       f.UltraButton_Cancel.PerformClick()
+                                                                                   End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_a4.PerformClick()),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_A4)(Sub(f)
+                                                                 pdf = Text.Encoding.UTF8.GetString(f.ReportViewerA4.LocalReport.Render("PDF"))
+                                                                 f.UltraButton_CANCEL.PerformClick()
+                                                             End Sub))
+        Called("Izvjesca_Get_PRODANI_ARTIKLI_PO_GRUPAMA", "@day_start=2024-03-15 00:00:00", "@day_end=2024-03-15 00:00:00")
+        Assert.Equal(Money(70), total)
+        Assert.StartsWith("%PDF", pdf)
+        Assert.Contains("Pizza", pdf)
+
+        Dim waiter As String = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_period_ProdaniArtikli_PoGrupama_Konobar"),
+                 Pick(Of frm_Pub_LIST_SELECT_MEDIUM)("kn_name", "Ana"),
+                 Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Po_Grupama)(Sub(f)
+                                                                                       total = f.lbl_TOTAL.Text
+                                                                                       waiter = f.lbl_konobar.Text
+                                                                                       f.UltraButton_Cancel.PerformClick()
+                                                                                   End Sub))
+        Called("Izvjesca_Get_PRODANI_ARTIKLI_PO_GRUPAMA", "@day_start=2024-03-01 00:00:00", "@day_end=2024-03-31 23:59:59", "@kn_id_pk=1")
+        Assert.Equal(Money(20), total)
+        Assert.Contains("Ana", waiter)
+
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_dnev_ProdaniArtikli_Filtrirani"),
+                 Day(Day15),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Special_Query)(Sub(f) f.UltraButton_OK.PerformClick()),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Special_List)(Sub(f)
+                                                                                         total = f.lbl_total.Text
+                                                                                         f.UltraButton_Cancel.PerformClick()
+                                                                                     End Sub))
+        Called("Izvjesca_Get_PRODANI_ARTIKLI", "@day_start=2024-03-15 00:00:00")
+        Assert.Equal(Money(70), total)
+
+        Assert.Equal(Money(12), Used("tool_izv_mat_dnev_UtrosakSirovine", Day(Day15))(0))
+        Dim cash = Used("tool_izv_mat_period_UtrosakSirovine_Po_Placanju", Period(Day15, Day15), Pick(Of frm_Pub_LIST_SELECT_SMALL)("np_name", "Gotovina"))
+        Assert.Equal(Money(12), cash(0))
+        Assert.Contains("Gotovina", cash(1))
+        Assert.Equal(Money(0), Used("tool_izv_mat_dnev_UtrosakSirovine_Bez_Placanja", Day(Day15), Pick(Of frm_Pub_LIST_SELECT_SMALL)("np_name", "Gotovina"))(0))
+        Assert.Equal(Money(14.4), Used("tool_izv_mat_period_UtrosakSirovine_SviSkladDok", Period(New Date(2024, 3, 1), New Date(2024, 3, 31)))(0))
+
+        File.Delete(Path.Combine(P.Dir, "log", "bcprint.txt"))
+        Dim beforeAuto = P.Log().Count
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_dnev_ProdaniArtikli_AutoPrint"),
+                 Period(New Date(2024, 3, 14), Day15),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Auto_Print)(Sub(f) f.UltraButton_Start.PerformClick()))
+        Assert.Equal(2, P.Log().Skip(beforeAuto).Count(Function(l) l.StartsWith("EXEC Izvjesca_Get_PRODANI_ARTIKLI ")))
+        Assert.Equal(2, Text.RegularExpressions.Regex.Matches(PosPrint(), "Pizza").Count)
+        Assert.Equal(2, P.Messages.Count)
     End Sub
 
 End Class

@@ -79,7 +79,8 @@ Public Class PosAndMaterialReportTests
     ' POS reports over 15.03.2024, each from its tool: consumption tax (drink categories and their total on screen,
     ' then Tisak > POS printer FILE), sales by hours (the hours' shares), the book of issued bills (the day's turnover
     ' and its transfer bill, the three recaps), an article's sales by days (the article chosen from the list), profit
-    ' (base without representation less the raw materials used) and the top list (the sold articles).
+    ' (base without representation less the raw materials used) and the top list (the sold articles). The book's
+    ' transfer bill carries the total recalculated from its items (Pregledi_Get_RACUN_BY_ID).
     <Fact>
     Public Sub POS_reports_from_their_tools()
         File.Delete(Path.Combine(P.Dir, "log", "bcprint.txt"))
@@ -109,11 +110,12 @@ Public Class PosAndMaterialReportTests
         Called("Izvjesca_Get_PRODAJA_ARTIKALA_PO_SATIMA", "@day_start=2024-03-15 00:00:00")
         Assert.Equal({"09 - 10 h " & Money(20) & " %", "12 - 13 h " & Money(80) & " %"}, hours)
 
-        Dim rows As Integer = -1, trans As String = Nothing, promet As String = Nothing, ukupno As String = Nothing
+        Dim rows As Integer = -1, trans As String = Nothing, promet As String = Nothing, ukupno As String = Nothing, bill As Double = -1
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_knjiga_izlaznih_racuna"),
                  Period(Day15, Day15),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Rest_KNJIGA_IZLAZNIH_RACUNA)(Sub(f)
                                                                                      rows = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                                     bill = CDbl(ZalnoNorProgram.Grid(f).Rows(1).Cells("TOTAL").Value)
                                                                                      trans = f.lbl_Tot_Trans_UKUPNO.Text
                                                                                      promet = f.lbl_Tot_Promet_UKUPNO.Text
                                                                                      ukupno = f.lbl_Tot_Ukupno_UKUPNO.Text
@@ -122,6 +124,7 @@ Public Class PosAndMaterialReportTests
         Called("Pregledi_Get_RACUNI_ZAGLAVLJE", "@use_virman=1")
         Called("Pregledi_Get_RACUN_BY_ID", "@rz_id_pk=8")
         Assert.Equal(2, rows)
+        Assert.Equal(50.0, bill)
         Assert.Equal(Money(50), trans)
         Assert.Equal(Money(75), promet)
         Assert.Equal(Money(125), ukupno)
@@ -226,6 +229,51 @@ Public Class PosAndMaterialReportTests
         Assert.Equal(2, P.Log().Skip(beforeAuto).Count(Function(l) l.StartsWith("EXEC Izvjesca_Get_PRODANI_ARTIKLI ")))
         Assert.Equal(2, Text.RegularExpressions.Regex.Matches(PosPrint(), "Pizza").Count)
         Assert.Equal(2, P.Messages.Count)
+    End Sub
+
+    ' Book of daily turnover by payments over 14.-15.03.2024: one payment-types call a day and one for the period (its
+    ' totals on the form); the basic book lists the payments by their names, the system one by their system payments;
+    ' the book by payments and taxes the same, then Tisak > A4: the ReportViewer stand-in renders the days.
+    <Fact>
+    Public Sub Book_of_daily_turnover_by_payments_from_its_tools()
+        Dim payments = Function(tool As String) As String()
+                           Dim names As String() = Nothing, total As String = Nothing, before = P.Log().Count
+                           P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick(tool),
+                                    Period(New Date(2024, 3, 14), Day15),
+                                    ZalnoNorProgram.OnForm(Of frm_Izvj_List_DNEVNI_PROMETI_Placanja)(Sub(f)
+                                                                                                        Dim ds = CType(ZalnoNorProgram.Grid(f).DataSource, DataSet)
+                                                                                                        names = ds.Tables(1).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("PLACANJE_NAME"))).Distinct().ToArray()
+                                                                                                        total = f.lbl_total.Text
+                                                                                                        f.UltraButton_Cancel.PerformClick()
+                                                                                                    End Sub))
+                           Dim calls = P.Log().Skip(before).Where(Function(l) l.StartsWith("EXEC Izvjesca_Get_FINANCIJSKO ") AndAlso l.Contains("@use_po_vrstama_placanja=1")).ToList()
+                           Assert.Equal(2, calls.Where(Function(l) l.Contains("@is_period_dnevni=")).Count())
+                           Assert.Contains(calls, Function(l) l.Contains("@is_period_nadnevak=") AndAlso l.Contains("@day_end=2024-03-15 23:59:59"))
+                           Assert.Equal(Money(150), total)
+                           Return names
+                       End Function
+        Assert.Equal({"Gotovina EUR", "Reprezentacija"}, payments("tool_izv_KnjigaDnevnihPrometa_PoPlacanjima_Osnovno"))
+        Assert.Equal({"Gotovina", "Reprezentacija"}, payments("tool_izv_KnjigaDnevnihPrometa_PoPlacanjima_Sistemsko"))
+
+        Dim rows As Integer = -1, total2 As String = Nothing, pdf As String = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_KnjigaDnevnihPrometa_PoPlacanjimaPorezima"),
+                 Period(New Date(2024, 3, 14), Day15),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_List_DNEVNI_PROMETI_Placanja_Porezi)(Sub(f)
+                                                                                            rows = ZalnoNorProgram.Grid(f).Rows.Count
+                                                                                            total2 = f.lbl_total.Text
+                                                                                            f.UltraButton_Tisak.PerformClick()
+                                                                                            f.UltraButton_Cancel.PerformClick()
+                                                                                        End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_a4.PerformClick()),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_A4)(Sub(f)
+                                                                 pdf = Text.Encoding.UTF8.GetString(f.ReportViewerA4.LocalReport.Render("PDF"))
+                                                                 f.UltraButton_CANCEL.PerformClick()
+                                                             End Sub))
+        Assert.Equal(2, rows)
+        Assert.Equal(Money(150), total2)
+        Assert.StartsWith("%PDF", pdf)
+        Assert.Contains("15.03.2024", pdf)
+        Assert.Empty(P.Messages)
     End Sub
 
 End Class

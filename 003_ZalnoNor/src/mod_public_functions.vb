@@ -405,7 +405,9 @@ Public Module mod_PUBLIC_FUNCTIONS
         Dim myMemSize As New Size(in_Image.Width, in_Image.Height)
         Dim myMemBitmap As New Bitmap(in_Image, myMemSize)
 
-        myMemBitmap.Save(in_path, myImgFormat)
+        Using fs As New FileStream(in_path, FileMode.Create)
+            myMemBitmap.Save(fs, myImgFormat)
+        End Using
     End Sub
 
     ''' <summary>

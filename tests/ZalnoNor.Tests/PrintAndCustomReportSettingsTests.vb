@@ -2,20 +2,38 @@ Imports System.Drawing
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>The program behind the licence for the print settings, touch look and Jallero reports of Servis (issue 23):
-''' SQL answers from data_settings and data_print (issuing places, turnover by payment types and taxes); a PC edition
-''' set in memory (the licence stays unregistered).</summary>
+''' SQL answers from data_settings and data_print (issuing places, turnover by payment types and taxes), this machine's
+''' printers from the CUPS stand-in (stubs/Cups); a PC edition set in memory (the licence stays unregistered).</summary>
 Public Class PrintSettingsProgram
     Inherits ZalnoNorProgram
+    Implements IDisposable
+    Private Shared Cups As StandIn
 
     Public Sub New()
-        MyBase.New("data_settings", "data_print")
+        MyBase.New(StartCups("data_settings", "data_print"))
     End Sub
+
+    ''' <summary>The CUPS stand-in with this machine's printers, named to libcups (through which Mono lists the installed
+    ''' printers) before the program touches printing.</summary>
+    Private Shared Function StartCups(ParamArray folders As String()) As String()
+        Dim data = Path.Combine(Path.GetTempPath(), "zalnonor_cups_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(data)
+        File.WriteAllLines(Path.Combine(data, "printers.txt"), {"Ured_Laser|HP LaserJet (Ured)", "Racunovodstvo_A4|Brother A4 (Računovodstvo)"})
+        Cups = New StandIn("mono", ChrW(34) & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Cups.exe") & ChrW(34) & " {port} " & ChrW(34) & data & ChrW(34))
+        Environment.SetEnvironmentVariable("CUPS_SERVER", "127.0.0.1:" & Cups.Port)
+        Return folders
+    End Function
 
     ' The licence stays unregistered; its features are set in memory, as a registered copy has them.
     Protected Overrides Sub Licensed()
         For Each lic In {mod_CONFIGURATION.varConfig_LICENCE_MAIN, mod_CONFIGURATION.varConfig_LICENCE_WORK}
             lic.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC
         Next
+    End Sub
+
+    Public Overloads Sub Dispose() Implements IDisposable.Dispose
+        MyBase.Dispose()
+        Cups.Dispose()
     End Sub
 End Class
 
@@ -85,11 +103,39 @@ Public Class PrintAndCustomReportSettingsTests
                End Function
     End Function
 
-    ' Servis > Podešavanja ispisa > Printeri narudžbi: a printer added for the kitchen (its issuing place picked, the file
-    ' interface) is saved when the list closes, read by the start, listed when the tool opens again, and its test print
-    ' lands in the program's print file.
+    ' Servis > Podešavanja ispisa > A4 printer: one of this machine's printers (as the print server lists them) chosen is
+    ' saved, read by the start and shown when the tool opens again. Printeri narudžbi: a printer added for the kitchen
+    ' (its issuing place picked, the file interface) is saved when the list closes, read by the start, listed when the
+    ' tool opens again, and its test print lands in the program's print file.
     <Fact>
-    Public Sub Order_printer_added_saved_and_test_printed()
+    Public Sub A4_and_order_printers_set_saved_and_read_back()
+        Dim listedA4 = ""
+        RunJob(Tool("tool_ser_pod_ispisa_printer_racun_a4"),
+               ZalnoNorProgram.OnForm(Of frm_Service_Pod_Ispis_PRINTER_RACUN_A4)(Sub(f)
+                                                                                    f.UltraButton_SelectPrinter.PerformClick()
+                                                                                    f.UltraButton_Cancel.PerformClick()
+                                                                                End Sub),
+               ZalnoNorProgram.OnForm(Of frm_Pub_LIST_SELECT_SMALL)(Sub(f)
+                                                                       Dim g = ZalnoNorProgram.Grid(f)
+                                                                       listedA4 = String.Join(",", g.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Printer_name").Value)))
+                                                                       g.ActiveRow = g.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("Printer_name").Value) = "Racunovodstvo_A4")
+                                                                       f.sel_SortByRow = g.ActiveRow
+                                                                       f.DialogResult = DialogResult.OK
+                                                                   End Sub))
+        Assert.Equal("Racunovodstvo_A4,Ured_Laser", listedA4)
+        Assert.Equal("Racunovodstvo_A4", CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_Printer_A4), cls_settings_printer_a4).WinCurrentPRINTER_Name)
+        P.Do(Sub(m)
+                 mod_CONFIGURATION.varConfig_PRINTER_A4 = Nothing
+                 mod_CONFIGURATION.Init_Config_POS_printer_MAIN_A4()
+             End Sub)
+        Assert.Equal("Racunovodstvo_A4", mod_CONFIGURATION.varConfig_PRINTER_A4.WinCurrentPRINTER_Name)
+        Dim shownA4 = ""
+        RunJob(Tool("tool_ser_pod_ispisa_printer_racun_a4"),
+               ZalnoNorProgram.OnForm(Of frm_Service_Pod_Ispis_PRINTER_RACUN_A4)(Sub(f)
+                                                                                    shownA4 = f.lbl_naziv_printera.Text
+                                                                                    f.UltraButton_Cancel.PerformClick()
+                                                                                End Sub))
+        Assert.Equal("Racunovodstvo_A4", shownA4)
         RunJob(Tool("tool_ser_pod_ispisa_printer_narudzba"),
                ZalnoNorProgram.OnForm(Of frm_Service_Pod_Ispis_PRINTER_NARUDZBA_POS_List)(Sub(f)
                                                                                              f.UltraButton_DODAJ_PRINTER.PerformClick()

@@ -214,7 +214,7 @@ Public Class PrintAndCustomReportSettingsTests
 
     ' Servis > Touch grupe > Top lista, Fontovi (standardni prikaz): the top list switched on with 40 articles ordered by
     ' price, and a font of one article matrix chosen on the font dialog, are saved, read by the start, and shown when the
-    ' tools open again.
+    ' tools open again; the touch screens' tables then ask for that many top articles.
     <Fact>
     Public Sub Touch_top_list_and_article_fonts_saved_and_read_back()
         RunJob(Tool("tool_ser_pod_touch_grupe_artikli_top"),
@@ -254,6 +254,11 @@ Public Class PrintAndCustomReportSettingsTests
                  mod_CONFIGURATION.Init_Config_TOUCH_SCREEN_ARTIKLI_FONT_VIEW_STANDARD()
              End Sub)
         Assert.Equal(40, mod_CONFIGURATION.varConfig_TOP_ARTIKLI_TOUCH_GROUP.Broj_Artikala)
+        ' The waiters' working tables (as the program loads them for the touch screens) ask for the top list's 40 articles.
+        P.Do(Sub(m) mod_KONOBAR.modKonobar_INIT_ALL_WORKING_TABLES())
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Izvjesca_Get_TOP_LISTA_ARTIKALA @topNr=40"))
+        Dim topTable = mod_KONOBAR.var_TouchArtikliObj.FullList_DSet.Tables(0)
+        Assert.Equal("Mineralna voda", CStr(topTable.Rows.Cast(Of DataRow).Single()("ar_naziv")))
         Assert.Equal(14, mod_CONFIGURATION.varConfig_TOUCH_SCREEN_ARTIKLI_FONT_VIEW_STANDARD.Articlematrix_06_X_03_FontSize)
         Dim shownCount = "", shownOrder = "", shownFont = ""
         RunJob(Tool("tool_ser_pod_touch_grupe_artikli_top"),

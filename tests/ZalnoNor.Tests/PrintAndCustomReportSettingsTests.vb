@@ -38,7 +38,7 @@ Public Class PrintSettingsProgram
 End Class
 
 ''' <summary>
-''' Servis > Podešavanja ispisa (order printers, company logo), touch look (top list, fonts) and the Jallero custom
+''' Servis > Podešavanja ispisa (A4 and order printers, company logo), touch look (top list, fonts) and the Jallero custom
 ''' reports, each from its tool of UserControl_ADMINISTRATOR behind the licence, against the SQL Server stand-in: a
 ''' setting changed is saved to its cnfg file, read again as the program's start reads it (mod_CONFIGURATION.Init_Config_*)
 ''' and shown when the tool opens again.

@@ -24,21 +24,6 @@ Public Class PosAndMaterialReportTests
 
     Private Shared ReadOnly Day15 As New Date(2024, 3, 15)
 
-    Private Shared Function Day(ByVal d As Date) As Func(Of Form, Type)
-        Return ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_DAY)(Sub(f)
-                                                                 f.UltraCalendarMain.CalendarInfo.ActiveDay = f.UltraCalendarMain.CalendarInfo.GetDay(d)
-                                                                 f.UltraButton_OK.PerformClick()
-                                                             End Sub)
-    End Function
-
-    Private Shared Function Period(ByVal d1 As Date, ByVal d2 As Date) As Func(Of Form, Type)
-        Return ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f)
-                                                                    f.UltraCalendar_Start.CalendarInfo.ActiveDay = f.UltraCalendar_Start.CalendarInfo.GetDay(d1)
-                                                                    f.UltraCalendar_End.CalendarInfo.ActiveDay = f.UltraCalendar_End.CalendarInfo.GetDay(d2)
-                                                                    f.UltraButton_OK.PerformClick()
-                                                                End Sub)
-    End Function
-
     ''' <summary>A list choice (frm_Pub_LIST_SELECT_SMALL / _MEDIUM): the row whose cell key has value, Enter.</summary>
     Private Shared Function Pick(Of T As Form)(ByVal key As String, ByVal value As String) As Func(Of Form, Type)
         Return ZalnoNorProgram.OnForm(Of T)(Sub(f)
@@ -86,7 +71,7 @@ Public Class PosAndMaterialReportTests
         File.Delete(Path.Combine(P.Dir, "log", "bcprint.txt"))
         Dim text As String = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_PorezNaPotrosnju"),
-                 Period(Day15, Day15),
+                 ZalnoNorProgram.Period(Day15, Day15),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Fin_DETALJNO)(Sub(f)
                                                                       text = f.rtxt.Text
                                                                       f.UltraButton_Tisak.PerformClick()
@@ -102,7 +87,7 @@ Public Class PosAndMaterialReportTests
 
         Dim hours As String() = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_Prodaja_Po_Satima"),
-                 Period(Day15, Day15),
+                 ZalnoNorProgram.Period(Day15, Day15),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Rest_PRODAJA_PO_SATIMA)(Sub(f)
                                                                                 hours = ZalnoNorProgram.Grid(f).Rows.Cast(Of UltraGridRow)().Select(Function(r) CStr(r.Cells("Hour_Period").Value) & " " & CStr(r.Cells("Percent_String").Value)).ToArray()
                                                                                 f.UltraButton_Cancel.PerformClick()
@@ -112,7 +97,7 @@ Public Class PosAndMaterialReportTests
 
         Dim rows As Integer = -1, trans As String = Nothing, promet As String = Nothing, ukupno As String = Nothing, bill As Double = -1
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_knjiga_izlaznih_racuna"),
-                 Period(Day15, Day15),
+                 ZalnoNorProgram.Period(Day15, Day15),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Rest_KNJIGA_IZLAZNIH_RACUNA)(Sub(f)
                                                                                      rows = ZalnoNorProgram.Grid(f).Rows.Count
                                                                                      bill = CDbl(ZalnoNorProgram.Grid(f).Rows(1).Cells("TOTAL").Value)
@@ -132,7 +117,7 @@ Public Class PosAndMaterialReportTests
         Dim article As String = Nothing, total As String = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_prodaja_artikla_po_danima"),
                  Pick(Of frm_Pub_LIST_SELECT_MEDIUM)("ar_naziv", "Mineralna voda"),
-                 Period(New Date(2024, 3, 14), Day15),
+                 ZalnoNorProgram.Period(New Date(2024, 3, 14), Day15),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Rest_PRODAJA_ARTIKLA_PO_DANIMA)(Sub(f)
                                                                                        rows = ZalnoNorProgram.Grid(f).Rows.Count
                                                                                        article = f.lbl_ar_name.Text
@@ -146,7 +131,7 @@ Public Class PosAndMaterialReportTests
 
         Dim profit As String = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_profit"),
-                 Period(Day15, Day15),
+                 ZalnoNorProgram.Period(Day15, Day15),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Rest_PROFIT)(Sub(f)
                                                                     profit = f.lbl_profit.Text
                                                                     f.UltraButton_Cancel.PerformClick()
@@ -156,7 +141,7 @@ Public Class PosAndMaterialReportTests
         Assert.Equal(Money(100 - 12), profit)
 
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_rang_lista_prodaje"),
-                 Period(Day15, Day15),
+                 ZalnoNorProgram.Period(Day15, Day15),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Rest_PRODAJA_TOP_LISTA_ARTIKALA)(Sub(f)
                                                                                         rows = ZalnoNorProgram.Grid(f).Rows.Count
                                                                                         f.UltraButton_Cancel.PerformClick()
@@ -175,7 +160,7 @@ Public Class PosAndMaterialReportTests
     Public Sub Material_report_variants_from_their_tools()
         Dim total As String = Nothing, pdf As String = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_dnev_ProdaniArtikli_PoGrupama"),
-                 Day(Day15),
+                 ZalnoNorProgram.Day(Day15),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Po_Grupama)(Sub(f)
                                                                                        total = f.lbl_TOTAL.Text
                                                                                        f.UltraButton_Tisak.PerformClick()
@@ -194,7 +179,7 @@ Public Class PosAndMaterialReportTests
         Dim waiter As String = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_period_ProdaniArtikli_PoGrupama_Konobar"),
                  Pick(Of frm_Pub_LIST_SELECT_MEDIUM)("kn_name", "Ana"),
-                 Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
+                 ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Po_Grupama)(Sub(f)
                                                                                        total = f.lbl_TOTAL.Text
                                                                                        waiter = f.lbl_konobar.Text
@@ -205,7 +190,7 @@ Public Class PosAndMaterialReportTests
         Assert.Contains("Ana", waiter)
 
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_dnev_ProdaniArtikli_Filtrirani"),
-                 Day(Day15),
+                 ZalnoNorProgram.Day(Day15),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Special_Query)(Sub(f) f.UltraButton_OK.PerformClick()),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Special_List)(Sub(f)
                                                                                          total = f.lbl_total.Text
@@ -214,17 +199,17 @@ Public Class PosAndMaterialReportTests
         Called("Izvjesca_Get_PRODANI_ARTIKLI", "@day_start=2024-03-15 00:00:00")
         Assert.Equal(Money(70), total)
 
-        Assert.Equal(Money(12), Used("tool_izv_mat_dnev_UtrosakSirovine", Day(Day15))(0))
-        Dim cash = Used("tool_izv_mat_period_UtrosakSirovine_Po_Placanju", Period(Day15, Day15), Pick(Of frm_Pub_LIST_SELECT_SMALL)("np_name", "Gotovina"))
+        Assert.Equal(Money(12), Used("tool_izv_mat_dnev_UtrosakSirovine", ZalnoNorProgram.Day(Day15))(0))
+        Dim cash = Used("tool_izv_mat_period_UtrosakSirovine_Po_Placanju", ZalnoNorProgram.Period(Day15, Day15), Pick(Of frm_Pub_LIST_SELECT_SMALL)("np_name", "Gotovina"))
         Assert.Equal(Money(12), cash(0))
         Assert.Contains("Gotovina", cash(1))
-        Assert.Equal(Money(0), Used("tool_izv_mat_dnev_UtrosakSirovine_Bez_Placanja", Day(Day15), Pick(Of frm_Pub_LIST_SELECT_SMALL)("np_name", "Gotovina"))(0))
-        Assert.Equal(Money(14.4), Used("tool_izv_mat_period_UtrosakSirovine_SviSkladDok", Period(New Date(2024, 3, 1), New Date(2024, 3, 31)))(0))
+        Assert.Equal(Money(0), Used("tool_izv_mat_dnev_UtrosakSirovine_Bez_Placanja", ZalnoNorProgram.Day(Day15), Pick(Of frm_Pub_LIST_SELECT_SMALL)("np_name", "Gotovina"))(0))
+        Assert.Equal(Money(14.4), Used("tool_izv_mat_period_UtrosakSirovine_SviSkladDok", ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)))(0))
 
         File.Delete(Path.Combine(P.Dir, "log", "bcprint.txt"))
         Dim beforeAuto = P.Log().Count
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_dnev_ProdaniArtikli_AutoPrint"),
-                 Period(New Date(2024, 3, 14), Day15),
+                 ZalnoNorProgram.Period(New Date(2024, 3, 14), Day15),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Auto_Print)(Sub(f) f.UltraButton_Start.PerformClick()))
         Assert.Equal(2, P.Log().Skip(beforeAuto).Count(Function(l) l.StartsWith("EXEC Izvjesca_Get_PRODANI_ARTIKLI ")))
         Assert.Equal(2, Text.RegularExpressions.Regex.Matches(PosPrint(), "Pizza").Count)
@@ -239,7 +224,7 @@ Public Class PosAndMaterialReportTests
         Dim payments = Function(tool As String) As String()
                            Dim names As String() = Nothing, total As String = Nothing, before = P.Log().Count
                            P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick(tool),
-                                    Period(New Date(2024, 3, 14), Day15),
+                                    ZalnoNorProgram.Period(New Date(2024, 3, 14), Day15),
                                     ZalnoNorProgram.OnForm(Of frm_Izvj_List_DNEVNI_PROMETI_Placanja)(Sub(f)
                                                                                                         Dim ds = CType(ZalnoNorProgram.Grid(f).DataSource, DataSet)
                                                                                                         names = ds.Tables(1).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("PLACANJE_NAME"))).Distinct().ToArray()
@@ -257,7 +242,7 @@ Public Class PosAndMaterialReportTests
 
         Dim rows As Integer = -1, total2 As String = Nothing, pdf As String = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_KnjigaDnevnihPrometa_PoPlacanjimaPorezima"),
-                 Period(New Date(2024, 3, 14), Day15),
+                 ZalnoNorProgram.Period(New Date(2024, 3, 14), Day15),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_List_DNEVNI_PROMETI_Placanja_Porezi)(Sub(f)
                                                                                             rows = ZalnoNorProgram.Grid(f).Rows.Count
                                                                                             total2 = f.lbl_total.Text

@@ -18,7 +18,7 @@ Public Class AndroidJobTests
         Implements IDisposable
 
         Public Shared Port As Integer
-        Public Shared Fiskal As FiskalStandIn
+        Public Shared Fiskal As StandIn
         Public Started As Boolean
 
         Private Sub DisposeAll() Implements IDisposable.Dispose
@@ -45,9 +45,9 @@ Public Class AndroidJobTests
             mod_FILESYSTEM.modFile_SaveObject_Serialized(users, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_bluepos_server_users)
             ' A bill closed from the app is signed with the sales tests' certificate at the fiscalization stand-in.
             File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_sales", "certifikat.pfx"), dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Certifikat)
-            Fiskal = New FiskalStandIn()
+            Fiskal = New StandIn("Fiskalizacija.exe", "{port} {log} -stdin")
             Dim fiskal_ = mod_CONFIGURATION.Init_Config_Default_FISKALIZACIJA()
-            fiskal_.v_HostName = Fiskal.Url
+            fiskal_.v_HostName = Fiskal.Address & "/FiskalizacijaService"
             fiskal_.v_PoslProstor = "PP1"
             mod_FILESYSTEM.modFile_SaveObject_Serialized(fiskal_, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Fiskalizacija)
         End Sub

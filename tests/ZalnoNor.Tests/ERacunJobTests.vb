@@ -12,7 +12,7 @@ Public NotInheritable Class ERacunProgram
     Inherits ZalnoNorProgram
     Implements IDisposable
 
-    Public Service As HttpStandIn
+    Public Service As StandIn
 
     Public Sub New()
         MyBase.New("data_sales", "data_eracun")
@@ -36,7 +36,7 @@ Public NotInheritable Class ERacunProgram
         postavke.var_CONFIG_ERacun_POSLOVNI_PROCES_DEFAULT = "P1"
         postavke.var_CONFIG_ERacun_PRIKAZ_OPCIJA = False
         mod_FILESYSTEM.modFile_SaveObject_Serialized(postavke, programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_ERacun_Postavke)
-        Service = New HttpStandIn("ERacun.exe", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_eracun", "service"))
+        Service = New StandIn("ERacun.exe", "{port} {data} {log}", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_eracun", "service"))
         ZalnoNorProgram.SetAppSetting("ERACUN_EPOSLOVANJE_WEB_ADDRESS", Service.Address)
         ZalnoNorProgram.SetAppSetting("ERACUN_MOJ_ERACUN_WEB_ADDRESS", Service.Address)
     End Sub

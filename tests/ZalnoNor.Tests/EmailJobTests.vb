@@ -18,7 +18,7 @@ Public Class EmailJobTests
         Public Shared SmtpPort As Integer
         Public Shared MailFolder As String
         ' Stops when the test process ends (its standard input closes).
-        Private Shared Smtp As Process
+        Private Shared Smtp As StandIn
 
         Public Sub New()
             MyBase.New("data_email")
@@ -26,13 +26,9 @@ Public Class EmailJobTests
 
         ''' <summary>A PC edition (unregistered), the SMTP stand-in started, the custom sender and two recipients.</summary>
         Protected Overrides Sub Prepare(ByVal dir As String)
-            Dim l As New TcpListener(IPAddress.Loopback, 0)
-            l.Start()
-            SmtpPort = CType(l.LocalEndpoint, IPEndPoint).Port
-            l.Stop()
-            MailFolder = Path.Combine(dir, "smtp_mail")
-            Smtp = Process.Start(New ProcessStartInfo("mono", String.Join(" ", {Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Smtp.exe"), SmtpPort.ToString(), MailFolder, Path.Combine(dir, "smtp.log"), "-stdin"})) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardInput = True})
-            Smtp.StandardOutput.ReadLine()
+            Smtp = New StandIn("Smtp.exe", "{port} {data} {log} -stdin")
+            SmtpPort = Smtp.Port
+            MailFolder = Smtp.DataFolder
             Dim sender As New cls_settings_email_senders_prilagodeni With {.Email_Address = "blagajna@lokal.hr", .SMTP_Server = "127.0.0.1", .UserName = "blagajna", .Password = "tajna", .Use_SSL = False, .Port = SmtpPort}
             mod_FILESYSTEM.modFile_SaveObject_Serialized(sender, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Email_Sender_Prilagodeni)
             mod_FILESYSTEM.modFile_SaveObject_Serialized(New cls_settings_email_senders_settings With {.Email_Settings_Index_Enum = 2}, dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Email_Sender_Settings)

@@ -11,7 +11,7 @@ Public NotInheritable Class M2PayProgram
     Inherits ZalnoNorProgram
     Implements IDisposable
 
-    Public Service As HttpStandIn
+    Public Service As StandIn
 
     Public Sub New()
         MyBase.New("data_sales", "data_m2pay")
@@ -20,7 +20,7 @@ Public NotInheritable Class M2PayProgram
     Protected Overrides Sub Prepare(ByVal programFolder As String)
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_sales", "certifikat.pfx"), programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Certifikat)
         mod_FILESYSTEM.modFile_SaveObject_Serialized(ShopSettings(), programFolder & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_m2pay)
-        Service = New HttpStandIn("M2Pay.exe", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_m2pay", "service"))
+        Service = New StandIn("M2Pay.exe", "{port} {data} {log}", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data_m2pay", "service"))
         ZalnoNorProgram.SetAppSetting("M2PAY_WEB_ADDRESS", Service.Address)
     End Sub
 

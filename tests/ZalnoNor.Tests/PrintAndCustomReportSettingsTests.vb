@@ -16,10 +16,8 @@ Public Class PrintSettingsProgram
     ''' <summary>The CUPS stand-in with this machine's printers, named to libcups (through which Mono lists the installed
     ''' printers) before the program touches printing.</summary>
     Private Shared Function StartCups(ParamArray folders As String()) As String()
-        Dim data = Path.Combine(Path.GetTempPath(), "zalnonor_cups_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(data)
-        File.WriteAllLines(Path.Combine(data, "printers.txt"), {"Ured_Laser|HP LaserJet (Ured)", "Racunovodstvo_A4|Brother A4 (Računovodstvo)"})
-        Cups = New StandIn("mono", ChrW(34) & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Cups.exe") & ChrW(34) & " {port} " & ChrW(34) & data & ChrW(34))
+        Cups = New StandIn("Cups.exe", "{port} {data}")
+        File.WriteAllLines(Path.Combine(Cups.DataFolder, "printers.txt"), {"Ured_Laser|HP LaserJet (Ured)", "Racunovodstvo_A4|Brother A4 (Računovodstvo)"})
         Environment.SetEnvironmentVariable("CUPS_SERVER", "127.0.0.1:" & Cups.Port)
         Return folders
     End Function

@@ -20,8 +20,8 @@ Public Class ServiceProgram
         LanreraData = CopyData("lanrera")
         QrData = CopyData("qr")
         UpdateData = CopyData("update")
-        Dim lanrera As New StandIn("mono", Stub("Lanrera.exe") & " {port} " & Quote(LanreraData) & " " & Quote(LanreraData & ".log"))
-        Dim qr As New StandIn("mono", Stub("QrCjenik.exe") & " {port} " & Quote(QrData) & " " & Quote(QrData & ".log"))
+        Dim lanrera As New StandIn("Lanrera.exe", "{port} " & Quote(LanreraData) & " " & Quote(LanreraData & ".log"))
+        Dim qr As New StandIn("QrCjenik.exe", "{port} " & Quote(QrData) & " " & Quote(QrData & ".log"))
         Dim web As New StandIn("/usr/bin/python3", "-m http.server {port} --bind 127.0.0.1 --directory " & Quote(UpdateData))
         StandIns.AddRange({lanrera, qr, web})
         SetAppSetting("LANRERA_SERVER_ADDRESS", "127.0.0.1:" & lanrera.Port)
@@ -56,42 +56,9 @@ Public Class ServiceProgram
         Return dir
     End Function
 
-    Private Shared Function Stub(exe As String) As String
-        Return Quote(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, exe))
-    End Function
-
     Private Shared Function Quote(s As String) As String
         Return ChrW(34) & s & ChrW(34)
     End Function
-End Class
-
-''' <summary>A stand-in process on a free port of 127.0.0.1 ("{port}" in its arguments), stopped at Dispose.</summary>
-Public Class StandIn
-    Implements IDisposable
-    Public ReadOnly Port As Integer
-    Private ReadOnly Proc As Process
-    Public Sub New(exe As String, args As String)
-        Dim probe As New TcpListener(IPAddress.Loopback, 0)
-        probe.Start()
-        Port = CType(probe.LocalEndpoint, IPEndPoint).Port
-        probe.Stop()
-        Proc = Process.Start(New ProcessStartInfo(exe, args.Replace("{port}", Port.ToString)) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
-        For attempt = 1 To 100
-            Try
-                Using c As New TcpClient()
-                    c.Connect("127.0.0.1", Port)
-                End Using
-                Return
-            Catch ex As SocketException
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
-        Throw New InvalidOperationException(exe & " did not start")
-    End Sub
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If Not Proc.HasExited Then Proc.Kill()
-        Proc.WaitForExit(5000)
-    End Sub
 End Class
 
 ''' <summary>

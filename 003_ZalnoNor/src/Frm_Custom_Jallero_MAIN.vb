@@ -578,6 +578,7 @@ Public Class Frm_Custom_Jallero_MAIN
 
             ' Convert to view
             finalListLocal.ResultDView = finalListLocal.ResultDTable.DefaultView
+            finalListLocal.RecalculateTotalBasedOnFilter()
 
             ' --------------------- INIT FORM
             Dim FRM_izvjesce As New Frm_Custom_Jallero_UTROSAK_SIROVINE

@@ -100,7 +100,7 @@ Public Class ExtraSettingsAndCustomReportTests
                                                                                           purchase = {f.lbl_uk_fin_vrijednost_nabave.Text, f.lbl_uk_utrosena_fin_vrijednost.Text, CStr(ZalnoNorProgram.Grid(f).Rows.Count)}
                                                                                           f.UltraButton_Cancel.PerformClick()
                                                                                       End Sub))
-        Assert.Equal({(25.0).ToString("####,##0.00"), (3.75).ToString("####,##0.00"), "2"}, purchase)
+        Assert.Equal({(25.0).ToString("####,##0.00"), (5.0).ToString("####,##0.00"), "2"}, purchase)
 
         Dim usage As String() = Nothing, usageTotal = ""
         P.RunJob(Tool("tool_ser_pod_ext_sustavi_calvatec"),
@@ -111,8 +111,8 @@ Public Class ExtraSettingsAndCustomReportTests
                                                                                    usageTotal = f.lbl_TOTAL.Text
                                                                                    f.UltraButton_Cancel.PerformClick()
                                                                                End Sub))
-        Assert.Equal({"Kava Arabica 1 kg Gotovina 1.5 3.75"}, usage.Select(Function(x) x.Replace(",", ".")).ToArray())
-        Assert.Equal((3.75).ToString("####,##0.00"), usageTotal)
+        Assert.Equal({"Kava Arabica 1 kg Gotovina 1.5 3.75", "Kava Arabica 1 kg OTPIS 0.5 1.25"}, usage.Select(Function(x) x.Replace(",", ".")).ToArray())
+        Assert.Equal((5.0).ToString("####,##0.00"), usageTotal)
 
         Dim sold As String() = Nothing, soldTotal = ""
         P.RunJob(Tool("tool_ser_pod_ext_sustavi_calvatec"),

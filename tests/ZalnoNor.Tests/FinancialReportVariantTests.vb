@@ -25,21 +25,6 @@ Public Class FinancialReportVariantTests
 
     Private Shared ReadOnly Dan As New Date(2024, 3, 15)
 
-    Private Shared Function Day() As Func(Of Form, Type)
-        Return ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_DAY)(Sub(f)
-                                                                 f.UltraCalendarMain.CalendarInfo.ActiveDay = f.UltraCalendarMain.CalendarInfo.GetDay(Dan)
-                                                                 f.UltraButton_OK.PerformClick()
-                                                             End Sub)
-    End Function
-
-    Private Shared Function Period() As Func(Of Form, Type)
-        Return ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD)(Sub(f)
-                                                                    f.UltraCalendar_Start.CalendarInfo.ActiveDay = f.UltraCalendar_Start.CalendarInfo.GetDay(New Date(2024, 3, 1))
-                                                                    f.UltraCalendar_End.CalendarInfo.ActiveDay = f.UltraCalendar_End.CalendarInfo.GetDay(New Date(2024, 3, 31))
-                                                                    f.UltraButton_OK.PerformClick()
-                                                                End Sub)
-    End Function
-
     ''' <summary>A list form's row picked (by a cell's text) and taken with Enter.</summary>
     Private Shared Function Pick(Of T As Form)(ByVal column As String, ByVal value As String) As Func(Of Form, Type)
         Return ZalnoNorProgram.OnForm(Of T)(Sub(f)
@@ -55,7 +40,7 @@ Public Class FinancialReportVariantTests
         Dim steps = before.ToList()
         steps.Add(ZalnoNorProgram.OnForm(Of T)(Sub(f)
                                                    shown = read(f)
-                                                   CType(CallByName(f, "UltraButton_Cancel", CallType.Get), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                   CType(f.Controls.Find("UltraButton_Cancel", True).First(), Infragistics.Win.Misc.UltraButton).PerformClick()
                                                End Sub))
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick(tool), steps.ToArray())
         Assert.Empty(P.Messages)
@@ -77,30 +62,30 @@ Public Class FinancialReportVariantTests
     <Fact>
     Public Sub Daily_by_waiters_registers_and_shifts()
         Dim before = P.Log().Count
-        Dim text = Report(Of frm_Izvj_Fin_DETALJNO)("tool_izv_fin_dnev_Po_Konobarima", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt.Text, Day())
+        Dim text = Report(Of frm_Izvj_Fin_DETALJNO)("tool_izv_fin_dnev_Po_Konobarima", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt.Text, ZalnoNorProgram.Day(Dan))
         Assert.StartsWith(Money(175) & "|", text)
         Assert.Contains("Ana", text)
         Assert.Contains("Marko", text)
 
-        text = Report(Of frm_Izvj_Fin_KONOBARI_PLACANJA)("tool_izv_fin_dnev_Po_Konobarima_Placanja", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt_detaljno.Text, Day())
+        text = Report(Of frm_Izvj_Fin_KONOBARI_PLACANJA)("tool_izv_fin_dnev_Po_Konobarima_Placanja", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt_detaljno.Text, ZalnoNorProgram.Day(Dan))
         Assert.StartsWith(Money(175) & "|", text)
 
-        text = Report(Of frm_Izvj_Fin_DETALJNO)("tool_izv_fin_dnev_Po_Kasama", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt.Text, Day())
+        text = Report(Of frm_Izvj_Fin_DETALJNO)("tool_izv_fin_dnev_Po_Kasama", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt.Text, ZalnoNorProgram.Day(Dan))
         Assert.StartsWith(Money(175) & "|", text)
         Assert.Contains("Kasa 2", text)
 
-        text = Report(Of frm_Izvj_Fin_KASE_PLACANJA)("tool_izv_fin_dnev_Po_Kasama_Placanja", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt_detaljno.Text & "|" & f.rtxt_osnovno.Text, Day())
+        text = Report(Of frm_Izvj_Fin_KASE_PLACANJA)("tool_izv_fin_dnev_Po_Kasama_Placanja", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt_detaljno.Text & "|" & f.rtxt_osnovno.Text, ZalnoNorProgram.Day(Dan))
         Assert.StartsWith(Money(175) & "|", text)
         Assert.Contains("Kasa 2", text)
         Assert.Contains("PDV 25%", text)
 
         before = P.Log().Count
-        text = Report(Of frm_Izvj_Fin_DETALJNO)("tool_izv_fin_dnev_Po_Smjenama", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt.Text, Day())
+        text = Report(Of frm_Izvj_Fin_DETALJNO)("tool_izv_fin_dnev_Po_Smjenama", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt.Text, ZalnoNorProgram.Day(Dan))
         Assert.Equal(2, Calls("Izvjesca_Get_FINANCIJSKO", before).Where(Function(l) l.Contains("@use_shift=1")).Count())
         Assert.Contains("Popodnevna", text)
 
         before = P.Log().Count
-        text = Report(Of frm_Izvj_Fin_KONOBARI_PLACANJA)("tool_izv_fin_dnev_Po_Smjenama_Detaljno", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt_detaljno.Text, Day(), Pick(Of frm_Pub_LIST_SELECT_SMALL)("sm_name", "Jutarnja"))
+        text = Report(Of frm_Izvj_Fin_KONOBARI_PLACANJA)("tool_izv_fin_dnev_Po_Smjenama_Detaljno", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt_detaljno.Text, ZalnoNorProgram.Day(Dan), Pick(Of frm_Pub_LIST_SELECT_SMALL)("sm_name", "Jutarnja"))
         Assert.Contains(Calls("Izvjesca_Get_FINANCIJSKO", before), Function(l) l.Contains("@use_po_konobarima=1") AndAlso l.Contains("@shift_min_start=420") AndAlso l.Contains("@shift_min_end=899"))
         Assert.StartsWith(Money(175) & "|", text)
     End Sub
@@ -111,18 +96,18 @@ Public Class FinancialReportVariantTests
     <Fact>
     Public Sub Period_basic_by_categories_and_by_payment_types_with_taxes_to_A4()
         Dim before = P.Log().Count
-        Dim text = Report(Of frm_Izvj_Fin_OSNOVNO)("tool_izv_fin_period_Osnovno", Function(f) f.rtxt.Text, Period())
+        Dim text = Report(Of frm_Izvj_Fin_OSNOVNO)("tool_izv_fin_period_Osnovno", Function(f) f.rtxt.Text, ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)))
         Assert.Contains(Calls("Izvjesca_Get_FINANCIJSKO", before), Function(l) l.Contains("@is_period_nadnevak=") AndAlso l.Contains("@day_start=2024-03-01 00:00:00") AndAlso l.Contains("@day_end=2024-03-31 23:59:59"))
         Assert.Contains("01.03.2024", text)
         Assert.Contains(Money(125), text)
 
-        text = Report(Of frm_Izvj_Fin_DETALJNO)("tool_izv_fin_period_Po_Kateg_Artikala", Function(f) f.lbl_ukupno.Text & "|" & f.lbl_uk_broj_racuna.Text & "|" & f.rtxt.Text, Period())
+        text = Report(Of frm_Izvj_Fin_DETALJNO)("tool_izv_fin_period_Po_Kateg_Artikala", Function(f) f.lbl_ukupno.Text & "|" & f.lbl_uk_broj_racuna.Text & "|" & f.rtxt.Text, ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)))
         Assert.StartsWith(Money(175) & "|5|", text)
         Assert.Contains("Hrana", text)
 
         Dim total As String = Nothing, screen As String = Nothing, payments As DataTable = Nothing, pdf As String = Nothing, a4Error As String = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_fin_period_Po_Vrstama_Placanja_Porezi"),
-                 Period(),
+                 ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Fin_DETALJNO)(Sub(f)
                                                                       total = f.lbl_ukupno.Text
                                                                       screen = f.rtxt.Text
@@ -130,17 +115,16 @@ Public Class FinancialReportVariantTests
                                                                       f.UltraButton_Cancel.PerformClick()
                                                                   End Sub),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_a4.PerformClick()),
-                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_A4)(Sub(f) AfterLoad(f, Function() f.ReportViewerA4.LocalReport.DataSources.Count > 0,
-                                                                              Sub()
-                                                                                  Try
-                                                                                      Dim rep = f.ReportViewerA4.LocalReport
-                                                                                      payments = AsTable(rep.DataSources("ds_izvj_fin_PoVrstamaPlacanja_dt_izvj_fin_Main_nacini_placanja").Value)
-                                                                                      pdf = System.Text.Encoding.UTF8.GetString(rep.Render("PDF"))
-                                                                                  Catch ex As Exception
-                                                                                      a4Error = ex.ToString()
-                                                                                  End Try
-                                                                                  f.UltraButton_CANCEL.PerformClick()
-                                                                              End Sub)))
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_A4)(Sub(f)
+                                                                 Try
+                                                                     Dim rep = f.ReportViewerA4.LocalReport
+                                                                     payments = AsTable(rep.DataSources("ds_izvj_fin_PoVrstamaPlacanja_dt_izvj_fin_Main_nacini_placanja").Value)
+                                                                     pdf = System.Text.Encoding.UTF8.GetString(rep.Render("PDF"))
+                                                                 Catch ex As Exception
+                                                                     a4Error = ex.ToString()
+                                                                 End Try
+                                                                 f.UltraButton_CANCEL.PerformClick()
+                                                             End Sub))
         Assert.Empty(P.Messages)
         Assert.Null(a4Error)
         Assert.Equal(Money(175), total)
@@ -160,7 +144,7 @@ Public Class FinancialReportVariantTests
         File.Delete(bc)
         Dim shown As String() = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_Promet_I_Napojnice_Dnevno"),
-                 Day(),
+                 ZalnoNorProgram.Day(Dan),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Fin_PROMET_I_NAPOJNICE)(Sub(f)
                                                                                 shown = {f.lbl_uk_PROMET.Text, f.lbl_uk_NAPOJNICE.Text, f.lbl_uk_PROMET_I_NAPOJNICE.Text}
                                                                                 f.UltraButton_Tisak.PerformClick()
@@ -175,25 +159,12 @@ Public Class FinancialReportVariantTests
 
         Dim before = P.Log().Count
         Dim text = Report(Of frm_Izvj_Fin_PROMET_I_NAPOJNICE_Konobar)("tool_izv_Promet_I_Napojnice_Konobar_Period", Function(f) f.lbl_konobar.Text & "|" & f.lbl_ukupno.Text & "|" & f.rtxt_details.Text,
-                                                                       Pick(Of frm_Pub_LIST_SELECT_MEDIUM)("kn_name", "Ana"), Period())
+                                                                       Pick(Of frm_Pub_LIST_SELECT_MEDIUM)("kn_name", "Ana"), ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)))
         Assert.Contains(Calls("Izvjesca_Get_FINANCIJSKO_NAPOJNICE", before), Function(l) l.Contains("@day_start=2024-03-01"))
         Assert.StartsWith("Ana|" & Money(108) & "|", text)
         Assert.Matches("Kartice\s+" & Money(43), text)
         Assert.Matches("Gotovina\s+" & Money(5), text)
         Assert.DoesNotContain("Marko", text)
-    End Sub
-
-    ''' <summary>
-    ''' Runs action on the form's thread once ready holds: the A4 form is shown while its Load still pumps
-    ''' messages before it builds its report, so a step can come before the report's data (a retry is
-    ''' posted a little later, once that pumping is over).
-    ''' </summary>
-    Private Shared Sub AfterLoad(ByVal f As Form, ByVal ready As Func(Of Boolean), ByVal action As Action)
-        If ready() Then
-            action()
-        Else
-            Threading.Tasks.Task.Delay(100).ContinueWith(Sub(t) f.BeginInvoke(New Action(Sub() AfterLoad(f, ready, action))))
-        End If
     End Sub
 
     Private Shared Function AsTable(ByVal value As Object) As DataTable

@@ -153,12 +153,17 @@ Public Class ZalnoNorProgram
             Thread.Sleep(100)
         End While
         Dim pending As New List(Of Func(Of Form, Type))(steps)
+        Dim failed As New List(Of String)
         Dim running As Integer = 0
         Dim post = Sub(a As Action)
                        Interlocked.Increment(running)
                        main.BeginInvoke(New Action(Sub()
                                                        Try
                                                            a()
+                                                       Catch ex As Exception
+                                                           SyncLock failed
+                                                               failed.Add(ex.ToString())
+                                                           End SyncLock
                                                        Finally
                                                            Interlocked.Decrement(running)
                                                        End Try
@@ -170,13 +175,16 @@ Public Class ZalnoNorProgram
                  main.UC_Login.btn_key_ENTER.PerformClick()
                  start(main.UC_Admin)
              End Sub)
+        Dim shown = GetType(Form).GetField("shown_raised", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
         Dim deadline = Now.AddSeconds(30)
         Dim done As Boolean = False
         While Not done
             Thread.Sleep(100)
             main.Invoke(New Action(Sub()
                                        Dim open = System.Windows.Forms.Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso x IsNot main).ToList()
-                                       For Each f As Form In open
+                                       ' A form is acted on once its Load and Shown have run (a Load that pumps messages,
+                                       ' as the A4 form's does, would let a step in before the form is built).
+                                       For Each f As Form In open.Where(Function(x) shown Is Nothing OrElse CBool(shown.GetValue(x)))
                                            Dim s = pending.FirstOrDefault(Function(x) x(Nothing) Is f.GetType())
                                            If s Is Nothing Then Continue For
                                            pending.Remove(s)
@@ -194,6 +202,7 @@ Public Class ZalnoNorProgram
                                    End Sub))
         End While
         Assert.True(pending.Count = 0, "steps left: " & pending.Count & "; messages: " & String.Join(" | ", Messages))
+        Assert.True(failed.Count = 0, "a step failed: " & String.Join(vbLf, failed))
         Dim errors = mod_STARTUP.app_directory & "\" & mod_UPDATE.str_CONFIG_FILE_NAME_Errors
         Assert.False(File.Exists(errors), "program error log: " & If(File.Exists(errors), File.ReadAllText(errors), ""))
     End Sub

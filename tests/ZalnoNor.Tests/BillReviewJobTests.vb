@@ -33,10 +33,6 @@ Public Class BillReviewJobTests
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New KeyEventArgs(key)})
     End Sub
 
-    Private Shared Function Money(ByVal v As Double) As String
-        Return v.ToString("####,##0.00")
-    End Function
-
     Private Shared Function Column(ByVal g As UltraGrid, ByVal key As String) As String()
         Return g.Rows.Cast(Of UltraGridRow)().Select(Function(r) CStr(r.Cells(key).Value)).ToArray()
     End Function
@@ -45,11 +41,6 @@ Public Class BillReviewJobTests
     Private Sub Run(ByVal start As Action(Of UserControl_ADMINISTRATOR), ByVal ParamArray steps As Func(Of Form, Type)())
         P.RunJob(start, steps)
     End Sub
-
-    ''' <summary>The calls of proc logged since the index given.</summary>
-    Private Function Calls(ByVal proc As String, ByVal since As Integer) As List(Of String)
-        Return P.Log().Skip(since).Where(Function(l) l.StartsWith("EXEC " & proc & " ")).ToList()
-    End Function
 
     ' Pregledi > Dnevna lista: the day's bills (both days' bounds the chosen day) with their tables
     ' (st_description; frm_Manag_RACUN_List reads st_name of the same answer) and total, then Tisak >
@@ -71,10 +62,10 @@ Public Class BillReviewJobTests
                                                                          End Sub),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_excel.PerformClick()),
                  ZalnoNorProgram.SaveAs(xls))
-        Assert.Contains("@day_start=2024-03-15 00:00:00, @day_end=2024-03-15 00:00:00", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
+        Assert.Contains("@day_start=2024-03-15 00:00:00, @day_end=2024-03-15 00:00:00", P.Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
         Assert.EndsWith("15.03.2024", caption)
         Assert.Equal({"Stol 1", "Stol 2", "Stol 3"}, tables)
-        Assert.Equal(Money(120), total)
+        Assert.Equal(ZalnoNorProgram.Money(120), total)
         Assert.True(File.Exists(xls), String.Join(" | ", P.Messages))
         Assert.Contains(P.Messages, Function(m) m.Contains(xls))
         Using zip = ZipFile.OpenRead(xls)
@@ -110,9 +101,9 @@ Public Class BillReviewJobTests
         Dim before = P.Log().Count
         Dim shown As New Dictionary(Of String, String)
         Run(Sub(uc) uc.btn_preg_racuni_za_tvrtke.PerformClick(), ZalnoNorProgram.Period(d1, d2), ListOf(shown))
-        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @use_sve_tvrtke=1", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @use_sve_tvrtke=1", P.Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
         Assert.EndsWith("( 15.03.2024 - 16.03.2024 )", shown("header"))
-        Assert.Equal(Money(120), shown("total"))
+        Assert.Equal(ZalnoNorProgram.Money(120), shown("total"))
         Assert.Equal(all, shown("numbers"))
 
         before = P.Log().Count
@@ -125,11 +116,11 @@ Public Class BillReviewJobTests
                                                                  a4 = Text.Encoding.UTF8.GetString(rep.Render("PDF"))
                                                                  f.UltraButton_CANCEL.PerformClick()
                                                              End Sub))
-        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @use_kartice=1", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
-        Assert.Equal(Money(120), shown("total"))
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @use_kartice=1", P.Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
+        Assert.Equal(ZalnoNorProgram.Money(120), shown("total"))
         Assert.Equal(3, printed.Count)
         Assert.StartsWith("%PDF", a4)
-        Assert.Contains(Money(120), a4)
+        Assert.Contains(ZalnoNorProgram.Money(120), a4)
         Assert.Contains("22/PP1/1", a4)
 
         before = P.Log().Count
@@ -140,10 +131,10 @@ Public Class BillReviewJobTests
                                                                          PressKey(f, Keys.Enter)
                                                                      End Sub),
                  ListOf(shown))
-        Assert.Contains(Calls("Osnovno_Get_NACINI_PLACANJA", before), Function(l) l.Contains("@np_active=1"))
-        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @pay_type_id=2", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
+        Assert.Contains(P.Calls("Osnovno_Get_NACINI_PLACANJA", before), Function(l) l.Contains("@np_active=1"))
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @pay_type_id=2", P.Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
         Assert.Contains("Kartice  ( 15.03.2024 - 16.03.2024 )", shown("header"))
-        Assert.Equal(Money(120), shown("total"))
+        Assert.Equal(ZalnoNorProgram.Money(120), shown("total"))
 
         Dim pdf = Path.Combine(P.Dir, "racuni_tvrtka.pdf")
         before = P.Log().Count
@@ -156,17 +147,17 @@ Public Class BillReviewJobTests
                  ListOf(shown, True),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pdf.PerformClick()),
                  ZalnoNorProgram.SaveAs(pdf))
-        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @tvrtka_id=3", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @tvrtka_id=3", P.Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
         Assert.Contains("Lorem d.o.o.  ( 15.03.2024 - 16.03.2024 )", shown("header"))
         Assert.True(File.Exists(pdf), String.Join(" | ", P.Messages))
         Dim content = Text.Encoding.UTF8.GetString(File.ReadAllBytes(pdf))
         Assert.StartsWith("%PDF", content)
-        Assert.Contains(Money(120), content)
+        Assert.Contains(ZalnoNorProgram.Money(120), content)
         Assert.Contains("23/PP1/1", content)
 
         before = P.Log().Count
         Run(Sub(uc) uc.btn_preg_stornirani_racuni.PerformClick(), ZalnoNorProgram.Period(d1, d2), ListOf(shown))
-        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @use_storno=1", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE " & span & ", @use_storno=1", P.Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
         Assert.Equal(all, shown("numbers"))
     End Sub
 
@@ -208,13 +199,13 @@ Public Class BillReviewJobTests
         Assert.Empty(P.Messages)
         Assert.Equal("Gotovina", shown("placanje"))
         Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE_DISTINCT @day_start=2024-03-15 00:00:00, @day_end=2024-03-16 23:59:59, @KonobarID=NULL, @pay_type_id=1, @tvrtka_id=NULL, @NaruciteljID=NULL, @StolID=NULL, @KasaID=NULL, @ArtikalID=NULL",
-                     Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DISTINCT", before).Single())
+                     P.Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DISTINCT", before).Single())
         Assert.Equal("15.03.2024 - 16.03.2024", shown("dates"))
         Assert.Equal("Gotovina", shown("query"))
-        Assert.Equal(Money(102.5), shown("total"))
+        Assert.Equal(ZalnoNorProgram.Money(102.5), shown("total"))
         Assert.Equal("21/PP1/1,22/PP1/1", shown("numbers"))
-        Assert.Equal("EXEC Pregledi_Get_RACUN_BY_ID @rz_id_pk=102", Calls("Pregledi_Get_RACUN_BY_ID", before).Single())
-        Assert.Equal(String.Join("|", "22/PP1/1", Money(62.5), "Lorem d.o.o.", "Stol 2", "Kartice"), shown("bill"))
+        Assert.Equal("EXEC Pregledi_Get_RACUN_BY_ID @rz_id_pk=102", P.Calls("Pregledi_Get_RACUN_BY_ID", before).Single())
+        Assert.Equal(String.Join("|", "22/PP1/1", ZalnoNorProgram.Money(62.5), "Lorem d.o.o.", "Stol 2", "Kartice"), shown("bill"))
     End Sub
 
     ''' <summary>The detailed bill list: its header text, bills, totals from the tax recap.</summary>
@@ -236,7 +227,7 @@ Public Class BillReviewJobTests
     ' (base = total - VAT - PNP); by numbers, Tisak (without items) > POS printer (FILE).
     <Fact>
     Public Sub Detailed_bill_lists_by_numbers_day_period_and_time()
-        Dim totals = String.Join("|", Money(82), Money(20.5), Money(102.5))
+        Dim totals = String.Join("|", ZalnoNorProgram.Money(82), ZalnoNorProgram.Money(20.5), ZalnoNorProgram.Money(102.5))
         Dim before = P.Log().Count
         Dim shown As New Dictionary(Of String, String)
         Dim pos = Path.Combine(P.Dir, "log", "bcprint.txt")
@@ -258,26 +249,26 @@ Public Class BillReviewJobTests
                                                                      End Sub),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pos.PerformClick()))
         Assert.Equal({mod_LANGUAGE.str_frmSelect_Brojeviracuna_Msg_ERROR_ZAVRSNI_VECI_OD_POCETNOG}, P.Messages.ToArray())
-        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO @broj_start=21, @broj_end=22", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO", before).Single())
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO @broj_start=21, @broj_end=22", P.Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO", before).Single())
         Assert.EndsWith("21 - 22", shown("header"))
         Assert.Equal("21/PP1/1,22/PP1/1", shown("numbers"))
         Assert.Equal("2,1", shown("items"))
         Assert.Equal(totals, shown("totals"))
         Assert.True(File.Exists(pos))
         Dim printed = File.ReadAllText(pos)
-        Assert.Contains(Money(102.5), printed)
-        Assert.Contains(Money(20.5), printed)
+        Assert.Contains(ZalnoNorProgram.Money(102.5), printed)
+        Assert.Contains(ZalnoNorProgram.Money(20.5), printed)
         Assert.Contains("22/PP1/1", printed)
 
         before = P.Log().Count
         Run(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_racuni_detail_dnevno"), ZalnoNorProgram.Day(New Date(2024, 3, 15)), DetailOf(shown))
-        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO @day_start=2024-03-15 00:00:00, @day_end=2024-03-15 00:00:00", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO", before).Single())
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO @day_start=2024-03-15 00:00:00, @day_end=2024-03-15 00:00:00", P.Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO", before).Single())
         Assert.EndsWith(" 15.03.2024", shown("header"))
         Assert.Equal(totals, shown("totals"))
 
         before = P.Log().Count
         Run(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_racuni_detail_period"), ZalnoNorProgram.Period(New Date(2024, 3, 15), New Date(2024, 3, 16)), DetailOf(shown))
-        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO @day_start=2024-03-15 00:00:00, @day_end=2024-03-16 23:59:59", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO", before).Single())
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO @day_start=2024-03-15 00:00:00, @day_end=2024-03-16 23:59:59", P.Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO", before).Single())
         Assert.EndsWith("15.03.2024 - 16.03.2024", shown("header"))
         Assert.Equal(totals, shown("totals"))
 
@@ -293,7 +284,7 @@ Public Class BillReviewJobTests
                                                                                 f.UltraButton_OK.PerformClick()
                                                                             End Sub),
                  DetailOf(shown))
-        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO @vrijeme_start=2024-03-15 10:00:00, @vrijeme_end=2024-03-15 12:45:59", Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO", before).Single())
+        Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO @vrijeme_start=2024-03-15 10:00:00, @vrijeme_end=2024-03-15 12:45:59", P.Calls("Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO", before).Single())
         Assert.EndsWith("15.03.2024 10:00 - 15.03.2024 12:45", shown("header"))
         Assert.Equal("21/PP1/1,22/PP1/1", shown("numbers"))
         Assert.Equal(totals, shown("totals"))
@@ -332,16 +323,16 @@ Public Class BillReviewJobTests
                                                                              End Sub))
             End If
             Run(Sub(uc) uc.UltraToolbarsManager.PerformToolClick(tool(0)), steps.ToArray())
-            Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE @day_start=2024-03-01 00:00:00, @day_end=2024-03-31 23:59:59, " & tool(1), Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
+            Assert.Equal("EXEC Pregledi_Get_RACUNI_ZAGLAVLJE @day_start=2024-03-01 00:00:00, @day_end=2024-03-31 23:59:59, " & tool(1), P.Calls("Pregledi_Get_RACUNI_ZAGLAVLJE", before).Single())
             Assert.Equal("21/PP1/1,22/PP1/1,23/PP1/1", numbers)
-            Assert.Equal(Money(120), total)
+            Assert.Equal(ZalnoNorProgram.Money(120), total)
             Assert.Contains("01.03.2024 - 31.03.2024", header)
             If search = "22/PP1/1" Then
-                Assert.Equal("EXEC Pregledi_Get_RACUN_BY_ID @rz_id_pk=102", Calls("Pregledi_Get_RACUN_BY_ID", before).Single())
-                Assert.Equal("22/PP1/1|" & Money(62.5), bill)
+                Assert.Equal("EXEC Pregledi_Get_RACUN_BY_ID @rz_id_pk=102", P.Calls("Pregledi_Get_RACUN_BY_ID", before).Single())
+                Assert.Equal("22/PP1/1|" & ZalnoNorProgram.Money(62.5), bill)
                 Assert.Empty(P.Messages)
             ElseIf search = "99" Then
-                Assert.Empty(Calls("Pregledi_Get_RACUN_BY_ID", before))
+                Assert.Empty(P.Calls("Pregledi_Get_RACUN_BY_ID", before))
                 Assert.Equal({mod_LANGUAGE.str_frmSearchBill_Msg_NO_BILL_PRESENT}, P.Messages.ToArray())
             End If
         Next
@@ -381,7 +372,7 @@ Public Class BillReviewJobTests
                                                                  f.UltraButton_CANCEL.PerformClick()
                                                              End Sub))
         Assert.Empty(P.Messages)
-        Assert.Equal("EXEC Izvjesca_Get_KNJIGA_NORMATIVA @use_aktivni_artikli=1", Calls("Izvjesca_Get_KNJIGA_NORMATIVA", before).Single())
+        Assert.Equal("EXEC Izvjesca_Get_KNJIGA_NORMATIVA @use_aktivni_artikli=1", P.Calls("Izvjesca_Get_KNJIGA_NORMATIVA", before).Single())
         Assert.EndsWith(" 2", shown("count"))
         Assert.EndsWith(": " & mod_LANGUAGE.str_frmARTIKLIlist_FilterOption_AKTIVNI, shown("filter"))
         Assert.Equal("Kava s mlijekom,Sok od naranče", shown("articles"))

@@ -25,15 +25,6 @@ Public Class FinancialReportVariantTests
 
     Private Shared ReadOnly Dan As New Date(2024, 3, 15)
 
-    ''' <summary>A list form's row picked (by a cell's text) and taken with Enter.</summary>
-    Private Shared Function Pick(Of T As Form)(ByVal column As String, ByVal value As String) As Func(Of Form, Type)
-        Return ZalnoNorProgram.OnForm(Of T)(Sub(f)
-                                                Dim g = ZalnoNorProgram.Grid(f)
-                                                g.ActiveRow = g.Rows.Cast(Of UltraGridRow)().First(Function(r) CStr(r.Cells(column).Value) = value)
-                                                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {New KeyEventArgs(Keys.Enter)})
-                                            End Sub)
-    End Function
-
     ''' <summary>Runs a report tool and reads its form's figures (closing it with its Cancel button).</summary>
     Private Function Report(Of T As Form)(ByVal tool As String, ByVal read As Func(Of T, String), ByVal ParamArray before As Func(Of Form, Type)()) As String
         Dim shown As String = Nothing
@@ -47,14 +38,6 @@ Public Class FinancialReportVariantTests
         Return shown
     End Function
 
-    Private Shared Function Money(ByVal v As Double) As String
-        Return v.ToString("####,##0.00")
-    End Function
-
-    Private Function Calls(ByVal proc As String, ByVal since As Integer) As List(Of String)
-        Return P.Log().Skip(since).Where(Function(l) l.StartsWith("EXEC " & proc & " ")).ToList()
-    End Function
-
     ' Daily, by waiters / cash registers / shifts: each form shows the answer's total, its lines (waiters,
     ' registers, shifts) and, with payments, each one's payment types; the shifts report asks one
     ' payment-type breakdown per shift; the detailed shift report sends the chosen shift's minutes.
@@ -63,31 +46,31 @@ Public Class FinancialReportVariantTests
     Public Sub Daily_by_waiters_registers_and_shifts()
         Dim before = P.Log().Count
         Dim text = Report(Of frm_Izvj_Fin_DETALJNO)("tool_izv_fin_dnev_Po_Konobarima", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt.Text, ZalnoNorProgram.Day(Dan))
-        Assert.StartsWith(Money(175) & "|", text)
+        Assert.StartsWith(ZalnoNorProgram.Money(175) & "|", text)
         Assert.Contains("Ana", text)
         Assert.Contains("Marko", text)
 
         text = Report(Of frm_Izvj_Fin_KONOBARI_PLACANJA)("tool_izv_fin_dnev_Po_Konobarima_Placanja", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt_detaljno.Text, ZalnoNorProgram.Day(Dan))
-        Assert.StartsWith(Money(175) & "|", text)
+        Assert.StartsWith(ZalnoNorProgram.Money(175) & "|", text)
 
         text = Report(Of frm_Izvj_Fin_DETALJNO)("tool_izv_fin_dnev_Po_Kasama", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt.Text, ZalnoNorProgram.Day(Dan))
-        Assert.StartsWith(Money(175) & "|", text)
+        Assert.StartsWith(ZalnoNorProgram.Money(175) & "|", text)
         Assert.Contains("Kasa 2", text)
 
         text = Report(Of frm_Izvj_Fin_KASE_PLACANJA)("tool_izv_fin_dnev_Po_Kasama_Placanja", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt_detaljno.Text & "|" & f.rtxt_osnovno.Text, ZalnoNorProgram.Day(Dan))
-        Assert.StartsWith(Money(175) & "|", text)
+        Assert.StartsWith(ZalnoNorProgram.Money(175) & "|", text)
         Assert.Contains("Kasa 2", text)
         Assert.Contains("PDV 25%", text)
 
         before = P.Log().Count
         text = Report(Of frm_Izvj_Fin_DETALJNO)("tool_izv_fin_dnev_Po_Smjenama", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt.Text, ZalnoNorProgram.Day(Dan))
-        Assert.Equal(2, Calls("Izvjesca_Get_FINANCIJSKO", before).Where(Function(l) l.Contains("@use_shift=1")).Count())
+        Assert.Equal(2, P.Calls("Izvjesca_Get_FINANCIJSKO", before).Where(Function(l) l.Contains("@use_shift=1")).Count())
         Assert.Contains("Popodnevna", text)
 
         before = P.Log().Count
-        text = Report(Of frm_Izvj_Fin_KONOBARI_PLACANJA)("tool_izv_fin_dnev_Po_Smjenama_Detaljno", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt_detaljno.Text, ZalnoNorProgram.Day(Dan), Pick(Of frm_Pub_LIST_SELECT_SMALL)("sm_name", "Jutarnja"))
-        Assert.Contains(Calls("Izvjesca_Get_FINANCIJSKO", before), Function(l) l.Contains("@use_po_konobarima=1") AndAlso l.Contains("@shift_min_start=420") AndAlso l.Contains("@shift_min_end=899"))
-        Assert.StartsWith(Money(175) & "|", text)
+        text = Report(Of frm_Izvj_Fin_KONOBARI_PLACANJA)("tool_izv_fin_dnev_Po_Smjenama_Detaljno", Function(f) f.lbl_ukupno.Text & "|" & f.rtxt_detaljno.Text, ZalnoNorProgram.Day(Dan), ZalnoNorProgram.Pick(Of frm_Pub_LIST_SELECT_SMALL)("sm_name", "Jutarnja"))
+        Assert.Contains(P.Calls("Izvjesca_Get_FINANCIJSKO", before), Function(l) l.Contains("@use_po_konobarima=1") AndAlso l.Contains("@shift_min_start=420") AndAlso l.Contains("@shift_min_end=899"))
+        Assert.StartsWith(ZalnoNorProgram.Money(175) & "|", text)
     End Sub
 
     ' Period basic report, then by article categories and by payment types with taxes: the basic answer's
@@ -97,12 +80,12 @@ Public Class FinancialReportVariantTests
     Public Sub Period_basic_by_categories_and_by_payment_types_with_taxes_to_A4()
         Dim before = P.Log().Count
         Dim text = Report(Of frm_Izvj_Fin_OSNOVNO)("tool_izv_fin_period_Osnovno", Function(f) f.rtxt.Text, ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)))
-        Assert.Contains(Calls("Izvjesca_Get_FINANCIJSKO", before), Function(l) l.Contains("@is_period_nadnevak=") AndAlso l.Contains("@day_start=2024-03-01 00:00:00") AndAlso l.Contains("@day_end=2024-03-31 23:59:59"))
+        Assert.Contains(P.Calls("Izvjesca_Get_FINANCIJSKO", before), Function(l) l.Contains("@is_period_nadnevak=") AndAlso l.Contains("@day_start=2024-03-01 00:00:00") AndAlso l.Contains("@day_end=2024-03-31 23:59:59"))
         Assert.Contains("01.03.2024", text)
-        Assert.Contains(Money(125), text)
+        Assert.Contains(ZalnoNorProgram.Money(125), text)
 
         text = Report(Of frm_Izvj_Fin_DETALJNO)("tool_izv_fin_period_Po_Kateg_Artikala", Function(f) f.lbl_ukupno.Text & "|" & f.lbl_uk_broj_racuna.Text & "|" & f.rtxt.Text, ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)))
-        Assert.StartsWith(Money(175) & "|5|", text)
+        Assert.StartsWith(ZalnoNorProgram.Money(175) & "|5|", text)
         Assert.Contains("Hrana", text)
 
         Dim total As String = Nothing, screen As String = Nothing, payments As DataTable = Nothing, pdf As String = Nothing, a4Error As String = Nothing
@@ -127,7 +110,7 @@ Public Class FinancialReportVariantTests
                                                              End Sub))
         Assert.Empty(P.Messages)
         Assert.Null(a4Error)
-        Assert.Equal(Money(175), total)
+        Assert.Equal(ZalnoNorProgram.Money(175), total)
         Assert.Contains("Gotovinsko plaćanje", screen)
         Assert.Equal(2, payments.Rows.Count)
         Assert.StartsWith("%PDF", pdf)
@@ -140,8 +123,7 @@ Public Class FinancialReportVariantTests
     ' a tip paid by a system type he had no sales in on a line of its own.
     <Fact>
     Public Sub Turnover_with_tips_day_and_one_waiters_period_to_POS_printer()
-        Dim bc = Path.Combine(P.Dir, "log", "bcprint.txt")
-        File.Delete(bc)
+        P.ClearPosPrint()
         Dim shown As String() = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_Promet_I_Napojnice_Dnevno"),
                  ZalnoNorProgram.Day(Dan),
@@ -152,18 +134,18 @@ Public Class FinancialReportVariantTests
                                                                             End Sub),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pos.PerformClick()))
         Assert.Empty(P.Messages)
-        Assert.Equal({Money(175), Money(10), Money(185)}, shown)
-        Dim printed = If(File.Exists(bc), File.ReadAllText(bc), "")
+        Assert.Equal({ZalnoNorProgram.Money(175), ZalnoNorProgram.Money(10), ZalnoNorProgram.Money(185)}, shown)
+        Dim printed = P.PosPrint()
         Assert.Contains("Promet i napojnice po konobarima", printed)
-        Assert.Contains("Ana" & Space(39) & Money(108), printed)
+        Assert.Contains("Ana" & Space(39) & ZalnoNorProgram.Money(108), printed)
 
         Dim before = P.Log().Count
         Dim text = Report(Of frm_Izvj_Fin_PROMET_I_NAPOJNICE_Konobar)("tool_izv_Promet_I_Napojnice_Konobar_Period", Function(f) f.lbl_konobar.Text & "|" & f.lbl_ukupno.Text & "|" & f.rtxt_details.Text,
-                                                                       Pick(Of frm_Pub_LIST_SELECT_MEDIUM)("kn_name", "Ana"), ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)))
-        Assert.Contains(Calls("Izvjesca_Get_FINANCIJSKO_NAPOJNICE", before), Function(l) l.Contains("@day_start=2024-03-01"))
-        Assert.StartsWith("Ana|" & Money(108) & "|", text)
-        Assert.Matches("Kartice\s+" & Money(43), text)
-        Assert.Matches("Gotovina\s+" & Money(5), text)
+                                                                       ZalnoNorProgram.Pick(Of frm_Pub_LIST_SELECT_MEDIUM)("kn_name", "Ana"), ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)))
+        Assert.Contains(P.Calls("Izvjesca_Get_FINANCIJSKO_NAPOJNICE", before), Function(l) l.Contains("@day_start=2024-03-01"))
+        Assert.StartsWith("Ana|" & ZalnoNorProgram.Money(108) & "|", text)
+        Assert.Matches("Kartice\s+" & ZalnoNorProgram.Money(43), text)
+        Assert.Matches("Gotovina\s+" & ZalnoNorProgram.Money(5), text)
         Assert.DoesNotContain("Marko", text)
     End Sub
 

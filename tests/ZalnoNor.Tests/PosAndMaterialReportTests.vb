@@ -24,25 +24,6 @@ Public Class PosAndMaterialReportTests
 
     Private Shared ReadOnly Day15 As New Date(2024, 3, 15)
 
-    ''' <summary>A list choice (frm_Pub_LIST_SELECT_SMALL / _MEDIUM): the row whose cell key has value, Enter.</summary>
-    Private Shared Function Pick(Of T As Form)(ByVal key As String, ByVal value As String) As Func(Of Form, Type)
-        Return ZalnoNorProgram.OnForm(Of T)(Sub(f)
-                                                Dim g = ZalnoNorProgram.Grid(f)
-                                                g.ActiveRow = g.Rows.Cast(Of UltraGridRow)().First(Function(r) CStr(r.Cells(key).Value) = value)
-                                                GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {New KeyEventArgs(Keys.Enter)})
-                                            End Sub)
-    End Function
-
-    ''' <summary>Asserts a call of proc whose logged line holds each part.</summary>
-    Private Sub Called(ByVal proc As String, ByVal ParamArray parts As String())
-        Dim calls = P.Log().Where(Function(l) l.StartsWith("EXEC " & proc & " ") OrElse l = "EXEC " & proc).ToList()
-        Assert.True(calls.Any(Function(l) parts.All(Function(x) l.Contains(x))), proc & " " & String.Join(", ", parts) & " not in: " & String.Join(vbLf, calls))
-    End Sub
-
-    Private Shared Function Money(ByVal v As Double) As String
-        Return v.ToString("####,##0.00")
-    End Function
-
     ''' <summary>A raw-material consumption report from its tool: its total and payment line; the card read.</summary>
     Private Function Used(ByVal tool As String, ByVal ParamArray steps As Func(Of Form, Type)()) As String()
         Dim r As String() = Nothing
@@ -56,11 +37,6 @@ Public Class PosAndMaterialReportTests
         Return r
     End Function
 
-    Private Function PosPrint() As String
-        Dim f = Path.Combine(P.Dir, "log", "bcprint.txt")
-        Return If(File.Exists(f), File.ReadAllText(f), "")
-    End Function
-
     ' POS reports over 15.03.2024, each from its tool: consumption tax (drink categories and their total on screen,
     ' then Tisak > POS printer FILE), sales by hours (the hours' shares), the book of issued bills (the day's turnover
     ' and its transfer bill, the three recaps), an article's sales by days (the article chosen from the list), profit
@@ -68,7 +44,7 @@ Public Class PosAndMaterialReportTests
     ' transfer bill carries the total recalculated from its items (Pregledi_Get_RACUN_BY_ID).
     <Fact>
     Public Sub POS_reports_from_their_tools()
-        File.Delete(Path.Combine(P.Dir, "log", "bcprint.txt"))
+        P.ClearPosPrint()
         Dim text As String = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_PorezNaPotrosnju"),
                  ZalnoNorProgram.Period(Day15, Day15),
@@ -78,12 +54,12 @@ Public Class PosAndMaterialReportTests
                                                                       f.UltraButton_Cancel.PerformClick()
                                                                   End Sub),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pos.PerformClick()))
-        Called("Izvjesca_Get_FINANCIJSKO", "@use_po_kategorijama_pica=1", "@day_start=2024-03-15 00:00:00", "@day_end=2024-03-15 23:59:59")
+        P.Called("Izvjesca_Get_FINANCIJSKO", "@use_po_kategorijama_pica=1", "@day_start=2024-03-15 00:00:00", "@day_end=2024-03-15 23:59:59")
         Assert.Contains("Alkoholna pića", text)
-        Assert.Contains(Money(153), text)
-        Dim printed = PosPrint()
+        Assert.Contains(ZalnoNorProgram.Money(153), text)
+        Dim printed = P.PosPrint()
         Assert.Contains("Bezalkoholna pića", printed)
-        Assert.Contains(Money(153), printed)
+        Assert.Contains(ZalnoNorProgram.Money(153), printed)
 
         Dim hours As String() = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_Prodaja_Po_Satima"),
@@ -92,8 +68,8 @@ Public Class PosAndMaterialReportTests
                                                                                 hours = ZalnoNorProgram.Grid(f).Rows.Cast(Of UltraGridRow)().Select(Function(r) CStr(r.Cells("Hour_Period").Value) & " " & CStr(r.Cells("Percent_String").Value)).ToArray()
                                                                                 f.UltraButton_Cancel.PerformClick()
                                                                             End Sub))
-        Called("Izvjesca_Get_PRODAJA_ARTIKALA_PO_SATIMA", "@day_start=2024-03-15 00:00:00")
-        Assert.Equal({"09 - 10 h " & Money(20) & " %", "12 - 13 h " & Money(80) & " %"}, hours)
+        P.Called("Izvjesca_Get_PRODAJA_ARTIKALA_PO_SATIMA", "@day_start=2024-03-15 00:00:00")
+        Assert.Equal({"09 - 10 h " & ZalnoNorProgram.Money(20) & " %", "12 - 13 h " & ZalnoNorProgram.Money(80) & " %"}, hours)
 
         Dim rows As Integer = -1, trans As String = Nothing, promet As String = Nothing, ukupno As String = Nothing, bill As Double = -1
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_knjiga_izlaznih_racuna"),
@@ -106,17 +82,17 @@ Public Class PosAndMaterialReportTests
                                                                                      ukupno = f.lbl_Tot_Ukupno_UKUPNO.Text
                                                                                      f.UltraButton_Cancel.PerformClick()
                                                                                  End Sub))
-        Called("Pregledi_Get_RACUNI_ZAGLAVLJE", "@use_virman=1")
-        Called("Pregledi_Get_RACUN_BY_ID", "@rz_id_pk=8")
+        P.Called("Pregledi_Get_RACUNI_ZAGLAVLJE", "@use_virman=1")
+        P.Called("Pregledi_Get_RACUN_BY_ID", "@rz_id_pk=8")
         Assert.Equal(2, rows)
         Assert.Equal(50.0, bill)
-        Assert.Equal(Money(50), trans)
-        Assert.Equal(Money(75), promet)
-        Assert.Equal(Money(125), ukupno)
+        Assert.Equal(ZalnoNorProgram.Money(50), trans)
+        Assert.Equal(ZalnoNorProgram.Money(75), promet)
+        Assert.Equal(ZalnoNorProgram.Money(125), ukupno)
 
         Dim article As String = Nothing, total As String = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_prodaja_artikla_po_danima"),
-                 Pick(Of frm_Pub_LIST_SELECT_MEDIUM)("ar_naziv", "Mineralna voda"),
+                 ZalnoNorProgram.Pick(Of frm_Pub_LIST_SELECT_MEDIUM)("ar_naziv", "Mineralna voda"),
                  ZalnoNorProgram.Period(New Date(2024, 3, 14), Day15),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Rest_PRODAJA_ARTIKLA_PO_DANIMA)(Sub(f)
                                                                                        rows = ZalnoNorProgram.Grid(f).Rows.Count
@@ -124,10 +100,10 @@ Public Class PosAndMaterialReportTests
                                                                                        total = f.lbl_uk_financijsko.Text
                                                                                        f.UltraButton_Cancel.PerformClick()
                                                                                    End Sub))
-        Called("Izvjesca_Get_PRODAJA_ARTIKLA_PO_DANIMA", "@ar_id_pk=1", "@day_start=2024-03-14 00:00:00")
+        P.Called("Izvjesca_Get_PRODAJA_ARTIKLA_PO_DANIMA", "@ar_id_pk=1", "@day_start=2024-03-14 00:00:00")
         Assert.Equal(2, rows)
         Assert.Equal("Mineralna voda", article)
-        Assert.Equal(Money(10), total)
+        Assert.Equal(ZalnoNorProgram.Money(10), total)
 
         Dim profit As String = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_profit"),
@@ -136,9 +112,9 @@ Public Class PosAndMaterialReportTests
                                                                     profit = f.lbl_profit.Text
                                                                     f.UltraButton_Cancel.PerformClick()
                                                                 End Sub))
-        Called("Izvjesca_Get_FINANCIJSKO", "@use_po_vrstama_placanja=1", "@day_start=2024-03-15 00:00:00")
-        Called("Skladiste_Get_SIROVINA_INFO")
-        Assert.Equal(Money(100 - 12), profit)
+        P.Called("Izvjesca_Get_FINANCIJSKO", "@use_po_vrstama_placanja=1", "@day_start=2024-03-15 00:00:00")
+        P.Called("Skladiste_Get_SIROVINA_INFO")
+        Assert.Equal(ZalnoNorProgram.Money(100 - 12), profit)
 
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_rang_lista_prodaje"),
                  ZalnoNorProgram.Period(Day15, Day15),
@@ -146,7 +122,7 @@ Public Class PosAndMaterialReportTests
                                                                                         rows = ZalnoNorProgram.Grid(f).Rows.Count
                                                                                         f.UltraButton_Cancel.PerformClick()
                                                                                     End Sub))
-        Called("Izvjesca_Get_PRODANI_ARTIKLI", "@day_start=2024-03-15 00:00:00")
+        P.Called("Izvjesca_Get_PRODANI_ARTIKLI", "@day_start=2024-03-15 00:00:00")
         Assert.Equal(2, rows)
         Assert.Empty(P.Messages)
     End Sub
@@ -171,22 +147,22 @@ Public Class PosAndMaterialReportTests
                                                                  pdf = Text.Encoding.UTF8.GetString(f.ReportViewerA4.LocalReport.Render("PDF"))
                                                                  f.UltraButton_CANCEL.PerformClick()
                                                              End Sub))
-        Called("Izvjesca_Get_PRODANI_ARTIKLI_PO_GRUPAMA", "@day_start=2024-03-15 00:00:00", "@day_end=2024-03-15 00:00:00")
-        Assert.Equal(Money(70), total)
+        P.Called("Izvjesca_Get_PRODANI_ARTIKLI_PO_GRUPAMA", "@day_start=2024-03-15 00:00:00", "@day_end=2024-03-15 00:00:00")
+        Assert.Equal(ZalnoNorProgram.Money(70), total)
         Assert.StartsWith("%PDF", pdf)
         Assert.Contains("Pizza", pdf)
 
         Dim waiter As String = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_period_ProdaniArtikli_PoGrupama_Konobar"),
-                 Pick(Of frm_Pub_LIST_SELECT_MEDIUM)("kn_name", "Ana"),
+                 ZalnoNorProgram.Pick(Of frm_Pub_LIST_SELECT_MEDIUM)("kn_name", "Ana"),
                  ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Po_Grupama)(Sub(f)
                                                                                        total = f.lbl_TOTAL.Text
                                                                                        waiter = f.lbl_konobar.Text
                                                                                        f.UltraButton_Cancel.PerformClick()
                                                                                    End Sub))
-        Called("Izvjesca_Get_PRODANI_ARTIKLI_PO_GRUPAMA", "@day_start=2024-03-01 00:00:00", "@day_end=2024-03-31 23:59:59", "@kn_id_pk=1")
-        Assert.Equal(Money(20), total)
+        P.Called("Izvjesca_Get_PRODANI_ARTIKLI_PO_GRUPAMA", "@day_start=2024-03-01 00:00:00", "@day_end=2024-03-31 23:59:59", "@kn_id_pk=1")
+        Assert.Equal(ZalnoNorProgram.Money(20), total)
         Assert.Contains("Ana", waiter)
 
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_dnev_ProdaniArtikli_Filtrirani"),
@@ -196,23 +172,23 @@ Public Class PosAndMaterialReportTests
                                                                                          total = f.lbl_total.Text
                                                                                          f.UltraButton_Cancel.PerformClick()
                                                                                      End Sub))
-        Called("Izvjesca_Get_PRODANI_ARTIKLI", "@day_start=2024-03-15 00:00:00")
-        Assert.Equal(Money(70), total)
+        P.Called("Izvjesca_Get_PRODANI_ARTIKLI", "@day_start=2024-03-15 00:00:00")
+        Assert.Equal(ZalnoNorProgram.Money(70), total)
 
-        Assert.Equal(Money(12), Used("tool_izv_mat_dnev_UtrosakSirovine", ZalnoNorProgram.Day(Day15))(0))
-        Dim cash = Used("tool_izv_mat_period_UtrosakSirovine_Po_Placanju", ZalnoNorProgram.Period(Day15, Day15), Pick(Of frm_Pub_LIST_SELECT_SMALL)("np_name", "Gotovina"))
-        Assert.Equal(Money(12), cash(0))
+        Assert.Equal(ZalnoNorProgram.Money(12), Used("tool_izv_mat_dnev_UtrosakSirovine", ZalnoNorProgram.Day(Day15))(0))
+        Dim cash = Used("tool_izv_mat_period_UtrosakSirovine_Po_Placanju", ZalnoNorProgram.Period(Day15, Day15), ZalnoNorProgram.Pick(Of frm_Pub_LIST_SELECT_SMALL)("np_name", "Gotovina"))
+        Assert.Equal(ZalnoNorProgram.Money(12), cash(0))
         Assert.Contains("Gotovina", cash(1))
-        Assert.Equal(Money(0), Used("tool_izv_mat_dnev_UtrosakSirovine_Bez_Placanja", ZalnoNorProgram.Day(Day15), Pick(Of frm_Pub_LIST_SELECT_SMALL)("np_name", "Gotovina"))(0))
-        Assert.Equal(Money(14.4), Used("tool_izv_mat_period_UtrosakSirovine_SviSkladDok", ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)))(0))
+        Assert.Equal(ZalnoNorProgram.Money(0), Used("tool_izv_mat_dnev_UtrosakSirovine_Bez_Placanja", ZalnoNorProgram.Day(Day15), ZalnoNorProgram.Pick(Of frm_Pub_LIST_SELECT_SMALL)("np_name", "Gotovina"))(0))
+        Assert.Equal(ZalnoNorProgram.Money(14.4), Used("tool_izv_mat_period_UtrosakSirovine_SviSkladDok", ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)))(0))
 
-        File.Delete(Path.Combine(P.Dir, "log", "bcprint.txt"))
+        P.ClearPosPrint()
         Dim beforeAuto = P.Log().Count
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_dnev_ProdaniArtikli_AutoPrint"),
                  ZalnoNorProgram.Period(New Date(2024, 3, 14), Day15),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Auto_Print)(Sub(f) f.UltraButton_Start.PerformClick()))
         Assert.Equal(2, P.Log().Skip(beforeAuto).Count(Function(l) l.StartsWith("EXEC Izvjesca_Get_PRODANI_ARTIKLI ")))
-        Assert.Equal(2, Text.RegularExpressions.Regex.Matches(PosPrint(), "Pizza").Count)
+        Assert.Equal(2, Text.RegularExpressions.Regex.Matches(P.PosPrint(), "Pizza").Count)
         Assert.Equal(2, P.Messages.Count)
     End Sub
 
@@ -234,7 +210,7 @@ Public Class PosAndMaterialReportTests
                            Dim calls = P.Log().Skip(before).Where(Function(l) l.StartsWith("EXEC Izvjesca_Get_FINANCIJSKO ") AndAlso l.Contains("@use_po_vrstama_placanja=1")).ToList()
                            Assert.Equal(2, calls.Where(Function(l) l.Contains("@is_period_dnevni=")).Count())
                            Assert.Contains(calls, Function(l) l.Contains("@is_period_nadnevak=") AndAlso l.Contains("@day_end=2024-03-15 23:59:59"))
-                           Assert.Equal(Money(150), total)
+                           Assert.Equal(ZalnoNorProgram.Money(150), total)
                            Return names
                        End Function
         Assert.Equal({"Gotovina EUR", "Reprezentacija"}, payments("tool_izv_KnjigaDnevnihPrometa_PoPlacanjima_Osnovno"))
@@ -255,7 +231,7 @@ Public Class PosAndMaterialReportTests
                                                                  f.UltraButton_CANCEL.PerformClick()
                                                              End Sub))
         Assert.Equal(2, rows)
-        Assert.Equal(Money(150), total2)
+        Assert.Equal(ZalnoNorProgram.Money(150), total2)
         Assert.StartsWith("%PDF", pdf)
         Assert.Contains("15.03.2024", pdf)
         Assert.Empty(P.Messages)

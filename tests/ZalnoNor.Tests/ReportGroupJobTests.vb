@@ -28,30 +28,11 @@ Public Class ReportGroupJobTests
         Me.P = p
     End Sub
 
-    ''' <summary>Asserts a call of proc whose logged line holds each part (the calls of proc shown otherwise).</summary>
-    Private Sub Called(ByVal proc As String, ByVal ParamArray parts As String())
-        Dim calls = P.Log().Where(Function(l) l.StartsWith("EXEC " & proc & " ") OrElse l = "EXEC " & proc).ToList()
-        Assert.True(calls.Any(Function(l) parts.All(Function(x) l.Contains(x))), proc & " " & String.Join(", ", parts) & " not in: " & String.Join(vbLf, calls) & vbLf & String.Join(vbLf, P.Log().Skip(Math.Max(0, P.Log().Count - 8))))
-    End Sub
-
-    Private Shared Function Money(ByVal v As Double) As String
-        Return v.ToString("####,##0.00")
-    End Function
-
-    Private Function PosPrint() As String
-        Dim f = Path.Combine(P.Dir, "log", "bcprint.txt")
-        Return If(File.Exists(f), File.ReadAllText(f), "")
-    End Function
-
-    Private Sub ClearPosPrint()
-        File.Delete(Path.Combine(P.Dir, "log", "bcprint.txt"))
-    End Sub
-
     ' Financial, by article groups, day and period: totals and receipt range from the answer on the
     ' form, the group without a name shown as "BEZ GRUPE"; Tisak > POS printer (FILE).
     <Fact>
     Public Sub Financial_by_article_groups_day_and_period_to_screen_and_POS_printer()
-        ClearPosPrint()
+        P.ClearPosPrint()
         Dim total As String = Nothing, receipts As String = Nothing, periodText As String = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_fin_dnev_Po_Grupama_Artikala"),
                  ZalnoNorProgram.Day(New Date(2024, 3, 15)),
@@ -62,12 +43,12 @@ Public Class ReportGroupJobTests
                                                                       f.UltraButton_Cancel.PerformClick()
                                                                   End Sub),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pos.PerformClick()))
-        Called("Izvjesca_Get_FINANCIJSKO", "@use_po_grupama_artikala=1", "@is_period_dnevni=", "@day_start=2024-03-15")
-        Assert.Equal(Money(175), total)
+        P.Called("Izvjesca_Get_FINANCIJSKO", "@use_po_grupama_artikala=1", "@is_period_dnevni=", "@day_start=2024-03-15")
+        Assert.Equal(ZalnoNorProgram.Money(175), total)
         Assert.Equal("3", receipts)
-        Dim printed = PosPrint()
+        Dim printed = P.PosPrint()
         Assert.Contains("BEZ GRUPE", printed)
-        Assert.Contains(Money(175), printed)
+        Assert.Contains(ZalnoNorProgram.Money(175), printed)
 
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_fin_period_Po_Grupama_Artikala"),
                  ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
@@ -97,9 +78,9 @@ Public Class ReportGroupJobTests
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_excel.PerformClick()),
                  ZalnoNorProgram.SaveAs(xls))
         Assert.Equal(3, P.Log().Skip(before).Where(Function(l) l.StartsWith("EXEC Izvjesca_Get_FINANCIJSKO @is_period_dnevni=")).Count())
-        Called("Izvjesca_Get_FINANCIJSKO", "@is_period_nadnevak=", "@day_start=2024-03-01 00:00:00", "@day_end=2024-03-03 23:59:59")
+        P.Called("Izvjesca_Get_FINANCIJSKO", "@is_period_nadnevak=", "@day_start=2024-03-01 00:00:00", "@day_end=2024-03-03 23:59:59")
         Assert.Equal(3, rows)
-        Assert.Equal(Money(125), total)
+        Assert.Equal(ZalnoNorProgram.Money(125), total)
         Assert.True(File.Exists(xls), String.Join(" | ", P.Messages))
         Assert.Equal("PK", Text.Encoding.ASCII.GetString(File.ReadAllBytes(xls), 0, 2))
         Assert.Contains(P.Messages, Function(m) m.Contains(xls))
@@ -128,8 +109,8 @@ Public Class ReportGroupJobTests
                                                                    End Sub),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pdf.PerformClick()),
                  ZalnoNorProgram.SaveAs(pdf))
-        Called("Izvjesca_Get_FINANCIJSKO_NAPOJNICE", "@is_period_dnevni=", "@day_start=2024-03-15")
-        Assert.Equal(Money(10), total)
+        P.Called("Izvjesca_Get_FINANCIJSKO_NAPOJNICE", "@is_period_dnevni=", "@day_start=2024-03-15")
+        Assert.Equal(ZalnoNorProgram.Money(10), total)
         Assert.True(File.Exists(pdf), String.Join(" | ", P.Messages))
         Dim content = System.Text.Encoding.UTF8.GetString(File.ReadAllBytes(pdf))
         Assert.StartsWith("%PDF", content)
@@ -141,8 +122,8 @@ Public Class ReportGroupJobTests
                                                                        total = f.lbl_ukupno.Text
                                                                        f.UltraButton_Cancel.PerformClick()
                                                                    End Sub))
-        Called("Izvjesca_Get_FINANCIJSKO_NAPOJNICE", "@is_period_nadnevak=", "@day_start=2024-03-01")
-        Assert.Equal(Money(10), total)
+        P.Called("Izvjesca_Get_FINANCIJSKO_NAPOJNICE", "@is_period_nadnevak=", "@day_start=2024-03-01")
+        Assert.Equal(ZalnoNorProgram.Money(10), total)
     End Sub
 
     ' Sold articles, day and period: the articles of the answer in the grid, the drinks/food/total figures from its
@@ -165,10 +146,10 @@ Public Class ReportGroupJobTests
                                                                  food = CType(rep.DataSources("ds_izvj_mat_ProdaniArtikli_dt_izvj_mat_ProdaniArtikli_HRANA").Value, DataView)
                                                                  f.UltraButton_CANCEL.PerformClick()
                                                              End Sub))
-        Called("Izvjesca_Get_PRODANI_ARTIKLI", "@day_start=2024-03-15")
+        P.Called("Izvjesca_Get_PRODANI_ARTIKLI", "@day_start=2024-03-15")
         Assert.Equal(2, rows)
-        Assert.Equal(Money(70), total)
-        Assert.Equal(Money(20), drinks)
+        Assert.Equal(ZalnoNorProgram.Money(70), total)
+        Assert.Equal(ZalnoNorProgram.Money(20), drinks)
         Assert.Equal("Pizza", CStr(food.Cast(Of DataRowView)().Single()("ar_naziv")))
 
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_period_ProdaniArtikli"),
@@ -177,15 +158,15 @@ Public Class ReportGroupJobTests
                                                                                      total = f.lbl_TOTAL.Text
                                                                                      f.UltraButton_Cancel.PerformClick()
                                                                                  End Sub))
-        Called("Izvjesca_Get_PRODANI_ARTIKLI", "@day_start=2024-03-01", "@day_end=2024-03-31")
-        Assert.Equal(Money(70), total)
+        P.Called("Izvjesca_Get_PRODANI_ARTIKLI", "@day_start=2024-03-01", "@day_end=2024-03-31")
+        Assert.Equal(ZalnoNorProgram.Money(70), total)
     End Sub
 
     ' POS reports, turnover by months: the twelve months of the business year, the answer's months
     ' filled in, the year's total; Tisak > POS printer (FILE).
     <Fact>
     Public Sub Monthly_turnover_to_screen_and_POS_printer()
-        ClearPosPrint()
+        P.ClearPosPrint()
         Dim rows As Integer = -1, total As String = Nothing, march As Double = -1
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_pos_mjesecni_prometi"),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Rest_PRODAJA_PO_MJESECIMA)(Sub(f)
@@ -197,11 +178,11 @@ Public Class ReportGroupJobTests
                                                                                    f.UltraButton_Cancel.PerformClick()
                                                                                End Sub),
                  ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pos.PerformClick()))
-        Called("Izvjesca_Get_PROMET_PO_MESECIMA")
+        P.Called("Izvjesca_Get_PROMET_PO_MESECIMA")
         Assert.Equal(12, rows)
         Assert.Equal(250.0, march)
-        Assert.Equal(Money(350), total)
-        Assert.Contains(Money(350), PosPrint())
+        Assert.Equal(ZalnoNorProgram.Money(350), total)
+        Assert.Contains(ZalnoNorProgram.Money(350), P.PosPrint())
     End Sub
 
     ' Bill reviews, daily list: the day's bills from the answer and their total; a bill's details opened
@@ -225,11 +206,11 @@ Public Class ReportGroupJobTests
                                                                         items = ZalnoNorProgram.Grid(f).Rows.Count
                                                                         f.UltraButton_Cancel.PerformClick()
                                                                     End Sub))
-        Called("Pregledi_Get_RACUNI_ZAGLAVLJE", "@day_start=2024-03-15")
-        Called("Pregledi_Get_RACUN_BY_ID", "@rz_id_pk=8")
+        P.Called("Pregledi_Get_RACUNI_ZAGLAVLJE", "@day_start=2024-03-15")
+        P.Called("Pregledi_Get_RACUN_BY_ID", "@rz_id_pk=8")
         Assert.Empty(P.Messages)
         Assert.Equal(2, rows)
-        Assert.Equal(Money(70), total)
+        Assert.Equal(ZalnoNorProgram.Money(70), total)
         Assert.Equal("8/PP1/1", number)
         Assert.Equal("Tvrtka d.o.o.", company)
         Assert.Equal(1, items)
@@ -241,7 +222,7 @@ Public Class ReportGroupJobTests
                                                                              f.UltraButton_Cancel.PerformClick()
                                                                          End Sub))
         Assert.Equal(2, rows)
-        Assert.Equal(Money(70), total)
+        Assert.Equal(ZalnoNorProgram.Money(70), total)
     End Sub
 
     ' Raw materials in norms (licence feature warehouse, flag in the unregistered licence): the raw
@@ -256,7 +237,7 @@ Public Class ReportGroupJobTests
                                                                                           f.Close()
                                                                                       End Sub))
         Assert.False(mod_LICENCE.mod_lic_Is_licence_OK(mod_CONFIGURATION.varConfig_LICENCE_MAIN))
-        Called("Izvjesca_Get_UDIO_SIROVINA_NORMATIVI")
+        P.Called("Izvjesca_Get_UDIO_SIROVINA_NORMATIVI")
         Assert.Empty(P.Messages)
         Assert.Equal(2, rows)
         Assert.EndsWith("2", caption)

@@ -248,6 +248,20 @@ Public Class ZalnoNorProgram
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
     End Function
 
+    ''' <summary>A step on a list form of type T: the row whose cell of that column has the value, taken with Enter.</summary>
+    Public Shared Function Pick(Of T As Form)(ByVal column As String, ByVal value As String) As Func(Of Form, Type)
+        Return OnForm(Of T)(Sub(f)
+                                Dim g = Grid(f)
+                                g.ActiveRow = g.Rows.Cast(Of UltraGridRow)().First(Function(r) CStr(r.Cells(column).Value) = value)
+                                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {New KeyEventArgs(Keys.Enter)})
+                            End Sub)
+    End Function
+
+    ''' <summary>An amount as the report forms show it.</summary>
+    Public Shared Function Money(ByVal v As Double) As String
+        Return v.ToString("####,##0.00")
+    End Function
+
     ''' <summary>The first grid inside a control (some forms keep theirs private).</summary>
     Public Shared Function Grid(ByVal c As Control) As UltraGrid
         If TypeOf c Is UltraGrid Then Return DirectCast(c, UltraGrid)
@@ -262,6 +276,28 @@ Public Class ZalnoNorProgram
     Public Function Log() As List(Of String)
         Return Sql.LogLines().ToList()
     End Function
+
+    ''' <summary>The calls of proc logged since the index given.</summary>
+    Public Function Calls(ByVal proc As String, ByVal since As Integer) As List(Of String)
+        Return Log().Skip(since).Where(Function(l) l.StartsWith("EXEC " & proc & " ")).ToList()
+    End Function
+
+    ''' <summary>Asserts a call of proc whose logged line holds each part (the calls of proc shown otherwise).</summary>
+    Public Sub Called(ByVal proc As String, ByVal ParamArray parts As String())
+        Dim all = Log()
+        Dim found = all.Where(Function(l) l.StartsWith("EXEC " & proc & " ") OrElse l = "EXEC " & proc).ToList()
+        Assert.True(found.Any(Function(l) parts.All(Function(x) l.Contains(x))), proc & " " & String.Join(", ", parts) & " not in: " & String.Join(vbLf, found) & vbLf & String.Join(vbLf, all.Skip(Math.Max(0, all.Count - 8))))
+    End Sub
+
+    ''' <summary>What the POS printer set to FILE has printed (log\bcprint.txt), "" when nothing.</summary>
+    Public Function PosPrint() As String
+        Dim f = Path.Combine(Dir, "log", "bcprint.txt")
+        Return If(File.Exists(f), File.ReadAllText(f), "")
+    End Function
+
+    Public Sub ClearPosPrint()
+        File.Delete(Path.Combine(Dir, "log", "bcprint.txt"))
+    End Sub
 
     ''' <summary>
     ''' Sets an appSettings key of the running configuration (ZalnoNor.exe.config's keys as the program

@@ -200,20 +200,8 @@ Public Class ExtraSettingsAndCustomReportTests
     ' after the child has ended, and its run never reached its summary.
     <Fact>
     Public Sub System_basic_setting_saved_before_the_program_ends()
-        Dim result = Path.Combine(Path.GetTempPath(), "zalnonor_osnovno_child_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(result)
-        Dim q = Function(x As String) ChrW(34) & x & ChrW(34)
-        Dim psi As New ProcessStartInfo("mono", String.Join(" ", {q(Environment.GetCommandLineArgs()(0)), q(GetType(OsnovnoChild).Assembly.Location), "-noshadow -parallel none -method", GetType(OsnovnoChild).FullName & ".Change"})) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        psi.EnvironmentVariables(UpdateDownloadChild.Variable) = result
-        psi.EnvironmentVariables("HOME") = result
-        Dim output As String
-        Using child = Process.Start(psi)
-            Dim read = child.StandardOutput.ReadToEndAsync()
-            If Not child.WaitForExit(180000) Then child.Kill()
-            output = read.Result
-            Assert.True(child.HasExited AndAlso File.Exists(Path.Combine(result, "child.txt")), output)
-        End Using
-        Dim told = File.ReadAllLines(Path.Combine(result, "child.txt"))
+        Dim output As String = Nothing
+        Dim told = ChildRun.Run(GetType(OsnovnoChild), "Change", output).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Dim saved = CType(mod_FILESYSTEM.modFile_GetObject_Deserialized(told(0) & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Super_Admin), cls_settings_sys_osnovno)
         Assert.Equal(Not CBool(told(1)), saved.SupAdm_OTVORENI_RACUNI_PRISTUP)
         Assert.DoesNotContain("TEST EXECUTION SUMMARY", output)
@@ -238,7 +226,7 @@ Public Class OsnovnoChild
     <ChildFact>
     Public Sub Change()
         Dim before = mod_CONFIGURATION.varConfig_SUPER_ADMIN.SupAdm_OTVORENI_RACUNI_PRISTUP
-        File.WriteAllLines(Path.Combine(Environment.GetEnvironmentVariable(UpdateDownloadChild.Variable), "child.txt"), {P.Dir, CStr(before)})
+        File.WriteAllLines(ChildRun.Answer, {P.Dir, CStr(before)})
         P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_sys_osnovno"),
                  ExtraSettingsAndCustomReportTests.Keypad(mod_CONFIGURATION.str_CONFIG_SUPER_ADMIN_Password),
                  ZalnoNorProgram.OnForm(Of frm_Service_Pod_Rada_SUPERADMIN_Osnovno)(Sub(f)

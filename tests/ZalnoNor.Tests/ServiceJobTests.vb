@@ -181,31 +181,20 @@ Public Class ServiceJobTests
     <Fact>
     Public Sub Update_package_downloaded_and_the_program_ended()
         Dim served = Path.Combine(ServiceProgram.UpdateData, "BluePOS_Web_UGO.zip")
-        Dim result = Path.Combine(Path.GetTempPath(), "zalnonor_update_child_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(result)
         Using zip = IO.Compression.ZipFile.Open(served, IO.Compression.ZipArchiveMode.Create)
             Using w As New StreamWriter(zip.CreateEntry("ZalnoNor.exe").Open())
                 w.Write("made-up program " & Guid.NewGuid().ToString())
             End Using
         End Using
         Dim sent = File.ReadAllBytes(served)
-        Dim q = Function(x As String) ChrW(34) & x & ChrW(34)
+        Dim answer As String, output As String = Nothing
         Try
-            ' The same runner (this process's program) on this test dll, the child's one method only.
-            Dim psi As New ProcessStartInfo("mono", String.Join(" ", {q(Environment.GetCommandLineArgs()(0)), q(GetType(UpdateDownloadChild).Assembly.Location), "-noshadow -parallel none -method", GetType(UpdateDownloadChild).FullName & ".Download"})) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-            psi.EnvironmentVariables(UpdateDownloadChild.Variable) = result
-            psi.EnvironmentVariables("HOME") = result
-            psi.EnvironmentVariables(mod_SERVICE_ADDRESS.str_UPDATE_SETTING_WEB_ADDRESS) = System.Configuration.ConfigurationManager.AppSettings(mod_SERVICE_ADDRESS.str_UPDATE_SETTING_WEB_ADDRESS)
-            Using child = Process.Start(psi)
-                Dim output = child.StandardOutput.ReadToEndAsync()
-                If Not child.WaitForExit(180000) Then child.Kill()
-                Assert.True(child.HasExited AndAlso File.Exists(Path.Combine(result, "child.txt")), output.Result)
-            End Using
+            answer = ChildRun.Run(GetType(UpdateDownloadChild), "Download", output, mod_SERVICE_ADDRESS.str_UPDATE_SETTING_WEB_ADDRESS, System.Configuration.ConfigurationManager.AppSettings(mod_SERVICE_ADDRESS.str_UPDATE_SETTING_WEB_ADDRESS))
         Finally
             File.Delete(served)
         End Try
         ' The child's program folder, then the message it showed before it ended.
-        Dim told = File.ReadAllText(Path.Combine(result, "child.txt")).Split({vbLf}, 2, StringSplitOptions.None)
+        Dim told = answer.Split({vbLf}, 2, StringSplitOptions.None)
         Assert.Equal(mod_LANGUAGE.str_DownloadVersion_MsgBox_Download_Done, told(1))
         Assert.Equal(sent, File.ReadAllBytes(Path.Combine(told(0), "update", "BluePOS_Web_UGO.zip")))
     End Sub
@@ -282,23 +271,6 @@ Public Class ServiceJobTests
 
 End Class
 
-''' <summary>A Fact discovered only in the child run that ServiceJobTests starts (its variable set): no test in other runs.</summary>
-<Xunit.Sdk.XunitTestCaseDiscoverer("ZalnoNor.Tests.ChildFactDiscoverer", "ZalnoNor.Tests")>
-Public Class ChildFactAttribute
-    Inherits FactAttribute
-End Class
-
-Public Class ChildFactDiscoverer
-    Inherits Xunit.Sdk.FactDiscoverer
-    Public Sub New(ByVal sink As Xunit.Abstractions.IMessageSink)
-        MyBase.New(sink)
-    End Sub
-    Public Overrides Function Discover(ByVal options As Xunit.Abstractions.ITestFrameworkDiscoveryOptions, ByVal method As Xunit.Abstractions.ITestMethod, ByVal attribute As Xunit.Abstractions.IAttributeInfo) As IEnumerable(Of Xunit.Sdk.IXunitTestCase)
-        If Environment.GetEnvironmentVariable(UpdateDownloadChild.Variable) Is Nothing Then Return Enumerable.Empty(Of Xunit.Sdk.IXunitTestCase)()
-        Return MyBase.Discover(options, method, attribute)
-    End Function
-End Class
-
 ''' <summary>The program behind its licence, its update address the parent's web stand-in (set before the program reads it).</summary>
 Public Class UpdateChildProgram
     Inherits ZalnoNorProgram
@@ -318,7 +290,6 @@ End Class
 ''' </summary>
 Public Class UpdateDownloadChild
     Implements IClassFixture(Of UpdateChildProgram)
-    Public Const Variable As String = "ZALNONOR_UPDATE_CHILD"
     Private ReadOnly P As UpdateChildProgram
 
     Public Sub New(p As UpdateChildProgram)
@@ -334,7 +305,7 @@ Public Class UpdateDownloadChild
         P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_info_azuriranje"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Info_AZURIRANJE_Main)(Sub(f) f.UltraButton_Preuzimanje.PerformClick()),
                  ZalnoNorProgram.OnForm(Of frm_Pub_MESSAGEBOX_TIMER_END)(Sub(f)
-                                                                            File.WriteAllText(Path.Combine(Environment.GetEnvironmentVariable(Variable), "child.txt"), P.Dir & vbLf & f.lbl_message.Text)
+                                                                            File.WriteAllText(ChildRun.Answer, P.Dir & vbLf & f.lbl_message.Text)
                                                                             f.UltraButton_OK.PerformClick()
                                                                         End Sub))
     End Sub

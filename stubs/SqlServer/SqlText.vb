@@ -648,22 +648,40 @@ Public Class SqlText
             SetCount(o, 1)
             Return True
         End If
-        m = Regex.Match(stmt, "^UPDATE\s+" & ObjectPattern & "\s+SET\s+(.*?)(?:\s+WHERE\s+(.*))?$", Opts)
+        m = Regex.Match(stmt, "^UPDATE\s+" & ObjectPattern & "\s+SET\s+(.*?)(?:\s+FROM\s+(.*?))?(?:\s+WHERE\s+(.*))?$", Opts)
         If m.Success Then
             Dim path As String = Nothing
             Dim a As AnswerFile = LoadTable(ObjectName(m.Groups(1).Value), path)
             Dim rs As ResultSet = a.ResultSets(0)
-            Dim sets As New List(Of KeyValuePair(Of Integer, Object))()
+            ' UPDATE t SET col = u.col FROM t JOIN u ON ...: the rows of t met by the join (its first
+            ' columns are t's), each taking its values from its joined row.
+            Dim joined As ResultSet = Nothing
+            If m.Groups(3).Success Then
+                Dim jo As New Outcome()
+                SelectFrom(m.Groups(3).Value & If(m.Groups(4).Success, " WHERE " & m.Groups(4).Value, ""), "*", -1, jo)
+                joined = jo.Sets(0)
+            End If
+            Dim sets As New List(Of KeyValuePair(Of Integer, Func(Of Object(), Object)))()
             For Each assign As String In SplitOutside(m.Groups(2).Value, ","c)
                 Dim am As Match = Regex.Match(assign.Trim(), "^(?:\w+\.)?(" & NamePattern & ")\s*=\s*(.+)$", Opts)
                 If Not am.Success Then Throw New SqlError(102, 1, 15, "Incorrect syntax near '" & assign.Trim() & "'.")
                 Dim k As Integer = ColumnIndex(rs, am.Groups(1).Value)
-                sets.Add(New KeyValuePair(Of Integer, Object)(k, ConvertTo(Literal(am.Groups(2).Value), rs.Columns(k).Type)))
+                Dim v As Object = Literal(am.Groups(2).Value)
+                If joined IsNot Nothing AndAlso TypeOf v Is String AndAlso Not am.Groups(2).Value.Trim().EndsWith("'") Then
+                    Dim j As Integer = ColumnIndex(joined, am.Groups(2).Value)
+                    sets.Add(New KeyValuePair(Of Integer, Func(Of Object(), Object))(k, Function(src) ConvertTo(src(j), rs.Columns(k).Type)))
+                Else
+                    v = ConvertTo(v, rs.Columns(k).Type)
+                    sets.Add(New KeyValuePair(Of Integer, Func(Of Object(), Object))(k, Function(src) v))
+                End If
             Next
-            Dim hit As List(Of Object()) = Filter(rs, m.Groups(3).Value, True)
+            Dim n As Integer = rs.Columns.Count
+            Dim source As Func(Of Object(), Object()) = Function(r) If(joined Is Nothing, r, joined.Rows.FirstOrDefault(Function(jr) Enumerable.Range(0, n).All(Function(i) Equals(r(i), jr(i)))))
+            Dim hit As List(Of Object()) = If(joined Is Nothing, Filter(rs, m.Groups(4).Value, True), rs.Rows.Where(Function(r) source(r) IsNot Nothing).ToList())
             For Each r As Object() In hit
-                For Each kv As KeyValuePair(Of Integer, Object) In sets
-                    r(kv.Key) = kv.Value
+                Dim src As Object() = source(r)
+                For Each kv As KeyValuePair(Of Integer, Func(Of Object(), Object)) In sets
+                    r(kv.Key) = kv.Value(src)
                 Next
             Next
             SaveTable(path, a, rs.Rows)

@@ -124,16 +124,19 @@ Public Class JobTests
         End Using
     End Sub
 
-    ' SQL scripts: the text typed in the form runs on the current database.
+    ' SQL scripts: the form's built-in script (tax IDs of the bill items from their articles) runs on the
+    ' current database.
     <Fact>
-    Public Sub Sql_script_form_runs_the_typed_script()
-        Using sql = SqlStandIn.Start(NewDataFolder()), ans As New Answerer(DialogResult.OK)
+    Public Sub Sql_script_form_runs_its_tax_id_script()
+        Dim dir As String = NewDataFolder()
+        File.AppendAllText(Path.Combine(dir, "RACUNI_STAVKE.txt"), "ROW 1|1|NULL|NULL" & vbLf)
+        Using sql = SqlStandIn.Start(dir), ans As New Answerer(DialogResult.OK)
             Connect(sql)
             Dim frm As New frm_Akcije_SQL_SKRIPTE
-            frm.txt_SQL.Text = "DELETE FROM SMJENE"
+            CallPrivate(frm, "btn_SQL_update_porezi_ID_Click", Nothing, EventArgs.Empty)
             CallPrivate(frm, "btn_start_script_Click", Nothing, EventArgs.Empty)
-            Assert.True(Logged(sql, "DELETE FROM SMJENE"))
             Assert.Contains("Postupak izvršavanje SQL skripte uspješno završen.", ans.Texts)
+            Assert.Contains("ROW 1|1|2|NULL", File.ReadAllLines(Path.Combine(dir, "RACUNI_STAVKE.txt")))
         End Using
     End Sub
 

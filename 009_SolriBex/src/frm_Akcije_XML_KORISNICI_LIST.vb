@@ -345,7 +345,7 @@ Public Class frm_Akcije_XML_KORISNICI_LIST
             ' This repaints the list after the dialog closes, before the new row is added.
             Me.Refresh()
             Application.DoEvents()
-            Dim current_rows As Integer = DataGridView_MAIN.Rows.Count
+            Dim current_rows As Integer = Current_DataView.Count
             If frm.DialogResult = Windows.Forms.DialogResult.OK Then
                 Dim New_IT As cls_temp_xml_korisnik = frm.NewObj
                 ' AddNew creates a row through the view. EndEdit commits it to Current_DataTable;
@@ -508,9 +508,9 @@ Public Class frm_Akcije_XML_KORISNICI_LIST
             If MessageBox.Show("Brisanje odabranog objekta iz liste?", "Info", _
             MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 Dim current_index As Integer = Me.DataGridView_MAIN.SelectedRows(0).Index
-                ' Removing a row from the bound grid deletes it from the view and table. Remaining
+                ' Deleting the row's bound DataRowView removes it from the view and table. Remaining
                 ' NR values are not renumbered, and the gaps still sort correctly.
-                Me.DataGridView_MAIN.Rows.RemoveAt(Me.DataGridView_MAIN.SelectedRows(0).Index)
+                CType(Me.DataGridView_MAIN.SelectedRows(0).DataBoundItem, DataRowView).Delete()
                 ' The previous row is reselected. When the first row was removed, no row is
                 ' selected here.
                 If current_index = 0 Then

@@ -158,11 +158,12 @@ Public Class JobTests
         Assert.Equal("0", doc.SelectSingleNode("/BPOS_DBases/RemoteDBUser/Lic_Skladiste").InnerText)
     End Sub
 
-    ' Remote users list as the user keeps it: two entries added and saved, the list closed (Zatvori) and
-    ' the file opened again (Otvori); the grid shows both under its captions and Izmjena opens the picked
-    ' one. The entry forms and the file dialogs are answered as a user would; message boxes by Answerer.
+    ' Remote users list as the user keeps it: two entries added (NR 1 and 2), the first deleted (Briši), the
+    ' list saved, closed (Zatvori) and the file opened again (Otvori); the grid shows the one left under its
+    ' captions and Izmjena opens it. The entry forms and the file dialogs are answered as a user would;
+    ' message boxes by Answerer.
     <Fact>
-    Public Sub Remote_users_list_is_saved_closed_and_opened_again()
+    Public Sub Remote_users_list_is_saved_with_an_entry_deleted_and_opened_again()
         Dim file As String = Path.Combine(Path.GetTempPath(), "solribex_" & Guid.NewGuid().ToString("N") & ".xml")
         Dim entries As New Queue(Of String)({"Caffe Bar|12345678903", "Bistro Mlin|69740213216"})
         Dim picked As String = Nothing
@@ -198,24 +199,27 @@ Public Class JobTests
             Application.DoEvents()
             frm.btn_ITEM_NEW.PerformClick()
             frm.btn_ITEM_NEW.PerformClick()
+            Assert.Equal(2, frm.DataGridView_MAIN.Rows(1).Cells("NR").Value)
+            frm.DataGridView_MAIN.Rows(0).Selected = True
+            frm.btn_ITEM_DELETE.PerformClick()
             frm.btn_Main_SAVE_AS.PerformClick()
             Dim saved As New Xml.XmlDocument
             saved.LoadXml(IO.File.ReadAllText(file))
-            Assert.Equal(2, saved.SelectNodes("/BPOS_DBases/RemoteDBUser").Count)
+            Assert.Equal(1, saved.SelectNodes("/BPOS_DBases/RemoteDBUser").Count)
             frm.btn_Main_CLOSE.PerformClick()
             Assert.Equal(0, frm.DataGridView_MAIN.Rows.Count)
             frm.btn_Main_BROWSE.PerformClick()
             Application.DoEvents()
             Assert.Equal(file, frm.lbl_datoteka.Text)
-            Assert.Equal(2, frm.DataGridView_MAIN.Rows.Count)
+            Assert.Equal(1, frm.DataGridView_MAIN.Rows.Count)
             Assert.Equal("TVR. NAZIV", frm.DataGridView_MAIN.Columns("CompanyName").HeaderText)
             Assert.True(frm.DataGridView_MAIN.Columns("NR").Visible)
-            frm.DataGridView_MAIN.Rows(1).Selected = True
+            frm.DataGridView_MAIN.Rows(0).Selected = True
             frm.btn_ITEM_EDIT.PerformClick()
             tick.Dispose()
             Assert.Equal("Bistro Mlin", picked)
-            Assert.Equal("Bistro Mlin", frm.DataGridView_MAIN.Rows(1).Cells("ObjectName").Value)
-            Assert.Empty(ans.Texts)
+            Assert.Equal("Bistro Mlin", frm.DataGridView_MAIN.Rows(0).Cells("ObjectName").Value)
+            Assert.Equal({"Brisanje odabranog objekta iz liste?"}, ans.Texts)
             frm.Dispose()
         End Using
         IO.File.Delete(file)

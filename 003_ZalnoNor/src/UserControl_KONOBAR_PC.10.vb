@@ -67,6 +67,18 @@ Partial Public Class UserControl_KONOBAR_PC
                                 Me.UltraGrid_Main.ActiveRow.Cells("wkss_kolicina").Value = var_GotovoCalculation
                                 Me.UltraGrid_Main_RECALCULATE_PROMJENA_KOLICINE(UltraGrid_Main.ActiveRow)
 
+                                ' As a typed quantity: the row is committed, then the bill totals
+                                ' and the customer display follow.
+                                Me.UltraGrid_Main.PerformAction(UltraGridAction.CommitRow)
+
+                                Call v_Current_RACUN.Recalculate_TOTALS()
+
+                                Call Me.ReDisplay_TotalValues()
+
+                                var_artikal_naziv = mod_convert_data_DB_To_APP_Get_TEXT(UltraGrid_Main.ActiveRow.Cells.Item("ar_naziv").Value)
+                                var_cijena_artikla = mod_convert_data_DB_To_APP_Get_DOUBLE(UltraGrid_Main.ActiveRow.Cells.Item("wkss_cijena").Value)
+                                DisplayKupacObj.DISPLAY_TEXT_UP2DOWN2(var_artikal_naziv, var_cijena_artikla.ToString("####,##0.00"), str_PT_UK, v_Current_RACUN.Total_Ukupno.ToString("####,##0.00"))
+
                                 ' Focus jumps to the new-row cell after weighing only when this
                                 ' setting is exactly 1. Otherwise the weighed row stays active.
                                 If varConfig_TABLICA_RACUN.var_CONFIG_TablicaRacun_CHANGE_KOL_VAGA = 1 Then

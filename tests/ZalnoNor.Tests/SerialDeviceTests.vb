@@ -106,11 +106,12 @@ Public Class SerialDeviceTests
     End Sub
 
     ' Scale key on the PC bill: the scale answers "W" with 1.250KG, then 0.480KG: the item's quantity
-    ' and amount follow each weight (decimal quantities on); a scale that does not answer gives the
-    ' program's message and leaves the quantity.
+    ' and amount follow each weight (decimal quantities on), and so does the bill's total; a scale that
+    ' does not answer gives the program's message and leaves the quantity.
     <Fact>
     Public Sub Scale_weight_goes_into_the_bill_items_quantity()
         Dim q1, q2, q3, iznos As Double
+        Dim total As String = Nothing
         Dim decimalna = mod_CONFIGURATION.varConfig_RAD_RACUNI.varConfig_DECIMALNA_KOLICINA_ARTIKLA
         Dim before As Integer
         Try
@@ -124,6 +125,7 @@ Public Class SerialDeviceTests
                          m.UC_Konobar.StartOption_VAGA_KOLICINA_STAVKA()
                          q2 = CDbl(BillGrid(m).Rows(0).Cells("wkss_kolicina").Value)
                          iznos = CDbl(BillGrid(m).Rows(0).Cells("wkss_iznos").Value)
+                         total = m.UC_Konobar.Controls.Find("lbl_TotalPrice", True)(0).Text
                      End Sub)
             End Using
             Dim requests = File.ReadAllLines(Path.Combine(P.Dir, "COM7.log"))
@@ -145,6 +147,7 @@ Public Class SerialDeviceTests
         Assert.Equal(1.25, q1)
         Assert.Equal(0.48, q2)
         Assert.Equal(4.8, iznos, 2)
+        Assert.Equal((4.8).ToString("####,##0.00"), total)
         Assert.Equal(0.48, q3)
         SyncLock P.Messages
             Assert.Equal({str_Podes_vaga_Message_VAGA_NOT_RESPONSE}, P.Messages.Skip(before).ToArray())

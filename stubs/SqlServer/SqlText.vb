@@ -344,8 +344,10 @@ Public Class SqlText
         End Try
     End Function
 
-    ' The rows of one table (file or sys.databases), its columns qualified by alias or name.
-    Private Function TableRows(ByVal source As String, ByVal qualifier As String) As ResultSet
+    ' The rows of one table (file or sys.databases), its columns qualified by alias or name. A
+    ' table-valued function (args given) answers from its file as a procedure does, its @param
+    ' arguments picking a "<function>@<param>=<value>.txt"; no file is error 208 as for a table.
+    Private Function TableRows(ByVal source As String, ByVal qualifier As String, Optional ByVal args As Group = Nothing) As ResultSet
         Dim rs As New ResultSet()
         Dim table As String = ObjectName(source)
         If Regex.IsMatch(source, "(^|\.)\s*\[?(sys\s*\]?\s*\.\s*\[?databases|sysdatabases)\]?$", Opts) Then
@@ -363,7 +365,15 @@ Public Class SqlText
             ' sys.<view> is the file "sys.<view>.txt".
             If Regex.IsMatch(source, "^\[?sys\]?\s*\.", Opts) Then table = "sys." & table
             Dim p As String = Nothing
-            Dim src As ResultSet = LoadTable(table, p).ResultSets(0)
+            Dim src As ResultSet
+            If args IsNot Nothing AndAlso args.Success Then
+                Dim r As Outcome = TdsConnection.RunProcedure(table, SplitOutside(args.Value, ","c).Where(Function(a) a.Trim().StartsWith("@")).Select(Function(a) New TdsConnection.RpcParam() With {.Name = a.Trim(), .Value = Literal(a)}).ToList())
+                If r.HasError Then Throw New SqlError(50000, 1, 16, r.Messages(0).Text)
+                If r.Sets.Count = 0 Then Throw New SqlError(208, 1, 16, "Invalid object name '" & table & "'.")
+                src = r.Sets(0)
+            Else
+                src = LoadTable(table, p).ResultSets(0)
+            End If
             For Each c As TdsColumn In src.Columns
                 rs.Columns.Add(New TdsColumn() With {.Name = c.Name, .Type = c.Type})
             Next
@@ -415,16 +425,16 @@ Public Class SqlText
             Dim stop_ As Match = Regex.Match(Mask(after), "\s+(GROUP\s+BY|HAVING|ORDER\s+BY|OPTION)\b", Opts)
             where = If(stop_.Success, after.Substring(0, stop_.Index), after)
         End If
-        Const TableRef As String = "\s*" & ObjectPattern & "(?:\s+(?:AS\s+)?(?!(?:LEFT|RIGHT|INNER|FULL|CROSS|OUTER|JOIN|ON|WITH)\b)(\w+))?(?:\s+WITH\s*\([^)]*\))?"
+        Const TableRef As String = "\s*" & ObjectPattern & "(?:\s*\((?<args>[^)]*)\))?(?:\s+(?:AS\s+)?(?!(?:LEFT|RIGHT|INNER|FULL|CROSS|OUTER|JOIN|ON|WITH)\b)(\w+))?(?:\s+WITH\s*\([^)]*\))?"
         Dim fm As Match = Regex.Match(fromText, "^" & TableRef, Opts)
         If Not fm.Success Then Throw New SqlError(102, 1, 15, "Incorrect syntax near '" & fromText.Trim() & "'.")
-        Dim rs As ResultSet = TableRows(fm.Groups(1).Value, Unquote(fm.Groups(2).Value))
+        Dim rs As ResultSet = TableRows(fm.Groups(1).Value, Unquote(fm.Groups(2).Value), fm.Groups("args"))
         Dim pos As Integer = fm.Length
         Dim jr As New Regex("\G\s*(LEFT|RIGHT|FULL|INNER)?\s*(?:OUTER\s+)?JOIN" & TableRef & "\s+ON\s+(.*?)(?=\s+(?:LEFT|RIGHT|FULL|INNER|JOIN)\b|\s*$)", Opts)
         Do While pos < fromText.Length AndAlso fromText.Substring(pos).Trim() <> ""
             Dim jm As Match = jr.Match(fromText, pos)
             If Not jm.Success Then Throw New SqlError(102, 1, 15, "Incorrect syntax near '" & fromText.Substring(pos).Trim() & "'.")
-            rs = Join(rs, TableRows(jm.Groups(2).Value, Unquote(jm.Groups(3).Value)), jm.Groups(1).Value.ToUpperInvariant(), jm.Groups(4).Value)
+            rs = Join(rs, TableRows(jm.Groups(2).Value, Unquote(jm.Groups(3).Value), jm.Groups("args")), jm.Groups(1).Value.ToUpperInvariant(), jm.Groups(4).Value)
             pos = jm.Index + jm.Length
         Loop
 

@@ -1,7 +1,7 @@
 ' One test a job of 006 (shared/JOBS.md), through the part's own forms and classes as frm_pub_MAIN
 ' joins them: frm_pub_WAIT loads, the job's wait form sends. The POS database is the SQL Server
 ' stand-in with data/ugo or data/mal; the central server's part is the demo mode the code sets, but
-' for the daily report, which is sent with demo off to the stand-in's CENTRALA database.
+' for the daily report and one article sync, run with demo off against the stand-in's CENTRALA database.
 Public Class JobTests
 
     ' A copy of data/<name>: the stand-in rewrites table files on UPDATE / DELETE.
@@ -35,19 +35,35 @@ Public Class JobTests
         Return sql.LogLines().Count(Function(l) l.Contains(text))
     End Function
 
+    ' The article sync as frm_pub_MAIN runs it: the list loads, the wait form writes it.
+    Friend Shared Function SyncUgo() As frm_ugo_SYNC_ARTIKLI_WAIT
+        Dim loaded = Load(Enum_DB_Wait.SINHRONIZACIJA_ARTIKALA_UGO)
+        Assert.Equal(DialogResult.OK, loaded.DialogResult)
+        Dim main As New frm_ugo_SYNC_ARTIKLI_MAIN
+        main.SetData(CType(loaded.ResObj, DataSet))
+        Dim frm As New frm_ugo_SYNC_ARTIKLI_WAIT
+        frm.Frm_Parent = main
+        frm.Sirovine_DTable = main.pub_External_DTable_SIROVINE
+        frm.ShowDialog()
+        Return frm
+    End Function
+
+    Friend Shared Function SyncMal() As frm_mal_SYNC_ARTIKLI_WAIT
+        Dim loaded = Load(Enum_DB_Wait.SINHRONIZACIJA_ARTIKALA_MAL)
+        Dim main As New frm_mal_SYNC_ARTIKLI_MAIN
+        main.SetData(CType(loaded.ResObj, DataTable))
+        Dim frm As New frm_mal_SYNC_ARTIKLI_WAIT
+        frm.Frm_Parent = main
+        frm.Artikli_DTable = CType(loaded.ResObj, DataTable)
+        frm.ShowDialog()
+        Return frm
+    End Function
+
     <Fact>
     Public Sub Catering_article_sync_writes_every_raw_material()
         Using sql = SqlStandIn.Start(DataFolder("ugo"))
             Configure(sql, "BLUEPOS_UGO", 0)
-            Dim loaded = Load(Enum_DB_Wait.SINHRONIZACIJA_ARTIKALA_UGO)
-            Assert.Equal(DialogResult.OK, loaded.DialogResult)
-            Dim main As New frm_ugo_SYNC_ARTIKLI_MAIN
-            main.SetData(CType(loaded.ResObj, DataSet))
-            Dim frm As New frm_ugo_SYNC_ARTIKLI_WAIT
-            frm.Frm_Parent = main
-            frm.Sirovine_DTable = main.pub_External_DTable_SIROVINE
-            frm.ShowDialog()
-            Assert.Equal(0, frm.Cntr_ERR)
+            Assert.Equal(0, SyncUgo().Cntr_ERR)
             Assert.Equal(1, Count(sql, "UPDATE SIROVINE SET si_active = 0"))
             Assert.Equal(9, Count(sql, "Osnovno_Insert_SIROVINE") + Count(sql, "Osnovno_Update_SIROVINE"))
         End Using
@@ -57,15 +73,31 @@ Public Class JobTests
     Public Sub Retail_article_sync_writes_every_article()
         Using sql = SqlStandIn.Start(DataFolder("mal"))
             Configure(sql, "BLUEPOS_MAL", 1)
-            Dim loaded = Load(Enum_DB_Wait.SINHRONIZACIJA_ARTIKALA_MAL)
-            Dim main As New frm_mal_SYNC_ARTIKLI_MAIN
-            main.SetData(CType(loaded.ResObj, DataTable))
-            Dim frm As New frm_mal_SYNC_ARTIKLI_WAIT
-            frm.Frm_Parent = main
-            frm.Artikli_DTable = CType(loaded.ResObj, DataTable)
-            frm.ShowDialog()
-            Assert.Equal(0, frm.Cntr_ERR)
+            Assert.Equal(0, SyncMal().Cntr_ERR)
             Assert.Equal(16, Count(sql, "Osnovno_Insert_ARTIKLI") + Count(sql, "Osnovno_Update_ARTIKLI"))
+        End Using
+    End Sub
+
+    ' Demo off: the lists are the central database's functions (_BlueListaSirovina(),
+    ' _BlueListaArtikala(@cSifra_poslovnice)); their rows reach the POS database with their values.
+    <Fact>
+    Public Sub Article_sync_with_demo_off_writes_the_central_lists()
+        Using sql = SqlStandIn.Start(DataFolder("ugo"))
+            Configure(sql, "BLUEPOS_UGO", 0)
+            PubVar_settings_IS_DEMO = False
+            Dim frm = SyncUgo()
+            PubVar_settings_IS_DEMO = True
+            Assert.Equal(0, frm.Cntr_ERR)
+            Assert.Equal(1, Count(sql, "EXEC Osnovno_Insert_SIROVINE @si_sifra=S10, @si_ime=Mineralna voda, @si_jmj=kom, @si_grupa_fk=60, @si_kategorija_fk=1, @si_min_kolicina=0, @si_povratna_naknada=0.5, @si_kalo=0,"))
+        End Using
+        Using sql = SqlStandIn.Start(DataFolder("mal"))
+            Configure(sql, "BLUEPOS_MAL", 1)
+            PubVar_settings_IS_DEMO = False
+            Dim frm = SyncMal()
+            PubVar_settings_IS_DEMO = True
+            Assert.Equal(0, frm.Cntr_ERR)
+            Assert.Equal(1, Count(sql, "EXEC Osnovno_Update_ARTIKLI @ar_id_pk=1, @ar_sifra=1, @ar_kpd_sifra=NULL, @ar_barcode=1134906007677, @ar_naziv=Esspresso, @ar_jmj=šal, @ar_pdv_fk=1, @ar_cijena_vpc=6, @ar_cijena_mpc_1=7.5, @ar_cijena_mpc_2=7, @ar_cijena_mpc_3=6.5,"))
+            Assert.Equal(1, Count(sql, "EXEC Osnovno_Insert_ARTIKLI @ar_sifra=21, @ar_kpd_sifra=NULL, @ar_barcode=3850000000212, @ar_naziv=Sok od naranče, @ar_jmj=kom, @ar_pdv_fk=1, @ar_cijena_vpc=12, @ar_cijena_mpc_1=15, @ar_cijena_mpc_2=14, @ar_cijena_mpc_3=13, @ar_min_kol=0, @ar_grupa_fk=50, @ar_povratna_naknada=0.5,"))
         End Using
     End Sub
 

@@ -153,8 +153,8 @@ Public Class frm_Service_Info_UVJETI_KORISTENJA
             'Change the Increment Speed
             Me.Timer_Scrool.Interval = 100
 
-            'Chacking The End of Scrolling ==> 290 has been determined by Trial and Error
-            If Me.My_FlowLayoutPanel.VerticalScroll.Value > 290 Then
+            'Chacking The End of Scrolling ==> 290 has been determined by Trial and Error (or the text's own end, where it scrolls less)
+            If Me.My_FlowLayoutPanel.VerticalScroll.Value > Math.Min(290, Me.My_FlowLayoutPanel.VerticalScroll.Maximum - Me.My_FlowLayoutPanel.VerticalScroll.LargeChange) Then
 
                 'Disable TIMER
                 Me.My_FlowLayoutPanel.AutoScrollPosition = New System.Drawing.Point(Me.My_FlowLayoutPanel.HorizontalScroll.Value, Me.My_FlowLayoutPanel.VerticalScroll.Maximum)      'Scroll the FowLay Completely to the BOTTOM

@@ -160,6 +160,27 @@ Public Class SalesScreenTests
         Assert.Empty(billOutside)
     End Sub
 
+    ' The table map's pictures (PC): a free table (Stol 5) and one taken by another waiter (Stol 2, Marko's
+    ' bill) show opaque pictures of different colours, neither of them the colour of the captions on them.
+    <Fact>
+    Public Sub Table_map_pictures_tell_free_and_taken_tables_apart()
+        Dim pictures As New List(Of System.Drawing.Color)
+        Dim captions As New List(Of Integer)
+        P.Do(Sub(m)
+                 m.UC_BPOS_START___M_A_I_N()
+                 m.UC_Login.TextBox_password.Text = "1234"
+                 m.UC_Login.btn_key_ENTER.PerformClick()
+                 For Each n In {"MyButton_5", "MyButton_2"}
+                     Dim b = CType(m.UC_Stol.Controls.Find(n, True).Single(), Button)
+                     pictures.Add(CType(b.Image, System.Drawing.Bitmap).GetPixel(b.Image.Width \ 2, b.Image.Height \ 2))
+                     captions.Add(b.ForeColor.ToArgb())
+                 Next
+             End Sub)
+        Assert.All(pictures, Sub(c) Assert.Equal(255, CInt(c.A)))
+        Assert.NotEqual(pictures(0).ToArgb(), pictures(1).ToArgb())
+        Assert.All(pictures, Sub(c) Assert.DoesNotContain(c.ToArgb(), captions))
+    End Sub
+
     ' Typing a quantity on a bill item (PC): the activated quantity cell enters edit mode (the code's
     ' action 44, then the cell's own Activation made AllowEdit), 2 typed and committed recalculates
     ' the item (1.80 -> 3.60) and the bill total.
@@ -315,5 +336,29 @@ Public Class SalesTouchScreenTests
         Assert.Equal({"Kava", "Voda", "Sok", "Pica"}, buttons)
         Assert.Equal({"102", "Voda", "kom", "1,00", "1,80", "0,00", "1,80"}, cells)
         Assert.Empty(billOutside)
+    End Sub
+
+    ' The TOUCH bill's total: Kava and Voda tapped on table 5 show 11,80 in the total label, which lies
+    ' within the main form.
+    <Fact>
+    Public Sub Touch_bill_total_shows_within_the_form()
+        Dim total As String = Nothing
+        Dim outside As List(Of String) = Nothing
+        P.Do(Sub(m)
+                 Threading.Thread.CurrentThread.CurrentCulture = SalesScreenProgram.Formats()
+                 m.UC_BPOS_START___M_A_I_N()
+                 m.UC_Login.TextBox_password.Text = "1234"
+                 m.UC_Login.btn_key_ENTER.PerformClick()
+                 m.UC_Stol.StartOption_STOL_INSERTED("5")
+                 Dim touch = m.UC_Konobar_TOUCH
+                 For Each n In {"MyButton_101", "MyButton_102"}
+                     CType(touch.Controls.Find(n, True).Single(), Infragistics.Win.Misc.UltraButton).PerformClick()
+                 Next
+                 Application.DoEvents()
+                 total = If(touch.lbl_TotalPrice.Visible, touch.lbl_TotalPrice.Text, "hidden")
+                 outside = SalesScreenTests.OutsideTheForm(m, touch.lbl_TotalPrice)
+             End Sub)
+        Assert.Equal("11,80", total)
+        Assert.Empty(outside)
     End Sub
 End Class

@@ -686,16 +686,17 @@ Public Class SqlText
                 End If
             Next
             Dim n As Integer = rs.Columns.Count
-            Dim source As Func(Of Object(), Object()) = Function(r) If(joined Is Nothing, r, joined.Rows.FirstOrDefault(Function(jr) Enumerable.Range(0, n).All(Function(i) Equals(r(i), jr(i)))))
-            Dim hit As List(Of Object()) = If(joined Is Nothing, Filter(rs, m.Groups(4).Value, True), rs.Rows.Where(Function(r) source(r) IsNot Nothing).ToList())
-            For Each r As Object() In hit
-                Dim src As Object() = source(r)
+            Dim hits As Integer = 0
+            For Each r As Object() In If(joined Is Nothing, Filter(rs, m.Groups(4).Value, True), rs.Rows)
+                Dim src As Object() = If(joined Is Nothing, r, joined.Rows.FirstOrDefault(Function(jr) Enumerable.Range(0, n).All(Function(i) Equals(r(i), jr(i)))))
+                If src Is Nothing Then Continue For
                 For Each kv As KeyValuePair(Of Integer, Func(Of Object(), Object)) In sets
                     r(kv.Key) = kv.Value(src)
                 Next
+                hits += 1
             Next
             SaveTable(path, a, rs.Rows)
-            SetCount(o, hit.Count)
+            SetCount(o, hits)
             Return True
         End If
         m = Regex.Match(stmt, "^(?:DELETE\s+(?:FROM\s+)?|TRUNCATE\s+TABLE\s+)" & ObjectPattern & "(?:\s+WHERE\s+(.*))?$", Opts)

@@ -125,7 +125,7 @@ Public Class SerialDeviceTests
                          m.UC_Konobar.StartOption_VAGA_KOLICINA_STAVKA()
                          q2 = CDbl(BillGrid(m).Rows(0).Cells("wkss_kolicina").Value)
                          iznos = CDbl(BillGrid(m).Rows(0).Cells("wkss_iznos").Value)
-                         total = m.UC_Konobar.Controls.Find("lbl_TotalPrice", True)(0).Text
+                         total = m.UC_Konobar.lbl_TotalPrice.Text
                      End Sub)
             End Using
             Dim requests = File.ReadAllLines(Path.Combine(P.Dir, "COM7.log"))

@@ -160,6 +160,7 @@ Public Module mod_DEMO_DATA
             ' Random broj stavki
             Broj_stavki = mod_demoData_Get_Integer_Random_BROJ_STAVKI()
             For row_BACK_UP As Integer = 0 To Broj_stavki - 1
+                db_wkss_id_pk = db_wkss_id_pk + 1
                 Artikal_Row = mod_demoData_Get_DataRow_Random_ARTIKAL()
                 ' The ready time is derived from the order's issue time, not from Now, so every
                 ' item of one order is measured from the same moment.
@@ -341,7 +342,7 @@ Public Module mod_DEMO_DATA
         Row_wkss("wkss_nar_slijed_oznaka") = DBNull.Value
         'Artikal
         Row_wkss("ar_sifra") = mod_convert_data_APP_To_DB_Get_INTEGER(db_ar_sifra)
-        Row_wkss("ar_barcode") = mod_convert_data_APP_To_DB_Get_INTEGER(db_ar_barcode)
+        Row_wkss("ar_barcode") = mod_convert_data_APP_To_DB_Get_TEXT(db_ar_barcode)
         Row_wkss("ar_naziv") = mod_convert_data_APP_To_DB_Get_TEXT(db_ar_naziv)
         Row_wkss("ar_jmj") = mod_convert_data_APP_To_DB_Get_TEXT(db_ar_jmj)
         ' All four price columns receive the same price. The article's own ar_cijena_popust column
@@ -1209,14 +1210,14 @@ Public Module mod_DEMO_DATA
         Return Return_Row
     End Function
     ''' <summary>
-    ''' Picks a row by random index. An empty table makes Random.Next(0, -1) throw
-    ''' ArgumentOutOfRangeException. The same waiter can be drawn for many orders.
+    ''' Picks a row by random index. An empty table makes the row lookup throw
+    ''' IndexOutOfRangeException. The same waiter can be drawn for many orders.
     ''' </summary>
     Public Function mod_demoData_Get_DataRow_Random_KONOBAR() As DataRow
 
         ' Konobari Row
         Dim mItemMax As Integer = Pub_DTable_Demo_KONOBARI.Rows.Count
-        Dim mRandom As Integer = My_Random.Next(0, mItemMax - 1)
+        Dim mRandom As Integer = My_Random.Next(0, mItemMax)
         Return Pub_DTable_Demo_KONOBARI.Rows(mRandom)
 
 
@@ -1228,7 +1229,7 @@ Public Module mod_DEMO_DATA
     Public Function mod_demoData_Get_DataRow_Random_STOL() As DataRow
 
         Dim mItemMax As Integer = Pub_DTable_Demo_STOLOVI.Rows.Count
-        Dim mRandom As Integer = My_Random.Next(0, mItemMax - 1)
+        Dim mRandom As Integer = My_Random.Next(0, mItemMax)
         Return Pub_DTable_Demo_STOLOVI.Rows(mRandom)
 
 
@@ -1240,7 +1241,7 @@ Public Module mod_DEMO_DATA
     Public Function mod_demoData_Get_DataRow_Random_ARTIKAL() As DataRow
 
         Dim mItemMax As Integer = Pub_DTable_Demo_ARTIKLI.Rows.Count
-        Dim mRandom As Integer = My_Random.Next(0, mItemMax - 1)
+        Dim mRandom As Integer = My_Random.Next(0, mItemMax)
         Return Pub_DTable_Demo_ARTIKLI.Rows(mRandom)
 
 

@@ -22,11 +22,12 @@ Public Class cls_DB
 
 #Region "PUBLIC FUNCTIONS"
     Public Function DBase_Get_SYS_TEST_DATABASE() As Boolean
+        Dim DBC As cls_DB_API = Nothing
         Try
             Dim ret_TestOK As Boolean = False
             Dim ret As Integer = -1
 
-            Dim DBC As New cls_DB_API(DB_CONNECTION_STRING)
+            DBC = New cls_DB_API(DB_CONNECTION_STRING)
 
             DBC.Command = Nothing
             DBC.SQL = "System_TEST_DATABASE"
@@ -46,11 +47,11 @@ Public Class cls_DB
                 ret_TestOK = False
             End If
 
-            DBC.Dispose()
-
             Return ret_TestOK
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
+        Finally
+            If DBC IsNot Nothing Then DBC.Dispose()
         End Try
     End Function
 
@@ -59,8 +60,9 @@ Public Class cls_DB
     ''' before this is called.
     ''' </summary>
     Public Function DBase_Get_OTVORENI_RACUNI_ZAGLAVLJE_STAVKE() As DataTable
+        Dim DBC As cls_DB_API = Nothing
         Try
-            Dim DBC As New cls_DB_API(DB_CONNECTION_STRING)
+            DBC = New cls_DB_API(DB_CONNECTION_STRING)
             Dim ds As New DataSet
             DBC.Command = Nothing
             DBC.SQL = "Management_Get_OTVORENI_RACUNI_ZAGLAVLJE_STAVKE"
@@ -74,10 +76,11 @@ Public Class cls_DB
             ' dropped.
             Dim retTable As DataTable = ds.Tables(0)
 
-            DBC.Dispose()
             Return retTable
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
+        Finally
+            If DBC IsNot Nothing Then DBC.Dispose()
         End Try
     End Function
 
@@ -86,8 +89,9 @@ Public Class cls_DB
     ''' exception.
     ''' </summary>
     Public Function DBase_Update_OTVORENI_RACUN_STAVKA_VRIJEME_ISPORUKE(ByVal in_stavka_ID As Integer, ByVal in_Vrijeme_Isporuke As DateTime) As Integer
+        Dim DBC As cls_DB_API = Nothing
         Try
-            Dim DBC As New cls_DB_API(DB_CONNECTION_STRING)
+            DBC = New cls_DB_API(DB_CONNECTION_STRING)
             DBC.Command = Nothing
             DBC.SQL = "Konobar_Update_OTVORENI_RACUN_STAVKA"
             DBC.InitializeCommand()
@@ -98,51 +102,55 @@ Public Class cls_DB
             DBC.AddParameter("@wkss_nar_vrijeme_spremnosti", SqlDbType.DateTime, 12, mod_CONVERT_DATA.mod_convert_data_APP_To_DB_Get_DATE(in_Vrijeme_Isporuke))
 
             DBC.ExecuteStoredProcedure()
-            DBC.Dispose()
 
             Return 1
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
+        Finally
+            If DBC IsNot Nothing Then DBC.Dispose()
         End Try
     End Function
 
     ''' <summary>
     ''' Returns Nothing when the first result set has no rows. Otherwise the header comes from row 0
     ''' of table 0 and the items from table 1, so the procedure must return both result sets. This
-    ''' method has no Try, so exceptions reach the caller unwrapped.
+    ''' method has no Catch, so exceptions reach the caller unwrapped.
     ''' </summary>
     Public Function DBase_Get_OTVORENI_RACUN_BY_ID(ByVal in_OtvRacun_ID As Integer) As cls_OTVORENI_RACUN
         Dim DBC As New cls_DB_API(DB_CONNECTION_STRING)
-        Dim ds As New DataSet
-        DBC.Command = Nothing
-        DBC.SQL = "Management_Get_OTVORENI_RACUN_BY_ID"
-        DBC.InitializeCommand()
-        DBC.Command.CommandTimeout = DB_timeout
+        Try
+            Dim ds As New DataSet
+            DBC.Command = Nothing
+            DBC.SQL = "Management_Get_OTVORENI_RACUN_BY_ID"
+            DBC.InitializeCommand()
+            DBC.Command.CommandTimeout = DB_timeout
 
-        DBC.AddParameter("@wks_id_pk", SqlDbType.Int, 10, mod_CONVERT_DATA.mod_convert_data_APP_To_DB_Get_INTEGER(in_OtvRacun_ID))
-        DBC.FillDataSet(ds, "otvoreni_stolovi_list")
-        Dim return_OtvRacun As cls_OTVORENI_RACUN = Nothing
+            DBC.AddParameter("@wks_id_pk", SqlDbType.Int, 10, mod_CONVERT_DATA.mod_convert_data_APP_To_DB_Get_INTEGER(in_OtvRacun_ID))
+            DBC.FillDataSet(ds, "otvoreni_stolovi_list")
+            Dim return_OtvRacun As cls_OTVORENI_RACUN = Nothing
 
-        If ds.Tables(0).Rows.Count <> 0 Then
-            return_OtvRacun = New cls_OTVORENI_RACUN
-            return_OtvRacun.ID = CInt(mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(ds.Tables(0).Rows(0).Item("wks_id_pk")))
-            return_OtvRacun.Vrijeme = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DATE(ds.Tables(0).Rows(0).Item("wks_vrijeme"))
-            return_OtvRacun.Is_Used = CBool(mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_BOOLEAN(ds.Tables(0).Rows(0).Item("wks_is_used")))
-            return_OtvRacun.Konobar_ID = CInt(mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(ds.Tables(0).Rows(0).Item("wks_konobar_id_fk")))
-            return_OtvRacun.Konobar_Name = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(ds.Tables(0).Rows(0).Item("kn_name"))
-            return_OtvRacun.Stol_ID = CInt(mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(ds.Tables(0).Rows(0).Item("wks_stol_id_fk")))
-            ' Stol_Number is read from st_name, so that column is expected to hold a number.
-            return_OtvRacun.Stol_Number = CInt(mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(ds.Tables(0).Rows(0).Item("st_name")))
-            return_OtvRacun.Stol_Name = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(ds.Tables(0).Rows(0).Item("st_description"))
-            return_OtvRacun.Total_Ukupno = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(ds.Tables(0).Rows(0).Item("suma"))
-            return_OtvRacun.Stavke_DTable = ds.Tables(1)
-            ' DefaultView is shared by the table, so a filter or sort set here shows up wherever
-            ' that view is used.
-            return_OtvRacun.Stavke_DView = return_OtvRacun.Stavke_DTable.DefaultView
-        End If
+            If ds.Tables(0).Rows.Count <> 0 Then
+                return_OtvRacun = New cls_OTVORENI_RACUN
+                return_OtvRacun.ID = CInt(mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(ds.Tables(0).Rows(0).Item("wks_id_pk")))
+                return_OtvRacun.Vrijeme = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DATE(ds.Tables(0).Rows(0).Item("wks_vrijeme"))
+                return_OtvRacun.Is_Used = CBool(mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_BOOLEAN(ds.Tables(0).Rows(0).Item("wks_is_used")))
+                return_OtvRacun.Konobar_ID = CInt(mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(ds.Tables(0).Rows(0).Item("wks_konobar_id_fk")))
+                return_OtvRacun.Konobar_Name = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(ds.Tables(0).Rows(0).Item("kn_name"))
+                return_OtvRacun.Stol_ID = CInt(mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(ds.Tables(0).Rows(0).Item("wks_stol_id_fk")))
+                ' Stol_Number is read from st_name, so that column is expected to hold a number.
+                return_OtvRacun.Stol_Number = CInt(mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(ds.Tables(0).Rows(0).Item("st_name")))
+                return_OtvRacun.Stol_Name = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(ds.Tables(0).Rows(0).Item("st_description"))
+                return_OtvRacun.Total_Ukupno = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(ds.Tables(0).Rows(0).Item("suma"))
+                return_OtvRacun.Stavke_DTable = ds.Tables(1)
+                ' DefaultView is shared by the table, so a filter or sort set here shows up wherever
+                ' that view is used.
+                return_OtvRacun.Stavke_DView = return_OtvRacun.Stavke_DTable.DefaultView
+            End If
 
-        DBC.Dispose()
-        Return return_OtvRacun
+            Return return_OtvRacun
+        Finally
+            DBC.Dispose()
+        End Try
     End Function
 #End Region
 End Class

@@ -1,5 +1,6 @@
 Imports System.Data.SqlClient
 Imports System.Data
+Imports System.Text.RegularExpressions
 
 Public Class cls_DB_API
     Implements IDisposable
@@ -82,10 +83,7 @@ Public Class cls_DB_API
             Try
                 Me.Command = New SqlCommand(Me.SQL, Connection)
                 ' Not the best but quickly figure SQL query for command type
-                If Not Me.SQL.ToUpper.StartsWith("SELECT ") And _
-                    Not Me.SQL.ToUpper.StartsWith("INSERT ") And _
-                    Not Me.SQL.ToUpper.StartsWith("UPDATE ") And _
-                    Not Me.SQL.ToUpper.StartsWith("DELETE ") Then
+                If Not Regex.IsMatch(Me.SQL, "^\s*(SELECT|INSERT|UPDATE|DELETE)\s", RegexOptions.IgnoreCase) Then
                     Me.Command.CommandType = CommandType.StoredProcedure
                 End If
             Catch Sex As SqlException
@@ -160,6 +158,8 @@ Public Class cls_DB_API
         Finally
             'Command close
             Me.CloseConnection()
+            Me.Command.Dispose()
+            Me.Command = Nothing
             Me.DataAdapter.Dispose()
             Me.DataAdapter = Nothing
         End Try
@@ -172,7 +172,7 @@ Public Class cls_DB_API
             Me.InitializeDataAdapter()
             Me.DataAdapter.Fill(oDataTable)
         Catch Sex As SqlException
-            Exit Sub
+            Throw New Exception(Sex.Message, Sex.InnerException)
         Finally
             ' Command close
             Me.CloseConnection()

@@ -158,6 +158,7 @@ Public Class cls_NARUDZBA_ITEM_GUI
         ' still gets a full-height label.
         Dim stringHeigth As Integer = CInt(graphic.MeasureString("X", gui_label_VRIJEME.Font).Height)
         Dim stringWidth As Integer = CInt(graphic.MeasureString(gui_label_VRIJEME.Text, gui_label_VRIJEME.Font).Width)
+        graphic.Dispose()
 
         gui_label_VRIJEME.Height = stringHeigth
 
@@ -190,6 +191,7 @@ Public Class cls_NARUDZBA_ITEM_GUI
         graphic = gui_label_NARUDZBA.CreateGraphics()
         stringHeigth = CInt(graphic.MeasureString("X", gui_label_NARUDZBA.Font).Height)
         stringWidth = CInt(graphic.MeasureString(gui_label_NARUDZBA.Text, gui_label_NARUDZBA.Font).Width)
+        graphic.Dispose()
 
         gui_label_NARUDZBA.Height = stringHeigth
 
@@ -230,6 +232,7 @@ Public Class cls_NARUDZBA_ITEM_GUI
         graphic = gui_label_STOL.CreateGraphics()
         stringHeigth = CInt(graphic.MeasureString("X", gui_label_STOL.Font).Height)
         stringWidth = CInt(graphic.MeasureString(gui_label_STOL.Text, gui_label_STOL.Font).Width)
+        graphic.Dispose()
 
         'SET Label - Heigth    
         gui_label_STOL.Height = stringHeigth
@@ -260,6 +263,7 @@ Public Class cls_NARUDZBA_ITEM_GUI
         graphic = gui_label_KONOBAR.CreateGraphics()
         stringHeigth = CInt(graphic.MeasureString("X", gui_label_KONOBAR.Font).Height)
         stringWidth = CInt(graphic.MeasureString(gui_label_KONOBAR.Text, gui_label_KONOBAR.Font).Width)
+        graphic.Dispose()
 
         ' KONOBAR then takes the width left between the picture box and STOL, so STOL must be
         ' sized before it.
@@ -513,6 +517,7 @@ Public Class cls_NARUDZBA_ITEM_GUI
         Dim graphic As Graphics = gui_ItemLabel_ITEM_Kolicina.CreateGraphics()
         Dim stringHeigth As Integer = CInt(graphic.MeasureString("X", gui_ItemLabel_ITEM_Kolicina.Font).Height)
         Dim stringWidth As Integer = CInt(graphic.MeasureString(gui_ItemLabel_ITEM_Kolicina.Text, gui_ItemLabel_ITEM_Kolicina.Font).Width)
+        graphic.Dispose()
 
         gui_ItemLabel_ITEM_Kolicina.Height = stringHeigth
 
@@ -552,6 +557,7 @@ Public Class cls_NARUDZBA_ITEM_GUI
             graphic = gui_ItemLabel_ITEM_VRIJEME_ISPORUKE.CreateGraphics()
             stringHeigth = CInt(graphic.MeasureString("X", gui_ItemLabel_ITEM_VRIJEME_ISPORUKE.Font).Height)
             stringWidth = CInt(graphic.MeasureString(gui_ItemLabel_ITEM_VRIJEME_ISPORUKE.Text, gui_ItemLabel_ITEM_VRIJEME_ISPORUKE.Font).Width)
+            graphic.Dispose()
 
             'GUI_ITEM_NARUDZBE - Label props - Heigth    
             gui_ItemLabel_ITEM_VRIJEME_ISPORUKE.Height = stringHeigth
@@ -584,6 +590,7 @@ Public Class cls_NARUDZBA_ITEM_GUI
 
         graphic = gui_ItemLabel_ITEM_Naziv.CreateGraphics()
         stringHeigth = CInt(graphic.MeasureString("X", gui_ItemLabel_ITEM_Naziv.Font).Height)
+        graphic.Dispose()
 
         ''GUI_STAVKA_NARUDZBE - Label props - Location - X and Y Point  
         gui_ItemLabel_ITEM_Naziv.Location = New Point(gui_ItemPicBox_Item.Width + pub_Space_ITEM_LABELS_ALL, Y_LOCATION)
@@ -700,6 +707,7 @@ Public Class cls_NARUDZBA_ITEM_GUI
                 gui_ItemLabel_ITEM_Napomena.Font,
                 sizeBoundNapomena, stringFormatNapomena,
                 charactersFittedNapomena, linesFilledNapomena)
+            graphics_napomena.Dispose()
 
             ' The Single height is rounded to Integer. The quantity label and picture box grow by
             ' the note height so these side columns run down beside the note.
@@ -854,16 +862,16 @@ Public Class cls_NARUDZBA_ITEM_GUI
                 Me.var_Count_UKUPNO += 1
 
                 ''RE-CALCULATE_UKUPNO_PDV
-                Me.var_UKUPNO_PDV += mod_convert_data_DB_To_APP_Get_TEXT(row("wkss_pdv"))
+                Me.var_UKUPNO_PDV += mod_convert_data_DB_To_APP_Get_DOUBLE(row("wkss_pdv"))
 
                 ''RE-CALCULATE_UKUPNO_PNP
                 Me.var_UKUPNO_PNP += mod_convert_data_DB_To_APP_Get_DOUBLE(row("wkss_pnp"))
 
                 ''' RE-CALCULATE_UKUPNO_IZNOS_BEZ_POPUSTA
-                Me.var_UKUPNO_IZNOS_BEZ_POPUSTA = Me.var_UKUPNO_IZNOS_BEZ_POPUSTA + mod_convert_data_DB_To_APP_Get_TEXT(row("wkss_iznos_bez_popusta"))
+                Me.var_UKUPNO_IZNOS_BEZ_POPUSTA = Me.var_UKUPNO_IZNOS_BEZ_POPUSTA + mod_convert_data_DB_To_APP_Get_DOUBLE(row("wkss_iznos_bez_popusta"))
 
                 ''' RE-CALCULATE_NARUDZBA_UKUPNO_IZNOS
-                Me.var_UKUPNO_IZNOS += mod_convert_data_DB_To_APP_Get_TEXT(row("wkss_iznos"))
+                Me.var_UKUPNO_IZNOS += mod_convert_data_DB_To_APP_Get_DOUBLE(row("wkss_iznos"))
 
                 ' Running totals are rounded to 2 decimals after every row, not once at the end,
                 ' so two rows of 0.004 give 0.00 and not 0.01. Math.Round defaults to
@@ -876,14 +884,20 @@ Public Class cls_NARUDZBA_ITEM_GUI
 
             Next
             ' gui_panel_main is Nothing until Fill_GRAPHIC_ALL runs, so these calls receive
-            ' Nothing if this method runs first. Only the delivered branch restyles the header
-            ' labels, and item rows keep the styling they were built with.
+            ' Nothing if this method runs first. Both branches restyle the header labels and
+            ' picture, and item rows keep the styling they were built with.
             If Me.var_Count_U_PRIPREMI <> 0 Then
                 mod_GUI_NARUDZBA.SET_GUI_NARUDZBA_MAIN_PANEL_PROGRESS(gui_panel_main)
                 mod_GUI_NARUDZBA.SET_GUI_NARUDZBA_ITEM_ULTRA_BUTTON_DETALJI_PROGRESS_DETALJI(gui_Button_DETALJI)
+                mod_GUI_NARUDZBA.SET_GUI_NARUDZBA_HEAD_PICBOX_NARUDZBA_PROGRESS(gui_picbox_NARUDZBA)
+                mod_GUI_NARUDZBA.SET_GUI_NARUDZBA_HEAD_LABEL_NARUDZBA_PROGRESS(gui_label_NARUDZBA)
+                mod_GUI_NARUDZBA.SET_GUI_NARUDZBA_HEAD_LABEL_STOL_PROGRESS(gui_label_STOL)
+                mod_GUI_NARUDZBA.SET_GUI_NARUDZBA_HEAD_LABEL_VRIJEME_PROGRESS(gui_label_VRIJEME)
+                mod_GUI_NARUDZBA.SET_GUI_NARUDZBA_HEAD_LABEL_KONOBAR_PROGRESS(gui_label_KONOBAR)
             Else
                 mod_GUI_NARUDZBA.SET_GUI_NARUDZBA_MAIN_PANEL_ISPORUCENO(gui_panel_main)
                 mod_GUI_NARUDZBA.SET_GUI_NARUDZBA_ITEM_ULTRA_BUTTON_DETALJI_ISPORUCENO_DETALJI(gui_Button_DETALJI)
+                mod_GUI_NARUDZBA.SET_GUI_NARUDZBA_HEAD_PICBOX_NARUDZBA_ISPORUCENO(gui_picbox_NARUDZBA)
                 mod_GUI_NARUDZBA.SET_GUI_NARUDZBA_HEAD_LABEL_NARUDZBA_ISPORUCENO(gui_label_NARUDZBA)
                 mod_GUI_NARUDZBA.SET_GUI_NARUDZBA_HEAD_LABEL_STOL_ISPORUCENO(gui_label_STOL)
                 mod_GUI_NARUDZBA.SET_GUI_NARUDZBA_HEAD_LABEL_VRIJEME_ISPORUCENO(gui_label_VRIJEME)

@@ -90,7 +90,8 @@ Public Class frm_Pub_MESSAGEBOX
         Dim sTextThatFits As String
         Dim oStringFormat As New StringFormat
         Dim oStringBounds As SizeF
-        Dim oGraphics As Graphics
+        Dim oGraphics As Graphics = Nothing
+        Dim oOldFont As Font
 
         Try
 
@@ -101,7 +102,9 @@ Public Class frm_Pub_MESSAGEBOX
             For iFontSize = Me.MaxFontSize To Me.MinFontSize Step -1
 
                 ' Setup the label font.
+                oOldFont = If(iFontSize < Me.MaxFontSize, Me.lbl_message.Font, Nothing)
                 Me.lbl_message.Font = New Font(Me.lbl_message.Font.FontFamily, CSng(iFontSize), FontStyle.Bold)
+                If oOldFont IsNot Nothing Then oOldFont.Dispose()
 
                 ' Figure out the zone that the string and font will fit in.
                 Dim oLayoutArea As New SizeF(CSng(Me.lbl_message.Width), 1000.0F)
@@ -125,6 +128,8 @@ Public Class frm_Pub_MESSAGEBOX
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("1410002" & vbNewLine & ex.ToString)
+        Finally
+            If oGraphics IsNot Nothing Then oGraphics.Dispose()
         End Try
 
     End Sub

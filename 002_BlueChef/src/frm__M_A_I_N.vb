@@ -482,6 +482,9 @@ Public Class frm__M_A_I_N
                 mod_VARIABLES.PubVar_NARUDZBE_ALL_GUI.Add_NARUDZBA_PANEL_Into_MASTER_PANEL()
 
                 ' ADD BACK BITREQ NARUDZBA PANEL
+                For i As Integer = My_FlowLayoutPanel.Controls.Count - 1 To 0 Step -1
+                    My_FlowLayoutPanel.Controls(i).Dispose()
+                Next
                 My_FlowLayoutPanel.Controls.Clear()
                 ' Clear removes the previous master panel, so the scroll handlers added below land
                 ' only on the new controls.
@@ -551,6 +554,7 @@ Public Class frm__M_A_I_N
             If mod_VARIABLES.PubVar_IS_DEMO = False Then
                 ' AKO NEKI PRIKAZAN DIIALOG, SAMO SE EXITAJ, NEMOJ DIRAT i ne srtaj nova brige
                 If Var_Flag_IS_SOME_DIALOG_SHOWED Then Exit Sub
+                If var_update_IS_ACTIVE Then Exit Sub
 
                 ' The timer stays off until RunWorkerCompleted turns it back on, so timer ticks
                 ' never start a second worker while one is still running.
@@ -687,6 +691,9 @@ Public Class frm__M_A_I_N
                 mod_VARIABLES.PubVar_NARUDZBE_ALL_GUI.Add_NARUDZBA_PANEL_Into_MASTER_PANEL()
 
                 ' ADD BACK BITREQ NARUDZBA PANEL
+                For i As Integer = My_FlowLayoutPanel.Controls.Count - 1 To 0 Step -1
+                    My_FlowLayoutPanel.Controls(i).Dispose()
+                Next
                 My_FlowLayoutPanel.Controls.Clear()
                 My_FlowLayoutPanel.Controls.Add(mod_VARIABLES.PubVar_NARUDZBE_ALL_GUI.panel_MASTER)
 

@@ -128,8 +128,8 @@ Module mod_ULTRA_GRID
             Dim LetterStatus As Boolean = False
             Dim Txt As String
             Dim letter As Char
-            ' Taken from the untrimmed text.
-            Dim StopSearch As Integer = search_text.Length
+            ' Taken from the trimmed text.
+            Dim StopSearch As Integer = search_text.ToLower.Trim.Length
             Txt = search_text.ToLower.Trim
             inGrid.Selected.Rows.Clear()
             ' Tries ever shorter prefixes of the typed text until one matches. Example: "abc"

@@ -135,6 +135,7 @@ Public Class Frm_Custom_Belnerio_MAIN
                     Dim FRM_X As New frm_Pub_MESSAGEBOX(Frm.Var_ErrorDescription, Enum_MessageBox.MSG_ERROR)
                     FRM_X.ShowDialog()
                 End If
+                Frm.Dispose()
             End If
 
         Catch ex As Exception
@@ -182,6 +183,7 @@ Public Class Frm_Custom_Belnerio_MAIN
                         Dim FRM_X As New frm_Pub_MESSAGEBOX(Frm.Var_ErrorDescription, Enum_MessageBox.MSG_ERROR)
                         FRM_X.ShowDialog()
                     End If
+                    Frm.Dispose()
                 End If
             End If
 

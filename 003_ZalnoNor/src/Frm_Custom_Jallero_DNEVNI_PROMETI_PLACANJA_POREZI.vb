@@ -253,12 +253,11 @@ Public Class Frm_Custom_Jallero_DNEVNI_PROMETI_PLACANJA_POREZI
     Private Sub Panel_Main_Resize(sender As Object, e As System.EventArgs) Handles Panel_Main.Resize
         Try
             Panel1.Width = Panel_Main.Width
-            ' "/" gives a Double that is rounded half to even on assignment. Height 497 gives
-            ' 248.5, which becomes 248 for each panel and leaves one pixel unused. Height 499
-            ' gives 249.5, which becomes 250 for each panel, one pixel past the bottom.
-            Panel1.Height = Panel_Main.Height / 2
+            ' "\" divides with truncation, and Panel2 takes the remaining height, so with an odd
+            ' height such as 497 the panels get 248 and 249 and reach the bottom exactly.
+            Panel1.Height = Panel_Main.Height \ 2
             Panel2.Width = Panel_Main.Width
-            Panel2.Height = Panel_Main.Height / 2
+            Panel2.Height = Panel_Main.Height - Panel1.Height
             Panel1.Location = New System.Drawing.Point(0, 0)
             ' Panel1.Height must be set before this line, because Panel2 is placed directly below
             ' it.

@@ -77,10 +77,10 @@ Public Class Frm_Custom_Jallero_MAIN
             Dim var_number_Of_Items As Integer = 11
             Dim var_availableHeight As Integer = panel_buttons.Height
 
-            ' "/" is floating division, and the Integer assignment rounds to the nearest whole
-            ' number (ties to even). With the designer height 552: (552 - 10 * 4) / 11 = 46.54, so
-            ' buttons are 47 high and Cancel sits at 10 * 47 + 10 * 4 = 510.
-            Dim var_buttonHeight As Integer = (var_availableHeight - ((var_number_Of_Items - 1) * var_spaceBetween_Items)) / var_number_Of_Items
+            ' "\" is integer division, so the height is rounded down and the last slot stays inside
+            ' the panel. With the designer height 552: (552 - 10 * 4) \ 11 = 46, so
+            ' buttons are 46 high and Cancel sits at 10 * 46 + 10 * 4 = 500.
+            Dim var_buttonHeight As Integer = (var_availableHeight - ((var_number_Of_Items - 1) * var_spaceBetween_Items)) \ var_number_Of_Items
 
             btn_DNEVNI_PROMETI_PLACANJA_POREZI.Height = var_buttonHeight
             btn_NABAVA_UTROSAK_SIROVINE.Height = var_buttonHeight

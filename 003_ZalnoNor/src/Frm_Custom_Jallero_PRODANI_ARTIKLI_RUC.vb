@@ -491,7 +491,7 @@ Public Class Frm_Custom_Jallero_PRODANI_ARTIKLI_RUC
 
         Try
 
-            Dim Frm_ListREDOSLIJED As New frm_Pub_LIST_SELECT_SORTBY
+            Using Frm_ListREDOSLIJED As New frm_Pub_LIST_SELECT_SORTBY
 
             Frm_ListREDOSLIJED.SetData(Me.GetOrderDatatable)
 
@@ -505,6 +505,8 @@ Public Class Frm_Custom_Jallero_PRODANI_ARTIKLI_RUC
                 Call Me.Apply_SortByCurrentIndex()
 
             End If
+
+            End Using
 
         Catch ex As Exception
 

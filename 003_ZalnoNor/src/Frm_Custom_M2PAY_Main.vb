@@ -188,7 +188,7 @@ Public Class Frm_Custom_M2PAY_Main
                     ' with m2pay_string_WAIT_TIMEOUT so callers see one error field.
                     If Not M2PAY_TRANSACTION_RESULT_Output.Var_RESULT_ERROR_TRY_CATCH = "" Then
                         Exit Do
-                    ElseIf oRes.Main_Counter_CURRENT > oRes.Main_Counter_MAX Then
+                    ElseIf oRes.Main_Counter_CURRENT > oRes.Main_Counter_MAX AndAlso M2PAY_TRANSACTION_RESULT_Output.Var_RESPONSE = "" Then
                         M2PAY_TRANSACTION_RESULT_Output.Var_RESULT_ERROR_TRY_CATCH = m2pay_string_WAIT_TIMEOUT
                         Exit Do
                     Else
@@ -263,7 +263,7 @@ Public Class Frm_Custom_M2PAY_Main
 
                     If Not M2PAY_TRANSACTION_RESULT_Output.Var_RESULT_ERROR_TRY_CATCH = "" Then
                         Exit Do
-                    ElseIf oRes.Main_Counter_CURRENT > oRes.Main_Counter_MAX Then
+                    ElseIf oRes.Main_Counter_CURRENT > oRes.Main_Counter_MAX AndAlso M2PAY_TRANSACTION_RESULT_Output.Var_RESPONSE = "" Then
                         M2PAY_TRANSACTION_RESULT_Output.Var_RESULT_ERROR_TRY_CATCH = m2pay_string_WAIT_TIMEOUT
                         Exit Do
                     Else

@@ -89,8 +89,7 @@ Public Class Frm_ERacun_Attachments
 
 #Region "SEND_DATA_FNC"
     ''' <summary>
-    ''' Only the three text fields are loaded here. The document slots keep what they already held,
-    ''' which is empty after the constructor.
+    ''' Loads the three text fields and the three document slots from the invoice.
     ''' </summary>
     Public Sub setData(inObj As cls_main_RACUN)
         Try
@@ -99,6 +98,9 @@ Public Class Frm_ERacun_Attachments
             txt_poslovni_proces.Text = CurRacun.Fisk2_POSLOVNI_PROCES
             txt_sifra_poslovne_jedinice.Text = CurRacun.Fisk2_SIFRA_POSLOVNE_JEDINICE
             txt_broj_narudzbenice.Text = CurRacun.Fisk2_BROJ_NARUDZBENICE
+            txt_link_DOC1.Text = CurRacun.Fisk2_Add_Doc_PDF_Link_1
+            txt_link_DOC2.Text = CurRacun.Fisk2_Add_Doc_PDF_Link_2
+            txt_link_DOC3.Text = CurRacun.Fisk2_Add_Doc_PDF_Link_3
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("68560302" & vbNewLine & ex.ToString)
@@ -480,6 +482,7 @@ Public Class Frm_ERacun_Attachments
             Else
 
             End If
+            ListFRM.Dispose()
         Catch ex As Exception
 
         End Try

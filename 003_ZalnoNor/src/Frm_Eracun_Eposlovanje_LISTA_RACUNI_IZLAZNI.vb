@@ -340,7 +340,7 @@ Public Class Frm_Eracun_Eposlovanje_LISTA_RACUNI_IZLAZNI
             UltraGrid_Main.DisplayLayout.Override.SelectedRowAppearance.BackGradientStyle = Infragistics.Win.GradientStyle.None
 
             mod_ultra_grid_SetAppereanceOfColumn(UltraGrid_Main, "id", str_GridHeader_ID, "", 50, Infragistics.Win.HAlign.Left, Infragistics.Win.HAlign.Left, 0)
-            mod_ultra_grid_SetAppereanceOfColumn(UltraGrid_Main, "insertedOn", str_GridHeader_UNESEN, "dd.MM.yyyy hh:mm", 90, Infragistics.Win.HAlign.Left, Infragistics.Win.HAlign.Left, 1)
+            mod_ultra_grid_SetAppereanceOfColumn(UltraGrid_Main, "insertedOn", str_GridHeader_UNESEN, "dd.MM.yyyy HH:mm", 90, Infragistics.Win.HAlign.Left, Infragistics.Win.HAlign.Left, 1)
 
             mod_ultra_grid_SetAppereanceOfColumn(UltraGrid_Main, "documentId", str_GridHeader_ID_DOKUMENTA, "", 100, Infragistics.Win.HAlign.Left, Infragistics.Win.HAlign.Left, 3)
             mod_ultra_grid_SetAppereanceOfColumn(UltraGrid_Main, "documentType", str_GridHeader_TIP_DOKUMENTA, "", 50, Infragistics.Win.HAlign.Left, Infragistics.Win.HAlign.Left, 4)
@@ -472,6 +472,7 @@ Public Class Frm_Eracun_Eposlovanje_LISTA_RACUNI_IZLAZNI
                 Apply_SortByCurrentIndex()
 
             End If
+            ofrm.Dispose()
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("6893767013" & vbNewLine & ex.ToString)
@@ -512,16 +513,21 @@ Public Class Frm_Eracun_Eposlovanje_LISTA_RACUNI_IZLAZNI
                         Dim ofrm_L As New Frm_Eracun_Eposlovanje_RACUN_STATUS
                         ofrm_L.SetData(iObj)
                         ofrm_L.ShowDialog()
+                        ofrm_L.Dispose()
                     ElseIf (ofrm.DialogResult = Windows.Forms.DialogResult.Abort) Then
                         'ERROR
                         Dim frm_MSG_ERR As New frm_Pub_MESSAGEBOX(ofrm.m_bw_ErrMess, Enum_MessageBox.MSG_ERROR)
                         frm_MSG_ERR.ShowDialog()
+                        ofrm.Dispose()
+                        frm_MSG_ASK.Dispose()
                         Exit Sub
                     Else
                         'CANCEL
                     End If
+                    ofrm.Dispose()
 
                 End If
+                frm_MSG_ASK.Dispose()
 
             Else
                 ' With no active row nothing is fetched, and a timed error message is shown
@@ -533,7 +539,7 @@ Public Class Frm_Eracun_Eposlovanje_LISTA_RACUNI_IZLAZNI
         Catch ex As Exception
             ' Unlike the other handlers, this one shows the exception message to the user as well
             ' as logging it.
-            Dim frm_MSG_ERR As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_QUESTION)
+            Dim frm_MSG_ERR As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
             frm_MSG_ERR.ShowDialog()
             mod_log_ErrorFileWrite("6893767014" & vbNewLine & ex.ToString)
             Exit Sub

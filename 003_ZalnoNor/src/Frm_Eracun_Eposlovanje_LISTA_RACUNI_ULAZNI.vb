@@ -375,24 +375,32 @@ Public Class Frm_Eracun_Eposlovanje_LISTA_RACUNI_ULAZNI
                         frm_detalji = New Frm_Eracun_Eposlovanje_RACUN_STATUS
                         frm_detalji.SetData(Res_Obj)
                         frm_detalji.ShowDialog()
+                        frm_detalji.Dispose()
                     ElseIf frm_Wait.DialogResult = System.Windows.Forms.DialogResult.Abort Then
                         Dim frm_MSG_ERROR As frm_Pub_MESSAGEBOX = New frm_Pub_MESSAGEBOX(frm_Wait.m_bw_ErrMess, Enum_MessageBox.MSG_ERROR)
                         frm_MSG_ERROR.ShowDialog()
+                        frm_MSG_ERROR.Dispose()
+                        frm_Wait.Dispose()
+                        MsgBox_ASK.Dispose()
                         Exit Sub
                     End If
+                    frm_Wait.Dispose()
                 End If
+                MsgBox_ASK.Dispose()
 
             Else
                 ' Without an active row the user gets a timed error message and nothing is
                 ' fetched.
                 Dim Pub_msgb As frm_Pub_MESSAGEBOX_TIMER = New frm_Pub_MESSAGEBOX_TIMER(frm_Eposlovanje_ListaUlEracuna_MsgBox_NoItemSelectedError, Enum_MessageBox.MSG_ERROR)
                 Pub_msgb.ShowDialog()
+                Pub_msgb.Dispose()
             End If
         Catch ex As Exception
             mod_log_ErrorFileWrite("6593767014" & vbNewLine & ex.ToString)
             ' Unexpected errors are logged and also shown in full to the user.
             Dim frm_MSG_ERROR As frm_Pub_MESSAGEBOX = New frm_Pub_MESSAGEBOX(ex.ToString, Enum_MessageBox.MSG_ERROR)
             frm_MSG_ERROR.ShowDialog()
+            frm_MSG_ERROR.Dispose()
         End Try
     End Sub
     Public Sub StartOption_GET_XML_FOR_IMPORT()
@@ -425,22 +433,31 @@ Public Class Frm_Eracun_Eposlovanje_LISTA_RACUNI_ULAZNI
                         If (frm_select_new.DialogResult = Windows.Forms.DialogResult.OK) Then
                             Dim frm_MESSAGE_INFO As frm_Pub_MESSAGEBOX = New frm_Pub_MESSAGEBOX("ERačun je uspješno uvezen u BluePOS kao eksterna primka.", Enum_MessageBox.MSG_INFO)
                             frm_MESSAGE_INFO.ShowDialog()
+                            frm_MESSAGE_INFO.Dispose()
                         End If
+                        frm_select_new.Dispose()
                     ElseIf frm_Wait.DialogResult = System.Windows.Forms.DialogResult.Abort Then
                         Dim frm_MSG_ERROR As frm_Pub_MESSAGEBOX = New frm_Pub_MESSAGEBOX(frm_Wait.m_bw_ErrMess, Enum_MessageBox.MSG_ERROR)
                         frm_MSG_ERROR.ShowDialog()
+                        frm_MSG_ERROR.Dispose()
+                        frm_Wait.Dispose()
+                        MsgBox_ASK.Dispose()
                         Exit Sub
                     End If
+                    frm_Wait.Dispose()
                 End If
+                MsgBox_ASK.Dispose()
 
             Else
                 Dim Pub_msgb As frm_Pub_MESSAGEBOX_TIMER = New frm_Pub_MESSAGEBOX_TIMER(frm_Eposlovanje_ListaUlEracuna_MsgBox_NoItemSelectedError, Enum_MessageBox.MSG_ERROR)
                 Pub_msgb.ShowDialog()
+                Pub_msgb.Dispose()
             End If
         Catch ex As Exception
             mod_log_ErrorFileWrite("6593767016" & vbNewLine & ex.ToString)
             Dim frm_MSG_ERROR As frm_Pub_MESSAGEBOX = New frm_Pub_MESSAGEBOX(ex.ToString, Enum_MessageBox.MSG_ERROR)
             frm_MSG_ERROR.ShowDialog()
+            frm_MSG_ERROR.Dispose()
         End Try
     End Sub
 

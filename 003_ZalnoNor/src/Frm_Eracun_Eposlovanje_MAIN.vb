@@ -86,7 +86,7 @@ Public Class Frm_Eracun_Eposlovanje_MAIN
         Catch ex As Exception
             Dim mem_MsgBox As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_QUESTION)
             mem_MsgBox.ShowDialog()
-            mod_log_ErrorFileWrite("548600801" & vbNewLine & ex.ToString)
+            mod_log_ErrorFileWrite("548600805" & vbNewLine & ex.ToString)
         End Try
     End Sub
 

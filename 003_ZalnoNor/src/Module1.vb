@@ -19,7 +19,7 @@ Partial Module Module1
 
     ''' <summary>
     ''' Lists today's receipts paid with the configured card payment type, so card terminal
-    ''' settlement can be started on them. Any exception is swallowed without a message.
+    ''' settlement can be started on them. Any exception is shown to the user as an error message.
     ''' </summary>
     Public Sub StartSelectedOption_KARTICNO_PLACANJE()
         Try
@@ -49,7 +49,8 @@ Partial Module Module1
 
             End If
         Catch ex As Exception
-
+            Dim frm As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+            frm.ShowDialog()
         End Try
     End Sub
 

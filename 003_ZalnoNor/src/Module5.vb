@@ -66,7 +66,7 @@ Public Module Module5
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("8652700005" & vbNewLine & ex.ToString)
-            Return 1
+            Return ""
         End Try
 
     End Function

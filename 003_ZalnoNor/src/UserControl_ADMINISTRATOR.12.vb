@@ -392,6 +392,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             ' ShowDialog is modal, so the log entry and the release of the wait flag below happen
             ' only after the user closes the message box.
             showErrMSG.ShowDialog()
+            showErrMSG.Dispose()
             ' ** 2 - varijabla
             mod_log_ErrorFileWrite("90122" + vbNewLine + ex.ToString)
             ' Releasing the wait flag here matters. While var_IsPleaseWaitActive is True, the

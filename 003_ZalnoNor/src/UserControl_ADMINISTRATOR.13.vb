@@ -14,8 +14,9 @@ Partial Public Class UserControl_ADMINISTRATOR
     ''' <summary>
     ''' Runs one job, chosen by Current_BWindex, on the BackgroundWorker's thread-pool thread.
     ''' Because of that, the DoWork_ routines must not touch controls directly. Any exception is
-    ''' caught and logged here. RunWorkerCompleted therefore gets e.Error = Nothing even when a job
-    ''' failed, and Current_BW_Error_String is the only failure signal that reaches it.
+    ''' caught and logged here, and its message is kept in Current_BW_Error_String when the job set
+    ''' none. RunWorkerCompleted therefore gets e.Error = Nothing even when a job failed, and
+    ''' Current_BW_Error_String is the only failure signal that reaches it.
     ''' </summary>
     Private Sub bw_main_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bw_main.DoWork
         Try
@@ -419,6 +420,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             ' exception type, message, stack trace and inner exceptions. The exception is not
             ' rethrown.
             mod_log_ErrorFileWrite("90124" & vbNewLine & ex.ToString)
+            If Current_BW_Error_String = "" Then Current_BW_Error_String = ex.Message
 
         End Try
     End Sub

@@ -547,6 +547,7 @@ Partial Public Class UserControl_ADMINISTRATOR
                 If var_SMJENE_List.Lista_DTable.Rows.Count = 0 Then
                     Dim memFrm As New frm_Pub_MESSAGEBOX(str_UC_Admin_MsgBox_NO_SMJENA, mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
                     memFrm.ShowDialog()
+                    memFrm.Dispose()
                 Else
 
                     Dim memFrm As New frm_Pub_LIST_SELECT_SMALL
@@ -575,6 +576,8 @@ Partial Public Class UserControl_ADMINISTRATOR
                         bw_main.RunWorkerAsync()
 
                     End If
+
+                    memFrm.Dispose()
 
                 End If
 
@@ -637,6 +640,7 @@ Partial Public Class UserControl_ADMINISTRATOR
                     bw_main.RunWorkerAsync()
 
                 End If
+                memFrm.Dispose()
 
             End If
 

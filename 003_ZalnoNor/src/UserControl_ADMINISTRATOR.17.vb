@@ -93,6 +93,7 @@ Partial Public Class UserControl_ADMINISTRATOR
                     bw_main = New System.ComponentModel.BackgroundWorker
                     bw_main.RunWorkerAsync()
                 End If
+                frmQ.Dispose()
             End If
 
         Catch ex As Exception
@@ -137,6 +138,7 @@ Partial Public Class UserControl_ADMINISTRATOR
                     bw_main = New System.ComponentModel.BackgroundWorker
                     bw_main.RunWorkerAsync()
                 End If
+                frmQ.Dispose()
             End If
 
         Catch ex As Exception
@@ -212,12 +214,14 @@ Partial Public Class UserControl_ADMINISTRATOR
             Me.Refresh()
             System.Windows.Forms.Application.DoEvents()
             If frmResult.DialogResult <> Windows.Forms.DialogResult.OK Then
+                frmResult.Dispose()
                 Exit Sub
             End If
 
             ' Here Param_Input_1 carries the query form's CurrObject rather than a date.
             ' Param_Input_7 is not set, so it keeps the period type of whatever report ran before.
             Param_Input_1 = frmResult.CurrObject
+            frmResult.Dispose()
 
             '2. Create report and print it
             SetView_PLEASE_WAIT()
@@ -335,7 +339,9 @@ Partial Public Class UserControl_ADMINISTRATOR
                 If frmReportAP.DialogResult = Windows.Forms.DialogResult.OK Then
                     Dim cFR As New frm_Pub_MESSAGEBOX(str_UC_Admin_MsgBox_Mat_AutoPrint_Complete, Enum_MessageBox.MSG_INFO)
                     cFR.ShowDialog()
+                    cFR.Dispose()
                 End If
+                frmReportAP.Dispose()
 
             End If
 
@@ -481,6 +487,7 @@ Partial Public Class UserControl_ADMINISTRATOR
                 bw_main = New System.ComponentModel.BackgroundWorker
                 bw_main.RunWorkerAsync()
             End If
+            frmQ.Dispose()
 
         Catch ex As Exception
             Throw New Exception("Throw...22337132" & vbNewLine & ex.Message, ex.InnerException)
@@ -525,6 +532,7 @@ Partial Public Class UserControl_ADMINISTRATOR
                 bw_main = New System.ComponentModel.BackgroundWorker
                 bw_main.RunWorkerAsync()
             End If
+            frmQ.Dispose()
 
         Catch ex As Exception
             Throw New Exception("Throw...88347132" & vbNewLine & ex.Message, ex.InnerException)
@@ -646,6 +654,7 @@ Partial Public Class UserControl_ADMINISTRATOR
                 bw_main = New System.ComponentModel.BackgroundWorker
                 bw_main.RunWorkerAsync()
             End If
+            frmResult.Dispose()
 
         Catch ex As Exception
             Throw New Exception("Throw...22330034" & vbNewLine & ex.Message, ex.InnerException)

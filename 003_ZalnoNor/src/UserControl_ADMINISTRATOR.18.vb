@@ -19,7 +19,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             'kreiraj 
             Dim List_Konobari As cls_osn_KONOBAR_List = var_DatabaseObject.DBase_Get_KONOBAR_LISTA(True)
 
-            Dim formSearch As New frm_Pub_LIST_SELECT_MEDIUM
+            Using formSearch As New frm_Pub_LIST_SELECT_MEDIUM
             'postavke
 
             formSearch.enum_FormSelectMedData = Enum_SelectListMedium.KONOBARI
@@ -95,6 +95,7 @@ Partial Public Class UserControl_ADMINISTRATOR
                 Call Me.bw_main.RunWorkerAsync()
 
             End If
+            End Using
 
 
         Catch ex As Exception
@@ -113,7 +114,7 @@ Partial Public Class UserControl_ADMINISTRATOR
 
             Dim Lista_filter As DataTable = mod_datatables_get_AKTIVNI_NEAKTIVNI()
 
-            Dim formSearch As New frm_Pub_LIST_SELECT_SMALL
+            Using formSearch As New frm_Pub_LIST_SELECT_SMALL
             'postavke
 
             formSearch.enum_CurFormSelectListSmall = Enum_SelectListSmall.LISTA_ARTIKALA_FILTER
@@ -146,6 +147,7 @@ Partial Public Class UserControl_ADMINISTRATOR
                 Call Me.bw_main.RunWorkerAsync()
 
             End If
+            End Using
 
         Catch ex As Exception
 
@@ -236,7 +238,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             'kreiraj 
             Dim List_Artikli As cls_osn_ARTIKAL_List = var_DatabaseObject.DBase_Get_ARTIKLI_LISTA(New cls_osn_ARTIKAL_List)
 
-            Dim formSearch As New frm_Pub_LIST_SELECT_MEDIUM
+            Using formSearch As New frm_Pub_LIST_SELECT_MEDIUM
             'postavke
 
             formSearch.enum_FormSelectMedData = Enum_SelectListMedium.ARTIKLI
@@ -310,6 +312,7 @@ Partial Public Class UserControl_ADMINISTRATOR
                 End If
 
             End If
+            End Using
 
         Catch ex As Exception
 

@@ -637,7 +637,8 @@ Partial Public Class UserControl_ADMINISTRATOR
             Param_Input_1 = New Date(2000, 1, 1, 0, 0, 0)
             ' The end is the current time down to the second. Building it from parts drops the
             ' milliseconds, so a document saved later within the same second is left out.
-            Param_Input_2 = New Date(Now.Year, Now.Month, Now.Day, Now.Hour, Now.Minute, Now.Second)
+            Dim curNow As Date = Now
+            Param_Input_2 = New Date(curNow.Year, curNow.Month, curNow.Day, curNow.Hour, curNow.Minute, curNow.Second)
             SetView_PLEASE_WAIT()
             Current_BWindex = 300
             bw_main = New System.ComponentModel.BackgroundWorker()

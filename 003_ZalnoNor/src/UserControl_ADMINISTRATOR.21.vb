@@ -24,7 +24,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             'Select Konobar from all active Konobari now
             Dim tmp_cls_osn_KONOBAR_List_All_Active_Now As cls_osn_KONOBAR_List = var_DatabaseObject.DBase_Get_KONOBAR_LISTA(True)
 
-            Dim tmp_frm_Pub_LIST_SELECT_MEDIUM As New frm_Pub_LIST_SELECT_MEDIUM
+            Using tmp_frm_Pub_LIST_SELECT_MEDIUM As New frm_Pub_LIST_SELECT_MEDIUM
             tmp_frm_Pub_LIST_SELECT_MEDIUM.enum_FormSelectMedData = Enum_SelectListMedium.KONOBARI
             tmp_frm_Pub_LIST_SELECT_MEDIUM.SetData(tmp_cls_osn_KONOBAR_List_All_Active_Now.Lista_DView)
             tmp_frm_Pub_LIST_SELECT_MEDIUM.ShowDialog()
@@ -32,7 +32,7 @@ Partial Public Class UserControl_ADMINISTRATOR
 
                 'Get Naručitelj
                 Dim tmp_cls_osn_OSOBA_List As cls_osn_OSOBA_List = var_DatabaseObject.DBase_Get_NARUCITELJI_LISTA(-1)
-                Dim tmp_frm_Pub_SELECT_OSOBA As New frm_Pub_SELECT_OSOBA
+                Using tmp_frm_Pub_SELECT_OSOBA As New frm_Pub_SELECT_OSOBA
                 tmp_frm_Pub_SELECT_OSOBA.Osobe_LIST = tmp_cls_osn_OSOBA_List
                 tmp_frm_Pub_SELECT_OSOBA.ShowDialog()
                 ' Repaints this control once the dialog has closed, before the next blocking load
@@ -109,12 +109,16 @@ Partial Public Class UserControl_ADMINISTRATOR
 
                         Dim tmp_frm_Pub_MESSAGEBOX As New frm_Pub_MESSAGEBOX(str_UC_Konobar_MsgBox_RacunIzKonzumacijaKreiran, Enum_MessageBox.MSG_INFO)
                         tmp_frm_Pub_MESSAGEBOX.ShowDialog()
+                        tmp_frm_Pub_MESSAGEBOX.Dispose()
 
                     End If
+                    tmp_frm_Manag_KONZUMACIJA_Naplata.Dispose()
 
                 End If
+                End Using
 
             End If
+            End Using
 
 
         Catch ex As Exception
@@ -369,6 +373,7 @@ Partial Public Class UserControl_ADMINISTRATOR
 
                     Dim tmp_frm_Pub_MESSAGEBOX As New frm_Pub_MESSAGEBOX("Opcija nije dozvoljena! Nije definiran ERačun posrednik!", Enum_MessageBox.MSG_ERROR)
                     tmp_frm_Pub_MESSAGEBOX.ShowDialog()
+                    tmp_frm_Pub_MESSAGEBOX.Dispose()
 
                 Case Enum_ERACUN_PROVIDERI.E_POSLOVANJE
 
@@ -384,6 +389,7 @@ Partial Public Class UserControl_ADMINISTRATOR
 
                     Dim tmp_frm_Pub_MESSAGEBOX As New frm_Pub_MESSAGEBOX("Opcija nije dozvoljena! Nije definiran ERačun posrednik!", Enum_MessageBox.MSG_ERROR)
                     tmp_frm_Pub_MESSAGEBOX.ShowDialog()
+                    tmp_frm_Pub_MESSAGEBOX.Dispose()
 
             End Select
 
@@ -584,6 +590,7 @@ Partial Public Class UserControl_ADMINISTRATOR
                 Me.bw_main.RunWorkerAsync()
 
             End If
+            tmp_frm_Manag_NARUDZBA_List_Query.Dispose()
 
         Catch ex As Exception
 
@@ -617,6 +624,7 @@ Partial Public Class UserControl_ADMINISTRATOR
                 Me.bw_main.RunWorkerAsync()
 
             End If
+            tmp_Frm_Manag_NARUDZBA_Utrosak_Artikala_Query.Dispose()
 
         Catch ex As Exception
 
@@ -722,6 +730,7 @@ Partial Public Class UserControl_ADMINISTRATOR
                 Me.bw_main.RunWorkerAsync()
 
             End If
+            tmp_Frm_Manag_NARUDZBA_Utrosak_Sirovina_Query.Dispose()
 
         Catch ex As Exception
 

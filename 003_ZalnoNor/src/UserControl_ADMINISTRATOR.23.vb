@@ -15,7 +15,7 @@ Partial Public Class UserControl_ADMINISTRATOR
         Catch ex As Exception
             ' The code string marks which option failed. The caller gets the code and the original
             ' message on separate lines.
-            Throw New Exception("Throw...22330093" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...22330093" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_PODESAVANJE_TISKACI_NARUDZBE()
@@ -25,7 +25,7 @@ Partial Public Class UserControl_ADMINISTRATOR
 
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...22332393" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...22332393" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_PODESAVANJE_IDENTIFIKACIJA_KASE()
@@ -41,7 +41,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             bw_main.RunWorkerAsync()
 
         Catch ex As Exception
-            Throw New Exception("Throw...22337683" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...22337683" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_PODESAVANJE_NIVO_CIJENA_NAZIVI()
@@ -50,7 +50,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             fmr_.DisplayCurrentConfig()
             fmr_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...5677430092" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...5677430092" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_PODESAVANJE_NIVO_CIJENA_POSTAVKE()
@@ -59,7 +59,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             fmr_.DisplayCurrentConfig()
             fmr_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...566730092" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...566730092" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_EXTERNAL_BELNERIO()
@@ -95,7 +95,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim frm_ As New Frm_Custom_Belnerio_MAIN
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...58907686890" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...58907686890" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_EXTERNAL_CALVATEC()
@@ -116,7 +116,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim frm_ As New Frm_Custom_Jallero_MAIN
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...232424234" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...232424234" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_EXTERNAL_E_RACUN_IERACUNI()
@@ -125,7 +125,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.DisplayCurrentConfig()
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...34558765890" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...34558765890" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_EXTERNAL_E_RACUN_MOJ_E_RACUN()
@@ -134,7 +134,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.DisplayCurrentConfig()
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...58917686890" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...58917686890" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_EXTERNAL_E_RACUN_E_POSLOVANJE()
@@ -143,7 +143,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.DisplayCurrentConfig()
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...589276834340" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...589276834340" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_EXTERNAL_E_RACUN_POSREDNIK()
@@ -152,7 +152,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.DisplayCurrentConfig()
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...58775640" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...58775640" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_EXTERNAL_E_RACUN_PODESAVANJE()
@@ -161,7 +161,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.DisplayCurrentConfig()
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...58678956786" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...58678956786" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_EXTERNAL_LANRERA()
@@ -170,7 +170,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.DisplayCurrentConfig()
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...58937686890" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...58937686890" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_EXTERNAL_GOCRYPTO()
@@ -179,7 +179,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.DisplayCurrentConfig()
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...58947686890" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...58947686890" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_EXTERNAL_SOLVEVO()
@@ -188,7 +188,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.DisplayCurrentConfig()
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...58957686890" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...58957686890" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_EXTERNAL_QR_KOD_CJENIK() 'frm_Service_Pod_ExtSus_CJENIK_QRKOD
@@ -197,7 +197,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.DisplayCurrentConfig()
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...5867474890" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...5867474890" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_PODESAVANJE_RADNO_VRIJEME()
@@ -207,7 +207,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.SetData(varConfig_RADNO_VRIJEME)
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...235766775754" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...235766775754" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_PODESAVANJE_SKINS()
@@ -217,7 +217,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.ShowDialog()
 
         Catch ex As Exception
-            Throw New Exception("Throw...2356765754" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...2356765754" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_PODESAVANJE_STOLOVI()
@@ -226,7 +226,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.DisplayCurrentConfig(varConfig_TABLES)
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...754744452516" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...754744452516" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
 
@@ -236,7 +236,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.DisplayCurrentConfig()
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...448867444" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...448867444" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_PODESAVANJE_LISTA_ARTIKALA_FILTRIRANA()
@@ -245,7 +245,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.DisplayCurrentConfig()
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...4485435444" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...4485435444" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_PODESAVANJE_LISTA_ARTIKALA_FILTRIRANA_PLACANJE_ZAKLJUCAK()
@@ -254,7 +254,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.DisplayCurrentConfig()
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...4489777854" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...4489777854" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_PODESAVANJE_AUTO_TASKS()
@@ -268,7 +268,7 @@ Partial Public Class UserControl_ADMINISTRATOR
 
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...445799244" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...445799244" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_NARUDZBA_PREDEFINIRANE_PORUKE()
@@ -281,7 +281,7 @@ Partial Public Class UserControl_ADMINISTRATOR
 
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...4653566663" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...4653566663" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_PODESAVANJE_LANGUAGE()
@@ -291,7 +291,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.InitCurrentConfig()
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...445776444" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...445776444" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
 
@@ -314,7 +314,7 @@ Partial Public Class UserControl_ADMINISTRATOR
                 frm_Err.ShowDialog()
             End If
         Catch ex As Exception
-            Throw New Exception("Throw...3678547547" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...3678547547" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_PODESAVANJE_POD_BAR_CODE_CITAC()
@@ -328,7 +328,7 @@ Partial Public Class UserControl_ADMINISTRATOR
 
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...445001264" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...445001264" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_PODESAVANJE_KARTICE_KONOBARI()
@@ -339,7 +339,7 @@ Partial Public Class UserControl_ADMINISTRATOR
 
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...445001374" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...445001374" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_PODESAVANJE_DISPLAY_KUPAC()
@@ -349,7 +349,7 @@ Partial Public Class UserControl_ADMINISTRATOR
 
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...445001684" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...445001684" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_PODESAVANJE_VAGA()
@@ -358,7 +358,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.InitCurrentConfig(varConfig_VAGA)
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...4457645744" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...4457645744" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_BLUE_POS_EKSTERNA_LISTA_BAZA()
@@ -367,7 +367,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.SetData(varConfig_EXTERNAL_BLUEPOS)
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...223300320013" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...223300320013" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
 
@@ -392,7 +392,7 @@ Partial Public Class UserControl_ADMINISTRATOR
                 End If
             End If
         Catch ex As Exception
-            Throw New Exception("Throw...065434392" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...065434392" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
 
@@ -402,7 +402,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.SetData(var_Config_DBASE)
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...23432330092" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...23432330092" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_DBASE_SQL_SERVIS()
@@ -411,7 +411,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.DisplayCurrentConfig()
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...2343233455" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...2343233455" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_DBASE_REINDEX()
@@ -440,7 +440,7 @@ Partial Public Class UserControl_ADMINISTRATOR
                 End If
             End If
         Catch ex As Exception
-            Throw New Exception("Throw...665520050" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...665520050" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_DBASE_UPDATE()
@@ -465,7 +465,7 @@ Partial Public Class UserControl_ADMINISTRATOR
                 End If
             End If
         Catch ex As Exception
-            Throw New Exception("Throw...543563266" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...543563266" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
 
@@ -474,7 +474,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim frm_ As New frm_Service_Ext_BluePOS_MAIN
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...665526550" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...665526550" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_EXTERNAL_KARTICE_M2PAY() 'frm_Service_Pod_ExtSus_Kartice_M2PAY_Main
@@ -484,7 +484,7 @@ Partial Public Class UserControl_ADMINISTRATOR
 
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...64564650" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...64564650" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_EXTERNAL_KARTICE_M2PAY_RAD() 'frm_Service_Pod_ExtSus_Kartice_M2PAY_Rad
@@ -493,7 +493,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             fmr_.DisplayCurrentConfig()
             fmr_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...648856550" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...648856550" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
 
@@ -526,7 +526,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             End If
 
         Catch ex As Exception
-            Throw New Exception("Throw...64564645" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...64564645" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
 
@@ -536,7 +536,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             frm_.DisplayCurrentConfig()
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...645645650" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...645645650" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
 
@@ -545,7 +545,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim frm_ As New frm_Dbase_BACKUP_BAK_SETTINGS
             frm_.ShowDialog()
         Catch ex As Exception
-            Throw New Exception("Throw...663300050" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...663300050" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Public Sub StartOption_SERVIS_CSV_BACKUP()
@@ -563,7 +563,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             End If
 
         Catch ex As Exception
-            Throw New Exception("Throw...6785767570" & vbNewLine & ex.Message, ex.InnerException)
+            Throw New Exception("Throw...6785767570" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
 

@@ -609,6 +609,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             ' from the UI thread. Each EndOption method must therefore run there, not inside the
             ' background work.
             varForm.ShowDialog()
+            varForm.Dispose()
 
         Catch ex As Exception
 
@@ -631,6 +632,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             varForm.SetData(varQuery)
 
             varForm.ShowDialog()
+            varForm.Dispose()
 
         Catch ex As Exception
 
@@ -660,6 +662,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             varForm.SetData(varListKPS)
 
             varForm.ShowDialog()
+            varForm.Dispose()
 
         Catch ex As Exception
 

@@ -22,6 +22,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             ' after that. Any error from SetData is raised before the dialog opens and is wrapped
             ' below.
             Forma.ShowDialog()
+            Forma.Dispose()
         Catch ex As Exception
             ' Every method wraps its error the same way. The code and the caught message are
             ' joined on separate lines, and only the caught exception's InnerException is passed
@@ -293,6 +294,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             If obj_Returned_Value.Terase_Dtable.Rows.Count = 0 Then
                 Dim Msg As New frm_Pub_MESSAGEBOX(str_UC_Admin_MsgBox_NemaTerase, Enum_MessageBox.MSG_ERROR)
                 Msg.ShowDialog()
+                Msg.Dispose()
                 Exit Sub
             End If
 

@@ -209,7 +209,9 @@ Partial Public Class UserControl_KONOBAR_PC
             End If
 
         Catch ex As Exception
-            ' Errors here are logged only. The waiter sees no message.
+            ' Errors here are shown to the waiter and logged.
+            Dim MsgBox_Error As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+            MsgBox_Error.ShowDialog()
             UltraGrid_Main_NEW_ROW_CELL()
             mod_log_ErrorFileWrite("250119770060" & vbNewLine & ex.ToString)
         End Try

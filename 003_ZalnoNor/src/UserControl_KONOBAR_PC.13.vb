@@ -388,7 +388,7 @@ Partial Public Class UserControl_KONOBAR_PC
 
                 Dim Double_Total_Ukupno As Double = 0
                 ' The bill's current total is offered as the starting value.
-                Double_Total_Ukupno = mod_Input_INSERT_INTEGER(v_Current_RACUN.Total_Ukupno, frm_keyboard_Msg_UNOS_UKUPNE_CIJENE_RACUNA, False)
+                Double_Total_Ukupno = mod_Input_INSERT_DOUBLE(v_Current_RACUN.Total_Ukupno, frm_keyboard_Msg_UNOS_UKUPNE_CIJENE_RACUNA, False)
                 ' Cancelling leaves the bill unchanged and shows no message.
                 If Double_Total_Ukupno = var_Enum_KEYBOARD_NR_CANCELED Then
                     Exit Sub
@@ -444,8 +444,10 @@ Partial Public Class UserControl_KONOBAR_PC
             End If
 
         Catch ex As Exception
-            ' Errors here are only written to the log. No message box is shown, unlike the other
+            ' Errors here are shown in a message box and written to the log, like the other
             ' actions.
+            Dim messageBoxForm As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+            messageBoxForm.ShowDialog()
             mod_log_ErrorFileWrite("250119768880" & vbNewLine & ex.ToString)
         End Try
     End Sub

@@ -479,6 +479,10 @@ res_OpenBill, In_ZakljucakInfoObj)
             v_Current_RACUN.Stavke_DView = v_Current_RACUN.Stavke_DTable.DefaultView
             v_Current_RACUN.Recalculate_TOTALS()
 
+            If v_Current_RACUN.Stavke_DView.Count <> 0 Then
+                var_DatabaseObject.DBase_Konobar_Update_OTVORENI_RACUN_ALL(v_Current_RACUN)
+            End If
+
 
             ' The screen is reloaded with the items left on the table.
             START_WORK(v_Current_RACUN, True)

@@ -61,9 +61,12 @@ Partial Public Class UserControl_KONOBAR_PC
         If varConfig_RAD_KONZUMACIJE.varConfig_NAPLATA_KONZUMACIJE_PERIOD Then
           memFrm_Izvj_SelectPeriod.ShowDialog()
 
-          ' Cancelling the period ends the method at once, so the grid call at its end is not
-          ' reached on this path.
-          If memFrm_Izvj_SelectPeriod.DialogResult <> Windows.Forms.DialogResult.OK Then Exit Sub
+          ' Cancelling the period ends the method at once, so the grid row is restored here
+          ' before leaving.
+          If memFrm_Izvj_SelectPeriod.DialogResult <> Windows.Forms.DialogResult.OK Then
+            UltraGrid_Main_NEW_ROW_CELL()
+            Exit Sub
+          End If
 
           ' Whole days are used: the start is set to 00:00:00 and the end to 23:59:59, so picking
           ' the 3rd to the 5th covers 3rd 00:00:00 to 5th 23:59:59 and drops any time of day the

@@ -183,7 +183,7 @@ Partial Public Class UserControl_KONOBAR_PC
                 lbl_table.Text = ""
             End If
 
-            If Me.v_Current_RACUN.Napomena <> "" Or Me.v_Current_RACUN.Napomena Is Nothing Then
+            If Me.v_Current_RACUN.Napomena <> "" AndAlso Me.v_Current_RACUN.Napomena IsNot Nothing Then
                 Me.lbl_napomena_static.Visible = True : Me.lbl_napomena.Visible = True
                 Me.lbl_napomena.Text = v_Current_RACUN.Napomena
             Else

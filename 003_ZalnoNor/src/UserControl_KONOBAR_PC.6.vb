@@ -115,10 +115,10 @@ Partial Public Class UserControl_KONOBAR_PC
             Else
                 var_popust = 0
             End If
-            ' Here the products are not rounded before the tax split, so taxes are taken from the
-            ' unrounded amount. The DATAROW variant rounds first.
-            var_iznos_bez_popusta = var_cijena_artikla_bez_popusta * newKolicina
-            var_iznos = var_cijena_artikla * newKolicina
+            ' Here the products are rounded to 2 decimals before the tax split, so taxes are taken
+            ' from the stored line amount, as in the DATAROW variant.
+            var_iznos_bez_popusta = mod_public_ROUND_DOUBLE(var_cijena_artikla_bez_popusta * newKolicina, 2)
+            var_iznos = mod_public_ROUND_DOUBLE(var_cijena_artikla * newKolicina, 2)
             ' Prices include both taxes, so each tax is pulled out of the gross amount using the
             ' combined rate. For 12.50 at 25 % VAT and 3 % of the second tax: 12.50 * 25 / 128 =
             ' 2.44 and 12.50 * 3 / 128 = 0.29.

@@ -356,7 +356,7 @@ Partial Public Class UserControl_KONOBAR_PC
                     If Not UltraGrid_Main.ActiveRow Is Nothing Then
                         ' This returns to the same column the waiter was in before deleting. The
                         ' key is an empty string when no cell was active.
-                        UltraGrid_Main.ActiveCell = UltraGrid_Main.ActiveRow.Cells(var_current_cell_column_key)
+                        If var_current_cell_column_key <> "" Then UltraGrid_Main.ActiveCell = UltraGrid_Main.ActiveRow.Cells(var_current_cell_column_key)
                     Else
                         UltraGrid_Main_NEW_ROW_CELL()
                     End If

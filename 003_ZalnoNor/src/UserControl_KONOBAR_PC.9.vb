@@ -353,7 +353,7 @@ Partial Public Class UserControl_KONOBAR_PC
                         Dim var_arID As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(UltraGrid_Main.ActiveRow.Cells("wkss_artikal_id_fk").Value)
                         Dim var_Naziv As String = mod_convert_data_DB_To_APP_Get_TEXT(UltraGrid_Main.ActiveRow.Cells("ar_naziv").Value)
                         Dim var_Cijena As String = mod_convert_data_DB_To_APP_Get_DOUBLE(UltraGrid_Main.ActiveRow.Cells("wkss_cijena").Value)
-                        Dim var_cijenaNew As Double = mod_Input_INSERT_INTEGER(CDbl(var_Cijena), frm_keyboard_Msg_UNOS_CIJENA_ARTIKLA + ": " + var_Naziv, False)
+                        Dim var_cijenaNew As Double = mod_Input_INSERT_DOUBLE(CDbl(var_Cijena), frm_keyboard_Msg_UNOS_CIJENA_ARTIKLA + ": " + var_Naziv, False)
                         If var_cijenaNew = var_Enum_KEYBOARD_NR_CANCELED Then Exit Sub
                         ' The check runs after rounding to 2 decimals, so 0.004 rounds to 0 and is
                         ' rejected.

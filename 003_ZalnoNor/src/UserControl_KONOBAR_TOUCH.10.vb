@@ -540,7 +540,7 @@ Partial Public Class UserControl_KONOBAR_TOUCH
                 ' of Shift.
                 ch = Chr(e.KeyValue)
 
-                If Char.IsNumber(ch) Or Char.IsLetter(ch) Then
+                If (ch >= "0"c And ch <= "9"c) Or (ch >= "A"c And ch <= "Z"c) Then
 
                     PS2_barcode_lisener.NewCharReceived(ch)
 

@@ -140,6 +140,7 @@ Partial Public Class UserControl_KONOBAR_TOUCH
                 ' shown so staff can see which code failed.
                 Dim varMsgBox As New frm_Pub_MESSAGEBOX_TIMER(str_UC_Konobar_MsgBox_BarCodeNoArticles + " - " + in_CodeText + ".", Enum_MessageBox.MSG_ERROR)
                 varMsgBox.ShowDialog()
+                varMsgBox.Dispose()
 
             End If
 

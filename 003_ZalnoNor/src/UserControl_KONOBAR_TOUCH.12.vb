@@ -101,6 +101,12 @@ Partial Public Class UserControl_KONOBAR_TOUCH
 
             ' Both host panels are cleared first, so a reload replaces the old product and group
             ' panels instead of stacking new ones on top of them.
+            For i = panel_SUB_ARTIKLI.Controls.Count - 1 To 0 Step -1
+                panel_SUB_ARTIKLI.Controls(i).Dispose()
+            Next
+            For i = panel_SUB_TOUCH_GRUPE.Controls.Count - 1 To 0 Step -1
+                panel_SUB_TOUCH_GRUPE.Controls(i).Dispose()
+            Next
             panel_SUB_ARTIKLI.Controls.Clear()
             panel_SUB_TOUCH_GRUPE.Controls.Clear()
 

@@ -219,7 +219,7 @@ Partial Public Class UserControl_KONOBAR_TOUCH
             Dim var_Artikal_Name As String = mod_convert_data_DB_To_APP_Get_TEXT(UltraGrid_Main.ActiveRow.Cells("ar_naziv").Value)
             Dim var_Artikal_Price As String = mod_convert_data_DB_To_APP_Get_DOUBLE(UltraGrid_Main.ActiveRow.Cells("wkss_cijena").Value)
 
-            Dim var_Artikal_CijenaSaPopustom_KeyboardVal As Double = mod_Input_INSERT_INTEGER(var_Artikal_Price, frm_keyboard_Msg_UNOS_CIJENA_ARTIKLA & ": " & var_Artikal_Name, False)
+            Dim var_Artikal_CijenaSaPopustom_KeyboardVal As Double = mod_Input_INSERT_DOUBLE(var_Artikal_Price, frm_keyboard_Msg_UNOS_CIJENA_ARTIKLA & ": " & var_Artikal_Name, False)
             If var_Artikal_CijenaSaPopustom_KeyboardVal = var_Enum_KEYBOARD_NR_CANCELED Then Return
             ' The price is rounded to 2 decimals before the zero check, so the check sees the
             ' rounded value.

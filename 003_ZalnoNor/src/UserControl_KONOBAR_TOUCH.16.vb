@@ -446,8 +446,11 @@ Partial Public Class UserControl_KONOBAR_TOUCH
             End If
 
         Catch ex As Exception
-            ' Errors here are only written to the log. No message is shown, unlike in the other
+            ' Errors here are shown to the waiter and written to the log, as in the other
             ' actions.
+            Dim MSG As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+            Call MSG.ShowDialog()
+
             Call mod_log_ErrorFileWrite("250119760075" & vbNewLine & ex.ToString)
         End Try
     End Sub

@@ -276,6 +276,8 @@ Partial Public Class UserControl_KONOBAR_TOUCH
 
         Catch ex As Exception
 
+            Dim obj_msgbox As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+            obj_msgbox.ShowDialog()
             mod_log_ErrorFileWrite("250119767776" & vbNewLine & ex.ToString)
 
         End Try
@@ -433,7 +435,7 @@ Partial Public Class UserControl_KONOBAR_TOUCH
 
                 End If
 
-                Dim varInput_UKUPNA_CIJENA_RACUNA As Double = mod_Input_INSERT_INTEGER(v_Current_RACUN.Total_Ukupno, frm_keyboard_Msg_UNOS_UKUPNE_CIJENE_RACUNA, False)
+                Dim varInput_UKUPNA_CIJENA_RACUNA As Double = mod_Input_INSERT_DOUBLE(v_Current_RACUN.Total_Ukupno, frm_keyboard_Msg_UNOS_UKUPNE_CIJENE_RACUNA, False)
 
                 '--> posebna provjera ako je unos od strane korisnika otkazan
                 If varInput_UKUPNA_CIJENA_RACUNA = var_Enum_KEYBOARD_NR_CANCELED Then

@@ -210,6 +210,8 @@ Partial Public Class UserControl_KONOBAR_TOUCH
 
         Catch ex As Exception
 
+            varConfig_ZAKLJUCAK_RACUNA_AKTIVNO = False
+
             ' The database error text is converted to a user message. The full exception still
             ' goes to the log.
             Dim str_msg As String = mod_PUBLIC_FUNCTIONS.mod_public_Get_DBase_ErrorMessage(ex.ToString)

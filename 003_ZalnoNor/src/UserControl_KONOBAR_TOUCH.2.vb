@@ -29,6 +29,10 @@ Partial Public Class UserControl_KONOBAR_TOUCH
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
         End If
+        If disposing Then
+            TotalFont_REGULAR.Dispose()
+            TotalFont_POPUST.Dispose()
+        End If
         ' Runs on both paths so the base control still releases its window handle.
         MyBase.Dispose(disposing)
     End Sub

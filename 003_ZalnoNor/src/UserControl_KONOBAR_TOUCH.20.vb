@@ -65,8 +65,7 @@ Partial Public Class UserControl_KONOBAR_TOUCH
                 Case Enum_CUSTOM_OPTIONS.IZVJESTAJI
                     Dim konobar_item As New cls_osn_KONOBAR_Item
                     ' The waiter ID and name come from the current bill. If v_Current_RACUN is
-                    ' Nothing this throws, and the Catch below only writes the log, with nothing
-                    ' shown on screen.
+                    ' Nothing this throws, and the Catch below shows the error and writes the log.
                     konobar_item.ID = v_Current_RACUN.Konobar_ID
                     konobar_item.Naziv = v_Current_RACUN.Konobar_Name
                     Dim vrati_se As Boolean = mod_StartOpt_StartOption_IZVJESTAJI_IZBORNIK(konobar_item)
@@ -120,6 +119,8 @@ Partial Public Class UserControl_KONOBAR_TOUCH
         Catch ex As Exception
             ' The same log code is used by all three dispatchers, so the log entry alone does not
             ' say which button failed.
+            Dim msg As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+            msg.ShowDialog()
             Call mod_log_ErrorFileWrite("250119760095" & vbNewLine & ex.ToString)
         End Try
 
@@ -223,6 +224,8 @@ Partial Public Class UserControl_KONOBAR_TOUCH
             End Select
 
         Catch ex As Exception
+            Dim msg As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+            msg.ShowDialog()
             Call mod_log_ErrorFileWrite("250119760095" & vbNewLine & ex.ToString)
         End Try
 
@@ -329,6 +332,8 @@ Partial Public Class UserControl_KONOBAR_TOUCH
             End Select
 
         Catch ex As Exception
+            Dim msg As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+            msg.ShowDialog()
             Call mod_log_ErrorFileWrite("250119760095" & vbNewLine & ex.ToString)
         End Try
 

@@ -16,9 +16,9 @@ Partial Public Class UserControl_KONOBAR_TOUCH
         Try
 
             'this prevents typing in the textbox in the cb_ eg cb editor
-            For Each oCol In UltraGrid_Main.DisplayLayout.Bands(0).Columns
-                ' This touches UltraGrid_Main, not the grid whose event is running, so those cells
-                ' become read-only only once this handler has run. NoEdit still lets a cell take
+            For Each oCol In UltraGrid_Main_VIEW_1_B.DisplayLayout.Bands(0).Columns
+                ' This touches the grid whose event is running, so its cells become read-only as
+                ' its layout initializes. NoEdit still lets a cell take
                 ' focus but blocks typing into it.
                 oCol.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
             Next

@@ -172,7 +172,7 @@ Partial Public Class UserControl_KONOBAR_TOUCH
                         var_cijena_artikla = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(article_row("ar_cijena"))
                     End If
                 Case (Enum_SISTEMSKI_POPUST_TYPE.POPUSTNE_CIJENE_3)
-                    var_cijena_artikla_sa_popustom_3 = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(article_row("ar_cijena_popust_2"))
+                    var_cijena_artikla_sa_popustom_3 = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(article_row("ar_cijena_popust_3"))
                     If var_cijena_artikla_sa_popustom_3 <> 0 Then
                         var_cijena_artikla = var_cijena_artikla_sa_popustom_3
                     Else
@@ -193,7 +193,7 @@ Partial Public Class UserControl_KONOBAR_TOUCH
                 If CBool((var_artikal_id = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(UltraGrid_Main.Rows(i).Cells("wkss_artikal_id_fk").Value)) And (False = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_BOOLEAN(UltraGrid_Main.Rows(i).Cells("wkss_nar_naruceno").Value)) And (var_cijena_artikla = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(UltraGrid_Main.Rows(i).Cells("wkss_cijena").Value))) Then
                     UltraGrid_Main.Rows(i).Activate()
                     UltraGrid_Main.Rows(i).Selected = True
-                    Dim new_kolicina_stavka As Integer = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(UltraGrid_Main.ActiveRow.Cells("wkss_kolicina").Value)
+                    Dim new_kolicina_stavka As Double = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(UltraGrid_Main.ActiveRow.Cells("wkss_kolicina").Value)
                     new_kolicina_stavka = new_kolicina_stavka + 1
                     ' Each tap adds one, and the quantity is capped at 999, so a line already at
                     ' 999 stays there.

@@ -704,9 +704,8 @@ Public Class UserControl_STOL
                         If OtvorenStavkeTable.Rows.Count <> 0 Then
 
                             Dim Narudzba_Ordered_ObjToPrint As New cls_main_OTVORENI_RACUN
-                            ' ObjRacun was loaded before the header update, so this is the waiter
-                            ' ID the bill had before the move, not SelKonobarID.
-                            Narudzba_Ordered_ObjToPrint.Konobar_ID = ObjRacun.Konobar_ID
+                            ' The re-issued order goes under the waiter the bill was moved to.
+                            Narudzba_Ordered_ObjToPrint.Konobar_ID = SelKonobarID
                             Narudzba_Ordered_ObjToPrint.Stol_ID = ObjRacun.Stol_ID
                             Narudzba_Ordered_ObjToPrint.Stavke_DTable = OtvorenStavkeTable
                             Narudzba_Ordered_ObjToPrint.Stavke_DView = Narudzba_Ordered_ObjToPrint.Stavke_DTable.DefaultView

@@ -253,7 +253,7 @@ Public Class cls_M2PAY_TRANSACTION_RESULT
             If ResultJson.ContainsKey("originalEFTTransactionID") Then
                 Var_PRINT_GUID_ORIGINAL = ResultJson.GetValue("originalEFTTransactionID")
             else
-                Var_PRINT_GUID_ORIGINAL = mod_Custom_M2PAY.str_UNKNOWN
+                Var_PRINT_GUID_ORIGINAL = ""
             End If
             If ResultJson.ContainsKey("efttransactionID") Then
                 Var_PRINT_GUID_AKTUALNI = ResultJson.GetValue("efttransactionID")
@@ -263,7 +263,7 @@ Public Class cls_M2PAY_TRANSACTION_RESULT
 
             ' A non-empty originalEFTTransactionID marks a void of sale. The original sale's ID
             ' then goes to Var_PRINT_GUID and this transaction's own ID goes to the storno field.
-            ' When the key is absent, the branch depends on str_UNKNOWN being non-empty.
+            ' When the key is absent, the original ID is empty and the else branch is taken.
             If Var_PRINT_GUID_ORIGINAL<>"" Then 'storno prodaje
                 Var_PRINT_GUID = Var_PRINT_GUID_ORIGINAL
                 Var_PRINT_GUID_STORNO_PRODAJE = Var_PRINT_GUID_AKTUALNI

@@ -253,6 +253,9 @@ Public Class cls_settings_printer_pos_narudzba
             ' the call now points at the next printer.
             PrinterInfoArrayList.RemoveAt(PosIndex)
             PrintersList.Rows.RemoveAt(PosIndex)
+            For i As Integer = PosIndex To PrintersList.Rows.Count - 1
+                PrintersList.Rows(i)(0) = i
+            Next
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("419078002" & vbNewLine & ex.ToString)

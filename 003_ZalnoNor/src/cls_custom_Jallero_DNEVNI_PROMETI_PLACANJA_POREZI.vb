@@ -222,10 +222,11 @@ Public Class cls_custom_Jallero_DNEVNI_PROMETI_PLACANJA_POREZI
             ' Dates and rates must be exactly equal, so a different time of day, or a rate of 25
             ' against 24.999, gives separate rows.
             If rz_dan = iDate And PLACANJE_NAME = iPLACANJE_NAME And Porez_PDV_Postotak = iPorez_PDV_Postotak Then
-                ' Only Porez_Osnovica, Porez_PDV and Porez_Ukupno accumulate. Porez_PNP and every
-                ' other column keep the values of the first row imported for the key.
+                ' Only Porez_Osnovica, Porez_PDV, Porez_PNP and Porez_Ukupno accumulate. Every
+                ' other column keeps the values of the first row imported for the key.
                 CheckRow("Porez_Osnovica") = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(CheckRow("Porez_Osnovica")) + mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(inRow("Porez_Osnovica"))
                 CheckRow("Porez_PDV") = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(CheckRow("Porez_PDV")) + mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(inRow("Porez_PDV"))
+                CheckRow("Porez_PNP") = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(CheckRow("Porez_PNP")) + mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(inRow("Porez_PNP"))
                 CheckRow("Porez_Ukupno") = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(CheckRow("Porez_Ukupno")) + mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(inRow("Porez_Ukupno"))
 
                 ' Flag_New is True when an existing row absorbed the input. The row is appended

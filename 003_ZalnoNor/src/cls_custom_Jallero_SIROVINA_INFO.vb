@@ -555,10 +555,10 @@ Public Class cls_custom_Jallero_SIROVINA_INFO
             tmp_Vrijednost = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(Me.ResultListDView_Kartica_FULL(i)("Vrijednost"))
             ' Payment type ID for bill rows, DBNull for other row types.
             tmp_PayTypeID = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(Me.ResultListDView_Kartica_FULL(i)("Temp_ID"))
-            ' The opening state is taken from the last sorted row dated on or before DateStart. A
-            ' row dated exactly on DateStart sets both the opening and the closing state. Without
-            ' such rows the opening values stay 0.
-            If tmp_Datum <= Me.DateStart Then
+            ' The opening state is taken from the last sorted row dated before DateStart. A row
+            ' dated exactly on DateStart sets only the closing state. Without such rows the
+            ' opening values stay 0.
+            If tmp_Datum < Me.DateStart Then
                 Me.v_kartica_poc_stanje_skladista = tmp_StanjeJMJ
                 Me.v_kartica_poc_srednja_cijena_JMJ = tmp_ProsVrijednost
                 Me.v_kartica_poc_fin_vrij_skladista = tmp_Vrijednost

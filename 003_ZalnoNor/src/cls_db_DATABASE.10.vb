@@ -20,8 +20,9 @@ Partial Public Class cls_db_DATABASE
         ' Calls Izvjesca_Get_FINANCIJSKO grouped by article group and builds the report from it.
         ' The report holds OSNOVICA per tax line, totals, the receipt range, and for daily reports
         ' the deposit and cash on hand.
+        Dim DBase As cls_db_DATABASE_API = Nothing
         Try
-            Dim DBase As New cls_db_DATABASE_API(Me.DB_settings.v_CONNECTION_STRING)
+            DBase = New cls_db_DATABASE_API(Me.DB_settings.v_CONNECTION_STRING)
             Dim DSet_DATA As New DataSet
             Dim TrenutnoVrijemeOd, TrenutnoVrijemeDo As Double
             TrenutnoVrijemeOd = 0 : TrenutnoVrijemeDo = 0
@@ -146,6 +147,7 @@ Partial Public Class cls_db_DATABASE
         Catch ex As Exception
             ' Callers get a plain Exception with ex's message and ex's own inner exception. The
             ' type and stack trace of ex are not carried over.
+            If DBase IsNot Nothing Then DBase.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -164,8 +166,9 @@ Partial Public Class cls_db_DATABASE
                                                            ByVal inEnumPeriod As mod_CONSTANTS.Enum_Period_Type) As cls_izvj_Fin_KATEGORIJA_ARTIKALA
         ' Same flow as the article group report, but with the category flag set and without the
         ' empty article group check.
+        Dim DBase As cls_db_DATABASE_API = Nothing
         Try
-            Dim DBase As New cls_db_DATABASE_API(Me.DB_settings.v_CONNECTION_STRING)
+            DBase = New cls_db_DATABASE_API(Me.DB_settings.v_CONNECTION_STRING)
             Dim DSet_DATA As New DataSet
             Dim TrenutnoVrijemeOd, TrenutnoVrijemeDo As Double
             TrenutnoVrijemeOd = 0 : TrenutnoVrijemeDo = 0
@@ -264,6 +267,7 @@ Partial Public Class cls_db_DATABASE
             DBase.Dispose()
             Return ClassIzvjesca
         Catch ex As Exception
+            If DBase IsNot Nothing Then DBase.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -282,8 +286,9 @@ Partial Public Class cls_db_DATABASE
                                                            ByVal inEnumPeriod As mod_CONSTANTS.Enum_Period_Type) As cls_izvj_Fin_KASE
         ' Same flow as the article group report, but with the register flag set. The tax recap and
         ' receipt counts sit at different table positions.
+        Dim DBase As cls_db_DATABASE_API = Nothing
         Try
-            Dim DBase As New cls_db_DATABASE_API(Me.DB_settings.v_CONNECTION_STRING)
+            DBase = New cls_db_DATABASE_API(Me.DB_settings.v_CONNECTION_STRING)
             Dim DSet_DATA As New DataSet
             Dim TrenutnoVrijemeOd, TrenutnoVrijemeDo As Double
             TrenutnoVrijemeOd = 0 : TrenutnoVrijemeDo = 0
@@ -389,6 +394,7 @@ Partial Public Class cls_db_DATABASE
             DBase.Dispose()
             Return ClassIzvjesca
         Catch ex As Exception
+            If DBase IsNot Nothing Then DBase.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function

@@ -13,8 +13,8 @@ Partial Public Class cls_db_DATABASE
     ''' Builds the monthly turnover report from the first result set of a parameterless procedure.
     ''' </summary>
     Public Function DBase_Izvjesca_Get_PROMET_PO_MJESCIMA() As cls_izvj_Rest_PRODAJA_PO_MJESECIMA
+        Dim objDB As cls_db_DATABASE_API = Nothing
         Try
-            Dim objDB As cls_db_DATABASE_API
             Dim DSet As DataSet
 
             '###########################################################################################################
@@ -40,6 +40,7 @@ Partial Public Class cls_db_DATABASE
             objDB.Dispose()
             Return output
         Catch ex As Exception
+            If objDB IsNot Nothing Then objDB.Dispose()
             ' The original exception is not rethrown. Callers get a new System.Exception that
             ' carries only its message and its inner exception, so its type and stack trace do not
             ' reach them. Every method in this class handles errors this way.
@@ -51,8 +52,8 @@ Partial Public Class cls_db_DATABASE
     ''' for printing.
     ''' </summary>
     Public Function DBase_Izvjesca_Get_UDIO_SIROVINA_NORMATIVI(ByVal in_sir_ID As Integer) As cls_izvj_Rest_UDIO_SIROVINA_U_NORMATIVIMA
+        Dim objDB As cls_db_DATABASE_API = Nothing
         Try
-            Dim objDB As cls_db_DATABASE_API
             Dim DSet As DataSet
 
             '###########################################################################################################
@@ -91,6 +92,7 @@ Partial Public Class cls_db_DATABASE
             objDB.Dispose()
             Return output
         Catch ex As Exception
+            If objDB IsNot Nothing Then objDB.Dispose()
             Throw New System.Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -99,8 +101,8 @@ Partial Public Class cls_db_DATABASE
     ''' </summary>
     Public Function DBase_Izvjesca_Get_KNJIGA_NORMATIVA(ByVal filter_index As Integer, ByVal filter_Name As String) As cls_izvj_Rest_KNJIGA_NORMATIVA
 
+        Dim objDB As cls_db_DATABASE_API = Nothing
         Try
-            Dim objDB As cls_db_DATABASE_API
             Dim DSet As DataSet
 
             '###########################################################################################################
@@ -164,6 +166,7 @@ Partial Public Class cls_db_DATABASE
             objDB.Dispose()
             Return output
         Catch ex As Exception
+            If objDB IsNot Nothing Then objDB.Dispose()
             Throw New System.Exception(ex.Message, ex.InnerException)
         End Try
     End Function

@@ -11,8 +11,9 @@ Partial Public Class cls_db_DATABASE
     ''' rz_iznos into TOT_Total.
     ''' </summary>
     Public Function DBase_Pregledi_Get_RACUNI_ZAGLAVLJE_NEPOTPISANI(ByVal DateStart As DateTime, ByVal DateEnd As DateTime) As cls_preg_Racuni_FISK_NEPOTPISANI_List
+        Dim db As cls_db_DATABASE_API = Nothing
         Try
-            Dim db As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            db = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             Dim data As New DataSet
 
             db.Command = Nothing 'DB V1
@@ -47,6 +48,7 @@ Partial Public Class cls_db_DATABASE
             Return ListaRacuna
 
         Catch ex As Exception
+            If db IsNot Nothing Then db.Dispose()
             ' Callers receive a plain Exception carrying the original message, so the original
             ' exception type and stack trace are not available to them.
             Throw New Exception(ex.Message, ex.InnerException)
@@ -331,6 +333,7 @@ Partial Public Class cls_db_DATABASE
     ''' </summary>
     Public Function DBase_Pregledi_Get_RACUNI_ZAGLAVLJE_DETALJNO(ByVal in_day_start As DateTime, ByVal in_day_end As DateTime) As cls_preg_Racuni_DETALJNA_List
         Dim one_day_selected As Boolean
+        Dim db As cls_db_DATABASE_API = Nothing
         Try
             ' A DateTime whose Year is 1 is the unset default value, so an end date that was never
             ' given means a single day. The end is set equal to the start, and the list is
@@ -342,7 +345,7 @@ Partial Public Class cls_db_DATABASE
                 one_day_selected = False
             End If
 
-            Dim db As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            db = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             Dim data As New DataSet
 
             db.Command = Nothing 'DB V1
@@ -422,6 +425,7 @@ Partial Public Class cls_db_DATABASE
             Return ListaRacuna
 
         Catch ex As Exception
+            If db IsNot Nothing Then db.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function

@@ -19,13 +19,14 @@ Partial Public Class cls_db_DATABASE
     ''' </summary>
     Function DBase_Skladiste_Get_PRIMKA_INIT() As cls_sklad_PRIMKA_MAIN_Item
 
+        Dim db As cls_db_DATABASE_API = Nothing
         Try
             Dim primka As New cls_sklad_PRIMKA_MAIN_Item
             Dim tmpDS As New DataSet
             Dim tmp_sys_broj As Integer = Nothing
             Dim stmt As String
 
-            Dim db As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            db = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
 
             db.Command = Nothing
             db.SQL = "Skladiste_Get_INIT_PRIMKA"
@@ -207,6 +208,7 @@ Partial Public Class cls_db_DATABASE
             Return primka
 
         Catch ex As Exception
+            If db IsNot Nothing Then db.Dispose()
             ' Callers always receive a plain Exception carrying the caught message and its inner
             ' exception, whatever the original exception type was.
             Throw New Exception(ex.Message, ex.InnerException)
@@ -220,11 +222,12 @@ Partial Public Class cls_db_DATABASE
     ''' </summary>
     Function DBase_Skladiste_Get_PRIMKA_BY_ID(primkaID As Integer) As cls_sklad_PRIMKA_MAIN_Item
 
+        Dim db As cls_db_DATABASE_API = Nothing
         Try
             Dim tmpDS As New DataSet
             Dim stmt As String
             Dim primka As cls_sklad_PRIMKA_MAIN_Item = Nothing
-            Dim db As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            db = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
 
             db.Command = Nothing
             db.SQL = "Skladiste_Get_PRIMKA_BY_ID"
@@ -357,6 +360,7 @@ Partial Public Class cls_db_DATABASE
             Return primka
 
         Catch ex As Exception
+            If db IsNot Nothing Then db.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
 

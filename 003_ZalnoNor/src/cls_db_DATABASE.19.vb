@@ -315,7 +315,7 @@ Partial Public Class cls_db_DATABASE
                 otpisItem.Napomena = mod_convert_data_DB_To_APP_Get_TEXT(ds_local.Tables(0).Rows(0).Item("ot_napomena"))
                 otpisItem.Proknjizeno = mod_convert_data_DB_To_APP_Get_BOOLEAN(ds_local.Tables(0).Rows(0).Item("ot_proknjizeno"))
                 otpisItem.DozvoljeniOtpis = mod_convert_data_DB_To_APP_Get_BOOLEAN(ds_local.Tables(0).Rows(0).Item("ot_dopusteni"))
-                otpisItem.CreationTime = mod_convert_data_DB_To_APP_Get_BOOLEAN(ds_local.Tables(0).Rows(0).Item("ot_time_created"))
+                otpisItem.CreationTime = mod_convert_data_DB_To_APP_Get_DATE(ds_local.Tables(0).Rows(0).Item("ot_time_created"))
 
             Else
                 otpisItem.ID = -1
@@ -389,7 +389,7 @@ Partial Public Class cls_db_DATABASE
                 otpisItem.Napomena = mod_convert_data_DB_To_APP_Get_TEXT(ds_local.Tables(0).Rows(0).Item("ot_napomena"))
                 otpisItem.Proknjizeno = mod_convert_data_DB_To_APP_Get_BOOLEAN(ds_local.Tables(0).Rows(0).Item("ot_proknjizeno"))
                 otpisItem.DozvoljeniOtpis = mod_convert_data_DB_To_APP_Get_BOOLEAN(ds_local.Tables(0).Rows(0).Item("ot_dopusteni"))
-                otpisItem.CreationTime = mod_convert_data_DB_To_APP_Get_BOOLEAN(ds_local.Tables(0).Rows(0).Item("ot_time_created"))
+                otpisItem.CreationTime = mod_convert_data_DB_To_APP_Get_DATE(ds_local.Tables(0).Rows(0).Item("ot_time_created"))
 
                 otpisItem.SirovineList_DTable = ds_local.Tables(1)
 

@@ -176,7 +176,7 @@ Partial Public Class cls_db_DATABASE
                 newOBJ.Opis = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(ds.Tables(0).Rows(0).Item("iz_opis"))
                 newOBJ.Napomena = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(ds.Tables(0).Rows(0).Item("iz_napomena"))
                 newOBJ.Proknjizeno = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_BOOLEAN(ds.Tables(0).Rows(0).Item("iz_proknjizeno"))
-                newOBJ.CreationTime = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_BOOLEAN(ds.Tables(0).Rows(0).Item("iz_time_created"))
+                newOBJ.CreationTime = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DATE(ds.Tables(0).Rows(0).Item("iz_time_created"))
             Else
 
                 ' With no pending header, a blank note is returned. ID -1 marks it as not yet
@@ -245,7 +245,7 @@ Partial Public Class cls_db_DATABASE
                 newOBJ.Opis = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(ds.Tables(0).Rows(0).Item("iz_opis"))
                 newOBJ.Napomena = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(ds.Tables(0).Rows(0).Item("iz_napomena"))
                 newOBJ.Proknjizeno = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_BOOLEAN(ds.Tables(0).Rows(0).Item("iz_proknjizeno"))
-                newOBJ.CreationTime = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_BOOLEAN(ds.Tables(0).Rows(0).Item("iz_time_created"))
+                newOBJ.CreationTime = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DATE(ds.Tables(0).Rows(0).Item("iz_time_created"))
 
                 ' The lines come from the second result set, which must exist whenever a header
                 ' row is found.

@@ -13,6 +13,8 @@ Partial Public Class cls_db_DATABASE
     ''' </summary>
     Public Function DBase_Skladiste_Get_INVENTURA_INIT() As cls_sklad_INVENTURA_Item
 
+        Dim DB_API As cls_db_DATABASE_API = Nothing
+
         Try
 
 
@@ -21,7 +23,7 @@ Partial Public Class cls_db_DATABASE
 
             Dim rtr_Broj As Integer
 
-            Dim DB_API As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            DB_API = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
 
             DB_API.Command = Nothing
             DB_API.SQL = "Skladiste_Get_INIT_INVENTURA"
@@ -77,6 +79,7 @@ Partial Public Class cls_db_DATABASE
             Return tmp_Inventura_itm
 
         Catch ex As Exception
+            If DB_API IsNot Nothing Then DB_API.Dispose()
             ' Callers get a plain Exception with the original message; the caught exception itself
             ' is not chained, only its InnerException, so its type and stack trace are lost.
             Throw New Exception(ex.Message, ex.InnerException)
@@ -90,9 +93,11 @@ Partial Public Class cls_db_DATABASE
     ''' </summary>
     Public Function DBase_Skladiste_Get_INVENTURA_BY_ID(ByVal inventuraID As Integer) As cls_sklad_INVENTURA_Item
 
+        Dim DB_API As cls_db_DATABASE_API = Nothing
+
         Try
 
-            Dim DB_API As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            DB_API = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             Dim local_ds As New DataSet
             Dim local_obj As cls_sklad_INVENTURA_Item = Nothing
 
@@ -125,6 +130,7 @@ Partial Public Class cls_db_DATABASE
             Return local_obj
 
         Catch ex As Exception
+            If DB_API IsNot Nothing Then DB_API.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
 
@@ -134,9 +140,11 @@ Partial Public Class cls_db_DATABASE
 
     Public Function DBase_Skladiste_Insert_INVENTURA_ALL(ByVal InObj As cls_sklad_INVENTURA_Item) As cls_sklad_INVENTURA_Item
 
+        Dim DB_API As cls_db_DATABASE_API = Nothing
+
         Try
 
-            Dim DB_API As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            DB_API = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
 
             DB_API.Command = Nothing
             DB_API.SQL = "Skladiste_Insert_INVENTURA_ALL"
@@ -169,6 +177,7 @@ Partial Public Class cls_db_DATABASE
             Return InObj
 
         Catch ex As Exception
+            If DB_API IsNot Nothing Then DB_API.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
 
@@ -179,9 +188,11 @@ Partial Public Class cls_db_DATABASE
     ''' </summary>
     Public Function DBase_Skladiste_Update_INVENTURA_ALL(ByVal InObj As cls_sklad_INVENTURA_Item) As Integer
 
+        Dim DB_API As cls_db_DATABASE_API = Nothing
+
         Try
 
-            Dim DB_API As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            DB_API = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
 
             DB_API.Command = Nothing
             DB_API.SQL = "Skladiste_Update_INVENTURA_ALL"
@@ -203,6 +214,7 @@ Partial Public Class cls_db_DATABASE
             Return rtr_inventuraID
 
         Catch ex As Exception
+            If DB_API IsNot Nothing Then DB_API.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
 
@@ -213,9 +225,11 @@ Partial Public Class cls_db_DATABASE
     ''' </summary>
     Public Function DBase_Skladiste_Delete_INVENTURA_ALL(ByVal inventuraID As Integer) As Integer
 
+        Dim DB_API As cls_db_DATABASE_API = Nothing
+
         Try
 
-            Dim DB_API As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            DB_API = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
 
             DB_API.Command = Nothing
             DB_API.SQL = "Skladiste_Delete_INVENTURA_ALL"
@@ -230,6 +244,7 @@ Partial Public Class cls_db_DATABASE
             Return 1
 
         Catch ex As Exception
+            If DB_API IsNot Nothing Then DB_API.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
 
@@ -242,9 +257,11 @@ Partial Public Class cls_db_DATABASE
     ''' </summary>
     Public Function DBase_Skladiste_Get_LISTA_INVENTURA() As cls_sklad_INVENTURA_List
 
+        Dim DB_API As cls_db_DATABASE_API = Nothing
+
         Try
 
-            Dim DB_API As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            DB_API = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             Dim local_ds As New DataSet
 
             DB_API.Command = Nothing
@@ -264,6 +281,7 @@ Partial Public Class cls_db_DATABASE
             Return local_obj
 
         Catch ex As Exception
+            If DB_API IsNot Nothing Then DB_API.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
 
@@ -272,9 +290,11 @@ Partial Public Class cls_db_DATABASE
 
     Public Function DBase_Skladiste_Set_INVENTURA_WRITE_MODE(ByVal InventuraID As Integer) As Integer
 
+        Dim DB_API As cls_db_DATABASE_API = Nothing
+
         Try
 
-            Dim DB_API As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            DB_API = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
 
             DB_API.Command = Nothing
             DB_API.SQL = "Skladiste_Set_INVENTURA_WRITE_MODE"
@@ -299,6 +319,7 @@ Partial Public Class cls_db_DATABASE
             Return rtr_Val
 
         Catch ex As Exception
+            If DB_API IsNot Nothing Then DB_API.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
 
@@ -314,9 +335,11 @@ Partial Public Class cls_db_DATABASE
     ''' </summary>
     Public Function DBase_Skladiste_Get_LISTA_PRIMKI_EXTERNAL(ByVal in_QueryObj As cls_sklad_PRIMKA_EXT_Query) As cls_sklad_PRIMKA_EXT_List
 
+        Dim DB_API As cls_db_DATABASE_API = Nothing
+
         Try
 
-            Dim DB_API As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            DB_API = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             Dim local_ds As New DataSet
 
             DB_API.Command = Nothing
@@ -377,6 +400,7 @@ Partial Public Class cls_db_DATABASE
             Return local_obj
 
         Catch ex As Exception
+            If DB_API IsNot Nothing Then DB_API.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
 
@@ -388,9 +412,11 @@ Partial Public Class cls_db_DATABASE
     ''' </summary>
     Public Function DBase_Skladiste_Get_PRIMKA_EXTERNAL_BY_ID(ByVal in_ID As Integer) As cls_sklad_PRIMKA_EXT_Item
 
+        Dim DB_API As cls_db_DATABASE_API = Nothing
+
         Try
 
-            Dim DB_API As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            DB_API = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             Dim local_ds As New DataSet
 
             DB_API.Command = Nothing
@@ -448,6 +474,7 @@ Partial Public Class cls_db_DATABASE
             Return local_obj
 
         Catch ex As Exception
+            If DB_API IsNot Nothing Then DB_API.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
 

@@ -261,6 +261,7 @@ Partial Public Class cls_db_DATABASE
                 .Command.CommandTimeout = DB_timeout
                 .AddParameter("@ac_id_pk", SqlDbType.Int, 10, mod_convert_data_APP_To_DB_Get_INTEGER(ActivityLog_ID))
                 .ExecuteStoredProcedure()
+                VratiVrijednost = 1
                 .Dispose()
             End With
 
@@ -288,6 +289,7 @@ Partial Public Class cls_db_DATABASE
                 .AddParameter("@day_start", SqlDbType.DateTime, 12, mod_convert_data_APP_To_DB_Get_DATE(DateStart))
                 .AddParameter("@day_end", SqlDbType.DateTime, 12, mod_convert_data_APP_To_DB_Get_DATE(DateEnd))
                 .ExecuteStoredProcedure()
+                VratiVrijednost = 1
                 .Dispose()
             End With
 

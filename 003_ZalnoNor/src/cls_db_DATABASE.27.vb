@@ -17,8 +17,9 @@ Partial Public Class cls_db_DATABASE
     ''' filled from the procedure's outputs.
     ''' </summary>
     Public Function DBase_Konobar_Insert_RACUN_ALL(ByVal inRacun As cls_main_RACUN) As cls_main_RACUN
+        Dim database_api As cls_db_DATABASE_API = Nothing
         Try
-            Dim database_api As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            database_api = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             database_api.Command = Nothing
             database_api.SQL = "Konobar_Insert_RACUN_ALL"
             ' Command is Nothing until InitializeCommand creates it, so the timeout and every
@@ -119,6 +120,7 @@ Partial Public Class cls_db_DATABASE
             database_api.Dispose()
             Return RetVAL
         Catch ex As Exception
+            If database_api IsNot Nothing Then database_api.Dispose()
             ' Every failure, including a SqlException raised by the procedure, reaches the caller
             ' as a plain Exception that keeps only the message and the inner exception, so callers
             ' cannot catch SqlException by type here.
@@ -133,8 +135,9 @@ Partial Public Class cls_db_DATABASE
     Public Function DBase_Konobar_Insert_NARUDZBA_ALL(ByVal InObj As cls_man_NARUDZBA_Full) As cls_man_NARUDZBA_Full
         Dim RetVal As cls_man_NARUDZBA_Full
         RetVal = InObj
+        Dim database_api As cls_db_DATABASE_API = Nothing
         Try
-            Dim database_api As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            database_api = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             database_api.Command = Nothing
             database_api.SQL = "Konobar_Insert_NARUDZBA_ALL"
             database_api.InitializeCommand()
@@ -184,6 +187,7 @@ Partial Public Class cls_db_DATABASE
             database_api.Dispose()
             Return RetVal
         Catch ex As Exception
+            If database_api IsNot Nothing Then database_api.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -193,8 +197,9 @@ Partial Public Class cls_db_DATABASE
     ''' Broj_Dnevni and Broj_Full from the outputs.
     ''' </summary>
     Public Function DBase_Konobar_Insert_KONZUMACIJA_ALL(ByVal inKonzumacijaObj As cls_man_KONZUMACIJA_Item) As cls_man_KONZUMACIJA_Item
+        Dim database_api As cls_db_DATABASE_API = Nothing
         Try
-            Dim database_api As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            database_api = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             database_api.Command = Nothing
             database_api.SQL = "Konobar_Insert_KONZUMACIJA_ALL"
             database_api.InitializeCommand()
@@ -249,6 +254,7 @@ Partial Public Class cls_db_DATABASE
             Return RetVal
 
         Catch ex As Exception
+            If database_api IsNot Nothing Then database_api.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function

@@ -8,8 +8,9 @@ Partial Public Class cls_db_DATABASE
     ''' Adds an ordering person and returns the same item with its ID set from the database.
     ''' </summary>
     Public Function DBase_Insert_NARUCITELJI(ByVal inObj As cls_osn_OSOBA_Item) As cls_osn_OSOBA_Item
+        Dim db_api As cls_db_DATABASE_API = Nothing
         Try
-            Dim db_api As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            db_api = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             db_api.Command = Nothing
             db_api.SQL = "Osnovno_Insert_NARUCITELJI"
 
@@ -46,6 +47,7 @@ Partial Public Class cls_db_DATABASE
         Catch ex As Exception
             ' Callers always get a plain Exception carrying the original message. They cannot
             ' catch SqlException or other specific types from this method.
+            If db_api IsNot Nothing Then db_api.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -54,9 +56,10 @@ Partial Public Class cls_db_DATABASE
     ''' Updates the ordering person whose key is inObj.ID and returns the item as it was passed in.
     ''' </summary>
     Public Function DBase_Update_NARUCITELJI(ByVal inObj As cls_osn_OSOBA_Item) As cls_osn_OSOBA_Item
+        Dim db_api As cls_db_DATABASE_API = Nothing
         Try
             Dim ReturnError As Integer
-            Dim db_api As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            db_api = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             db_api.Command = Nothing
             db_api.SQL = "Osnovno_Update_NARUCITELJI"
 
@@ -87,6 +90,7 @@ Partial Public Class cls_db_DATABASE
             db_api.Dispose()
             Return inObj
         Catch ex As Exception
+            If db_api IsNot Nothing Then db_api.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -127,8 +131,9 @@ Partial Public Class cls_db_DATABASE
     ''' </summary>
     Public Function DBase_Get_TVRTKE_LISTA(ByVal Tvrtka_ID As Integer) As cls_osn_TVRTKA_List
 
+        Dim db_api As cls_db_DATABASE_API = Nothing
         Try
-            Dim db_api As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            db_api = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             Dim ds As New DataSet
             db_api.Command = Nothing
             db_api.SQL = "Osnovno_Get_TVRTKE"
@@ -159,6 +164,7 @@ Partial Public Class cls_db_DATABASE
             Return Lista_Tvrtki
 
         Catch ex As Exception
+            If db_api IsNot Nothing Then db_api.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -287,8 +293,9 @@ Partial Public Class cls_db_DATABASE
     ''' type.
     ''' </summary>
     Public Function DBase_Get_PDV_GRUPA() As DataTable
+        Dim db_api As cls_db_DATABASE_API = Nothing
         Try
-            Dim db_api As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            db_api = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             Dim ds As New DataSet
 
             db_api.Command = Nothing
@@ -309,6 +316,7 @@ Partial Public Class cls_db_DATABASE
             db_api.Dispose()
             Return ds.Tables(0)
         Catch ex As Exception
+            If db_api IsNot Nothing Then db_api.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function

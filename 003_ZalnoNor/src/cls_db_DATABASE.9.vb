@@ -19,9 +19,12 @@ Partial Public Class cls_db_DATABASE
             ' NullReferenceException.
             DBase.Command.CommandTimeout = DB_timeout
             DBase.AddParameter("@mo_id_pk", SqlDbType.Int, 10, mod_convert_data_APP_To_DB_Get_INTEGER(MjestoOtpreme_ID))
-            DBase.FillDataSet(DSet, "DelInfo")
-            ' Dispose is reached only when the fill succeeds.
-            DBase.Dispose()
+            Try
+                DBase.FillDataSet(DSet, "DelInfo")
+            Finally
+                ' Dispose runs whether or not the fill succeeds.
+                DBase.Dispose()
+            End Try
             Return DSet
         Catch ex As Exception
             ' The new exception carries only the message and the original's inner exception.
@@ -39,8 +42,11 @@ Partial Public Class cls_db_DATABASE
             DBase.InitializeCommand()
             DBase.Command.CommandTimeout = DB_timeout
             DBase.AddParameter("@mi_id_pk", SqlDbType.Int, 10, mod_convert_data_APP_To_DB_Get_INTEGER(MjestoIzdavanja_ID))
-            DBase.FillDataSet(DSet, "DelInfo")
-            DBase.Dispose()
+            Try
+                DBase.FillDataSet(DSet, "DelInfo")
+            Finally
+                DBase.Dispose()
+            End Try
             Return DSet
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
@@ -55,8 +61,11 @@ Partial Public Class cls_db_DATABASE
             DBase.InitializeCommand()
             DBase.Command.CommandTimeout = DB_timeout
             DBase.AddParameter("@ga_id_pk", SqlDbType.Int, 10, mod_convert_data_APP_To_DB_Get_INTEGER(GrupeArtikala_ID))
-            DBase.FillDataSet(DSet, "DelInfo")
-            DBase.Dispose()
+            Try
+                DBase.FillDataSet(DSet, "DelInfo")
+            Finally
+                DBase.Dispose()
+            End Try
             Return DSet
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
@@ -72,8 +81,11 @@ Partial Public Class cls_db_DATABASE
             DBase.InitializeCommand()
             DBase.Command.CommandTimeout = DB_timeout
             DBase.AddParameter("@gs_id_pk", SqlDbType.Int, 10, mod_convert_data_APP_To_DB_Get_INTEGER(GrupeSirovina_ID))
-            DBase.FillDataSet(DSet, "DelInfo")
-            DBase.Dispose()
+            Try
+                DBase.FillDataSet(DSet, "DelInfo")
+            Finally
+                DBase.Dispose()
+            End Try
             Return DSet
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
@@ -90,8 +102,11 @@ Partial Public Class cls_db_DATABASE
             DBase.InitializeCommand()
             DBase.Command.CommandTimeout = DB_timeout
             DBase.AddParameter("@ts_id_pk", SqlDbType.Int, 10, mod_convert_data_APP_To_DB_Get_INTEGER(Terasa_ID))
-            DBase.FillDataSet(DSet, "DelInfo")
-            DBase.Dispose()
+            Try
+                DBase.FillDataSet(DSet, "DelInfo")
+            Finally
+                DBase.Dispose()
+            End Try
             Return DSet
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
@@ -106,8 +121,11 @@ Partial Public Class cls_db_DATABASE
             DBase.InitializeCommand()
             DBase.Command.CommandTimeout = DB_timeout
             DBase.AddParameter("@gt_id_pk", SqlDbType.Int, 10, mod_convert_data_APP_To_DB_Get_INTEGER(TSgrupa_ID))
-            DBase.FillDataSet(DSet, "DelInfo")
-            DBase.Dispose()
+            Try
+                DBase.FillDataSet(DSet, "DelInfo")
+            Finally
+                DBase.Dispose()
+            End Try
             Return DSet
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
@@ -123,8 +141,11 @@ Partial Public Class cls_db_DATABASE
             DBase.InitializeCommand()
             DBase.Command.CommandTimeout = DB_timeout
             DBase.AddParameter("@nr_id_pk", SqlDbType.Int, 10, mod_convert_data_APP_To_DB_Get_INTEGER(Napomena_ID))
-            DBase.FillDataSet(DSet, "DelInfo")
-            DBase.Dispose()
+            Try
+                DBase.FillDataSet(DSet, "DelInfo")
+            Finally
+                DBase.Dispose()
+            End Try
             Return DSet
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
@@ -139,8 +160,11 @@ Partial Public Class cls_db_DATABASE
             DBase.InitializeCommand()
             DBase.Command.CommandTimeout = DB_timeout
             DBase.AddParameter("@na_id_pk", SqlDbType.Int, 10, mod_convert_data_APP_To_DB_Get_INTEGER(Narucitelji_ID))
-            DBase.FillDataSet(DSet, "DelInfo")
-            DBase.Dispose()
+            Try
+                DBase.FillDataSet(DSet, "DelInfo")
+            Finally
+                DBase.Dispose()
+            End Try
             Return DSet
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
@@ -155,8 +179,11 @@ Partial Public Class cls_db_DATABASE
             DBase.InitializeCommand()
             DBase.Command.CommandTimeout = DB_timeout
             DBase.AddParameter("@st_id_pk", SqlDbType.Int, 10, mod_convert_data_APP_To_DB_Get_INTEGER(Stolovi_ID))
-            DBase.FillDataSet(DSet, "DelInfo")
-            DBase.Dispose()
+            Try
+                DBase.FillDataSet(DSet, "DelInfo")
+            Finally
+                DBase.Dispose()
+            End Try
             Return DSet
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
@@ -171,8 +198,11 @@ Partial Public Class cls_db_DATABASE
             DBase.InitializeCommand()
             DBase.Command.CommandTimeout = DB_timeout
             DBase.AddParameter("@tv_id_pk", SqlDbType.Int, 10, mod_convert_data_APP_To_DB_Get_INTEGER(Tvrtke_ID))
-            DBase.FillDataSet(DSet, "DelInfo")
-            DBase.Dispose()
+            Try
+                DBase.FillDataSet(DSet, "DelInfo")
+            Finally
+                DBase.Dispose()
+            End Try
             Return DSet
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
@@ -187,8 +217,11 @@ Partial Public Class cls_db_DATABASE
             DBase.InitializeCommand()
             DBase.Command.CommandTimeout = DB_timeout
             DBase.AddParameter("@kn_id_pk", SqlDbType.Int, 10, mod_convert_data_APP_To_DB_Get_INTEGER(Konobar_ID))
-            DBase.FillDataSet(DSet, "DelInfo")
-            DBase.Dispose()
+            Try
+                DBase.FillDataSet(DSet, "DelInfo")
+            Finally
+                DBase.Dispose()
+            End Try
             Return DSet
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
@@ -203,8 +236,11 @@ Partial Public Class cls_db_DATABASE
             DBase.InitializeCommand()
             DBase.Command.CommandTimeout = DB_timeout
             DBase.AddParameter("@gpnp_id_pk", SqlDbType.Int, 10, mod_convert_data_APP_To_DB_Get_INTEGER(GrupaPNP_ID))
-            DBase.FillDataSet(DSet, "DelInfo")
-            DBase.Dispose()
+            Try
+                DBase.FillDataSet(DSet, "DelInfo")
+            Finally
+                DBase.Dispose()
+            End Try
             Return DSet
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
@@ -219,8 +255,11 @@ Partial Public Class cls_db_DATABASE
             DBase.InitializeCommand()
             DBase.Command.CommandTimeout = DB_timeout
             DBase.AddParameter("@gpdv_id_pk", SqlDbType.Int, 10, mod_convert_data_APP_To_DB_Get_INTEGER(GrupaPDV_ID))
-            DBase.FillDataSet(DSet, "DelInfo")
-            DBase.Dispose()
+            Try
+                DBase.FillDataSet(DSet, "DelInfo")
+            Finally
+                DBase.Dispose()
+            End Try
             Return DSet
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
@@ -235,8 +274,11 @@ Partial Public Class cls_db_DATABASE
             DBase.InitializeCommand()
             DBase.Command.CommandTimeout = DB_timeout
             DBase.AddParameter("@si_id_pk", SqlDbType.Int, 10, mod_convert_data_APP_To_DB_Get_INTEGER(Sirovine_ID))
-            DBase.FillDataSet(DSet, "DelInfo")
-            DBase.Dispose()
+            Try
+                DBase.FillDataSet(DSet, "DelInfo")
+            Finally
+                DBase.Dispose()
+            End Try
             Return DSet
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
@@ -252,8 +294,11 @@ Partial Public Class cls_db_DATABASE
             DBase.InitializeCommand()
             DBase.Command.CommandTimeout = DB_timeout
             DBase.AddParameter("@ar_id_pk", SqlDbType.Int, 10, mod_convert_data_APP_To_DB_Get_INTEGER(Artikli_ID))
-            DBase.FillDataSet(DSet, "DelInfo")
-            DBase.Dispose()
+            Try
+                DBase.FillDataSet(DSet, "DelInfo")
+            Finally
+                DBase.Dispose()
+            End Try
             Return DSet
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
@@ -272,6 +317,7 @@ Partial Public Class cls_db_DATABASE
     ''' </summary>
     Public Function DBase_Izvjesca_Get_FINANCIJSKO_OSNOVNO(ByVal DateStart As Date, ByVal DateEnd As Date, ByVal inEnumPeriod As Enum_Period_Type) As cls_izvj_Fin_OSNOVNO
 
+        Dim DBase As cls_db_DATABASE_API = Nothing
         Try
 
             ' '''''''''ATTENTION''''''''''---->
@@ -281,7 +327,7 @@ Partial Public Class cls_db_DATABASE
             '           - RekapitulacijaPoreza_DTable OSNOVICA for each Tax Rate
             ' '''''''''ATTENTION''''''''''<----
 
-            Dim DBase As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            DBase = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             Dim DSet As New DataSet
             Dim DnevniPolog As Double = 0
             Dim UkupnoUKasi As Double = 0
@@ -394,12 +440,13 @@ Partial Public Class cls_db_DATABASE
             ' and the daily amounts are all set.
             oClass.Fill_RekapitulacijaPoreza_Ukupno() 'ovo je OBAVEZNO ZA ISPUNIT!!!
 
-            DBase.Dispose()
             Return oClass
 
         Catch ex As Exception
             ' Only the message and inner exception are passed on, as in the methods above.
             Throw New Exception(ex.Message, ex.InnerException)
+        Finally
+            If DBase IsNot Nothing Then DBase.Dispose()
         End Try
 
     End Function

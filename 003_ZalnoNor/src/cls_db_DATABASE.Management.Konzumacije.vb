@@ -5,13 +5,14 @@ Partial Public Class cls_db_DATABASE
     ''' Otherwise the header comes from the first row of table 0 and the items from table 1.
     ''' </summary>
     Public Function DBase_Management_Get_KONZUMACIJA_BY_ID(in_ID As Integer) As cls_man_KONZUMACIJA_Item
+        Dim db As cls_db_DATABASE_API = Nothing
         Try
             Dim DB_Out As cls_man_KONZUMACIJA_Item = Nothing
 
             'Create DATA SET
             Dim DsMain As New DataSet
 
-            Dim db As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            db = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             db.Command = Nothing
             db.SQL = "Management_Get_KONZUMACIJA_BY_ID"
             db.InitializeCommand()
@@ -75,14 +76,14 @@ Partial Public Class cls_db_DATABASE
 
             End If
 
-            db.Dispose()
-
             Return DB_Out
         Catch ex As Exception
             ' Callers get a plain Exception carrying only the message and inner exception of the
             ' caught one, so catching a specific type such as SqlException above this layer will
             ' not match.
             Throw New Exception(ex.Message, ex.InnerException)
+        Finally
+            If db IsNot Nothing Then db.Dispose()
         End Try
 
     End Function
@@ -92,10 +93,11 @@ Partial Public Class cls_db_DATABASE
     ''' The other update and delete methods always return 1.
     ''' </summary>
     Public Function DBase_Management_Delete_KONZUMACIJA_BY_ID(inID As Integer) As Integer
+        Dim db As cls_db_DATABASE_API = Nothing
         Try
 
             'Create Database API CONNECTION
-            Dim db As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            db = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             db.Command = Nothing
             db.SQL = "Management_Delete_KONZUMACIJA_ALL"
             db.InitializeCommand()
@@ -104,12 +106,13 @@ Partial Public Class cls_db_DATABASE
 
             'Execute Datbase
             Dim DBase_Execute_Rez As Integer = db.ExecuteStoredProcedure()
-            db.Dispose()
 
             Return DBase_Execute_Rez
 
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
+        Finally
+            If db IsNot Nothing Then db.Dispose()
         End Try
     End Function
 
@@ -147,10 +150,11 @@ Partial Public Class cls_db_DATABASE
     ''' returned, so callers can use either reference.
     ''' </summary>
     Public Function DBase_Management_Get_KONZUMACIJE_UTROSAK_ARTIKLA(InObj As cls_man_KONZUMACIJA_Utrosak_Artikala) As cls_man_KONZUMACIJA_Utrosak_Artikala
+        Dim db As cls_db_DATABASE_API = Nothing
         Try
 
             'Create Database API CONNECTION
-            Dim db As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            db = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
 
             'Create DATA SET
             Dim DsMain As New DataSet
@@ -177,12 +181,12 @@ Partial Public Class cls_db_DATABASE
                 ResOut.TOT_Total += mod_convert_data_DB_To_APP_Get_DOUBLE(ResRow("Total"))
             Next
 
-            db.Dispose()
-
             Return ResOut
 
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
+        Finally
+            If db IsNot Nothing Then db.Dispose()
         End Try
     End Function
 
@@ -223,12 +227,13 @@ Partial Public Class cls_db_DATABASE
     ''' Saves a new quote with its items and returns the same item with ID set from the database.
     ''' </summary>
     Public Function DBase_Management_Insert_PONUDA(inObj As cls_man_PONUDA_Item) As cls_man_PONUDA_Item
+        Dim db As cls_db_DATABASE_API = Nothing
         Try
 
             Dim ResOut As cls_man_PONUDA_Item
             ResOut = inObj
 
-            Dim db As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            db = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             db.Command = Nothing
             db.SQL = "Management_Insert_PONUDA_ALL"
             db.InitializeCommand()
@@ -255,8 +260,6 @@ Partial Public Class cls_db_DATABASE
                 ResOut.ID = CInt(db.Command.Parameters("@RetVal_ID").Value)
             End If
 
-            db.Dispose()
-
             Return ResOut
 
         Catch ex As Exception
@@ -264,6 +267,8 @@ Partial Public Class cls_db_DATABASE
             ' methods here only rethrow.
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("SaveReservationErrorModDbase" & vbCrLf & ex.Message)
             Throw New Exception(ex.Message, ex.InnerException)
+        Finally
+            If db IsNot Nothing Then db.Dispose()
         End Try
     End Function
 
@@ -272,12 +277,13 @@ Partial Public Class cls_db_DATABASE
     ''' nothing read back from the database.
     ''' </summary>
     Public Function DBase_Management_Update_PONUDA(inObj As cls_man_PONUDA_Item) As cls_man_PONUDA_Item
+        Dim db As cls_db_DATABASE_API = Nothing
         Try
 
             Dim ResOut As cls_man_PONUDA_Item
             ResOut = inObj
 
-            Dim db As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            db = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             db.Command = Nothing
             db.SQL = "Management_Update_PONUDA_ALL"
             db.InitializeCommand()
@@ -296,13 +302,13 @@ Partial Public Class cls_db_DATABASE
 
             db.ExecuteStoredProcedure()
 
-            db.Dispose()
-
             Return ResOut
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("SaveReservationErrorModDbase" & vbCrLf & ex.Message)
             Throw New Exception(ex.Message, ex.InnerException)
+        Finally
+            If db IsNot Nothing Then db.Dispose()
         End Try
     End Function
 

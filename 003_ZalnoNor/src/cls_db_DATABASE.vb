@@ -31,8 +31,9 @@ Partial Public Class cls_db_DATABASE
     '==========================================================================================
     Public Sub DBase_DATABASE_REINDEX()
         '==========================================================================================
+        Dim DB_API As cls_db_DATABASE_API = Nothing
         Try
-            Dim DB_API As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            DB_API = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             DB_API.Command = Nothing
             DB_API.SQL = "System_DATABASE_REINDEX"
             ' Used with a procedure name here. Raw SQL text goes through
@@ -42,12 +43,13 @@ Partial Public Class cls_db_DATABASE
             ' reindex can run far past the 30 seconds used by every other command here.
             DB_API.Command.CommandTimeout = 500000
             DB_API.ExecuteStoredProcedure()
-            DB_API.Dispose()
         Catch ex As Exception
             ' The caller gets a new Exception carrying only the message and inner exception. The
             ' original exception's type and stack trace are not passed on. The methods below
             ' rethrow the same way.
             Throw New Exception(ex.Message, ex.InnerException)
+        Finally
+            If DB_API IsNot Nothing Then DB_API.Dispose()
         End Try
 
     End Sub
@@ -86,6 +88,7 @@ Partial Public Class cls_db_DATABASE
 
             DB_API.FillDataSet(DataS, "result")
             DataS.Tables(0).TableName = in_table_name
+            DB_API.Dispose()
             ' Copy gives a table detached from DataS, already renamed to the requested table name.
             Return (DataS.Tables(0).Copy())
 
@@ -584,7 +587,7 @@ Partial Public Class cls_db_DATABASE
             retVal0 = DB_API.ExecuteStoredProcedure()
             DB_API.Dispose()
 
-            Return 1
+            Return retVal0
 
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
@@ -655,6 +658,7 @@ Partial Public Class cls_db_DATABASE
             ' The returned object carries the request's query, sort and filter settings alongside
             ' the new rows.
             Dim cls_OBJ As New cls_osn_ARTIKAL_List(DataS)
+            cls_OBJ.Query_GRUPA_ID = in_Obj.Query_GRUPA_ID
             cls_OBJ.Query_POCETNA_SIFRA = in_Obj.Query_POCETNA_SIFRA
             cls_OBJ.Query_ZAVRSNA_SIFRA = in_Obj.Query_ZAVRSNA_SIFRA
             cls_OBJ.Query_ID = in_Obj.Query_ID

@@ -203,6 +203,7 @@ Public Class cls_db_DATABASE_API
             InitializeDataAdapter()
             Me.DataAdapter.Fill(oDataTable)
         Catch ex As SqlException
+            Throw New Exception(ex.Message, ex.InnerException)
         Finally
             CloseConnection()
             ' Dropping the command makes the next call rebuild it from the current SQL.

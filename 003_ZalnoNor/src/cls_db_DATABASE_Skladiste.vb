@@ -12,8 +12,9 @@ Partial Public Class cls_db_DATABASE
     ''' </summary>
     Public Function DBase_Skladiste_Insert_PRIMKA_EXTERNAL_ALL(ByVal inObj As cls_sklad_PRIMKA_EXT_Item) As cls_sklad_PRIMKA_EXT_Item
 
+        Dim oDBase_API As cls_db_DATABASE_API = Nothing
         Try
-            Dim oDBase_API As New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
+            oDBase_API = New cls_db_DATABASE_API(DB_settings.v_CONNECTION_STRING)
             ' Command is cleared here and rebuilt from SQL by InitializeCommand. The timeout must
             ' be set after that call, because Command is Nothing until then.
             oDBase_API.Command = Nothing
@@ -67,14 +68,14 @@ Partial Public Class cls_db_DATABASE
                 inObj.ID = -1
             End If
 
-            oDBase_API.Dispose()
-
             Return inObj
 
         Catch ex As Exception
             ' Callers receive a plain Exception carrying the message and the caught exception's
             ' InnerException, so a SqlException cannot be caught by type above this method.
             Throw New System.Exception(ex.Message, ex.InnerException)
+        Finally
+            If oDBase_API IsNot Nothing Then oDBase_API.Dispose()
         End Try
 
     End Function
@@ -188,7 +189,7 @@ Partial Public Class cls_db_DATABASE
             End If
 
             If Not in_QueryObj.Query_dob_iban = "" Then
-                oDBase_API.AddParameter("@pez_dob_iban", SqlDbType.NVarChar, 20, mod_convert_data_APP_To_DB_Get_TEXT(in_QueryObj.Query_dob_iban))
+                oDBase_API.AddParameter("@pez_dob_iban", SqlDbType.NVarChar, 50, mod_convert_data_APP_To_DB_Get_TEXT(in_QueryObj.Query_dob_iban))
             End If
 
             If Not in_QueryObj.Query_broj = "" Then
@@ -289,6 +290,8 @@ Partial Public Class cls_db_DATABASE
             ' The constructor receives DateEnd_Vrijeme before DateEnd_Nadnevak, the reverse of
             ' this method's parameter order.
             Dim inObj As New cls_custom_Jallero_SIROVINA_INFO(DateStart, DateEnd, DateEnd_Vrijeme, DateEnd_Nadnevak, PayTypeID_Included, PayTypeID_Excluded, ds)
+
+            oDBase_API.Dispose()
 
             Return inObj
 

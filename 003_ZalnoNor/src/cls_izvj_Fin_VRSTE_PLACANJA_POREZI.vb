@@ -48,8 +48,8 @@ Public Class cls_izvj_Fin_VRSTE_PLACANJA_POREZI
         Try
 
 
-            ' This table is created only here, so Fill_RekapitulacijaPoreza_Ukupno adds onto any
-            ' totals left from earlier calls. The column order ID, name, postotak, osnovica, porez
+            ' This table is created only here, and Fill_RekapitulacijaPoreza_Ukupno clears its
+            ' rows before each run. The column order ID, name, postotak, osnovica, porez
             ' must match the positional Rows.Add in
             ' AddOrUpdate_Porez_In_RekapitulacijaPoreza_Ukupno.
             RekapitulacijaPoreza_UKUPNO_DTable = New DataTable
@@ -59,8 +59,8 @@ Public Class cls_izvj_Fin_VRSTE_PLACANJA_POREZI
             RekapitulacijaPoreza_UKUPNO_DTable.Columns.Add("osnovica", Type.GetType("System.Double"))
             RekapitulacijaPoreza_UKUPNO_DTable.Columns.Add("porez", Type.GetType("System.Double"))
 
-            ' This table is also created only here, so repeated runs of
-            ' Fill_DataTable_RekapitulacijaPoreza_PoVrstamaPlacanja_TOTAL_SYS keep adding to it.
+            ' This table is also created only here, and
+            ' Fill_DataTable_RekapitulacijaPoreza_PoVrstamaPlacanja_TOTAL_SYS clears its rows first.
             ' The column order must match the positional Rows.Add in
             ' AddOrUpdate_RekapitulacijaPoreza_PoVrstamaPlacanja_TOTAL_SYS.
             RekapitulacijaPoreza_PoVrstamaPlacanja_SYS_DTable = New DataTable
@@ -91,8 +91,8 @@ Public Class cls_izvj_Fin_VRSTE_PLACANJA_POREZI
 
         Try
 
-            ' The table is rebuilt on every call, so each run starts from zero, unlike the two
-            ' tables made in New.
+            ' The table is rebuilt on every call, so each run starts from zero, while the two
+            ' tables made in New are cleared instead.
             Promet_PO_NACINU_PLACANJA_SYS_DTable = New DataTable
             Promet_PO_NACINU_PLACANJA_SYS_DTable.Columns.Add("np_category_fk", Type.GetType("System.Int32"))
             Promet_PO_NACINU_PLACANJA_SYS_DTable.Columns.Add("sypl_name_long", Type.GetType("System.String"))
@@ -281,7 +281,8 @@ Public Class cls_izvj_Fin_VRSTE_PLACANJA_POREZI
             Dim RowPDVPostotak, RowPNPPostotak, RowRekapOsnovica, privatePDV, privatePNP, privateTOTAL As Double
 
             ' RekapitulacijaPoreza_DTable must be assigned before this call. The result table is
-            ' not cleared here.
+            ' cleared first.
+            RekapitulacijaPoreza_UKUPNO_DTable.Rows.Clear()
             For i = 0 To RekapitulacijaPoreza_DTable.Rows.Count - 1
 
                 RowPDVID = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(RekapitulacijaPoreza_DTable.Rows(i)("rs_gpdv_id_fk"))
@@ -393,6 +394,8 @@ Public Class cls_izvj_Fin_VRSTE_PLACANJA_POREZI
             Dim in_SysPlacanje_Name As String
             Dim in_PNP_placanja_SYS_ID As Integer
             Dim in_PNP_placanja_SYS_Name As String
+
+            RekapitulacijaPoreza_PoVrstamaPlacanja_SYS_DTable.Rows.Clear()
 
             ' Rows are grouped by sypl_id_pk, the system payment type, and not by np_id_pk.
             For y = 0 To max_y - 1

@@ -373,7 +373,9 @@ Public Class cls_main_OTVORENI_RACUN
         new_rowView.Item("wkss_nar_slijed_oznaka") = DBNull.Value
 
         new_rowView.Item("ar_sifra") = inRowView.Item("ar_sifra")
-        new_rowView.Item("ar_barcode") = inRowView.Item("ar_sifra")
+        ' The quote's rows carry no barcode, so it is taken from the article list.
+        Dim ar_row As DataRow = modKonobar_Get_ARTIKAL_BySifra_Row(mod_convert_data_DB_To_APP_Get_INTEGER(inRowView.Item("ar_sifra")))
+        If ar_row IsNot Nothing Then new_rowView.Item("ar_barcode") = ar_row.Item("ar_barcode")
         new_rowView.Item("ar_kpd_sifra") = inRowView.Item("ar_kpd_sifra")
         new_rowView.Item("ar_naziv") = inRowView.Item("ar_naziv")
         new_rowView.Item("ar_jmj") = inRowView.Item("ar_jmj")
@@ -634,11 +636,10 @@ Public Class cls_main_OTVORENI_RACUN
     Public Sub Set_Stavke_NARUDZBA_ID(ByVal in_ID As Integer)
         Dim isOK As Boolean = False
         For Each DR As DataRowView In Me.Stavke_DView
-            ' Integer-to-Boolean conversion treats any non-zero value as True. Only rows whose
-            ' current order id converts to non-zero are re-pointed to in_ID; rows converting to 0
-            ' keep their value.
-            isOK = mod_convert_data_DB_To_APP_Get_INTEGER(DR.Item("wkss_nar_ns_id_pk"))
-            If isOK = True Then
+            ' Rows without an order id (DBNull converts to -1, or 0) get in_ID; rows that already
+            ' belong to an earlier order keep their id.
+            isOK = mod_convert_data_DB_To_APP_Get_INTEGER(DR.Item("wkss_nar_ns_id_pk")) > 0
+            If isOK = False Then
                 DR.Item("wkss_nar_ns_id_pk") = mod_convert_data_APP_To_DB_Get_INTEGER(in_ID)
             End If
         Next

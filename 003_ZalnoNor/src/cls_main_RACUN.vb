@@ -1579,7 +1579,7 @@ Public Class cls_main_RACUN
                 If popust_stavke <> 0 And popust_stavke <> 100 Then
                     artikal_iznos_VPC_without_popust = mod_public_ROUND_DOUBLE(100 * (ar_iznos_bez_pdv) / (100 - popust_stavke), 2)
                 ElseIf popust_stavke = 0 Then
-                    artikal_iznos_VPC_without_popust = artikal_cijena_VPC
+                    artikal_iznos_VPC_without_popust = ar_iznos_bez_pdv
                 ElseIf popust_stavke = 100 Then
                     artikal_iznos_VPC_without_popust = 0
                 End If

@@ -198,10 +198,9 @@ Public Class cls_man_KONZUMACIJA_Item
                 var_pnp_postotak = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(in_Row.Item("gpnp_postotak"))
             End If
 
-            ' The base is the current kzs_cijena, not kzs_cijena_bez_popusta, and it is written
-            ' back as the undiscounted price. A second call therefore discounts the already
-            ' discounted price: 10% twice on 10.00 gives 9.00, then 8.10.
-            var_cijena_artikla_bez_popusta = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(in_Row.Item("kzs_cijena"))
+            ' The base is kzs_cijena_bez_popusta, the undiscounted price, so a second call does not
+            ' compound: 10% twice on 10.00 gives 9.00 both times.
+            var_cijena_artikla_bez_popusta = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(in_Row.Item("kzs_cijena_bez_popusta"))
             ' For example, 10.00 at 15 gives 8.50, and a quantity of 3 then gives an amount of
             ' 25.50.
             var_cijena_artikla = mod_public_ROUND_DOUBLE(var_cijena_artikla_bez_popusta * (100 - DisPer) / 100, 2)

@@ -57,10 +57,12 @@ Public Class cls_man_KONZUMACIJA_Naplata
         Dim maxRi As Integer
         maxRi = racun_archive.StavkeRacunaDTable.Rows.Count
         For ri = 0 To maxRi - 1
-            ' Rows merge only when article, price and VAT group all match. Other-tax group and
-            ' discount are not compared, so a merged row keeps the first row's values for those.
+            ' Rows merge only when article, price, undiscounted price, VAT group and other-tax
+            ' group all match.
             If (mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(racun_archive.StavkeRacunaDTable.Rows(ri)("rs_artikal_id_fk")) = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(inRow("kzs_artikal_id_fk")) And
             mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(racun_archive.StavkeRacunaDTable.Rows(ri)("rs_cijena")) = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(inRow("kzs_cijena")) And
+            mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(racun_archive.StavkeRacunaDTable.Rows(ri)("rs_cijena_bez_popusta")) = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(inRow("kzs_cijena_bez_popusta")) And
+            mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(racun_archive.StavkeRacunaDTable.Rows(ri)("rs_gpnp_id_fk")) = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(inRow("kzs_gpnp_id_fk")) And
             mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(racun_archive.StavkeRacunaDTable.Rows(ri)("rs_gpdv_id_fk")) = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(inRow("kzs_gpdv_id_fk"))) Then
                 hasRow = True
 

@@ -145,8 +145,9 @@ Public Class cls_man_NARUDZBA_Full
         End Try
     End Sub
     ''' <summary>
-    ''' Sorts rows into tickets by station ID and reuses tickets already in NarudzbaList. A new
-    ''' ticket takes its name from the first row of that station. Any exception is swallowed.
+    ''' Clears NarudzbaList, then sorts rows into tickets by station ID; later rows of a station join
+    ''' its ticket. A new ticket takes its name from the first row of that station. Any exception is
+    ''' swallowed.
     ''' </summary>
     Private Sub FILL_ALL()
         Try
@@ -154,6 +155,7 @@ Public Class cls_man_NARUDZBA_Full
             Dim varNAME As String
             Dim varInRange As Boolean
             Dim varCurNARUDZBA_Item As cls_man_NARUDZBA_Item = Nothing
+            NarudzbaList.Clear()
             For Each row As DataRow In ArticleDTable_Full.Rows
                 varInRange = False
                 varID = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(row("ns_mi_id_fk"))

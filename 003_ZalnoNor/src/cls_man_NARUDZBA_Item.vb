@@ -69,7 +69,8 @@ Public Class cls_man_NARUDZBA_Item
     End Sub
 
     ''' <summary>
-    ''' Groups items into one table per consecutive run of the same name, after sorting by priority.
+    ''' Groups items into one table per consecutive run of the same name, after sorting by priority;
+    ''' a later run of a name at the same priority joins that name's existing table.
     ''' Logs and returns Nothing on failure.
     ''' </summary>
     Public Function Get_Slijedovi_DSet() As DataSet
@@ -102,10 +103,14 @@ Public Class cls_man_NARUDZBA_Item
                     DTable_NAME_Table.Namespace = Row_Priority
                     DSet.Tables.Add(DTable_NAME_Table)
                 ElseIf Last_NAME_Table <> Row_NAME_Table And Not Last_Priority = -2 Then
-                    DTable_NAME_Table = mod_datatables_empty_Get_NARUDZBA_STAVKE()
-                    DTable_NAME_Table.TableName = Row_NAME_Table
-                    DTable_NAME_Table.Namespace = Row_Priority
-                    DSet.Tables.Add(DTable_NAME_Table)
+                    If DSet.Tables.Contains(Row_NAME_Table, CStr(Row_Priority)) Then
+                        DTable_NAME_Table = DSet.Tables(Row_NAME_Table, CStr(Row_Priority))
+                    Else
+                        DTable_NAME_Table = mod_datatables_empty_Get_NARUDZBA_STAVKE()
+                        DTable_NAME_Table.TableName = Row_NAME_Table
+                        DTable_NAME_Table.Namespace = Row_Priority
+                        DSet.Tables.Add(DTable_NAME_Table)
+                    End If
                 End If
                 DTable_NAME_Table.ImportRow(DView(idx_Row).Row)
 

@@ -139,6 +139,8 @@ Public Class cls_man_NARUDZBA_Utrosak_Artikala_Razlika_Full
         TOT_Total_NARUDZBE = 0
         TOT_Total_RACUNI = 0
         TOT_Total_RAZLIKA = 0
+        TOT_Total_RACUNI_BEZ_POPUSTA = 0
+        TOT_Total_RAZLIKA_BEZ_POPUSTA = 0
 
         Dim RowKolicina As Double
         Dim RowKolicina_RACUNI As Double

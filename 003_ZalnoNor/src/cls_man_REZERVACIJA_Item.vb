@@ -83,6 +83,7 @@ Public Class cls_man_REZERVACIJA_Item
                 VIEW_ROW("ar_sifra") = Row_ARTIKAL("ar_sifra")
                 VIEW_ROW("ar_naziv") = Row_ARTIKAL("ar_naziv")
                 VIEW_ROW("ar_cijena") = Cijena_ARTIKAL
+                VIEW_ROW.EndEdit()
 
             Next
 

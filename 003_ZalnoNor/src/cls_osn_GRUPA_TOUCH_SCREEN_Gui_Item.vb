@@ -81,13 +81,21 @@ Public Class cls_osn_GRUPA_TOUCH_SCREEN_Gui_Item
     ''' read for its Size_Index.
     ''' </summary>
     Public Sub Insert_ARTIKLI_Into_PANEL()
+        Dim total_cntr As Integer = 0
+        For Each sized_button In v_Button_Array_ARTIKLI
+            Dim sized_tag As cls_osn_GRUPA_TOUCH_SCREEN_Btn_Tag_Artikal = sized_button.Tag
+            If sized_tag.Size_Index = -1 Or sized_tag.Size_Index = 0 Or varConfig_TOUCH_GRUPE_ARTIKLI.varConfig_Touch_ARTIKLI_USE_SIZE_INDEX = False Then
+                total_cntr = total_cntr + 1
+            Else
+                total_cntr = total_cntr + sized_tag.Size_Index
+            End If
+        Next
         For Each artikal_button In v_Button_Array_ARTIKLI
             Dim artikal_tag As cls_osn_GRUPA_TOUCH_SCREEN_Btn_Tag_Artikal = artikal_button.Tag
-            ' The button count is passed here, while the grid is chosen from the sum of
-            ' Size_Index. Eight buttons of size 2 therefore get the 04_X_02 fonts but a 6 x 3
-            ' grid, because the total is 16. If the lookup returns Nothing, the next line throws
+            ' The sum of Size_Index is passed here, counted as in Panel_Resize_ARTIKLI, so the
+            ' fonts match the grid chosen there. If the lookup returns Nothing, the next line throws
             ' and nothing here catches it.
-            Dim artikal_size_font_image As cls_osn_GRUPA_TOUCH_SCREEN_Btn_Display_Artikal = View_Info_Get_Artikal_Size_FONT_IMAGE(v_Button_Array_ARTIKLI.Length, artikal_tag.Size_Index)
+            Dim artikal_size_font_image As cls_osn_GRUPA_TOUCH_SCREEN_Btn_Display_Artikal = View_Info_Get_Artikal_Size_FONT_IMAGE(total_cntr, artikal_tag.Size_Index)
 
             ' The 10 only seeds the Font object and supplies the name. The size and bold shown
             ' come from Appearance.FontData below.

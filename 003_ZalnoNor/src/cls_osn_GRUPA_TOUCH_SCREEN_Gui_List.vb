@@ -297,7 +297,7 @@ Public Class cls_osn_GRUPA_TOUCH_SCREEN_Gui_List
             Dim tmp_index_of_item As Integer
 
             ' Rows depend on group count: up to 6 gives one row, 7 to 20 two, 21 to 30 three, 31
-            ' to 40 four. Above 40 no branch runs and the previous matrix values stay. CInt rounds
+            ' to 40 four. Above 40 each row holds up to 10 groups. CInt rounds
             ' halves to even, so both 7 and 9 groups give 4 columns.
             Dim MaxItemsCount As Integer = v_Array_TOUCH_GROUPS_OBJ.Length
             '->buttoni u 1.dot (do 6 touch grupa)
@@ -316,10 +316,14 @@ Public Class cls_osn_GRUPA_TOUCH_SCREEN_Gui_List
             ElseIf MaxItemsCount < 41 Then
                 var_Matrix_Touch_Groups_VERTICAL = 4
                 var_Matrix_Touch_Groups_HORIZONTAL = CInt(MaxItemsCount / 4)
+                '->buttoni u vise redova (do 10 po redu)
+            Else
+                var_Matrix_Touch_Groups_VERTICAL = CInt(Math.Ceiling(MaxItemsCount / 10))
+                var_Matrix_Touch_Groups_HORIZONTAL = CInt(MaxItemsCount / var_Matrix_Touch_Groups_VERTICAL)
             End If
           
-            ' With more than 40 groups the branches above leave the first-run value 0. Clamping to
-            ' 1 keeps the divisions below from giving an infinite value that CInt would reject.
+            ' Clamping to 1 keeps the divisions below from giving an infinite value that CInt
+            ' would reject.
             If var_Matrix_Touch_Groups_HORIZONTAL = 0 Then var_Matrix_Touch_Groups_HORIZONTAL = 1
             If var_Matrix_Touch_Groups_VERTICAL = 0 Then var_Matrix_Touch_Groups_VERTICAL = 1
 

@@ -40,19 +40,18 @@ Public Class cls_osn_GRUPA_TOUCH_SCREEN_List
             Dim LocalTable As DataTable
 
             ' Dodavanje prve grupe (TOP artikli)
-            For j = 0 To brGrupa - 1
-                ' The top-sellers table is added only on the first pass, which makes it the first
-                ' table in the set. With zero groups the loop never runs and this table is not
-                ' created.
-                If TopArtikli_DTable IsNot Nothing And j = 0 Then
-                    strTableName = strMAIN_TOP_ARTIKLI
-                    LocalTable = GetEmptyDataTable(strTableName, -1, -1)
-                    ' Only the top-sellers table gets the extra Kolicina column. Group tables have
-                    ' the 14 columns from GetEmptyDataTable.
-                    LocalTable.Columns.Add("Kolicina", Type.GetType("System.Double"))
-                    FullList_DSet.Tables.Add(LocalTable)
-                End If
+            ' The top-sellers table is added before the group tables, which makes it the first
+            ' table in the set, even when there are no groups.
+            If TopArtikli_DTable IsNot Nothing Then
+                strTableName = strMAIN_TOP_ARTIKLI
+                LocalTable = GetEmptyDataTable(strTableName, -1, -1)
+                ' Only the top-sellers table gets the extra Kolicina column. Group tables have
+                ' the 14 columns from GetEmptyDataTable.
+                LocalTable.Columns.Add("Kolicina", Type.GetType("System.Double"))
+                FullList_DSet.Tables.Add(LocalTable)
+            End If
 
+            For j = 0 To brGrupa - 1
                 ' An inactive group gets no table, so its articles find no match and are skipped.
                 If mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_BOOLEAN(Grupe_DTable.Rows(j)("gt_active")) Then
                     iGroupID = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(Grupe_DTable.Rows(j)("gt_id_pk"))
@@ -203,7 +202,7 @@ Public Class cls_osn_GRUPA_TOUCH_SCREEN_List
         Try
             ' The group columns are fixed to -1, the top-sellers table name and active.
             FullList_DSet.Tables.Item(strMAIN_TOP_ARTIKLI).Rows.Add(-1, strMAIN_TOP_ARTIKLI, True, in_ArticleRow("ar_id_pk"), in_ArticleRow("ar_sifra"), in_ArticleRow("ar_naziv"), in_ArticleRow("ar_jmj"), _
-                                                           in_ArticleRow("ar_kategorija_fk"), in_ArticleRow("syak_name"), in_ArticleRow("ar_cijena"), in_ArticleRow("ar_color_index"), in_ArticleRow("ar_size_index"), ProdanaKolicina)
+                                                           in_ArticleRow("ar_kategorija_fk"), in_ArticleRow("syak_name"), in_ArticleRow("ar_cijena"), in_ArticleRow("ar_color_index"), in_ArticleRow("ar_size_index"), Nothing, Nothing, ProdanaKolicina)
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("457222" & vbCrLf & ex.ToString)

@@ -163,7 +163,7 @@ Public Class cls_osn_TERASA_gui_Item
             ' Cursor.Position is in screen coordinates. The MouseEventArgs are ignored because
             ' they are relative to the button being moved.
             mouseScreenPT = Cursor.Position
-            panel_point_start = v_Panel_STOLOVI.PointToScreen(v_Panel_STOLOVI.Location)
+            panel_point_start = v_Panel_STOLOVI.PointToScreen(Point.Empty)
             cursor_panel_pos_x = mouseScreenPT.X - panel_point_start.X
             cursor_panel_pos_y = mouseScreenPT.Y - panel_point_start.Y
             ' AccessibleName carries the shape index as text, set in Stol_INSERT. Anything else

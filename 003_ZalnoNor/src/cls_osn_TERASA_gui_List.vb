@@ -571,7 +571,7 @@ Public Class cls_osn_TERASA_gui_List
             Return vDTable
         Catch ex As Exception
             Call mod_LOG_ERRORS.mod_log_ErrorFileWrite("73946010" & vbNewLine & ex.ToString)
-            Return vDTable
+            Return Nothing
         End Try
     End Function
 
@@ -738,6 +738,7 @@ Public Class cls_osn_TERASA_gui_List
             ' The layout is read from the screen before the database rows are removed, so the
             ' snapshot always reflects the current buttons.
             vDTable = Me.Rest_Functions_Get_STOLOVI_DTABLE_ALL()
+            If vDTable Is Nothing Then Exit Sub
             ' All table placements are deleted and then rewritten from the snapshot, so a table
             ' missing from the snapshot ends up unplaced in the database.
             mod_CONFIGURATION.var_DatabaseObject.DBase_Delete_STOLOVI_FROM_TERASE()

@@ -1,9 +1,9 @@
 Partial Public Class cls_print_PRINTER_POS
 
     ''' <summary>
-    ''' Prints the whole receipt in a fixed top-to-bottom order. Any exception is logged and the
-    ''' interface is closed without rethrowing, so the caller is not told that printing stopped
-    ''' partway.
+    ''' Prints the whole receipt in a fixed top-to-bottom order. Any exception is logged, the
+    ''' interface is closed, and the exception is rethrown so the caller knows that printing
+    ''' stopped partway.
     ''' </summary>
     Sub MAIN_PRINT_PREGLEDI_TISAK_RACUNA(InObj As cls_main_RACUN)
         Try
@@ -731,6 +731,7 @@ Partial Public Class cls_print_PRINTER_POS
             ' A fixed numeric prefix precedes the full exception text in the error log.
             mod_log_ErrorFileWrite("474207825" & vbNewLine & ex.ToString)
             StartOption_PRINT_INTERFACE_CLOSE()
+            Throw
         End Try
 
     End Sub

@@ -503,9 +503,9 @@ Partial Public Class cls_print_PRINTER_POS
                 tv_mjesto = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(InObj.Lista_DView(ID)("tv_mjesto"))
                 tv_mjesto_postanski_broj = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(InObj.Lista_DView(ID)("tv_mjesto_postanski_broj"))
                 If tv_mjesto_postanski_broj = -1 Then
-                    tv_mjesto_postanski_broj_DESC = -1
+                    tv_mjesto_postanski_broj_DESC = ""
                 Else
-                    tv_mjesto_postanski_broj_DESC = tv_mjesto_postanski_broj.ToString
+                    tv_mjesto_postanski_broj_DESC = tv_mjesto_postanski_broj.ToString & " "
                 End If
 
 
@@ -518,9 +518,9 @@ Partial Public Class cls_print_PRINTER_POS
                 ' not printed.
                 If tv_mjesto <> "" Then
                     If ADRESA_MJESTO <> "" Then
-                        ADRESA_MJESTO &= ", " & tv_mjesto_postanski_broj & " " & tv_mjesto
+                        ADRESA_MJESTO &= ", " & tv_mjesto_postanski_broj_DESC & tv_mjesto
                     Else
-                        ADRESA_MJESTO = tv_mjesto_postanski_broj & " " & tv_mjesto
+                        ADRESA_MJESTO = tv_mjesto_postanski_broj_DESC & tv_mjesto
                     End If
                 End If
 

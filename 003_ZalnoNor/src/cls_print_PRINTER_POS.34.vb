@@ -51,7 +51,7 @@ Partial Public Class cls_print_PRINTER_POS
             End If
 
             'PRINTER PRINT DOZVOLA OTPIS
-            If InObj.DozvoljeniOtpis = False Then
+            If InObj.DozvoljeniOtpis = True Then
                 API_PRINT_NORMAL(str_PRINT_DOZVOLJENI_OTPIS + " " + str_PRINT_DA)
             Else
                 API_PRINT_NORMAL(str_PRINT_DOZVOLJENI_OTPIS + " " + str_PRINT_NE)

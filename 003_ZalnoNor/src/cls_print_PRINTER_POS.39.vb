@@ -23,6 +23,7 @@ Partial Public Class cls_print_PRINTER_POS
     ''' </summary>
     Sub MAIN_PRINT_TEST(ByVal In_Obj As cls_settings_printer_pos_racun)
 
+        Dim IMG_QRCODE As System.Drawing.Image = Nothing
         Try
 
             ' The interface is opened before the reset. Every print call in this method needs it
@@ -120,7 +121,7 @@ Partial Public Class cls_print_PRINTER_POS
             ' several lines.
             Dim strTEXT As String = "Testni ispis Blue POS sustava za fiskalne blagajne. Profesionalni Touch screen sustavi za sve vrste ugostiteljskih i maloprodajnih objekata."
             ' One QR image is built here and reused by every image sample below.
-            Dim IMG_QRCODE As System.Drawing.Image = mod_qrcode_Get_IMAGE_FOR_PRINT_POS("Blue POS test qr code")
+            IMG_QRCODE = mod_qrcode_Get_IMAGE_FOR_PRINT_POS("Blue POS test qr code")
             API_PRINT_NORMAL_Enter()
             API_PRINT_NORMAL_Line_Full()
             API_PRINT_NORMAL_Centered(mod_LANGUAGE.str_PRINT_Cap_TEST_ISPISA)
@@ -199,6 +200,8 @@ Partial Public Class cls_print_PRINTER_POS
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("474200036" & vbNewLine & ex.ToString)
             StartOption_PRINT_INTERFACE_CLOSE()
+        Finally
+            If IMG_QRCODE IsNot Nothing Then IMG_QRCODE.Dispose()
         End Try
 
     End Sub
@@ -252,7 +255,7 @@ Partial Public Class cls_print_PRINTER_POS
                 End If
             End If
 
-            If strCOM_ADDRESS_PLACE_1 <> "" Then
+            If strCOM_ADDRESS_PLACE_1.Trim(" "c, ","c) <> "" Then
                 If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_CENTERED_HEADER Then
                     API_PRINT_NORMAL_Multiline_Centered(strCOM_ADDRESS_PLACE_1)
                 Else

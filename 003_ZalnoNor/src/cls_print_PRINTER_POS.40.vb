@@ -63,7 +63,7 @@ Partial Public Class cls_print_PRINTER_POS
                     API_PRINT_NORMAL_Multiline(varConfig_LICENCE_WORK.str_CONFIG_CompanyName)
                 End If
             End If
-            If varTrgovac_Address <> "" Then
+            If varTrgovac_Address.Trim(" "c, ","c) <> "" Then
                 If varConfig_IZGLED_RACUNA.var_CONFIG_Printer_CENTERED_HEADER = True Then
                     API_PRINT_NORMAL_Multiline_Centered(varTrgovac_Address)
                 Else

@@ -321,6 +321,7 @@ Partial Public Class cls_print_PRINTER_POS
         Try
             Dim drawFont As Drawing.Font = v_Font_Bold_1
             Dim drawBrush As New Drawing.SolidBrush(Drawing.Color.Black)
+            drawBrush.Dispose()
 
             ' Compute the Size for the area row.
             Dim dLayoutSize As New Size(v_Rect_PAPER_WIDTH, e.MarginBounds.Height - drawFont.GetHeight(e.Graphics))
@@ -361,6 +362,7 @@ Partial Public Class cls_print_PRINTER_POS
         Try
             Dim drawFont As Drawing.Font = v_Font_Normal
             Dim drawBrush As New Drawing.SolidBrush(Drawing.Color.Black)
+            drawBrush.Dispose()
 
             ' Compute the Size for the area row.
             Dim dLayoutSize As New Size(v_Rect_PAPER_WIDTH, e.MarginBounds.Height - drawFont.GetHeight(e.Graphics))
@@ -530,6 +532,7 @@ Partial Public Class cls_print_PRINTER_POS
         Try
             Dim drawFont As Drawing.Font = v_Font_Bold_2
             Dim drawBrush As New Drawing.SolidBrush(Drawing.Color.Black)
+            drawBrush.Dispose()
 
             ' Compute the Size for the area row.
             Dim dLayoutSize As New Size(v_Rect_PAPER_WIDTH, e.MarginBounds.Height - drawFont.GetHeight(e.Graphics))

@@ -217,7 +217,7 @@ Partial Public Class cls_print_PRINTER_POS
             Case Else
                 v_Rect_ImgAndText_Text.X = v_Rect_PAPER_LEFT
         End Select
-        v_Rect_ImgAndText_Text.Width = v_Rect_PAPER_LEFT + v_Rect_PAPER_WIDTH - Img_Width - v_Const_LeftDistance
+        v_Rect_ImgAndText_Text.Width = v_Rect_PAPER_WIDTH - Img_Width - v_Const_LeftDistance
         v_Rect_ImgAndText_Text.Y = Cur_Position_Y
 
 
@@ -616,15 +616,20 @@ Partial Public Class cls_print_PRINTER_POS
                     var_PrevLine = var_PrevLine.Substring(0, TotalCharNr - SpacesNr)
                 End If
 
-                ReDim Preserve var_Lines(var_LineNr)
-                var_Lines(var_LineNr) = var_Spaces & var_PrevLine
-                var_LineNr += 1
+                If var_PrevLine <> "" Then
+                    ReDim Preserve var_Lines(var_LineNr)
+                    var_Lines(var_LineNr) = var_Spaces & var_PrevLine
+                    var_LineNr += 1
+                End If
             End If
 
             var_PrevLine = var_CurLine
         Next
 
         If var_CurLine <> "" Then
+            If var_PrevLine.Length > TotalCharNr - SpacesNr Then
+                var_PrevLine = var_PrevLine.Substring(0, TotalCharNr - SpacesNr)
+            End If
             ReDim Preserve var_Lines(var_LineNr)
             var_Lines(var_LineNr) = var_Spaces & var_PrevLine
         End If

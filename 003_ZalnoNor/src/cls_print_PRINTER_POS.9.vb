@@ -249,7 +249,7 @@ Partial Public Class cls_print_PRINTER_POS
                     API_PRINT_BOLD_1_Centered(var_REKAPITULACIJA_PORESKIH_STOPA_DATA_TABLE.TableName)
 
                     'ako ima bilo kakvih podataka na temelju POREZA u ovom placanju
-                    If in_OBJ.RekapitulacijaPoreza_DTable.Rows.Count = 0 Then
+                    If var_REKAPITULACIJA_PORESKIH_STOPA_DATA_TABLE.Rows.Count = 0 Then
                     Else
                         API_PRINT_NORMAL_Line_Full()
 
@@ -259,8 +259,8 @@ Partial Public Class cls_print_PRINTER_POS
                         API_PRINT_NORMAL_Line_Full()
 
                         With var_REKAPITULACIJA_PORESKIH_STOPA_DATA_TABLE
-                            ' Holds the last row index. An empty table gives -1, so no rows print
-                            ' but the column headers above still do.
+                            ' Holds the last row index. An empty table is skipped above, so no
+                            ' column headers print for it.
                             row_COUNT_2 = var_REKAPITULACIJA_PORESKIH_STOPA_DATA_TABLE.Rows.Count - 1
                             For j = 0 To row_COUNT_2
                                 var_PDV = mod_convert_data_DB_To_APP_Get_DOUBLE(.Rows(j).Item("PDV"))

@@ -86,6 +86,12 @@ Partial Public Class cls_print_PRINTER_POS
 
                 var_PageMargins = 0
 
+                If PrintDocument1 IsNot Nothing Then PrintDocument1.Dispose()
+                If PageSetupDialog1 IsNot Nothing Then PageSetupDialog1.Dispose()
+                If v_Font_Normal IsNot Nothing Then v_Font_Normal.Dispose()
+                If v_Font_Bold_1 IsNot Nothing Then v_Font_Bold_1.Dispose()
+                If v_Font_Bold_2 IsNot Nothing Then v_Font_Bold_2.Dispose()
+
                 ' A new document per call, so the handler below is attached exactly once to each
                 ' document.
                 PrintDocument1 = New System.Drawing.Printing.PrintDocument

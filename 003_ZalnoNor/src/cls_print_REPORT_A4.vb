@@ -134,6 +134,7 @@ Public Class cls_print_REPORT_A4
         Dim pageImage As New Metafile(m_streams(m_currentPageIndex))
 
         ev.Graphics.DrawImage(pageImage, ev.PageBounds)
+        pageImage.Dispose()
 
         m_currentPageIndex += 1
         ' Printing continues while pages remain. With 3 pages, the index reaches 3 after the last

@@ -104,7 +104,10 @@ Public Class cls_rest_BARCODE_PDF417
         writer.Format = BarcodeFormat.PDF_417
 
         ' The writer's output is copied into a new Bitmap, which is returned to the caller.
-        Dim QRBitmap As New Bitmap(writer.Write(in_text))
+        Dim QRBitmap As Bitmap
+        Using rawBitmap As Bitmap = writer.Write(in_text)
+            QRBitmap = New Bitmap(rawBitmap)
+        End Using
 
         Return QRBitmap
     End Function

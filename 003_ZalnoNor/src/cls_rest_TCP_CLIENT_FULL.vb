@@ -50,7 +50,7 @@ Public Class cls_rest_TCP_CLIENT_FULL
                     Dim read As Integer = s.EndReceive(ar)
                     If read > 0 Then
                         so.sb.Remove(0, so.sb.Length)
-                        so.sb.Append(Encoding.ASCII.GetString(so.buffer, 0, read))
+                        so.sb.Append(Encoding.UTF8.GetString(so.buffer, 0, read))
                         Dim messageText As String = so.sb.ToString().Trim()
 
                         var_owner_form.DebugWindow_InsertText("RECEIVE - IP: " & in_CL_IP & " - PORT: " & in_CL_PORT & " - THREAD ID: " & Thread.CurrentThread.ManagedThreadId & " - MSG: " & messageText)
@@ -157,6 +157,9 @@ Public Class cls_rest_TCP_CLIENT_FULL
                         SendData(sendText & vbLf)
                         Thread.Sleep(800)
                         var_owner_form.DisconnectClient(var_CL_IP, var_CL_PORT)
+                    Else
+                        var_owner_form.DisconnectClient(in_CL_IP, in_CL_PORT)
+                        s.Close()
                     End If
                 Catch socketException As SocketException
                     If (socketException.ErrorCode = 10054) Or ((socketException.ErrorCode <> 10004) And (socketException.ErrorCode <> 10053)) Then

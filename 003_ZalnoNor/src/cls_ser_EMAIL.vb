@@ -103,12 +103,14 @@ Public Class cls_ser_EMAIL
     ''' <param name="in_To_Mail">عنوان المرسل إليه</param>
     ''' <remarks></remarks>
     Public Sub SendEmailMessage(ByVal in_To_Mail As String)
+        Dim Messagemail As System.Net.Mail.MailMessage = Nothing
+        Dim SmtpPost As SmtpClient = Nothing
 
         Try
             ' This setting is process-wide and limits every later connection in the process to TLS
             ' 1.2, not just this SMTP session.
             System.Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
-            Dim Messagemail As New System.Net.Mail.MailMessage(v_From_Mail, in_To_Mail)
+            Messagemail = New System.Net.Mail.MailMessage(v_From_Mail, in_To_Mail)
 
             ' التحقق من نسخة الايميل - (Null Address)Cc
             If Not (v_CC_Addresses Is Nothing) Then
@@ -138,7 +140,7 @@ Public Class cls_ser_EMAIL
                 Next
             End If
 
-            Dim SmtpPost As New SmtpClient
+            SmtpPost = New SmtpClient
             SmtpPost.Host = v_smtp_server
 
             ' -1 means keep the SmtpClient's default port.
@@ -169,6 +171,13 @@ Public Class cls_ser_EMAIL
             End If
 
             Throw New Exception(i_message)
+        Finally
+            If Not (SmtpPost Is Nothing) Then
+                SmtpPost.Dispose()
+            End If
+            If Not (Messagemail Is Nothing) Then
+                Messagemail.Dispose()
+            End If
         End Try
     End Sub
  

@@ -216,7 +216,7 @@ Module mod_ULTRAGRID_MAIN
 
             Dim found As Boolean = False
 
-            Dim StartTextLen As Integer = search_text.Length
+            Dim StartTextLen As Integer = search_text.ToLower.Trim.Length
 
             Dim StarText As String = search_text.ToLower.Trim
 

@@ -85,6 +85,34 @@ Public Class BlueChefTests
         End Using
     End Sub
 
+    ' Items without a VAT amount (wkss_pdv NULL) are counted on the board like the others.
+    <Fact>
+    Public Sub Board_counts_items_without_a_vat_amount()
+        NewProgramFolder()
+        Dim data = Path.Combine(Path.GetTempPath(), "bluechef_data_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(data)
+        For Each f In Directory.GetFiles(DataFolder())
+            Dim lines = File.ReadAllLines(f)
+            For i = 0 To lines.Length - 1
+                If lines(i).StartsWith("ROW ") AndAlso Path.GetFileName(f).StartsWith("Management_Get_OTVORENI_RACUNI_") Then
+                    Dim v = lines(i).Split("|"c)
+                    v(9) = "NULL"
+                    lines(i) = String.Join("|", v)
+                End If
+            Next
+            File.WriteAllLines(Path.Combine(data, Path.GetFileName(f)), lines)
+        Next
+        Using sql = SqlStandIn.Start(data)
+            UseDatabase(sql)
+            Dim frm = MainFormLoaded()
+            Assert.Equal("", frm.lbl_update_error.Text)
+            Assert.Equal("3", frm.lbl_items_ukupno.Text)
+            Assert.Equal("1", frm.lbl_items_gotovo.Text)
+            Assert.Equal("2", frm.lbl_items_cekanje.Text)
+            frm.Dispose()
+        End Using
+    End Sub
+
     ' Mark items ready: order panel "Detalji" -> item dialog -> wait dialog, which reads the open
     ' bill and writes the ready time of each selected waiting item.
     <Fact>
@@ -254,6 +282,8 @@ Public Class BlueChefTests
         Assert.Equal(15, t.Rows.Count)
         Assert.Equal(5, t.Rows.Cast(Of DataRow)().Select(Function(r) r("wkss_nar_ns_id_pk")).Distinct().Count())
         Assert.Equal(readyItems, t.Rows.Cast(Of DataRow)().Count(Function(r) Not IsDBNull(r("wkss_nar_vrijeme_spremnosti"))))
+        ' Each generated item has an id of its own.
+        Assert.Equal(15, t.Rows.Cast(Of DataRow)().Select(Function(r) r("wkss_id_pk")).Distinct().Count())
     End Sub
 
     ' Settings: a missing or unreadable settings file gives the defaults.

@@ -122,7 +122,11 @@ Public Class cls_M2PAY_SALE
             ' "message" is either a nested object with its own "error" and "message" members, or a
             ' plain value converted straight to text.
             Dim val As Object = JObject_error.GetValue("message")
-            If val.GetType = GetType(JObject) Then
+            If val Is Nothing Then
+                Var_RESULT_ERROR_message_error = mod_Custom_M2PAY.str_UNKNOWN
+                Var_RESULT_ERROR_message_message_ORIG = mod_Custom_M2PAY.str_UNKNOWN
+                Var_RESULT_ERROR_message_message_PARSED = Private_Get_ErrorMessageMessage_From_Orig_Message(Var_RESULT_ERROR_message_message_ORIG)
+            ElseIf val.GetType = GetType(JObject) Then
                 Dim JObject_error_message As JObject = val
                 If JObject_error_message.ContainsKey("error") Then
                     Var_RESULT_ERROR_message_error = JObject_error_message.GetValue("error")

@@ -169,6 +169,38 @@ Public Class PrintAndCustomReportSettingsTests
         Assert.Contains(mod_LANGUAGE.str_PRINT_DATOTEKA, IO.File.ReadAllText(printFile))
     End Sub
 
+    ' Printeri narudžbi: with ŠANK's printer set, KUHINJA's added and ŠANK's deleted (the question answered): the one left
+    ' is saved at position 0, where its own settings are.
+    <Fact>
+    Public Sub Order_printer_deleted_leaves_the_next_at_its_own_position()
+        Dim before = mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE
+        Dim printers As New cls_settings_printer_pos_narudzba()
+        printers.Printer_Add(1, "ŠANK", mod_CONFIGURATION.Init_Config_Default_PrintInfoObj())
+        mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE = printers
+        Try
+            RunJob(Tool("tool_ser_pod_ispisa_printer_narudzba"),
+                   ZalnoNorProgram.OnForm(Of frm_Service_Pod_Ispis_PRINTER_NARUDZBA_POS_List)(Sub(f)
+                                                                                                 f.UltraButton_DODAJ_PRINTER.PerformClick()
+                                                                                                 ZalnoNorProgram.Grid(f).ActiveRow = ZalnoNorProgram.Grid(f).Rows(0)
+                                                                                                 f.UltraButton_BRISI_PRINTER.PerformClick()
+                                                                                                 f.UltraButton_Cancel.PerformClick()
+                                                                                             End Sub),
+                   ZalnoNorProgram.OnForm(Of frm_Service_Pod_Ispis_PRINTER_NARUDZBA_POS_Item)(Sub(f)
+                                                                                                 f.UltraButton_Select_MjIzdavanja.PerformClick()
+                                                                                                 f.txt_sucelje.Text = str_DATOTEKA
+                                                                                                 f.UltraButton_OK.PerformClick()
+                                                                                             End Sub),
+                   Pick("mi_id_pk", 2))
+            Dim file = CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_Printer_Narudzbe), cls_settings_printer_pos_narudzba)
+            Dim row = file.PrintersList.Rows.Cast(Of DataRow).Single()
+            Assert.Equal("KUHINJA", CStr(row("MjIzdavanja_Name")))
+            Assert.Equal(0, CInt(row("PosIndex")))
+            Assert.Equal(Enum_PrintInterface.FILE, CType(file.PrinterInfoArrayList(0), cls_settings_printer_pos_racun).CurrentPRINTER_INTERFACE)
+        Finally
+            mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE = before
+        End Try
+    End Sub
+
     ' Servis > Podešavanja ispisa > Logo tvrtke: a JPEG chosen on the open dialog is the print logo, saved to its cnfg
     ' file, read by the start and shown when the tool opens again; deleted (the question answered), the default is back
     ' and the file gone.

@@ -308,8 +308,8 @@ Public Class PrintAndCustomReportSettingsTests
     End Sub
 
     ' Servis > Vanjski sustavi > Jallero: the day's turnover by payment types and taxes read from its procedure for the
-    ' day and the period; the payments of one type at one VAT rate merged (cards: 62.50 and 64.00 with consumption tax),
-    ' totals shown, and the tax view saved to Excel on the file chosen.
+    ' day and the period; the payments of one type at one VAT rate merged (cards: 62.50 and 64.00 with 1.50 consumption
+    ' tax, which the merged row keeps), totals shown, and the tax view saved to Excel on the file chosen.
     <Fact>
     Public Sub Jallero_turnover_by_payments_and_taxes_to_excel()
         Dim xls = Path.Combine(P.Dir, "jallero_porezi.xls")
@@ -327,7 +327,7 @@ Public Class PrintAndCustomReportSettingsTests
                                                                 End Sub),
                ZalnoNorProgram.OnForm(Of Frm_Custom_Jallero_DNEVNI_PROMETI_PLACANJA_POREZI)(Sub(f)
                                                                                                For Each r As UltraGridRow In CType(f.Controls.Find("UltraGrid_Main", True)(0), UltraGrid).Rows
-                                                                                                   rows.Add(CStr(r.Cells("PLACANJE_NAME").Value) & " " & CDbl(r.Cells("Porez_PDV_Postotak").Value) & " " & CDbl(r.Cells("Porez_Osnovica").Value) & " " & CDbl(r.Cells("Porez_PDV").Value) & " " & CDbl(r.Cells("Porez_Ukupno").Value))
+                                                                                                   rows.Add(CStr(r.Cells("PLACANJE_NAME").Value) & " " & CDbl(r.Cells("Porez_PDV_Postotak").Value) & " " & CDbl(r.Cells("Porez_Osnovica").Value) & " " & CDbl(r.Cells("Porez_PDV").Value) & " " & CDbl(r.Cells("Porez_PNP").Value) & " " & CDbl(r.Cells("Porez_Ukupno").Value))
                                                                                                Next
                                                                                                payments = CType(f.Controls.Find("UltraGrid_Main2", True)(0), UltraGrid).Rows.Count
                                                                                                total = f.lbl_total.Text
@@ -338,7 +338,7 @@ Public Class PrintAndCustomReportSettingsTests
         Dim calls = P.Log().Where(Function(l) l.StartsWith("EXEC Izvjesca_Get_FINANCIJSKO ")).ToList()
         Assert.Equal(2, calls.Count)
         Assert.All(calls, Sub(c) Assert.Contains("@use_po_vrstama_placanja=1", c))
-        Assert.Equal({"Gotovina 25 100 25 125", "Kartice 25 100 25 126.5"}, rows.OrderBy(Function(x) x).Select(Function(x) x.Replace(",", ".")).ToArray())
+        Assert.Equal({"Gotovina 25 100 25 0 125", "Kartice 25 100 25 1.5 126.5"}, rows.OrderBy(Function(x) x).Select(Function(x) x.Replace(",", ".")).ToArray())
         Assert.Equal(2, payments)
         Assert.Equal((251.5).ToString("####,##0.00"), total)
         Assert.True(IO.File.Exists(xls), "xls: " & String.Join(" | ", P.Messages))

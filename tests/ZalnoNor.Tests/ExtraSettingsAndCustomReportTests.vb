@@ -127,6 +127,22 @@ Public Class ExtraSettingsAndCustomReportTests
         Assert.Equal((26.0).ToString("####,##0.00"), soldTotal)
     End Sub
 
+    ' Jallero's raw-material card from 5 March, the day of the bill using 1.5 kg: it opens with the stock before that day
+    ' (the receipts of February and 2 March, 14 kg), and the bill counts in the period only, closing at 12.5 kg.
+    <Fact>
+    Public Sub Jallero_raw_material_card_from_a_bill_day_opens_before_it()
+        Dim shown As String() = Nothing
+        P.RunJob(Tool("tool_ser_pod_ext_sustavi_calvatec"),
+                 Report(Sub(f) f.btn_KARTICA_SIROVINE.PerformClick()),
+                 ZalnoNorProgram.Pick(Of frm_Pub_LIST_SELECT_MEDIUM)("si_id_pk", "7"),
+                 ZalnoNorProgram.Period(New Date(2026, 3, 5), New Date(2026, 3, 31)),
+                 ZalnoNorProgram.OnForm(Of Frm_Custom_Jallero_KARTICA_SIROVINE)(Sub(f)
+                                                                                   shown = {f.lbl_poc_stanje_skladista.Text, f.lbl_Uk_utrosena_kolicina_JMJ.Text, f.lbl_zav_stanje_skladista.Text}
+                                                                                   f.UltraButton_Cancel.PerformClick()
+                                                                               End Sub))
+        Assert.Equal({14.0, 1.5, 12.5}.Select(Function(x) x.ToString("###,##0.000")).ToArray(), shown)
+    End Sub
+
     ' Servis > Podešavanja > Dodatno > Automatski zadaci: the task files of tasks\ listed with their state and one shown in
     ' detail; the start's task check runs the due SQL task on the database (confirmed), and the file then says it is done.
     ' Filtrirani artikli (plaćanje / zaključak): switched on for the card payment with codes 100 to 199, saved when the

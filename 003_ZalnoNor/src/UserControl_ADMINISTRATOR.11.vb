@@ -285,6 +285,7 @@ Partial Public Class UserControl_ADMINISTRATOR
             Dim ErrorMessage As String = mod_PUBLIC_FUNCTIONS.mod_public_Get_DBase_ErrorMessage(ex.ToString)
             Dim fMessageBox_frx As New frm_Pub_MESSAGEBOX(ErrorMessage, mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
             fMessageBox_frx.ShowDialog()
+            fMessageBox_frx.Dispose()
 
             mod_log_ErrorFileWrite("90123" & vbNewLine & ex.ToString)
             ' Clears the PleaseWait flag, because otherwise the guard at the top would ignore

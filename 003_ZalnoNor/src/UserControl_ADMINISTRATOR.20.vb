@@ -64,8 +64,9 @@ Partial Public Class UserControl_ADMINISTRATOR
             'PREPARE PARAMS
             Param_Input_1 = New Date(2000, 1, 1, 0, 0, 0)
             ' Milliseconds are dropped, so the upper bound is the current time to the second.
-            Param_Input_2 = New Date(Now.Year, Now.Month, Now.Day, _
-                                      Now.Hour, Now.Minute, Now.Second)
+            Dim curNow As Date = Now
+            Param_Input_2 = New Date(curNow.Year, curNow.Month, curNow.Day, _
+                                      curNow.Hour, curNow.Minute, curNow.Second)
             'END OF PREPARE PARAMS
 
             'SHOW WAIT INFO

@@ -260,4 +260,44 @@ Public Class SalesJobTests
         Assert.Contains("JIR: Nije dobavljiv", printed)
     End Sub
 
+    ' Table map, open bills given to another waiter (Dodjela računa): the bill's ordered items are cancelled
+    ' under its waiter (Ana, 7), the bill moves to the waiter chosen (Marko, 8) and its items are ordered
+    ' again under Marko.
+    <Fact>
+    Public Sub Open_bill_given_to_another_waiter_orders_its_items_again_under_that_waiter()
+        Dim before = P.Sql.LogLines().Count
+        P.Do(Sub(m)
+                 LoginAndOpenTable(m)
+                 Dim cfg = mod_PUBLIC_VARIABLES.varConfig_KONOBAR_VODITELJ_USED
+                 Dim dodjela = cfg.var_CONFIG_Konobar_OTVORENI_RACUN_DODJELA
+                 cfg.var_CONFIG_Konobar_OTVORENI_RACUN_DODJELA = True
+                 Dim answer As New System.Windows.Forms.Timer With {.Interval = 100}
+                 AddHandler answer.Tick, Sub()
+                                             For Each f In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().Where(Function(x) x.Visible AndAlso x.Tag Is Nothing).ToList()
+                                                 If TypeOf f Is frm_Pub_LIST_SELECT_MULTISELECT Then
+                                                     f.Tag = "answered"
+                                                     DirectCast(f, frm_Pub_LIST_SELECT_MULTISELECT).UltraButton_OznaciSve.PerformClick()
+                                                     DirectCast(f, frm_Pub_LIST_SELECT_MULTISELECT).UltraButton_OK.PerformClick()
+                                                 ElseIf TypeOf f Is frm_Pub_LIST_SELECT_MEDIUM Then
+                                                     f.Tag = "answered"
+                                                     ZalnoNorProgram.Pick(Of frm_Pub_LIST_SELECT_MEDIUM)("kn_id_pk", "8")(f)
+                                                 End If
+                                             Next
+                                         End Sub
+                 answer.Start()
+                 Try
+                     m.UC_Stol.StartOption_DODJELA_RACUNA()
+                 Finally
+                     answer.Stop()
+                     cfg.var_CONFIG_Konobar_OTVORENI_RACUN_DODJELA = dodjela
+                 End Try
+             End Sub)
+        Dim log = P.Sql.LogLines().Skip(before).ToList()
+        Assert.Contains(log, Function(l) l.StartsWith("EXEC Konobar_Update_OTVORENI_RACUN_ZAGLAVLJE") AndAlso l.Contains("@wks_id_pk=43,") AndAlso l.Contains("@wks_konobar_id_fk=8,"))
+        Dim orders = log.Where(Function(l) l.StartsWith("EXEC Konobar_Insert_NARUDZBA_ALL")).ToList()
+        Assert.Equal(2, orders.Count)
+        Assert.Contains("@nz_konobar_id_fk=7,", orders(0))
+        Assert.Contains("@nz_konobar_id_fk=8,", orders(1))
+    End Sub
+
 End Class

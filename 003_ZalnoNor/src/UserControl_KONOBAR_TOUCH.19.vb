@@ -201,6 +201,10 @@ Partial Public Class UserControl_KONOBAR_TOUCH
             v_Current_RACUN.Stavke_DView = v_Current_RACUN.Stavke_DTable.DefaultView
             v_Current_RACUN.Recalculate_TOTALS()
 
+            If v_Current_RACUN.Stavke_DView.Count <> 0 Then
+                var_DatabaseObject.DBase_Konobar_Update_OTVORENI_RACUN_ALL(v_Current_RACUN)
+            End If
+
             ' Reloads the screen with the remaining items.
             START_WORK(v_Current_RACUN, True)
 

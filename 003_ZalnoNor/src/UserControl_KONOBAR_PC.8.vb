@@ -89,8 +89,8 @@ Partial Public Class UserControl_KONOBAR_PC
             ' 8.49, and a quantity of 3 gives 25.47.
             var_cijena_artikla = mod_public_ROUND_DOUBLE(var_cijena_artikla, 2)
 
-            var_iznos_bez_popusta = var_cijena_artikla_bez_popusta * in_kolicina
-            var_iznos = var_cijena_artikla * in_kolicina
+            var_iznos_bez_popusta = mod_public_ROUND_DOUBLE(var_cijena_artikla_bez_popusta * in_kolicina, 2)
+            var_iznos = mod_public_ROUND_DOUBLE(var_cijena_artikla * in_kolicina, 2)
 
             ' Both taxes are extracted from the gross amount, which already contains VAT and
             ' consumption tax, so both divide by 100 plus both rates. For an amount of 12.60 with

@@ -300,4 +300,29 @@ Public Class SalesJobTests
         Assert.Contains("@nz_konobar_id_fk=8,", orders(1))
     End Sub
 
+    ' Closing part of the bill as a bill of its own (split): of two Kava lines one is picked and closed
+    ' (10,00); the line left is written back to the table's open bill (41), which no longer holds the other.
+    <Fact>
+    Public Sub Split_bill_writes_the_items_left_back_to_the_open_bill()
+        Dim since As Integer
+        P.Do(Sub(m)
+                 LoginAndOpenTable(m)
+                 m.UC_Stol.StartOption_STOL_INSERTED("5")
+                 TypeCode(m, "101")
+                 TypeCode(m, "101")
+                 since = P.Log().Count
+                 SalesScreenTests.WhenShown(Of frm_Konobar_LISTA_OTVORENI_RACUNI_STAVKE_MULTISELECT)(Sub(f)
+                                                                                                    f.UltraGrid_Main.ActiveRow = f.UltraGrid_Main.Rows(0)
+                                                                                                    f.Start_Foption_PLUS()
+                                                                                                    f.Start_Foption_NASTAVAK()
+                                                                                                End Sub)
+                 SalesScreenTests.WhenShown(Of frm_Pub_MESSAGEBOX_ERROR_FISKALIZACIJA)(Sub(f) f.UltraButton_OK.PerformClick())
+                 m.UC_Konobar.StartSelectedOption_ZAKLJUCAK_RACUNA_VISE_RACUNA_ZA_STOL(m.UC_Konobar.v_Current_RACUN, New cls_main_RACUN_Info)
+             End Sub)
+        Assert.Contains(P.Calls("Konobar_Insert_RACUN_ALL", since), Function(l) l.Contains("@rz_iznos=10,"))
+        Dim update = Assert.Single(P.Calls("Konobar_Update_OTVORENI_RACUN_ALL", since))
+        Assert.Contains("@wks_id_pk=41,", update)
+        Assert.Single(update.Substring(update.IndexOf("TABLE(")).Split(";"c))
+    End Sub
+
 End Class

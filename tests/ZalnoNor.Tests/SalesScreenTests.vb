@@ -63,7 +63,7 @@ Public Class SalesScreenTests
     End Sub
 
     ''' <summary>Runs action once on the first shown form of type T (while the program's thread waits in a dialog).</summary>
-    Private Shared Sub WhenShown(Of T As Form)(ByVal action As Action(Of T))
+    Friend Shared Sub WhenShown(Of T As Form)(ByVal action As Action(Of T))
         Dim tm As New Timer With {.Interval = 100}
         AddHandler tm.Tick, Sub()
                                 Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)

@@ -361,4 +361,44 @@ Public Class SalesTouchScreenTests
         Assert.Equal("11,80", total)
         Assert.Empty(outside)
     End Sub
+
+    ' Price level 3 with tapped items added up (TOUCH): Sok tapped twice is one line of 2 at its third
+    ' price (2,40, total 4,80); that line set to 1,5 and tapped again holds 2,5.
+    <Fact>
+    Public Sub Tapped_item_adds_up_on_its_line_at_price_level_3()
+        Dim rows As Integer
+        Dim cijena, kolicina, total, kolicinaPola As Double
+        P.Do(Sub(m)
+                 m.UC_BPOS_START___M_A_I_N()
+                 m.UC_Login.TextBox_password.Text = "1234"
+                 m.UC_Login.btn_key_ENTER.PerformClick()
+                 m.UC_Stol.StartOption_STOL_INSERTED("5")
+                 Dim touch = m.UC_Konobar_TOUCH
+                 Dim sok = CType(touch.Controls.Find("MyButton_103", True).Single(), Infragistics.Win.Misc.UltraButton)
+                 Dim popust = mod_CONFIGURATION.varConfig_DISCOUNT.EnumPopustType
+                 Dim zbroji = mod_CONFIGURATION.varConfig_TOUCH_GRUPE_ARTIKLI.varConfig_Touch_ARTIKLI_USE_AUTO_KOLICINA
+                 mod_CONFIGURATION.varConfig_DISCOUNT.EnumPopustType = Enum_SISTEMSKI_POPUST_TYPE.POPUSTNE_CIJENE_3
+                 mod_CONFIGURATION.varConfig_TOUCH_GRUPE_ARTIKLI.varConfig_Touch_ARTIKLI_USE_AUTO_KOLICINA = True
+                 Try
+                     sok.PerformClick()
+                     sok.PerformClick()
+                     Dim stavke = touch.v_Current_RACUN.Stavke_DView
+                     rows = stavke.Count
+                     cijena = CDbl(stavke(0)("wkss_cijena"))
+                     kolicina = CDbl(stavke(0)("wkss_kolicina"))
+                     total = touch.v_Current_RACUN.Total_Ukupno
+                     stavke(0).Row("wkss_kolicina") = 1.5
+                     sok.PerformClick()
+                     kolicinaPola = CDbl(stavke(0)("wkss_kolicina"))
+                 Finally
+                     mod_CONFIGURATION.varConfig_DISCOUNT.EnumPopustType = popust
+                     mod_CONFIGURATION.varConfig_TOUCH_GRUPE_ARTIKLI.varConfig_Touch_ARTIKLI_USE_AUTO_KOLICINA = zbroji
+                 End Try
+             End Sub)
+        Assert.Equal(1, rows)
+        Assert.Equal(2.4, cijena)
+        Assert.Equal(2.0, kolicina)
+        Assert.Equal(4.8, total)
+        Assert.Equal(2.5, kolicinaPola)
+    End Sub
 End Class

@@ -213,6 +213,42 @@ Public Class SalesJobTests
         Assert.Matches("Kava +1[.,]00", printed)
     End Sub
 
+    ' A second order on the same bill (saved as order 10): the item of the first order keeps order 9, only
+    ' the item ordered now is marked with 10.
+    <Fact>
+    Public Sub Second_order_marks_only_its_own_items()
+        Dim answer = Path.Combine(P.Sql.DataFolder, "Konobar_Insert_NARUDZBA_ALL.txt")
+        Dim before = File.ReadAllText(answer)
+        Dim ids As New List(Of Integer)
+        Dim printers = mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE
+        Dim useNarudzba = mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA
+        Dim izdavanje = mod_PUBLIC_VARIABLES.varConfig_KONOBAR_VODITELJ_USED.var_CONFIG_Konobar_NARUDZBE_IZDAVANJE
+        Try
+            P.Do(Sub(m)
+                     LoginAndOpenTable(m)
+                     m.UC_Stol.StartOption_STOL_INSERTED("5")
+                     mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE = New cls_settings_printer_pos_narudzba()
+                     mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE.Printer_Add(1, "ŠANK", mod_CONFIGURATION.Init_Config_Default_PrintInfoObj())
+                     mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = True
+                     mod_PUBLIC_VARIABLES.varConfig_KONOBAR_VODITELJ_USED.var_CONFIG_Konobar_NARUDZBE_IZDAVANJE = True
+                     TypeCode(m, "101")
+                     m.UC_Konobar.StartSelectedOption_NARUDZBA_CREATE()
+                     File.WriteAllText(answer, before.Replace("@RetVal_ID = 9", "@RetVal_ID = 10"))
+                     TypeCode(m, "101")
+                     m.UC_Konobar.StartSelectedOption_NARUDZBA_CREATE()
+                     For Each r As System.Data.DataRowView In m.UC_Konobar.v_Current_RACUN.Stavke_DView
+                         ids.Add(CInt(r("wkss_nar_ns_id_pk")))
+                     Next
+                 End Sub)
+        Finally
+            File.WriteAllText(answer, before)
+            mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE = printers
+            mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = useNarudzba
+            mod_PUBLIC_VARIABLES.varConfig_KONOBAR_VODITELJ_USED.var_CONFIG_Konobar_NARUDZBE_IZDAVANJE = izdavanje
+        End Try
+        Assert.Equal({9, 10}, ids)
+    End Sub
+
     ' Closing with cash: the bill is saved (Konobar_Insert_RACUN_ALL) under the cash payment type (G);
     ' the fiscalization service at 127.0.0.1 is unreachable, so the program shows its error and keeps
     ' the bill unsigned (no JIR, left for late signing); the bill goes to the POS printer (FILE)

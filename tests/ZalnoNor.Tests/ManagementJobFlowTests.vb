@@ -603,6 +603,40 @@ Public Class ManagementJobFlowTests
         Assert.Contains("EXEC Management_Update_KONZUMACIJA_RACUN_POVEZNICA @kzz_id_pk=81, @kzz_racun_id_fk=71", log)
     End Sub
 
+    ' Consumption accounts, charged: the same article at the same price, in one account discounted from a higher
+    ' price (12.50 less 20 %), stays two items on the bill, each with its own amount before the discount.
+    <Fact>
+    Public Sub Consumption_charged_keeps_an_article_discounted_from_another_price_apart()
+        Dim answer = Path.Combine(P.Sql.DataFolder, "Management_Get_KONZUMACIJA_BY_ID@kzz_id_pk=81.txt")
+        Dim before = File.ReadAllText(answer)
+        Dim bezPopusta As New List(Of Double)
+        Try
+            File.WriteAllText(answer, before.Replace("ROW 902|102|Sok|56|3.50|0.00|2.00|7.00|1.40|0.00|3.50|7.00|", "ROW 902|101|Kava|55|10.00|20.00|2.00|20.00|4.00|0.00|12.50|25.00|"))
+            P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_konzumacije_naplata"),
+                     OnForm(Of frm_Pub_LIST_SELECT_MEDIUM)(Sub(f)
+                                                               Grid(f).ActiveRow = Grid(f).Rows(0)
+                                                               Press(f, Keys.Enter)
+                                                           End Sub),
+                     OnForm(Of frm_Pub_SELECT_OSOBA)(Sub(f)
+                                                         f.UltraButton_OdabirOsobeIzListe.PerformClick()
+                                                         f.UltraButton_OK.PerformClick()
+                                                     End Sub),
+                     OnForm(Of frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT)(Sub(f)
+                                                                         Grid(f).ActiveRow = Grid(f).Rows(0)
+                                                                         f.UltraButton_OK.PerformClick()
+                                                                     End Sub),
+                     OnForm(Of frm_Manag_KONZUMACIJA_Naplata)(Sub(f)
+                                                                  For Each r As System.Data.DataRow In f.var_CurrentObj.racun_archive.StavkeRacunaDTable.Rows
+                                                                      bezPopusta.Add(CDbl(r("rs_iznos_bez_popusta")))
+                                                                  Next
+                                                                  f.UltraButton_Cancel.PerformClick()
+                                                              End Sub))
+        Finally
+            File.WriteAllText(answer, before)
+        End Try
+        Assert.Equal({20.0, 25.0}, bezPopusta)
+    End Sub
+
     ' Orders, articles used: the report of the chosen period lists the ordered articles by name with their
     ' quantities and amounts.
     <Fact>

@@ -225,6 +225,40 @@ Public Class ReportGroupJobTests
         Assert.Equal(ZalnoNorProgram.Money(70), total)
     End Sub
 
+    ' A bill's details, Tisak > A4: an item of two pieces without a discount (2 x 25.00 with 25 % VAT) goes to
+    ' the A4 bill with the net amount of both pieces, 40.00, also as its net amount before the discount.
+    <Fact>
+    Public Sub Bill_details_to_A4_with_the_net_amount_of_all_pieces()
+        Dim answer = IO.Path.Combine(P.Sql.DataFolder, "Pregledi_Get_RACUN_BY_ID.txt")
+        Dim before = IO.File.ReadAllText(answer)
+        Dim items As DataTable = Nothing
+        Try
+            IO.File.WriteAllText(answer, before.Replace("|Pizza|50.00|50.00|PDV 25%|10.00|NULL|0.00|0.00|1.00|", "|Pizza|25.00|25.00|PDV 25%|10.00|NULL|0.00|0.00|2.00|"))
+            P.RunJob(Sub(uc) uc.btn_preg_dnevna_lista.PerformClick(),
+                     ZalnoNorProgram.Day(New Date(2024, 3, 15)),
+                     ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_List_Main)(Sub(f)
+                                                                                 Dim g = ZalnoNorProgram.Grid(f)
+                                                                                 g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().First(Function(r) CStr(r.Cells("rz_broj_full").Value) = "8/PP1/1")
+                                                                                 f.UltraButton_PregledSadrzaja.PerformClick()
+                                                                                 f.UltraButton_Cancel.PerformClick()
+                                                                             End Sub),
+                     ZalnoNorProgram.OnForm(Of frm_Pregledi_RACUN_Item)(Sub(f)
+                                                                            f.UltraButton_Tisak.PerformClick()
+                                                                            f.UltraButton_Cancel.PerformClick()
+                                                                        End Sub),
+                     ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_a4.PerformClick()),
+                     ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_A4)(Sub(f)
+                                                                     items = CType(f.ReportViewerA4.LocalReport.DataSources("ds_racun_a4_pregledi_dt_racun_a4_stavke").Value, DataTable)
+                                                                     f.UltraButton_CANCEL.PerformClick()
+                                                                 End Sub))
+        Finally
+            IO.File.WriteAllText(answer, before)
+        End Try
+        Dim item = items.Rows.Cast(Of DataRow)().Single()
+        Assert.Equal(40.0, CDbl(item("rs_iznos_VPC")))
+        Assert.Equal(40.0, CDbl(item("rs_iznos_VPC_bez_popusta")))
+    End Sub
+
     ' Raw materials in norms (licence feature warehouse, flag in the unregistered licence): the raw
     ' materials of the answer listed, each with the articles whose norm uses it.
     <Fact>

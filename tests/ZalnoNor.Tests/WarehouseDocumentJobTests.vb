@@ -210,7 +210,9 @@ Public Class WarehouseDocumentJobTests
         Assert.Contains("@ot_opis=Razbijena bačva", insert)
         Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|1|1|1.2|2|2.4|0.6|3|0)", insert)
 
-        ' "Lista (sve)" lists it and "Pregled" opens it again.
+        ' "Lista (sve)" lists it and "Pregled" opens it again; Tisak > POS printer (FILE) prints it, not allowed
+        ' (ot_dopusteni 0) as the form shows it.
+        P.ClearPosPrint()
         Dim listed As Integer, viewed As String = Nothing
         RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_otpis_list_all"),
                  OnForm(Of frm_Skladiste_OTPIS_List)(Sub(f)
@@ -221,11 +223,14 @@ Public Class WarehouseDocumentJobTests
                                                          f.UltraButton_Cancel.PerformClick()
                                                      End Sub),
                  OnForm(Of frm_Skladiste_OTPIS_Item)(Sub(f)
-                                                         viewed = f.lbl_opis.Text & " " & f.lbl_Count_TOTAL.Text
+                                                         viewed = f.lbl_opis.Text & " " & f.lbl_Count_TOTAL.Text & " " & f.lbl_DozvoljeniOtpis.Text
+                                                         f.UltraButton_Tisak.PerformClick()
                                                          f.UltraButton_Cancel.PerformClick()
-                                                     End Sub))
+                                                     End Sub),
+                 OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pos.PerformClick()))
         Assert.Equal(1, listed)
-        Assert.Equal("Razbijena bačva 3.00", viewed)
+        Assert.Equal("Razbijena bačva 3.00 " & mod_LANGUAGE.str_NE, viewed)
+        Assert.Contains(mod_LANGUAGE.str_PRINT_DOZVOLJENI_OTPIS & " " & mod_LANGUAGE.str_PRINT_NE, P.PosPrint())
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_OTPIS_BY_ID @ot_id_pk=3"))
 
         ' "Lista" asks for a period first.

@@ -343,6 +343,7 @@ Public Class Frm_Eracun_Eposlovanje_LISTA_RACUNI_ULAZNI
                 CurObj.SortBy_Index = CType(Frm_SORTBY.sel_SortByRow.Cells("SortIndex").Value, Integer)
                 Apply_SortByCurrentIndex()
             End If
+            Frm_SORTBY.Dispose()
         Catch ex As Exception
             mod_log_ErrorFileWrite("6593767013" & vbNewLine & ex.ToString)
         End Try

@@ -320,8 +320,6 @@ Partial Public Class cls_print_PRINTER_POS
     Private Sub WIN_DRIVER_PRINT_BOLD_1_Multiline(ByVal e As Drawing.Printing.PrintPageEventArgs, ByVal PrintText As String)
         Try
             Dim drawFont As Drawing.Font = v_Font_Bold_1
-            Dim drawBrush As New Drawing.SolidBrush(Drawing.Color.Black)
-            drawBrush.Dispose()
 
             ' Compute the Size for the area row.
             Dim dLayoutSize As New Size(v_Rect_PAPER_WIDTH, e.MarginBounds.Height - drawFont.GetHeight(e.Graphics))
@@ -361,8 +359,6 @@ Partial Public Class cls_print_PRINTER_POS
     Private Sub WIN_DRIVER_PRINT_BOLD_1_Multiline_Centered(ByVal e As Drawing.Printing.PrintPageEventArgs, ByVal PrintText As String)
         Try
             Dim drawFont As Drawing.Font = v_Font_Normal
-            Dim drawBrush As New Drawing.SolidBrush(Drawing.Color.Black)
-            drawBrush.Dispose()
 
             ' Compute the Size for the area row.
             Dim dLayoutSize As New Size(v_Rect_PAPER_WIDTH, e.MarginBounds.Height - drawFont.GetHeight(e.Graphics))
@@ -531,8 +527,6 @@ Partial Public Class cls_print_PRINTER_POS
     Private Sub WIN_DRIVER_PRINT_BOLD_2_Multiline(ByVal e As Drawing.Printing.PrintPageEventArgs, ByVal PrintText As String)
         Try
             Dim drawFont As Drawing.Font = v_Font_Bold_2
-            Dim drawBrush As New Drawing.SolidBrush(Drawing.Color.Black)
-            drawBrush.Dispose()
 
             ' Compute the Size for the area row.
             Dim dLayoutSize As New Size(v_Rect_PAPER_WIDTH, e.MarginBounds.Height - drawFont.GetHeight(e.Graphics))

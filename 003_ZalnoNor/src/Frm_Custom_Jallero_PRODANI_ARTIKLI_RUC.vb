@@ -493,18 +493,18 @@ Public Class Frm_Custom_Jallero_PRODANI_ARTIKLI_RUC
 
             Using Frm_ListREDOSLIJED As New frm_Pub_LIST_SELECT_SORTBY
 
-            Frm_ListREDOSLIJED.SetData(Me.GetOrderDatatable)
+                Frm_ListREDOSLIJED.SetData(Me.GetOrderDatatable)
 
-            Frm_ListREDOSLIJED.ShowDialog()
+                Frm_ListREDOSLIJED.ShowDialog()
 
-            If Frm_ListREDOSLIJED.DialogResult = Windows.Forms.DialogResult.OK Then
+                If Frm_ListREDOSLIJED.DialogResult = Windows.Forms.DialogResult.OK Then
 
-                ' The value comes from a row of GetOrderDatatable, so it is always one of the
-                ' indexes that Apply_SortByCurrentIndex handles.
-                Me.Var_CurObj_ProdaniArtikli.SortBy_Index = CType(Frm_ListREDOSLIJED.sel_SortByRow.Cells("SortIndex").Value, Integer)
-                Call Me.Apply_SortByCurrentIndex()
+                    ' The value comes from a row of GetOrderDatatable, so it is always one of the
+                    ' indexes that Apply_SortByCurrentIndex handles.
+                    Me.Var_CurObj_ProdaniArtikli.SortBy_Index = CType(Frm_ListREDOSLIJED.sel_SortByRow.Cells("SortIndex").Value, Integer)
+                    Call Me.Apply_SortByCurrentIndex()
 
-            End If
+                End If
 
             End Using
 

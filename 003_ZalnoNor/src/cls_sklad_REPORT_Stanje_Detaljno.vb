@@ -111,13 +111,13 @@ Public Class cls_sklad_REPORT_Stanje_Detaljno
             '-----------------------------------------------------------------------------------------------
 
             Dim RowCount As Integer = ResultList_STANJE_SKLADISTA.Rows.Count : Dim ValueDOUBLE As Double = 0
-            ' The count comes from the table but rows are read through the DataView, so both must
-            ' hold the same rows in the same number.
+            ' The count comes from the table and rows are read from the table too, so the
+            ' DataView's filter and sort do not apply.
             For Ind As Integer = 0 To RowCount - 1 Step 1
                 '-----------------------------------------------------------------------------------------------
                 'VRIJEDNOST
                 'KolicinaNaSkladistu
-                ValueDOUBLE = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(ResultListDView_STANJE_SKLADISTA(Ind)("KolicinaNaSkladistu"))
+                ValueDOUBLE = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(ResultList_STANJE_SKLADISTA.Rows(Ind)("KolicinaNaSkladistu"))
 
                 'Ako je POZITIVNA VRIJEDNOST - SUVISAN JE
                 '-----------------------------------------------------------------------------------------------
@@ -146,13 +146,12 @@ FINISH_Function:
             '-----------------------------------------------------------------------------------------------
 
             Dim RowCount As Integer = ResultList_STANJE_SKLADISTA.Rows.Count : Dim ValueDOUBLE As Double = 0
-            ' As above, the table's row count is used to index the DataView, so the two must
-            ' match.
+            ' As above, the table's row count is used to index the table's own rows.
             For Ind As Integer = 0 To RowCount - 1 Step 1
                 '-----------------------------------------------------------------------------------------------
                 'VRIJEDNOST
                 'KolicinaNaSkladistu
-                ValueDOUBLE = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(ResultListDView_STANJE_SKLADISTA(Ind)("KolicinaNaSkladistu"))
+                ValueDOUBLE = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(ResultList_STANJE_SKLADISTA.Rows(Ind)("KolicinaNaSkladistu"))
 
                 '-----------------------------------------------------------------------------------------------
                 If ValueDOUBLE = 0 Or ValueDOUBLE < 0 Then ResultBOOL = True : Exit For

@@ -85,12 +85,13 @@ Public Class frm_Dbase_BACKUP_BAK_PROGRESS
 
         Try
             '/// BACKUP file name
-            Dim v_Year As String = DateAndTime.Now.Year
-            Dim v_Month As String = DateAndTime.Now.Month
-            Dim v_Day As String = DateAndTime.Now.Day
-            Dim v_Hour As String = DateAndTime.Now.Hour
-            Dim v_Minute As String = DateAndTime.Now.Minute
-            Dim v_Second As String = DateAndTime.Now.Second
+            Dim v_Now As DateTime = DateAndTime.Now
+            Dim v_Year As String = v_Now.Year
+            Dim v_Month As String = v_Now.Month
+            Dim v_Day As String = v_Now.Day
+            Dim v_Hour As String = v_Now.Hour
+            Dim v_Minute As String = v_Now.Minute
+            Dim v_Second As String = v_Now.Second
 
             If v_Month.Length = 1 Then
                 v_Month = "0" & v_Month
@@ -191,7 +192,7 @@ Public Class frm_Dbase_BACKUP_BAK_PROGRESS
 
 
     ''' <summary>
-    ''' Works like GetFilesFromSpecificLocation but keeps only files created in the current year, so
+    ''' Keeps only files named in_TextInside_yyyyMMdd_HHmmss.bak and created in the current year, so
     ''' the cleanup leaves earlier years' backups alone.
     ''' </summary>
     Public Function GetFilesFromSpecificLocation_CurrentYear(ByVal in_Dirpath As String, ByVal in_TextInside As String) As DataView
@@ -225,7 +226,7 @@ Public Class frm_Dbase_BACKUP_BAK_PROGRESS
                 If fileCreationTime.Year = DateAndTime.Now.Year Then
 
 
-                    If fileName.IndexOf(in_TextInside) > -1 Then
+                    If fileName.StartsWith(in_TextInside & "_", StringComparison.Ordinal) AndAlso fileName.EndsWith(".bak", StringComparison.Ordinal) AndAlso fileName.Length = in_TextInside.Length + 20 Then
 
                         '/// Creating new DataRow
                         MyDataRow = MyDataTable.NewRow
@@ -308,9 +309,9 @@ Public Class frm_Dbase_BACKUP_BAK_PROGRESS
             '/// Delete older backups
             Try
 
-                ' This matches any file created this calendar year whose name contains the
-                ' database name, case-sensitively, and not only .bak files.
-                Dim dvw As DataView = GetFilesFromSpecificLocation_CurrentYear(v_FOLDER_FULL, cur_DB_Settings.DBase_DBASE_NAME)
+                ' This matches files created this calendar year and named like the backup
+                ' written above (name_yyyyMMdd_HHmmss.bak), case-sensitively.
+                Dim dvw As DataView = GetFilesFromSpecificLocation_CurrentYear(v_FOLDER_FULL, v_FILE_NAME)
                 ' If the listing failed, dvw is Nothing and this throws. The empty Catch below
                 ' swallows that and any delete error, so the backup still reports success.
                 Dim iDelCounter As Integer = dvw.Count

@@ -133,6 +133,9 @@ Public Class frm_Dbase_BACKUP_BAK_SETTINGS
             'Save new values to file
             modFile_SaveObject_Serialized(varConfig_MDF_BACKUP, app_directory & "\" & str_CONFIG_FILE_NAME_MDF_Backup)
         Catch ex As Exception
+            Dim frmMsgBox As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+            frmMsgBox.ShowDialog()
+            frmMsgBox.Dispose()
             mod_log_ErrorFileWrite("10604478004" & vbNewLine & ex.ToString)
         End Try
     End Sub
@@ -358,11 +361,14 @@ Public Class frm_Dbase_BACKUP_BAK_SETTINGS
                 If frmBak.ErrorMessage <> "" Then
                     Dim frmMsgBox2 As New frm_Pub_MESSAGEBOX(str_Frm_BAKbackup_MsgBox_BackupDone_ERROR & " - " & frmBak.ErrorMessage, Enum_MessageBox.MSG_ERROR)
                     frmMsgBox2.ShowDialog()
+                    frmMsgBox2.Dispose()
                 Else
                     'Show backup done if there are no errors...
                     Dim frmMsgBox2 As New frm_Pub_MESSAGEBOX(str_Frm_BAKbackup_MsgBox_BackupDone_OK, Enum_MessageBox.MSG_INFO)
                     frmMsgBox2.ShowDialog()
+                    frmMsgBox2.Dispose()
                 End If
+                frmBak.Dispose()
             End If
         Catch ex As Exception
             Dim frmMsgBox As New frm_Pub_MESSAGEBOX(ex.ToString, Enum_MessageBox.MSG_ERROR)
@@ -404,12 +410,13 @@ Public Class frm_Dbase_BACKUP_BAK_SETTINGS
                 ' database named POS gives POS_ddMMyyyy_HHmmss.bak here and the same stem with
                 ' .gzip below.
                 bakFN = bakFN & var_Config_DBASE.DBase_DBASE_NAME
-                bakFN = bakFN & "_" & Now.ToString("ddMMyyyy_HHmmss")
+                Dim backupStamp As String = Now.ToString("ddMMyyyy_HHmmss")
+                bakFN = bakFN & "_" & backupStamp
                 bakFN = bakFN & ".bak"
 
                 Dim GZIPFN As String = ""
                 GZIPFN = GZIPFN & var_Config_DBASE.DBase_DBASE_NAME
-                GZIPFN = GZIPFN & "_" & Now.ToString("ddMMyyyy_HHmmss")
+                GZIPFN = GZIPFN & "_" & backupStamp
                 GZIPFN = GZIPFN & ".gzip"
 
                 'Set parameters for management of folders...
@@ -431,11 +438,14 @@ Public Class frm_Dbase_BACKUP_BAK_SETTINGS
                     'Show backup done if there are no errors...
                     Dim frmMsgBox2 As New frm_Pub_MESSAGEBOX(str_Frm_BAKbackup_MsgBox_BackupDone_OK, Enum_MessageBox.MSG_INFO)
                     frmMsgBox2.ShowDialog()
+                    frmMsgBox2.Dispose()
                 Else
                     'Show message box that backup failed...
                     Dim frmMsgBox2 As New frm_Pub_MESSAGEBOX(str_Frm_BAKbackup_MsgBox_BackupDone_ERROR & " - " & frmGzipProgres.m_bw_ErrMess, Enum_MessageBox.MSG_ERROR)
                     frmMsgBox2.ShowDialog()
+                    frmMsgBox2.Dispose()
                 End If
+                frmGzipProgres.Dispose()
             End If
         Catch ex As Exception
             Dim frmMsgBox As New frm_Pub_MESSAGEBOX(ex.ToString, Enum_MessageBox.MSG_ERROR)

@@ -180,6 +180,8 @@ Public Class frm_Dbase_BACKUP_CSV_SETTINGS
             Call modFile_SaveObject_Serialized(varConfig_CSV_BACKUP, app_directory & "\" & str_CONFIG_FILE_NAME_CSV_Backup)
 
         Catch ex As Exception
+            Dim frm_MSGBOX As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+            frm_MSGBOX.ShowDialog()
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("10604478004" & vbNewLine & ex.ToString)
         End Try
     End Sub

@@ -377,41 +377,42 @@ Public Class frm_Dbase_CONNECTION_ERROR
         ' object and the saved one trim the same boxes, so what is tested is what gets saved. This
         ' method has no Try of its own, so anything it throws is logged by the calling handler.
         Dim tmp_current_OBJ As New cls_settings_dbase(txt_db_address.Text.Trim, "master", txt_db_user.Text.Trim, txt_db_password.Text.Trim, 2000)
-        Dim _WaitForm As New frm_Pub_WAIT_BW_MAIN
-        _WaitForm.enum_IndexDBAction = Enum_DB_Wait.TEST_DATABASE
-        _WaitForm.ArgumentObj_1 = tmp_current_OBJ
-        _WaitForm.ShowDialog()
+        Using _WaitForm As New frm_Pub_WAIT_BW_MAIN
+            _WaitForm.enum_IndexDBAction = Enum_DB_Wait.TEST_DATABASE
+            _WaitForm.ArgumentObj_1 = tmp_current_OBJ
+            _WaitForm.ShowDialog()
 
-        ' Repaints this form after the wait dialog closes, before a message box or the done view
-        ' appears.
-        Me.Refresh()
-        System.Windows.Forms.Application.DoEvents()
+            ' Repaints this form after the wait dialog closes, before a message box or the done view
+            ' appears.
+            Me.Refresh()
+            System.Windows.Forms.Application.DoEvents()
 
-        ' OK with an empty ResObj means success, and a non-empty ResObj is the error text. Abort
-        ' shows the worker's message. Any other result does nothing and leaves the form in edit
-        ' mode.
-        If _WaitForm.DialogResult = Windows.Forms.DialogResult.OK Then
-            Dim res As String = CStr(_WaitForm.ResObj)
-            If res = "" Then
-                'ok - build and save the new settings object
-                Dim BLAGAJNA_new_OBJ_db As New cls_settings_dbase(txt_db_address.Text.Trim, var_Config_DBASE.DBase_DBASE_NAME, txt_db_user.Text.Trim, txt_db_password.Text.Trim, var_Config_DBASE.CurrentBussinessYear)
-                ' Replaces the global settings before writing them to the config file, and only
-                ' then switches to the done view. The saved object keeps the configured database
-                ' name and business year and takes only host, user and password from the boxes.
-                var_Config_DBASE = BLAGAJNA_new_OBJ_db
-                modFile_SaveObject_Serialized(var_Config_DBASE, app_directory & "\" & str_CONFIG_FILE_NAME_DataBaseSettings)
+            ' OK with an empty ResObj means success, and a non-empty ResObj is the error text. Abort
+            ' shows the worker's message. Any other result does nothing and leaves the form in edit
+            ' mode.
+            If _WaitForm.DialogResult = Windows.Forms.DialogResult.OK Then
+                Dim res As String = CStr(_WaitForm.ResObj)
+                If res = "" Then
+                    'ok - build and save the new settings object
+                    Dim BLAGAJNA_new_OBJ_db As New cls_settings_dbase(txt_db_address.Text.Trim, var_Config_DBASE.DBase_DBASE_NAME, txt_db_user.Text.Trim, txt_db_password.Text.Trim, var_Config_DBASE.CurrentBussinessYear)
+                    ' Replaces the global settings before writing them to the config file, and only
+                    ' then switches to the done view. The saved object keeps the configured database
+                    ' name and business year and takes only host, user and password from the boxes.
+                    var_Config_DBASE = BLAGAJNA_new_OBJ_db
+                    modFile_SaveObject_Serialized(var_Config_DBASE, app_directory & "\" & str_CONFIG_FILE_NAME_DataBaseSettings)
 
-                Call SetView_DONE_OK()
-            Else
-                'error
-                Dim _MsgBox_01 As New frm_Pub_MESSAGEBOX(str_Ser_ExtDBlist_Msgbox_DB_ERROR & " " & res, Enum_MessageBox.MSG_ERROR)
+                    Call SetView_DONE_OK()
+                Else
+                    'error
+                    Dim _MsgBox_01 As New frm_Pub_MESSAGEBOX(str_Ser_ExtDBlist_Msgbox_DB_ERROR & " " & res, Enum_MessageBox.MSG_ERROR)
+                    _MsgBox_01.ShowDialog()
+                End If
+
+            ElseIf _WaitForm.DialogResult = Windows.Forms.DialogResult.Abort Then
+                Dim _MsgBox_01 As New frm_Pub_MESSAGEBOX(_WaitForm.m_bw_ErrMess, Enum_MessageBox.MSG_ERROR)
                 _MsgBox_01.ShowDialog()
             End If
-
-        ElseIf _WaitForm.DialogResult = Windows.Forms.DialogResult.Abort Then
-            Dim _MsgBox_01 As New frm_Pub_MESSAGEBOX(_WaitForm.m_bw_ErrMess, Enum_MessageBox.MSG_ERROR)
-            _MsgBox_01.ShowDialog()
-        End If
+        End Using
 
     End Sub
 

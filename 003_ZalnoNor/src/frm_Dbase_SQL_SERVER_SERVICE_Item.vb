@@ -127,6 +127,7 @@ Public Class frm_Dbase_SQL_SERVER_SERVICE_Item
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("6500800404" & vbNewLine & ex.ToString)
+            Throw
         End Try
 
     End Sub
@@ -223,40 +224,42 @@ Public Class frm_Dbase_SQL_SERVER_SERVICE_Item
             If varConfig_SQL_SERVER_SERVICE.USE_MANUAL_START = True Then ' ON
 
                 'first ask user if he want this
-                Dim object_msgbox_question As frm_Pub_MESSAGEBOX = New frm_Pub_MESSAGEBOX(str_Frm_SQL_SERVER_SERVICE_Item_MsgBox_AskUse_OFF, Enum_MessageBox.MSG_QUESTION)
-                object_msgbox_question.ShowDialog()
+                Using object_msgbox_question As frm_Pub_MESSAGEBOX = New frm_Pub_MESSAGEBOX(str_Frm_SQL_SERVER_SERVICE_Item_MsgBox_AskUse_OFF, Enum_MessageBox.MSG_QUESTION)
+                    object_msgbox_question.ShowDialog()
 
-                'if user say yes
-                If object_msgbox_question.DialogResult = System.Windows.Forms.DialogResult.OK Then
+                    'if user say yes
+                    If object_msgbox_question.DialogResult = System.Windows.Forms.DialogResult.OK Then
 
-                    lbl_DA_NE.ForeColor = ObjSkin_FORMS.Form_ForeColor_Error
-                    lbl_DA_NE.Text = str_NE
-                    ' The label text is set first because the save overwrites this flag from the
-                    ' label.
-                    varConfig_SQL_SERVER_SERVICE.USE_MANUAL_START = False
+                        lbl_DA_NE.ForeColor = ObjSkin_FORMS.Form_ForeColor_Error
+                        lbl_DA_NE.Text = str_NE
+                        ' The label text is set first because the save overwrites this flag from the
+                        ' label.
+                        varConfig_SQL_SERVER_SERVICE.USE_MANUAL_START = False
 
-                Else
-                    ' Declining leaves the label and config unchanged and writes nothing to the
-                    ' file.
-                    Exit Sub
-                End If
+                    Else
+                        ' Declining leaves the label and config unchanged and writes nothing to the
+                        ' file.
+                        Exit Sub
+                    End If
+                End Using
 
             Else ' OFF
 
                 'first ask user if he want this
-                Dim object_msgbox_question As frm_Pub_MESSAGEBOX = New frm_Pub_MESSAGEBOX(str_Frm_SQL_SERVER_SERVICE_Item_MsgBox_AskUse_ON, Enum_MessageBox.MSG_QUESTION)
-                object_msgbox_question.ShowDialog()
+                Using object_msgbox_question As frm_Pub_MESSAGEBOX = New frm_Pub_MESSAGEBOX(str_Frm_SQL_SERVER_SERVICE_Item_MsgBox_AskUse_ON, Enum_MessageBox.MSG_QUESTION)
+                    object_msgbox_question.ShowDialog()
 
-                'if user say yes
-                If object_msgbox_question.DialogResult = System.Windows.Forms.DialogResult.OK Then
+                    'if user say yes
+                    If object_msgbox_question.DialogResult = System.Windows.Forms.DialogResult.OK Then
 
-                    lbl_DA_NE.ForeColor = ObjSkin_FORMS.Form_ForeColor_OK
-                    lbl_DA_NE.Text = str_DA
-                    varConfig_SQL_SERVER_SERVICE.USE_MANUAL_START = True
+                        lbl_DA_NE.ForeColor = ObjSkin_FORMS.Form_ForeColor_OK
+                        lbl_DA_NE.Text = str_DA
+                        varConfig_SQL_SERVER_SERVICE.USE_MANUAL_START = True
 
-                Else
-                    Exit Sub
-                End If
+                    Else
+                        Exit Sub
+                    End If
+                End Using
 
             End If
 
@@ -291,32 +294,36 @@ Public Class frm_Dbase_SQL_SERVER_SERVICE_Item
             lista_servises.Lista_DTable = dt_services
             lista_servises.Lista_DView = lista_servises.Lista_DTable.DefaultView
 
-            Dim frm_spisak_servisa As frm_Pub_LIST_SELECT_BIG = New frm_Pub_LIST_SELECT_BIG()
+            Using frm_spisak_servisa As frm_Pub_LIST_SELECT_BIG = New frm_Pub_LIST_SELECT_BIG()
 
-            frm_spisak_servisa.enum_FormSelectBig = Enum_SelectListBig.WINDOWS_SERVICES
+                frm_spisak_servisa.enum_FormSelectBig = Enum_SelectListBig.WINDOWS_SERVICES
 
-            'set data to frm_select_big
-            frm_spisak_servisa.SetData(lista_servises.Lista_DView)
+                'set data to frm_select_big
+                frm_spisak_servisa.SetData(lista_servises.Lista_DView)
 
-            'show dialog
-            frm_spisak_servisa.ShowDialog()
+                'show dialog
+                frm_spisak_servisa.ShowDialog()
 
-            'if user clik ok then process data
-            If frm_spisak_servisa.DialogResult = System.Windows.Forms.DialogResult.OK Then
+                'if user clik ok then process data
+                If frm_spisak_servisa.DialogResult = System.Windows.Forms.DialogResult.OK Then
 
-                ' The chosen row must have a "service_name" column. lbl_servis may display it
-                ' shortened with an ellipsis, but its Text keeps the full name that is saved.
-                Dim str_servisname As String = mod_convert_data_DB_To_APP_Get_TEXT(frm_spisak_servisa.sel_Row.Cells("service_name").Value)
+                    ' The chosen row must have a "service_name" column. lbl_servis may display it
+                    ' shortened with an ellipsis, but its Text keeps the full name that is saved.
+                    Dim str_servisname As String = mod_convert_data_DB_To_APP_Get_TEXT(frm_spisak_servisa.sel_Row.Cells("service_name").Value)
 
-                'set and save
-                lbl_servis.Text = str_servisname
-                ' Saves both settings, so manual start is rewritten from the current lbl_DA_NE
-                ' text as well.
-                SaveNewConfigParams()
+                    'set and save
+                    lbl_servis.Text = str_servisname
+                    ' Saves both settings, so manual start is rewritten from the current lbl_DA_NE
+                    ' text as well.
+                    SaveNewConfigParams()
 
-            End If
+                End If
+            End Using
 
         Catch ex As Exception
+            Using object_msgbox As frm_Pub_MESSAGEBOX = New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+                object_msgbox.ShowDialog()
+            End Using
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("6500800408" & vbNewLine & ex.ToString)
         End Try
 

@@ -554,6 +554,7 @@ Public Class frm_Izvj_Rest_PRODAJA_PO_MJESECIMA
                 Case 5  'Enum_PrintType.SEND_EMAIL
                     Call StartOption_EMAIL_SEND()
             End Select
+            frmTemp.Dispose()
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("4092122" & vbCrLf & ex.ToString)
         End Try
@@ -564,6 +565,7 @@ Public Class frm_Izvj_Rest_PRODAJA_PO_MJESECIMA
 
             frmPrint_POS.SetPrintObjectAndIndex(var_CurrentObj, Enum_PrintIndex.PRINT_IZVJ_PROMET_PO_MJESECIMA)
             frmPrint_POS.ShowDialog()
+            frmPrint_POS.Dispose()
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("4092123" & vbCrLf & ex.ToString)
         End Try
@@ -574,6 +576,7 @@ Public Class frm_Izvj_Rest_PRODAJA_PO_MJESECIMA
 
             frmPrint_A4.StartPrint_A4_SetData(var_CurrentObj, Enum_PrintIndex.PRINT_IZVJ_PROMET_PO_MJESECIMA)
             frmPrint_A4.ShowDialog()
+            frmPrint_A4.Dispose()
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("4092124" & vbCrLf & ex.ToString)
         End Try
@@ -589,6 +592,7 @@ Public Class frm_Izvj_Rest_PRODAJA_PO_MJESECIMA
             ' Export errors are shown to the user as well as logged. The other handlers only log.
             Dim frmMsg As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
             frmMsg.ShowDialog()
+            frmMsg.Dispose()
             Call mod_log_ErrorFileWrite("4092125" & vbCrLf & ex.ToString)
         End Try
     End Sub
@@ -599,6 +603,7 @@ Public Class frm_Izvj_Rest_PRODAJA_PO_MJESECIMA
         Catch ex As Exception
             Dim frmMsg As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
             frmMsg.ShowDialog()
+            frmMsg.Dispose()
             Call mod_log_ErrorFileWrite("4092126" & vbCrLf & ex.ToString)
         End Try
     End Sub
@@ -610,6 +615,7 @@ Public Class frm_Izvj_Rest_PRODAJA_PO_MJESECIMA
         Catch ex As Exception
             Dim frmMsg As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
             frmMsg.ShowDialog()
+            frmMsg.Dispose()
 
             Call mod_log_ErrorFileWrite("4092127" & vbCrLf & ex.ToString)
         End Try

@@ -25,9 +25,8 @@ Partial Public Class frm_Izvj_Fin_DETALJNO
             If varCurrentObj_Fin_Po_Kategorijama_Artikala.Promet_Po_KAT_ARTIKALA_DTable.Rows.Count <> 0 Then
                 '------------------------------------------------------
                 Dim i_rowcount, i As Integer
-                ' TOTAL is converted straight from the row item here, not through
-                ' mod_convert_data_DB_To_APP_Get_DOUBLE. If the conversion throws, control goes to
-                ' Catch, and the text appended so far stays in the box.
+                ' TOTAL is converted from the row item through
+                ' mod_convert_data_DB_To_APP_Get_DOUBLE, so a NULL TOTAL is shown as 0.
                 Dim varTOTAL As Double
 
                 '----------------------------
@@ -35,11 +34,9 @@ Partial Public Class frm_Izvj_Fin_DETALJNO
                 '----------------------------
                 i_rowcount = varCurrentObj_Fin_Po_Kategorijama_Artikala.Promet_Po_KAT_ARTIKALA_DTable.Rows.Count
 
-                ' The value is read before the name is written. An exception on it therefore
-                ' leaves no half-written line for that row.
                 For i = 0 To (i_rowcount - 1)
                     'VALUE
-                    varTOTAL = varCurrentObj_Fin_Po_Kategorijama_Artikala.Promet_Po_KAT_ARTIKALA_DTable.Rows(i).Item("TOTAL")
+                    varTOTAL = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(varCurrentObj_Fin_Po_Kategorijama_Artikala.Promet_Po_KAT_ARTIKALA_DTable.Rows(i).Item("TOTAL"))
                     '--------------------------------------------
                     'NAME
                     rtxt.Text &= mod_FORMAT_TEXT.mod_text_format_Add_SPACES_AFTER(mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(varCurrentObj_Fin_Po_Kategorijama_Artikala.Promet_Po_KAT_ARTIKALA_DTable.Rows(i).Item("KATEGORIJA_ARTIKALA")), CStr(v_NR_HALF_LENGTH))

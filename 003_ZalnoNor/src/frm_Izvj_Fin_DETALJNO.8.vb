@@ -199,7 +199,7 @@ Partial Public Class frm_Izvj_Fin_DETALJNO
                     .Text += varDTable_REK.TableName
                     .Text += vbNewLine
 
-                    If varCurrentObj_Fin_Po_Vrstama_Placanja_Porezi.RekapitulacijaPoreza_DTable.Rows.Count <> 0 Then
+                    If varDTable_REK.Rows.Count <> 0 Then
 
                     .Text += mod_text_format_Get_FULL_LINE(v_NR_TOTAL_LENGTH)
                     .Text += vbNewLine

@@ -91,7 +91,7 @@ Partial Public Class frm_Izvj_Fin_DETALJNO
                     rtxt.Text &= mod_text_format_Add_SPACES_BEFORE(VAL_PDV.ToString("####,##0.00"), v_NR_COL3_1_LENGTH)
                     rtxt.Text &= mod_text_format_Add_SPACES_BEFORE(VAL_PNP.ToString("####,##0.00"), v_NR_COL3_2_LENGTH)
                     rtxt.Text &= mod_text_format_Add_SPACES_BEFORE(VAL_TOTAL_POREZ.ToString("####,##0.00"), v_NR_COL3_3_LENGTH)
-                    If Not (n = (PROMET_PO_KASI_ROW_COUNT - 1)) Then
+                    If Not (i = (REKAPITULACIJA_POREZA_ROW_COUNT - 1)) Then
                         rtxt.Text &= vbNewLine
                         rtxt.Text &= vbNewLine
                     End If
@@ -172,7 +172,7 @@ Partial Public Class frm_Izvj_Fin_DETALJNO
                     rtxt.Text &= mod_text_format_Add_SPACES_BEFORE(VAL_PDV.ToString("####,##0.00"), v_NR_COL3_1_LENGTH)
                     rtxt.Text &= mod_text_format_Add_SPACES_BEFORE(VAL_PNP.ToString("####,##0.00"), v_NR_COL3_2_LENGTH)
                     rtxt.Text &= mod_text_format_Add_SPACES_BEFORE(VAL_TOTAL_POREZ.ToString("####,##0.00"), v_NR_COL3_3_LENGTH)
-                    If Not (n = (PROMET_PO_SMJENI_COUNT - 1)) Then
+                    If Not (i = (REKAPITULACIJA_POREZA_ROW_COUNT - 1)) Then
                         rtxt.Text &= vbNewLine
                         rtxt.Text &= vbNewLine
                     End If

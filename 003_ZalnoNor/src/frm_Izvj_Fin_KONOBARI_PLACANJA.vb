@@ -435,10 +435,9 @@ Public Class frm_Izvj_Fin_KONOBARI_PLACANJA
                 rtxt_osnovno.Text &= vbNewLine
 
                 'VALUES
-                Dim TotalCntPorez As Integer = varCurrentObj_Fin_Po_Konobarima_Placanja.RekapitulacijaPoreza_RAW_DTable.Rows.Count
-                ' The loop count is taken from RekapitulacijaPoreza_RAW_DTable on the report
-                ' object, while the values are read from RekapitulacijaPoreza_DTable on the
-                ' payment-type object.
+                Dim TotalCntPorez As Integer = varCurrentObj_Fin_Po_Konobarima_Placanja.PoVrstamaPlacanjaObj.RekapitulacijaPoreza_DTable.Rows.Count
+                ' The loop count and the values are both taken from RekapitulacijaPoreza_DTable
+                ' on the payment-type object.
                 For CurCntPorez As Integer = 0 To (TotalCntPorez - 1) Step 1
 
                     'Get VALUES of stanje

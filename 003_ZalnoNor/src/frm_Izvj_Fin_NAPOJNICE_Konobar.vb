@@ -402,6 +402,7 @@ Public Class frm_Izvj_Fin_NAPOJNICE_Konobar
                 Case Else
 
             End Select
+            frmx.Dispose()
         Catch ex As Exception
             Dim tmpFRM As New frm_Pub_MESSAGEBOX(ex.ToString, Enum_MessageBox.MSG_ERROR)
             tmpFRM.ShowDialog()

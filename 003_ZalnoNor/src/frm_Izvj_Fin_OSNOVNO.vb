@@ -482,6 +482,7 @@ Public Class frm_Izvj_Fin_OSNOVNO
                 Case 5
                     StartOption_EMAIL_SEND()
             End Select
+            f.Dispose()
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("45443360800" & vbNewLine & ex.ToString)
@@ -494,6 +495,7 @@ Public Class frm_Izvj_Fin_OSNOVNO
             Dim f As New frm_Pub_PRINT_POS(varConfig_PRINTER_POS, varCurrentObj_Fin_Osnovno.tot_TOTAL)
             f.SetPrintObjectAndIndex(varCurrentObj_Fin_Osnovno, Enum_PrintIndex.PRINT_IZVJ_FIN_OSNOVNO)
             f.ShowDialog()
+            f.Dispose()
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("45443360801" & vbNewLine & ex.ToString)
@@ -506,6 +508,7 @@ Public Class frm_Izvj_Fin_OSNOVNO
             Dim f As New frm_Pub_PRINT_A4()
             f.StartPrint_A4_SetData(varCurrentObj_Fin_Osnovno, Enum_PrintIndex.PRINT_IZVJ_FIN_OSNOVNO)
             f.ShowDialog()
+            f.Dispose()
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("45443360802" & vbNewLine & ex.ToString)
@@ -516,19 +519,21 @@ Public Class frm_Izvj_Fin_OSNOVNO
         Try
 
             ' The name is premises code and device code joined by "_", then the title and the date
-            ' or date range. For the VRIJEME type no date is added, so the name ends with the
-            ' space after the device code.
+            ' or date range. For the VRIJEME type the range also carries the time.
             Dim fName As String = varConfig_FISKALIZACIJA.v_PoslProstor.Trim & "_" & varConfig_FISKALIZACIJA.v_NapUredaj.Trim & " "
             If varCurrentObj_Fin_Osnovno.enum_PeriodType = Enum_Period_Type.DNEVNO Then
                 fName = fName & str_Report_Title_FIN_OSNOVNO & " " & varCurrentObj_Fin_Osnovno.SelectedDay.ToString("dd.MM.yyyy")
             ElseIf varCurrentObj_Fin_Osnovno.enum_PeriodType = Enum_Period_Type.PERIOD Then
                 fName = fName & str_Report_Title_FIN_OSNOVNO & " " & varCurrentObj_Fin_Osnovno.SelectedDay_Start.ToString("dd.MM.yyyy") & "-" & varCurrentObj_Fin_Osnovno.SelectedDay_End.ToString("dd.MM.yyyy")
+            ElseIf varCurrentObj_Fin_Osnovno.enum_PeriodType = Enum_Period_Type.VRIJEME Then
+                fName = fName & str_Report_Title_FIN_OSNOVNO & " " & varCurrentObj_Fin_Osnovno.SelectedDay_Start.ToString("dd.MM.yyyy HH.mm") & "-" & varCurrentObj_Fin_Osnovno.SelectedDay_End.ToString("dd.MM.yyyy HH.mm")
             End If
 
             mod_print_pdf_CREATE_PDF(Enum_PrintIndex.PRINT_IZVJ_FIN_OSNOVNO, fName, varCurrentObj_Fin_Osnovno)
         Catch ex As Exception
             Dim f As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
             f.ShowDialog()
+            f.Dispose()
 
             mod_log_ErrorFileWrite("45443360803" & vbNewLine & ex.ToString)
         End Try
@@ -543,12 +548,15 @@ Public Class frm_Izvj_Fin_OSNOVNO
                 fName = fName & str_Report_Title_FIN_OSNOVNO & " " & varCurrentObj_Fin_Osnovno.SelectedDay.ToString("dd.MM.yyyy")
             ElseIf varCurrentObj_Fin_Osnovno.enum_PeriodType = Enum_Period_Type.PERIOD Then
                 fName = fName & str_Report_Title_FIN_OSNOVNO & " " & varCurrentObj_Fin_Osnovno.SelectedDay_Start.ToString("dd.MM.yyyy") & "-" & varCurrentObj_Fin_Osnovno.SelectedDay_End.ToString("dd.MM.yyyy")
+            ElseIf varCurrentObj_Fin_Osnovno.enum_PeriodType = Enum_Period_Type.VRIJEME Then
+                fName = fName & str_Report_Title_FIN_OSNOVNO & " " & varCurrentObj_Fin_Osnovno.SelectedDay_Start.ToString("dd.MM.yyyy HH.mm") & "-" & varCurrentObj_Fin_Osnovno.SelectedDay_End.ToString("dd.MM.yyyy HH.mm")
             End If
 
             mod_print_email_EMAIL_SEND(Enum_PrintIndex.PRINT_IZVJ_FIN_OSNOVNO, fName, varCurrentObj_Fin_Osnovno)
         Catch ex As Exception
             Dim f As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
             f.ShowDialog()
+            f.Dispose()
 
             mod_log_ErrorFileWrite("45443360804" & vbNewLine & ex.ToString)
         End Try

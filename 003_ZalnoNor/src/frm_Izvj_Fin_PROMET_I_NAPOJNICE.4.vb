@@ -381,8 +381,10 @@ Partial Public Class frm_Izvj_Fin_PROMET_I_NAPOJNICE
             End If
 
         Catch ex As Exception
-            ' Errors here are only logged and no dialog is shown, so the user sees whatever text
-            ' was built before the failure.
+            ' Errors here are shown in a dialog and logged. The text built before the failure
+            ' stays in the box.
+            Dim frm As New frm_Pub_MESSAGEBOX(ex.ToString, Enum_MessageBox.MSG_ERROR)
+            frm.ShowDialog()
             mod_log_ErrorFileWrite("659354011" & vbNewLine & ex.ToString())
         End Try
 

@@ -532,6 +532,7 @@ Public Class frm_Izvj_Fin_PROMET_I_NAPOJNICE_Konobar
             frm_X = New frm_Pub_PRINT_POS(varConfig_PRINTER_POS, varCurrentObj_Fin_Napojnice_Konobar.tot_TOTAL)
             frm_X.SetPrintObjectAndIndex(varCurrentObj_Fin_Napojnice_Konobar, Enum_PrintIndex.PRINT_IZVJ_FIN_PROMET_NAPOJNICE_ZBIRNO_KONOBAR)
             frm_X.ShowDialog()
+            frm_X.Dispose()
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("44565915" & vbNewLine & ex.ToString)

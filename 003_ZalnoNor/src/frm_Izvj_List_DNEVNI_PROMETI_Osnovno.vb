@@ -568,6 +568,7 @@ Public Class frm_Izvj_List_DNEVNI_PROMETI_Osnovno
                 Case 5
                     StartOption_EMAIL_SEND()
             End Select
+            memFrm_Pub_Print_SELECT.Dispose()
         Catch ex As Exception
             mod_log_ErrorFileWrite("340065006000" & vbNewLine & ex.ToString)
         End Try

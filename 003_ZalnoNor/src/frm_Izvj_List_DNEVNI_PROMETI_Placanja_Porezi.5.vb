@@ -221,21 +221,22 @@ Partial Public Class frm_Izvj_List_DNEVNI_PROMETI_Placanja_Porezi
     End Sub
     Sub StartOption_TISAK()
         Try
-            Dim Frm As New frm_Pub_PRINT_SELECT
-            Frm.ShowDialog()
-            ' Repaints the form once the selection dialog has closed, before a print or export
-            ' that may take a while starts.
-            Me.Refresh()
-            Application.DoEvents()
-            ' Only indexes 1 to 5 trigger an action. Any other value, such as a dialog closed
-            ' without a choice, does nothing.
-            Select Case Frm.v_Selected_Index
-                Case Is = 1 : StartOption_PRINT_POS()
-                Case Is = 2 : StartOption_PRINT_A4()
-                Case Is = 3 : StartOption_CREATE_PDF()
-                Case Is = 4 : StartOption_CREATE_EXCEL()
-                Case Is = 5 : StartOption_EMAIL_SEND()
-            End Select
+            Using Frm As New frm_Pub_PRINT_SELECT
+                Frm.ShowDialog()
+                ' Repaints the form once the selection dialog has closed, before a print or export
+                ' that may take a while starts.
+                Me.Refresh()
+                Application.DoEvents()
+                ' Only indexes 1 to 5 trigger an action. Any other value, such as a dialog closed
+                ' without a choice, does nothing.
+                Select Case Frm.v_Selected_Index
+                    Case Is = 1 : StartOption_PRINT_POS()
+                    Case Is = 2 : StartOption_PRINT_A4()
+                    Case Is = 3 : StartOption_CREATE_PDF()
+                    Case Is = 4 : StartOption_CREATE_EXCEL()
+                    Case Is = 5 : StartOption_EMAIL_SEND()
+                End Select
+            End Using
         Catch ex As Exception
             mod_log_ErrorFileWrite("7289026" & vbNewLine & ex.ToString())
         End Try
@@ -244,18 +245,20 @@ Partial Public Class frm_Izvj_List_DNEVNI_PROMETI_Placanja_Porezi
         Try
             ' Requires var_CurrentObj and its payment-type totals to be set. Otherwise the
             ' exception is caught and only logged.
-            Dim Frm As New frm_Pub_PRINT_POS(mod_CONFIGURATION.varConfig_PRINTER_POS, var_CurrentObj.Tot_DnevniPromet_Fin_VRSTE_PLACANJA_Obj.tot_TOTAL)
-            Frm.SetPrintObjectAndIndex(var_CurrentObj, Enum_PrintIndex.PRINT_IZVJ_DNEVNI_PROMET_PO_DANIMA_PO_PLACANJIMA_POREZIMA)
-            Frm.ShowDialog()
+            Using Frm As New frm_Pub_PRINT_POS(mod_CONFIGURATION.varConfig_PRINTER_POS, var_CurrentObj.Tot_DnevniPromet_Fin_VRSTE_PLACANJA_Obj.tot_TOTAL)
+                Frm.SetPrintObjectAndIndex(var_CurrentObj, Enum_PrintIndex.PRINT_IZVJ_DNEVNI_PROMET_PO_DANIMA_PO_PLACANJIMA_POREZIMA)
+                Frm.ShowDialog()
+            End Using
         Catch ex As Exception
             mod_log_ErrorFileWrite("7289027" & vbNewLine & ex.ToString())
         End Try
     End Sub
     Sub StartOption_PRINT_A4()
         Try
-            Dim Frm As New frm_Pub_PRINT_A4
-            Frm.StartPrint_A4_SetData(var_CurrentObj, Enum_PrintIndex.PRINT_IZVJ_DNEVNI_PROMET_PO_DANIMA_PO_PLACANJIMA_POREZIMA)
-            Frm.ShowDialog()
+            Using Frm As New frm_Pub_PRINT_A4
+                Frm.StartPrint_A4_SetData(var_CurrentObj, Enum_PrintIndex.PRINT_IZVJ_DNEVNI_PROMET_PO_DANIMA_PO_PLACANJIMA_POREZIMA)
+                Frm.ShowDialog()
+            End Using
         Catch ex As Exception
             mod_log_ErrorFileWrite("7289028" & vbNewLine & ex.ToString())
         End Try
@@ -270,8 +273,9 @@ Partial Public Class frm_Izvj_List_DNEVNI_PROMETI_Placanja_Porezi
         Catch ex As Exception
             ' Export failures are shown to the user and then logged, unlike the display options,
             ' which only log.
-            Dim frmErr As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
-            frmErr.ShowDialog()
+            Using frmErr As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+                frmErr.ShowDialog()
+            End Using
 
             mod_log_ErrorFileWrite("7289029" & vbNewLine & ex.ToString())
         End Try
@@ -283,8 +287,9 @@ Partial Public Class frm_Izvj_List_DNEVNI_PROMETI_Placanja_Porezi
             ' only the report object.
             mod_print_excel_CREATE_EXCEL(Enum_PrintIndex.PRINT_IZVJ_DNEVNI_PROMET_PO_DANIMA_PO_PLACANJIMA_POREZIMA, Report_FileName, var_CurrentObj, UltraGrid_Main)
         Catch ex As Exception
-            Dim frmErr As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
-            frmErr.ShowDialog()
+            Using frmErr As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+                frmErr.ShowDialog()
+            End Using
 
             mod_log_ErrorFileWrite("7289030" & vbNewLine & ex.ToString())
         End Try
@@ -294,8 +299,9 @@ Partial Public Class frm_Izvj_List_DNEVNI_PROMETI_Placanja_Porezi
             Dim Report_FileName As String = varConfig_FISKALIZACIJA.v_PoslProstor.Trim & "_" & varConfig_FISKALIZACIJA.v_NapUredaj.Trim & " " & str_Report_Title_DNEVNI_PROMET_PO_DANIMA_PO_PLACANJIMA_POREZIMA & " " & var_CurrentObj.Selected_Day_Start.ToString("dd.MM.yyyy") & "-" & var_CurrentObj.Selected_Day_End.ToString("dd.MM.yyyy")
             mod_print_email_EMAIL_SEND(Enum_PrintIndex.PRINT_IZVJ_DNEVNI_PROMET_PO_DANIMA_PO_PLACANJIMA_POREZIMA, Report_FileName, var_CurrentObj)
         Catch ex As Exception
-            Dim frmErr As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
-            frmErr.ShowDialog()
+            Using frmErr As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+                frmErr.ShowDialog()
+            End Using
 
             mod_log_ErrorFileWrite("7289031" & vbNewLine & ex.ToString())
         End Try

@@ -46,8 +46,13 @@ Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Auto_Print
 
     Private Sub frm_mat_ProdajaArtikala_AutoPrint_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
-            ' Every close is refused until FormCloseOK is set. A close attempt (X, Alt+F4) is
+            ' In standby nothing is running, so the form closes at once, as with Esc. Otherwise
+            ' every close is refused until FormCloseOK is set. A close attempt (X, Alt+F4) is
             ' turned into a stop request instead, which the print loop checks.
+            If FormCloseOK = False AndAlso V_CurMode = 1 Then
+                FormCloseOK = True
+                Exit Sub
+            End If
             If FormCloseOK = False Then
                 e.Cancel = True
                 FormTriedToClose = True

@@ -349,7 +349,7 @@ Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Special_List
                     SplitContainerMain.SplitterDistance = CInt(SplitContainerMain.Height / 3)
                 Case Enum_FormListView.GRAPH_FULL_SCREEN
                     ' The whole height goes to the chart panel and leaves the grid panel no room.
-                    SplitContainerMain.SplitterDistance = SplitContainerMain.Height
+                    SplitContainerMain.SplitterDistance = SplitContainerMain.Height - SplitContainerMain.SplitterWidth - SplitContainerMain.Panel2MinSize
             End Select
 
         Catch ex As Exception
@@ -996,14 +996,16 @@ UltraButton_page_up.Click, UltraButton_up.Click, UltraButton_down.Click, UltraBu
         Try
             Dim PDF_Name As String = ""
             ' The name starts with the trimmed v_PoslProstor and v_NapUredaj joined by "_",
-            ' followed by a space. Only DNEVNO and PERIOD append the title and date, so VRIJEME
-            ' gets only this prefix.
+            ' followed by a space. The title and date are appended after it; PERIOD uses the start
+            ' and end dates, and VRIJEME the start and end dates with their times.
             PDF_Name = varConfig_FISKALIZACIJA.v_PoslProstor.Trim & "_" & varConfig_FISKALIZACIJA.v_NapUredaj.Trim & " "
 
             If CurrentResultObj.enum_PeriodType = Enum_Period_Type.DNEVNO Then
                 PDF_Name = PDF_Name & str_Report_Title_MATERIJALNO_POSEBNO & " " & CurrentResultObj.Selected_Day.ToString("dd.MM.yyyy")
             ElseIf CurrentResultObj.enum_PeriodType = Enum_Period_Type.PERIOD Then
                 PDF_Name = PDF_Name & str_Report_Title_MATERIJALNO_POSEBNO & " " & CurrentResultObj.Selected_Day_Start.ToString("dd.MM.yyyy") & "-" & CurrentResultObj.Selected_Day_End.ToString("dd.MM.yyyy")
+            ElseIf CurrentResultObj.enum_PeriodType = Enum_Period_Type.VRIJEME Then
+                PDF_Name = PDF_Name & str_Report_Title_MATERIJALNO_POSEBNO & " " & CurrentResultObj.Selected_Day_Start.ToString("dd.MM.yyyy HH.mm") & "-" & CurrentResultObj.Selected_Day_End.ToString("dd.MM.yyyy HH.mm")
             End If
 
             Call mod_print_pdf_CREATE_PDF(Enum_PrintIndex.PRINT_IZVJ_MAT_POSEBNO_IZVJESCE, PDF_Name, CurrentResultObj)
@@ -1038,6 +1040,8 @@ UltraButton_page_up.Click, UltraButton_up.Click, UltraButton_down.Click, UltraBu
                 PDF_Name = PDF_Name & str_Report_Title_MATERIJALNO_POSEBNO & " " & CurrentResultObj.Selected_Day.ToString("dd.MM.yyyy")
             ElseIf CurrentResultObj.enum_PeriodType = Enum_Period_Type.PERIOD Then
                 PDF_Name = PDF_Name & str_Report_Title_MATERIJALNO_POSEBNO & " " & CurrentResultObj.Selected_Day_Start.ToString("dd.MM.yyyy") & "-" & CurrentResultObj.Selected_Day_End.ToString("dd.MM.yyyy")
+            ElseIf CurrentResultObj.enum_PeriodType = Enum_Period_Type.VRIJEME Then
+                PDF_Name = PDF_Name & str_Report_Title_MATERIJALNO_POSEBNO & " " & CurrentResultObj.Selected_Day_Start.ToString("dd.MM.yyyy HH.mm") & "-" & CurrentResultObj.Selected_Day_End.ToString("dd.MM.yyyy HH.mm")
             End If
 
             ' The Excel export also receives the grid, along with the result object.
@@ -1063,6 +1067,8 @@ UltraButton_page_up.Click, UltraButton_up.Click, UltraButton_down.Click, UltraBu
                 PDF_Name = PDF_Name & str_Report_Title_MATERIJALNO_POSEBNO & " " & CurrentResultObj.Selected_Day.ToString("dd.MM.yyyy")
             ElseIf CurrentResultObj.enum_PeriodType = Enum_Period_Type.PERIOD Then
                 PDF_Name = PDF_Name & str_Report_Title_MATERIJALNO_POSEBNO & " " & CurrentResultObj.Selected_Day_Start.ToString("dd.MM.yyyy") & "-" & CurrentResultObj.Selected_Day_End.ToString("dd.MM.yyyy")
+            ElseIf CurrentResultObj.enum_PeriodType = Enum_Period_Type.VRIJEME Then
+                PDF_Name = PDF_Name & str_Report_Title_MATERIJALNO_POSEBNO & " " & CurrentResultObj.Selected_Day_Start.ToString("dd.MM.yyyy HH.mm") & "-" & CurrentResultObj.Selected_Day_End.ToString("dd.MM.yyyy HH.mm")
             End If
 
             Call mod_print_email_EMAIL_SEND(Enum_PrintIndex.PRINT_IZVJ_MAT_POSEBNO_IZVJESCE, PDF_Name, CurrentResultObj)

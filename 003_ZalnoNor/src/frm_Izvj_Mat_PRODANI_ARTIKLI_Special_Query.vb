@@ -638,6 +638,7 @@ Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Special_Query
                 Me.txt_konobar.Text = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(frm_List_Categories.sel_Row.Cells.Item("kn_name").Value)
 
             End If
+            frm_List_Categories.Dispose()
             ' Focus returns to the field whether or not something was chosen, so the F4 and
             ' Backspace keys act on it again.
             Me.txt_konobar.Select()
@@ -664,6 +665,7 @@ Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Special_Query
                 Me.lbl_stol_ID.Text = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(frm_List_Categories.sel_Row.Cells.Item("st_id_pk").Value)
                 Me.txt_stol.Text = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(frm_List_Categories.sel_Row.Cells.Item("st_name").Value)
             End If
+            frm_List_Categories.Dispose()
             txt_stol.Select()
             txt_stol.Focus()
         Catch exc As Exception
@@ -693,6 +695,7 @@ Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Special_Query
                 Me.txt_nacin_placanja.Text = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(frm_List_Categories.sel_SortByRow.Cells.Item("np_name").Value)
 
             End If
+            frm_List_Categories.Dispose()
             Me.txt_nacin_placanja.Select()
             Me.txt_nacin_placanja.Focus()
         Catch exc As Exception
@@ -716,6 +719,7 @@ Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Special_Query
                 Me.lbl_tvrtka_ID.Text = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(frm_List_Categories.sel_Row.Cells.Item("tv_id_pk").Value)
                 Me.txt_tvrtka.Text = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(frm_List_Categories.sel_Row.Cells.Item("tv_ime").Value)
             End If
+            frm_List_Categories.Dispose()
             Me.txt_tvrtka.Select()
             Me.txt_tvrtka.Focus()
         Catch exc As Exception
@@ -741,6 +745,7 @@ Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Special_Query
                 Me.lbl_narucitelj_ID.Text = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(frm_Naructelji.sel_Row.Cells.Item("na_id_pk").Value)
                 Me.txt_narucitelj.Text = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(frm_Naructelji.sel_Row.Cells.Item("na_ime").Value)
             End If
+            frm_Naructelji.Dispose()
             Me.txt_narucitelj.Select()
             Me.txt_narucitelj.Focus()
         Catch exc As Exception
@@ -766,6 +771,7 @@ Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Special_Query
                 Me.lbl_kasa_ID.Text = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(frm_List_Categories.sel_SortByRow.Cells.Item("ks_id_pk").Value)
                 Me.txt_kasa.Text = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(frm_List_Categories.sel_SortByRow.Cells.Item("ks_name").Value)
             End If
+            frm_List_Categories.Dispose()
             Me.txt_kasa.Select()
             Me.txt_kasa.Focus()
         Catch exc As Exception
@@ -788,6 +794,7 @@ Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Special_Query
                 Me.lbl_Art_Kat_ID.Text = frm_List_Categories.sel_SortByRow.Cells.Item("syak_id_pk").Value
                 Me.txt_Art_Kat.Text = frm_List_Categories.sel_SortByRow.Cells.Item("syak_name").Value
             End If
+            frm_List_Categories.Dispose()
             Me.txt_Art_Kat.Select()
             Me.txt_Art_Kat.Focus()
         Catch exc As Exception
@@ -814,6 +821,7 @@ Public Class frm_Izvj_Mat_PRODANI_ARTIKLI_Special_Query
                 Me.lbl_Art_Grupa_ID.Text = frm_List_Categories.sel_Row.Cells.Item("ga_id_pk").Value
                 Me.txt_Art_Grupa.Text = frm_List_Categories.sel_Row.Cells.Item("ga_name").Value
             End If
+            frm_List_Categories.Dispose()
             Me.txt_Art_Grupa.Select()
             Me.txt_Art_Grupa.Focus()
         Catch exc As Exception

@@ -580,6 +580,7 @@ Public Class frm_Izvj_Rest_PRODAJA_PO_SATIMA
                 var_CurrentObj.SortBy_Index = CInt(Obj.sel_SortByRow.Cells("SortIndex").Value)
                 Apply_SortByCurrentIndex()
             End If
+            Obj.Dispose()
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("544431014" + Chr(13) + Chr(10) + ex.ToString)
         End Try
@@ -772,6 +773,7 @@ Public Class frm_Izvj_Rest_PRODAJA_PO_SATIMA
                 Case 5
                     Me.StartOption_EMAIL_SEND()
             End Select
+            Obj_PrintSelection.Dispose()
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("450888900" + Chr(13) + Chr(10) + ex.ToString)

@@ -783,6 +783,7 @@ Public Class frm_Izvj_Rest_PRODAJA_TOP_LISTA_ARTIKALA
                     Call StartOption_EMAIL_SEND()
 
             End Select
+            frm_Print.Dispose()
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("56430600" & vbNewLine & ex.ToString)

@@ -168,6 +168,7 @@ Public Class frm_Izvj_Rest_PROFIT
 
 
             My_Answer = objPrint_SELECT.v_Selected_Index
+            objPrint_SELECT.Dispose()
             ' Any other index does nothing.
             Select Case My_Answer
 

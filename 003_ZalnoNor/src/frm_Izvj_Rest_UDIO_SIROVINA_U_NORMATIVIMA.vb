@@ -924,10 +924,12 @@ Public Class frm_Izvj_Rest_UDIO_SIROVINA_U_NORMATIVIMA
                         End If
 
                     End If
+                    FormNorm.Dispose()
 
                 End If
 
             End If
+            varFormItem_NORMATIV.Dispose()
 
         Catch ex As Exception
             '---

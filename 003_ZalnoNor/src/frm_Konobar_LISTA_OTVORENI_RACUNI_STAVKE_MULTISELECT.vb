@@ -715,9 +715,11 @@ Public Class frm_Konobar_LISTA_OTVORENI_RACUNI_STAVKE_MULTISELECT
 
                 If localFrm_Keyboard.DialogResult = Windows.Forms.DialogResult.OK Then
                     KeyBoard_Kolicina_Multiselect = localFrm_Keyboard.newValue
+                    localFrm_Keyboard.Dispose()
                     ' A negative entry counts as picking nothing.
                     If KeyBoard_Kolicina_Multiselect < 0 Then KeyBoard_Kolicina_Multiselect = 0
                 Else
+                    localFrm_Keyboard.Dispose()
                     Exit Sub
                 End If
             Else

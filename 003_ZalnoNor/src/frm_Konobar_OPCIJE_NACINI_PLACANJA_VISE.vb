@@ -97,7 +97,7 @@ Public Class frm_Konobar_OPCIJE_NACINI_PLACANJA_VISE
 
       Me.lab_opt_F_1.Text = str_frmVisePlacanja_F_options_Default_1
       Me.lab_opt_F_2.Text = str_frmVisePlacanja_F_options_Default_2
-      Me.lab_opt_F_3.Text = str_frmVisePlacanja_F_options_Default_2
+      Me.lab_opt_F_3.Text = str_frmVisePlacanja_F_options_Default_3
     Catch ex As Exception
       mod_LOG_ERRORS.mod_log_ErrorFileWrite("4076504003" & vbNewLine & ex.ToString)
     End Try
@@ -475,6 +475,7 @@ Public Class frm_Konobar_OPCIJE_NACINI_PLACANJA_VISE
         Me.txt_placanje_1_Name.Text = place_Name
         Me.lbl_placanje_1_cat_ID.Text = place_cat_ID
       End If
+      placanje.Dispose()
 
     Catch ex As Exception
       mod_LOG_ERRORS.mod_log_ErrorFileWrite("4076504014" & vbNewLine & ex.ToString)
@@ -494,6 +495,7 @@ Public Class frm_Konobar_OPCIJE_NACINI_PLACANJA_VISE
         Me.txt_placanje_2_Name.Text = place_Name
         Me.lbl_placanje_2_cat_ID.Text = place_cat_ID
       End If
+      placanje.Dispose()
 
     Catch ex As Exception
       mod_LOG_ERRORS.mod_log_ErrorFileWrite("4076504015" & vbNewLine & ex.ToString)
@@ -513,6 +515,7 @@ Public Class frm_Konobar_OPCIJE_NACINI_PLACANJA_VISE
         Me.txt_placanje_3_Name.Text = place_Name
         Me.lbl_placanje_3_cat_ID.Text = place_cat_ID
       End If
+      placanje.Dispose()
 
     Catch ex As Exception
       mod_LOG_ERRORS.mod_log_ErrorFileWrite("4076504016" & vbNewLine & ex.ToString)

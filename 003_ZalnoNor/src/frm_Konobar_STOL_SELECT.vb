@@ -244,6 +244,7 @@ Public Class frm_Konobar_STOL_SELECT
 
                 Cur_TerasaStolovi_GUI_Object.Rest_Functions_Select_TERASA_BY_ID(new_TERASA)
             End If
+            ObjListForm_PubSelect_SmallItems.Dispose()
 
 
         Catch ex As Exception
@@ -339,7 +340,7 @@ Public Class frm_Konobar_STOL_SELECT
             ' means there is no such table.
             ObjRowStol = modKonobar_Get_STOL_ByName_Row(NewStolText)
             If ObjRowStol Is Nothing Then
-                Dim ObjFrm As New frm_Pub_MESSAGEBOX_TIMER(str_SelectStol_Msg_WrongStol, Enum_MessageBox.MSG_ERROR) : ObjFrm.ShowDialog()
+                Dim ObjFrm As New frm_Pub_MESSAGEBOX_TIMER(str_SelectStol_Msg_WrongStol, Enum_MessageBox.MSG_ERROR) : ObjFrm.ShowDialog() : ObjFrm.Dispose()
                 txt_NewTable_Nr.Text = ""
                 Exit Sub
             End If
@@ -360,6 +361,7 @@ Public Class frm_Konobar_STOL_SELECT
                 txt_NewTable_Nr.Text = ""
                 Dim ObjFrm As New frm_Pub_MESSAGEBOX_TIMER(str_SelectStol_Msg_StolTaken & " " & Konobar_Name & "!", Enum_MessageBox.MSG_ERROR)
                 ObjFrm.ShowDialog()
+                ObjFrm.Dispose()
                 txt_NewTable_Nr.Text = ""
             Else ' stol je slobodan, mozemo da napravimo novi racun
                 ' Only this path fills New_Stol_ID, New_Stol_Oznaka and New_Stol_Name. The caller
@@ -398,7 +400,7 @@ Public Class frm_Konobar_STOL_SELECT
 
             ObjRowStol = modKonobar_Get_STOL_ByName_Row(NewStolText)
             If ObjRowStol Is Nothing Then
-                Dim ObjFrm As New frm_Pub_MESSAGEBOX_TIMER(str_OdabirStola_Msg_WrongStol, Enum_MessageBox.MSG_ERROR) : ObjFrm.ShowDialog()
+                Dim ObjFrm As New frm_Pub_MESSAGEBOX_TIMER(str_OdabirStola_Msg_WrongStol, Enum_MessageBox.MSG_ERROR) : ObjFrm.ShowDialog() : ObjFrm.Dispose()
                 txt_NewTable_Nr.Text = ""
                 Exit Sub
             End If
@@ -417,6 +419,7 @@ Public Class frm_Konobar_STOL_SELECT
             ElseIf Konobar_RACUN_Info.Is_Used = True Then 'stol je zauzet, ima otvoren racun, netmozemo ga uzet
                 Dim MSGBox As New frm_Pub_MESSAGEBOX(str_UC_Konobar_MsgBox_WaiterAlreadyCreateBill, Enum_MessageBox.MSG_ERROR)
                 MSGBox.ShowDialog()
+                MSGBox.Dispose()
 
                 txt_NewTable_Nr.Text = ""
                 Exit Sub
@@ -427,7 +430,7 @@ Public Class frm_Konobar_STOL_SELECT
                 If v_Current_RACUN.Konobar_ID <> Konobar_RACUN_Info.Konobar_ID Then ' stol je zauzet, taj stol je nekog konobara kome smo mi ovo napravili
                     If varConfig_KONOBAR_VODITELJ_USED.var_CONFIG_Konobar_OTVORENI_RACUN_PRISTUP_SVIM_STOLOVIMA = 0 Then
                         Dim Konobar_Name_OWNER As String = modKonobar_Get_KONOBAR_Name(Konobar_RACUN_Info.Konobar_ID)
-                        Dim ObjFrm As New frm_Pub_MESSAGEBOX_TIMER(str_UC_Stol_MsgBox_TableAlreadyTakenByKonobar & Konobar_Name_OWNER & ".", Enum_MessageBox.MSG_ERROR) : ObjFrm.ShowDialog()
+                        Dim ObjFrm As New frm_Pub_MESSAGEBOX_TIMER(str_UC_Stol_MsgBox_TableAlreadyTakenByKonobar & Konobar_Name_OWNER & ".", Enum_MessageBox.MSG_ERROR) : ObjFrm.ShowDialog() : ObjFrm.Dispose()
                         txt_NewTable_Nr.Text = ""
                         Exit Sub
                     Else

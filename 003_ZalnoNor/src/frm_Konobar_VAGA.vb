@@ -241,7 +241,7 @@ Public Class frm_Konobar_VAGA
 
     ''' <summary>
     ''' Parses text like "1.250KG". The part before the first K is split at the dot, and the digits
-    ''' after the dot count as thousandths: 1 + 250/1000 = 1.25. A missing dot or a non-numeric part
+    ''' after the dot are the decimal fraction: 1 + 250/1000 = 1.25. A missing dot or a non-numeric part
     ''' returns -1.
     ''' </summary>
     Private Function Get_Kolicina(in_text As String) As Double
@@ -262,7 +262,7 @@ Public Class frm_Konobar_VAGA
 
             int_2 = CInt(arr_str_splt_1(1))
 
-            Dim vag_kol As Double = int_1 + (int_2 / 1000)
+            Dim vag_kol As Double = int_1 + (int_2 / (10 ^ arr_str_splt_1(1).Trim().Length))
             vag_kol = mod_public_ROUND_DOUBLE(vag_kol, 3)
 
             Return vag_kol

@@ -435,10 +435,10 @@ Partial Public Class frm_MAIN
             Dim nINDEX_ToDelete As Integer = 0
 
             ' For Each cannot give an index, so nINDEX_ToDelete counts the position of the current
-            ' client so that RemoveAt can remove it. Clients are matched on remote port alone; the
-            ' IP is not compared.
+            ' client so that RemoveAt can remove it. Clients are matched on remote IP and remote
+            ' port together.
             For Each tmpCLIENT As cls_rest_TCP_CLIENT_FULL In Me.FulltcpClientArray
-                If remotePort = tmpCLIENT.var_CL_PORT Then
+                If remotePort = tmpCLIENT.var_CL_PORT AndAlso remoteIP = tmpCLIENT.var_CL_IP Then
                     '----- disconnect - close
                     tmpCLIENT.var_TCPclient.Client.Close()
                     '----- delete iz ARRAY
@@ -464,6 +464,8 @@ Partial Public Class frm_MAIN
             '------------------------------------- invoke on UI thread
             If Me.InvokeRequired Then
                 Me.BeginInvoke(New Del_DisconnectAll(AddressOf Me.DisconnectAll_Delegate))
+            Else
+                Me.DisconnectAll_Delegate()
             End If
         Catch ex As Exception
             Call MOD_LOG_ERRORS.mod_log_ErrorFileWrite("402180408" + vbNewLine + ex.ToString)
@@ -550,6 +552,8 @@ Partial Public Class frm_MAIN
         Try
             If Me.InvokeRequired Then
                 Me.BeginInvoke(New Del_UpdateDebugTxt(AddressOf Me.DebugWindow_InsertText_Delegate), New Object() {in_message})
+            Else
+                Me.DebugWindow_InsertText_Delegate(in_message)
             End If
         Catch ex As Exception
             Call MOD_LOG_ERRORS.mod_log_ErrorFileWrite("402180412" + vbNewLine + ex.ToString)
@@ -573,6 +577,8 @@ Partial Public Class frm_MAIN
             ' ------------------------------------------------- UPDATE DISPLAY
             If Me.InvokeRequired Then
                 Me.BeginInvoke(New Del_UpdateThreadList(AddressOf Me.RedisplayThreadList_Delegate))
+            Else
+                Me.RedisplayThreadList_Delegate()
             End If
         Catch ex As Exception
             Call MOD_LOG_ERRORS.mod_log_ErrorFileWrite("402180414" + vbNewLine + ex.ToString)

@@ -179,6 +179,7 @@ Partial Public Class frm_MAIN
                     Dim obj_frm_POLOG_INFO As New frm_Konobar_POLOG_INFO
                     obj_frm_POLOG_INFO.SetData(pr_DnevniPologItem)
                     obj_frm_POLOG_INFO.ShowDialog()
+                    obj_frm_POLOG_INFO.Dispose()
 
                 End If
             End If

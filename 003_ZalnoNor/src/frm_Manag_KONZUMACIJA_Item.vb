@@ -377,8 +377,10 @@ Public Class frm_Manag_KONZUMACIJA_Item
             ElseIf frm_Pub_WAIT_BW_MAIN_1.DialogResult = Windows.Forms.DialogResult.Abort Then
                 Dim frm_Pub_MESSAGEBOX_1 = New frm_Pub_MESSAGEBOX(frm_Pub_WAIT_BW_MAIN_1.m_bw_ErrMess, Enum_MessageBox.MSG_ERROR)
                 Call frm_Pub_MESSAGEBOX_1.ShowDialog()
+                frm_Pub_WAIT_BW_MAIN_1.Dispose()
                 Exit Try
             End If
+            frm_Pub_WAIT_BW_MAIN_1.Dispose()
 
 
         Catch ex As System.Exception

@@ -652,6 +652,7 @@ Public Class frm_Manag_KONZUMACIJA_Query
         lbl_konobar_ID.Text = mod_convert_data_DB_To_APP_Get_INTEGER(Konobar_Selection_Form.sel_Row.Cells("kn_id_pk").Value)
         txt_konobar.Text = mod_convert_data_DB_To_APP_Get_TEXT(Konobar_Selection_Form.sel_Row.Cells("kn_name").Value)
       End If
+      Konobar_Selection_Form.Dispose()
 
       txt_konobar.Select()
       txt_konobar.Select()
@@ -680,6 +681,7 @@ Public Class frm_Manag_KONZUMACIJA_Query
         lbl_tvrtka_ID.Text = mod_convert_data_DB_To_APP_Get_INTEGER(Tvrtka_Selection_Form.sel_Row.Cells("tv_id_pk").Value)
         txt_tvrtka.Text = mod_convert_data_DB_To_APP_Get_TEXT(Tvrtka_Selection_Form.sel_Row.Cells("tv_ime").Value)
       End If
+      Tvrtka_Selection_Form.Dispose()
 
       txt_tvrtka.Select()
       txt_tvrtka.Select()
@@ -709,6 +711,7 @@ Public Class frm_Manag_KONZUMACIJA_Query
         lbl_narucitelj_ID.Text = mod_convert_data_DB_To_APP_Get_INTEGER(Narucitelj_Selection_Form.sel_Row.Cells("na_id_pk").Value)
         txt_osoba.Text = mod_convert_data_DB_To_APP_Get_TEXT(Narucitelj_Selection_Form.sel_Row.Cells("na_ime").Value)
       End If
+      Narucitelj_Selection_Form.Dispose()
       txt_osoba.Select()
       txt_osoba.Select()
 
@@ -741,6 +744,7 @@ Public Class frm_Manag_KONZUMACIJA_Query
         lbl_stol_ID.Text = mod_convert_data_DB_To_APP_Get_INTEGER(Stol_Selection_Form.sel_Row.Cells("st_id_pk").Value)
         txt_stol.Text = mod_convert_data_DB_To_APP_Get_TEXT(Stol_Selection_Form.sel_Row.Cells("st_name").Value)
       End If
+      Stol_Selection_Form.Dispose()
 
       txt_stol.Select()
       txt_stol.Focus()
@@ -771,6 +775,7 @@ Public Class frm_Manag_KONZUMACIJA_Query
         lbl_kasa_ID.Text = mod_convert_data_DB_To_APP_Get_INTEGER(Kasa_Selection_Form.sel_SortByRow.Cells("ks_id_pk").Value)
         txt_kasa.Text = mod_convert_data_DB_To_APP_Get_TEXT(Kasa_Selection_Form.sel_SortByRow.Cells("ks_name").Value)
       End If
+      Kasa_Selection_Form.Dispose()
 
       txt_kasa.Select()
       txt_kasa.Focus()
@@ -798,6 +803,7 @@ Public Class frm_Manag_KONZUMACIJA_Query
         lbl_filter_ID.Text = mod_convert_data_DB_To_APP_Get_INTEGER(Filter_Selection_Form.sel_SortByRow.Cells("FilterIndex").Value)
         txt_filter.Text = mod_convert_data_DB_To_APP_Get_TEXT(Filter_Selection_Form.sel_SortByRow.Cells("FilterName").Value)
       End If
+      Filter_Selection_Form.Dispose()
 
     Catch ex As Exception
       Call mod_log_ErrorFileWrite("45444040425" + vbCrLf + ex.ToString)

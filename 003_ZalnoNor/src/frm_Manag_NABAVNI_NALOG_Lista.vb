@@ -403,6 +403,7 @@ Public Class frm_Manag_NABAVNI_NALOG_Lista
                 Me.UltraGrid_Main.Text = frm_NabNalog_List_GridCaption_ItemNr & " " & Me.UltraGrid_Main.Rows.Count
                 '
             End If
+            Call FormAddChange_.Dispose()
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("44930013" & vbNewLine & ex.ToString)
         End Try
@@ -455,11 +456,13 @@ Public Class frm_Manag_NABAVNI_NALOG_Lista
                     Me.UltraGrid_Main.DisplayLayout.RowScrollRegions(0).ScrollRowIntoView(Me.UltraGrid_Main.ActiveRow)
                     '
                 End If
+                Call FormEdit.Dispose()
                 '
             Else
                 Dim FormMessageBox As frm_Pub_MESSAGEBOX_TIMER
                 FormMessageBox = New frm_Pub_MESSAGEBOX_TIMER(frm_NabNalog_List_MsgBox_EmptyList, Enum_MessageBox.MSG_ERROR)
                 Call FormMessageBox.ShowDialog()
+                Call FormMessageBox.Dispose()
             End If
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("44930014" & vbNewLine & ex.ToString)
@@ -484,11 +487,13 @@ Public Class frm_Manag_NABAVNI_NALOG_Lista
                 FormEdit = New frm_Manag_NABAVNI_NALOG_Item(Enum_DialogMode.VIEW_READONLY)
                 Call FormEdit.SetData(CurObj)
                 FormEdit.ShowDialog()
+                Call FormEdit.Dispose()
                 '
             Else
                 Dim FormMessageBox As frm_Pub_MESSAGEBOX_TIMER
                 FormMessageBox = New frm_Pub_MESSAGEBOX_TIMER(frm_NabNalog_List_MsgBox_EmptyList, Enum_MessageBox.MSG_ERROR)
                 Call FormMessageBox.ShowDialog()
+                Call FormMessageBox.Dispose()
             End If
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("44930015" & vbNewLine & ex.ToString)
@@ -527,10 +532,12 @@ Public Class frm_Manag_NABAVNI_NALOG_Lista
                     '
                     Me.UltraGrid_Main.Text = frm_NabNalog_List_GridCaption_ItemNr & " " & Me.UltraGrid_Main.Rows.Count
                 End If
+                Call FormMessageBox.Dispose()
             Else
                 Dim FormMessageBox As frm_Pub_MESSAGEBOX_TIMER
                 FormMessageBox = New frm_Pub_MESSAGEBOX_TIMER(frm_NabNalog_List_MsgBox_EmptyList, Enum_MessageBox.MSG_ERROR)
                 Call FormMessageBox.ShowDialog()
+                Call FormMessageBox.Dispose()
             End If
         Catch ex As Exception
             ' This is the only handler here that shows the error to the user; the others only
@@ -539,6 +546,7 @@ Public Class frm_Manag_NABAVNI_NALOG_Lista
             Dim FormMessageBox As frm_Pub_MESSAGEBOX
             FormMessageBox = New frm_Pub_MESSAGEBOX(DbErrorMsg, Enum_MessageBox.MSG_ERROR)
             Call FormMessageBox.ShowDialog()
+            Call FormMessageBox.Dispose()
             '
             Call mod_log_ErrorFileWrite("44930016" & vbNewLine & ex.ToString)
         End Try

@@ -629,6 +629,7 @@ Public Class frm_Manag_NABAVNI_NALOG_Zaglavlje
                 '---
                 txt_dobavljac.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_Row.Cells("do_name").Value)
             End If
+            frm.Dispose()
 
         Catch ex As Exception
             Call mod_LOG_ERRORS.mod_log_ErrorFileWrite("995500515" & vbNewLine & ex.ToString)
@@ -660,6 +661,7 @@ Public Class frm_Manag_NABAVNI_NALOG_Zaglavlje
                 CurNabNalogObj.Konobar_Name = mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_Row.Cells("kn_name").Value)
                 txt_kreator.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_Row.Cells("kn_name").Value)
             End If
+            frm.Dispose()
 
         Catch ex As Exception
             Call mod_LOG_ERRORS.mod_log_ErrorFileWrite("995500516" & vbNewLine & ex.ToString)
@@ -828,14 +830,14 @@ Public Class frm_Manag_NABAVNI_NALOG_Zaglavlje
         Try
             ' When the date combo has focus, ActiveControl is its embedded edit box, matched here
             ' by its full type name. Its Parent is the combo, and from there the Up button jumps
-            ' to the order number field.
+            ' to the supplier field.
             If (Me.ActiveControl.GetType.ToString = "Infragistics.Win.EmbeddableTextBoxWithUIPermissions") Then
                 Dim tmp As Infragistics.Win.EmbeddableTextBoxWithUIPermissions = CType(Me.ActiveControl, Infragistics.Win.EmbeddableTextBoxWithUIPermissions)
                 '--- PARENT
                 Select Case tmp.Parent.Name
                     Case "UltraCalCombo_Datum"
-                        txt_broj_ponude.Select()
-                        txt_broj_ponude.Focus()
+                        txt_dobavljac.Select()
+                        txt_dobavljac.Focus()
                 End Select
 
             Else

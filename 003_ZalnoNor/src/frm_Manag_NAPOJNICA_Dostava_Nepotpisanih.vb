@@ -498,6 +498,7 @@ Public Class frm_Manag_NAPOJNICA_Dostava_Nepotpisanih
                     Dim MyChild As New frm_Pregledi_RACUN_Item
                     MyChild.SetData(varCurRacun_ID)
                     MyChild.ShowDialog()
+                    MyChild.Dispose()
                 End If
             End If
         Catch ex As Exception
@@ -598,6 +599,7 @@ Public Class frm_Manag_NAPOJNICA_Dostava_Nepotpisanih
             Dim count_TOTAL As Integer = MyChild.count_TOTAL
             Dim count_OK As Integer = MyChild.count_OK
             Dim count_ERRORS As Integer = MyChild.count_ERRORS
+            MyChild.Dispose()
 
             Dim str_RESULT As String
             str_RESULT = frmManag_Napojnice_FiskNepotp_Msgbox_AKCIJA_POTPISIVANJA_ZAVRSENA & " " & _

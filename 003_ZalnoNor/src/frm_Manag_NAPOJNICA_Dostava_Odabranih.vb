@@ -688,10 +688,9 @@ Public Class frm_Manag_NAPOJNICA_Dostava_Odabranih
                 '' *******************************************************************************************************************************
                 'Provjera Datuma prek koliko sati se moze izdati Naknadan racune         
                 Dim razlika_sati As TimeSpan = mod_public_Get_TimeSpan(var_slj_racun_vrijeme_izdavanja, Now)
-                ' Assigning TotalHours to an Integer rounds to the nearest whole hour, with halves
-                ' going to even. So 47.4 hours becomes 47 and passes, while 47.5 hours becomes 48
-                ' and is rejected. The real cut-off is just under 47.5 hours, not 48.
-                Dim varRAZLIKA As Integer = razlika_sati.TotalHours
+                ' TotalHours is floored to whole hours, so 47.9 hours becomes 47 and passes, while
+                ' 48 hours or more is rejected.
+                Dim varRAZLIKA As Integer = Math.Floor(razlika_sati.TotalHours)
                 '' *******************************************************************************************************************************
                 If varRAZLIKA > 47 Then
                     Dim frmMSGBOX1 As New frm_Pub_MESSAGEBOX(frm_NapojniceList_MsgBox_Error_RacunIzdanViseOd48Sati, Enum_MessageBox.MSG_ERROR)
@@ -756,6 +755,7 @@ Public Class frm_Manag_NAPOJNICA_Dostava_Odabranih
                     UltraGrid_Main.Refresh()
                     Application.DoEvents()
                 End If
+                varForm_Fiskalizacija.Dispose()
                 ' ********************************************************************************************************************
             End If
             'NULL

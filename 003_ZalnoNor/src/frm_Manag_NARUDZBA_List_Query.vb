@@ -743,6 +743,8 @@ Public Class frm_Manag_NARUDZBA_List_Query
                 Me.txt_konobar.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm_SelectList.sel_Row.Cells("kn_name").Value)
             End If
 
+            frm_SelectList.Dispose()
+
             Me.txt_konobar.Select()
             Me.txt_konobar.Select()
 
@@ -774,6 +776,8 @@ Public Class frm_Manag_NARUDZBA_List_Query
                 Me.txt_stol.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm_SelectList.sel_Row.Cells("st_name").Value)
             End If
 
+            frm_SelectList.Dispose()
+
             Me.txt_stol.Select()
             Me.txt_stol.Focus()
 
@@ -801,6 +805,8 @@ Public Class frm_Manag_NARUDZBA_List_Query
                 ' Only the Name column is kept, because the query filters the order type by name.
                 Me.txt_akcija.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm_SelectList.sel_SortByRow.Cells("Name").Value)
             End If
+
+            frm_SelectList.Dispose()
 
             Me.txt_akcija.Select()
             Me.txt_akcija.Focus()
@@ -832,6 +838,8 @@ Public Class frm_Manag_NARUDZBA_List_Query
                 Me.txt_artikal.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm_SelectList.sel_Row.Cells("ar_naziv").Value)
             End If
 
+            frm_SelectList.Dispose()
+
             Me.txt_artikal.Select()
             Me.txt_artikal.Select()
 
@@ -860,6 +868,8 @@ Public Class frm_Manag_NARUDZBA_List_Query
                 Me.lbl_kasa_ID.Text = mod_convert_data_DB_To_APP_Get_INTEGER(frm_SelectList.sel_SortByRow.Cells("ks_id_pk").Value)
                 Me.txt_kasa.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm_SelectList.sel_SortByRow.Cells("ks_name").Value)
             End If
+
+            frm_SelectList.Dispose()
 
             Me.txt_kasa.Select()
             Me.txt_kasa.Focus()

@@ -526,6 +526,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Sirovina_Query
             ' This is the only handler that shows the error to the user. The rest only log it.
             Dim f As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
             f.ShowDialog()
+            f.Dispose()
             Call mod_LOG_ERRORS.mod_log_ErrorFileWrite("5667343412" & vbNewLine & ex.ToString)
         End Try
     End Sub
@@ -662,6 +663,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Sirovina_Query
                 Me.lbl_sirovina_kategorija_ID.Text = frm.sel_SortByRow.Cells("sysk_id_pk").Value
                 Me.txt_sirovina_kategorija.Text = frm.sel_SortByRow.Cells("sysk_name").Value
             End If
+            frm.Dispose()
             Me.txt_sirovina_kategorija.Select()
             Me.txt_sirovina_kategorija.Focus()
         Catch ex As Exception
@@ -686,6 +688,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Sirovina_Query
                 Me.lbl_sirovina_grupa_ID.Text = frm.sel_Row.Cells("gs_id_pk").Value
                 Me.txt_sirovina_grupa.Text = frm.sel_Row.Cells("gs_name").Value
             End If
+            frm.Dispose()
             Me.txt_sirovina_grupa.Select()
             Me.txt_sirovina_grupa.Focus()
         Catch ex As Exception
@@ -714,6 +717,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Sirovina_Query
                 Me.lbl_konobar_ID.Text = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(frm.sel_Row.Cells("kn_id_pk").Value)
                 Me.txt_konobar.Text = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_Row.Cells("kn_name").Value)
             End If
+            frm.Dispose()
             Me.txt_konobar.Select()
             Me.txt_konobar.Select()
         Catch ex As Exception
@@ -746,6 +750,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Sirovina_Query
                 Me.lbl_stol_ID.Text = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(frm.sel_Row.Cells("st_id_pk").Value)
                 Me.txt_stol.Text = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_Row.Cells("st_name").Value)
             End If
+            frm.Dispose()
             Me.txt_stol.Select()
             Me.txt_stol.Focus()
         Catch ex As Exception
@@ -774,6 +779,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Sirovina_Query
                 Me.lbl_kasa_ID.Text = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(frm.sel_SortByRow.Cells("ks_id_pk").Value)
                 Me.txt_kasa.Text = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_SortByRow.Cells("ks_name").Value)
             End If
+            frm.Dispose()
             Me.txt_kasa.Select()
             Me.txt_kasa.Focus()
         Catch ex As Exception
@@ -800,6 +806,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Sirovina_Query
                 ' Only the name column is taken. No key is kept for the action.
                 Me.txt_akcija.Text = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_SortByRow.Cells("Name").Value)
             End If
+            frm.Dispose()
             Me.txt_akcija.Select()
             Me.txt_akcija.Focus()
 

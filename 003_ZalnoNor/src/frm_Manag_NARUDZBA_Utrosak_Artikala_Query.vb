@@ -716,6 +716,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Artikala_Query
                 lbl_artikal_kategorija_ID.Text = CStr(frm.sel_SortByRow.Cells("syak_id_pk").Value)
                 txt_artikal_kategorija.Text = CStr(frm.sel_SortByRow.Cells("syak_name").Value)
             End If
+            frm.Dispose()
 
             txt_artikal_kategorija.Select()
             txt_artikal_kategorija.Focus()
@@ -739,6 +740,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Artikala_Query
                 lbl_artikal_grupa_ID.Text = CStr(frm.sel_Row.Cells("ga_id_pk").Value)
                 txt_artikal_grupa.Text = CStr(frm.sel_Row.Cells("ga_name").Value)
             End If
+            frm.Dispose()
 
             txt_artikal_grupa.Select()
             txt_artikal_grupa.Focus()
@@ -765,6 +767,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Artikala_Query
                 lbl_konobar_ID.Text = CStr(mod_convert_data_DB_To_APP_Get_INTEGER(frm.sel_Row.Cells("kn_id_pk").Value))
                 txt_konobar.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_Row.Cells("kn_name").Value)
             End If
+            frm.Dispose()
 
             txt_konobar.Select()
             txt_konobar.Select()
@@ -795,6 +798,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Artikala_Query
                 lbl_stol_ID.Text = CStr(mod_convert_data_DB_To_APP_Get_INTEGER(frm.sel_Row.Cells("st_id_pk").Value))
                 txt_stol.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_Row.Cells("st_name").Value)
             End If
+            frm.Dispose()
 
             txt_stol.Select()
             txt_stol.Focus()
@@ -819,6 +823,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Artikala_Query
                 lbl_kasa_ID.Text = CStr(mod_convert_data_DB_To_APP_Get_INTEGER(frm.sel_SortByRow.Cells("ks_id_pk").Value))
                 txt_kasa.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_SortByRow.Cells("ks_name").Value)
             End If
+            frm.Dispose()
 
             txt_kasa.Select()
             txt_kasa.Focus()
@@ -845,6 +850,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Artikala_Query
                 ' handler.
                 txt_akcija.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_SortByRow.Cells("Name").Value)
             End If
+            frm.Dispose()
 
             txt_akcija.Select()
             txt_akcija.Focus()

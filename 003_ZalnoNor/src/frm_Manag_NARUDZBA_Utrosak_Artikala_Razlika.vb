@@ -617,7 +617,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Artikala_Razlika
         Try
 
             Dim var_Suma_Razlike As Double = var_CurrentObj.TOT_Total_RAZLIKA
-            Dim var_frmPub_PRINT_POS As New frm_Pub_PRINT_POS(varConfig_PRINTER_POS, var_CurrentObj.TOT_Total_NARUDZBE)
+            Dim var_frmPub_PRINT_POS As New frm_Pub_PRINT_POS(varConfig_PRINTER_POS, var_Suma_Razlike)
             ' The same print index is used for POS, A4, PDF and e-mail, so all outputs identify
             ' this report the same way.
             var_frmPub_PRINT_POS.SetPrintObjectAndIndex(var_CurrentObj, Enum_PrintIndex.PRINT_MANAG_NARUDZBA_UTROSAK_ARTIKALA_RAZLIKA)

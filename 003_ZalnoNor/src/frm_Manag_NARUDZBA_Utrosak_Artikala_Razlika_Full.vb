@@ -445,6 +445,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Artikala_Razlika_Full
                 var_CurrentObj.SortBy_Index = CInt(tmp_frm_Pub_LIST_SELECT_SORTBY.sel_SortByRow.Cells("SortIndex").Value)
                 Call Apply_GridListSort()
             End If
+            tmp_frm_Pub_LIST_SELECT_SORTBY.Dispose()
 
         Catch ex As Exception
             Dim tmp_error_message As String = mod_public_Get_DBase_ErrorMessage(ex.ToString)
@@ -478,6 +479,7 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Artikala_Razlika_Full
                 Case 5 'EMAIL
                     Call StartOption_EMAIL_SEND()
             End Select
+            tmp_frm_Pub_PRINT_Select.Dispose()
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("14225014" + vbNewLine + ex.ToString)

@@ -288,6 +288,7 @@ LBL_EXIT:
                     Call mod_ultra_grid_SelectRow(UltraGrid_Main, i_row_act_index)
                     Call mod_ultra_grid_SelectRow(UltraGrid_Main, "wks_id_pk", i_wks_id_pk)
                 End If
+                f_otvoreniRacun.Dispose()
             End If
 
         Catch ex As Exception

@@ -675,7 +675,7 @@ Public Class frm_Manag_PONUDA_Item
         Try
 
             var_artikal_naziv = mod_convert_data_DB_To_APP_Get_TEXT(CurrentBillRow.Cells("ar_naziv").Value)
-            If CurrentBillRow.Cells("pns_artikal_id_fk").Value Is DBNull.Value Then
+            If CurrentBillRow.Cells("pns_gpdv_id_fk").Value Is DBNull.Value Then
                 var_pdv_postotak = 0
             Else
                 var_pdv_postotak = mod_convert_data_DB_To_APP_Get_DOUBLE(CurrentBillRow.Cells("gpdv_postotak").Value)
@@ -721,7 +721,7 @@ Public Class frm_Manag_PONUDA_Item
         Try
 
             var_artikal_naziv = mod_convert_data_DB_To_APP_Get_TEXT(CurrentBillRow.Cells("ar_naziv").Value)
-            If CurrentBillRow.Cells("pns_artikal_id_fk").Value Is DBNull.Value Then
+            If CurrentBillRow.Cells("pns_gpdv_id_fk").Value Is DBNull.Value Then
                 var_pdv_postotak = 0
             Else
                 var_pdv_postotak = mod_convert_data_DB_To_APP_Get_DOUBLE(CurrentBillRow.Cells("gpdv_postotak").Value)
@@ -911,6 +911,7 @@ Public Class frm_Manag_PONUDA_Item
                     'GET ARTIKAL AND ADD TO PONUDU
                     UltraGrid_Main_ADD_ARTIKAL_ULTRAGRIDROW(Frm_Artikli.sel_row)
                     RecalculateAndDisplay_Ponuda_TotalValues()
+                    IsFormDirty = True
 
                 End If
             End If

@@ -441,6 +441,7 @@ Public Class frm_Manag_PONUDA_Zaglavlje
                 CurPonudaObj.Tvrtka_OIB = mod_convert_data_DB_To_APP_Get_TEXT(TVRTKE.sel_Row.Cells("tv_oib").Value)
                 txt_kupac.Text = mod_convert_data_DB_To_APP_Get_TEXT(TVRTKE.sel_Row.Cells("tv_ime").Value)
             End If
+            TVRTKE.Dispose()
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("42067016" & vbNewLine & ex.ToString)
@@ -466,6 +467,7 @@ Public Class frm_Manag_PONUDA_Zaglavlje
                 CurPonudaObj.Konobar_Name = mod_convert_data_DB_To_APP_Get_TEXT(KON.sel_Row.Cells("kn_name").Value)
                 txt_kreator.Text = mod_convert_data_DB_To_APP_Get_TEXT(KON.sel_Row.Cells("kn_name").Value)
             End If
+            KON.Dispose()
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("42067015" & vbNewLine & ex.ToString)

@@ -541,6 +541,7 @@ Public Class frm_Manag_RACUN_Dostava_Nepotpisanih
                     Dim detFrom As New frm_Pregledi_RACUN_Item
                     detFrom.SetData(ObjSEL)
                     detFrom.ShowDialog()
+                    detFrom.Dispose()
                 End If
             End If
         Catch ex As Exception
@@ -641,6 +642,7 @@ Public Class frm_Manag_RACUN_Dostava_Nepotpisanih
             Dim lCount_TOTAL As Integer = frmPotpis_Naknada.count_TOTAL
             Dim lCount_OK As Integer = frmPotpis_Naknada.count_OK
             Dim lCount_ERRORS As Integer = frmPotpis_Naknada.count_ERRORS
+            frmPotpis_Naknada.Dispose()
 
             Dim Fiknalni_string As String = frmManagFiskNepotp_Msgbox_AKCIJA_POTPISIVANJA_ZAVRSENA & " " & frmManagFiskNepotp_Msgbox_BROJ_POTPISANIH_RACUNA & " " & lCount_OK & ". " & frmManagFiskNepotp_Msgbox_BROJ_GRESAKA & " " & lCount_ERRORS & "."
             Dim MsgList3 As New frm_Pub_MESSAGEBOX(Fiknalni_string, Enum_MessageBox.MSG_INFO)

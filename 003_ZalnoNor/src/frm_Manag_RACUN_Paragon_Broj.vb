@@ -428,6 +428,7 @@ Public Class frm_Manag_RACUN_Paragon_Broj
                 VarCurObj.SortBy_Index = frm.sel_SortByRow.Cells("SortIndex").Value
                 Call Apply_SortByCurrentIndex()
             End If
+            frm.Dispose()
         Catch ex As Exception
             mod_log_ErrorFileWrite("25808024" & vbNewLine & ex.ToString)
         End Try
@@ -447,6 +448,7 @@ Public Class frm_Manag_RACUN_Paragon_Broj
                 Dim frm As New frm_Pregledi_RACUN_Item()
                 frm.SetData(newRacun)
                 frm.ShowDialog()
+                frm.Dispose()
             End If
         Catch ex As Exception
             mod_log_ErrorFileWrite("25808025" & vbNewLine & ex.ToString)
@@ -509,11 +511,11 @@ Public Class frm_Manag_RACUN_Paragon_Broj
             ' InputValue is only compared against the cancel marker. The text that gets saved is
             ' read from the shared touch keyboard's keyboard_string, with every ";" removed.
             objRacun.Fisk_fis_paragon_broj = memFrm_Touch_Keyboard_FULL.keyboard_string.Replace(";", "")
-            ' The grid cell is written before the archive update. An exception in the update is
-            ' only logged, and the cell keeps the new number.
-            UltraGrid_Main.ActiveRow.Cells("rz_fis_paragon_broj").Value = mod_convert_data_DB_To_APP_Get_TEXT(objRacun.Fisk_fis_paragon_broj)
-
+            ' The grid cell is written after the archive update. An exception in the update is
+            ' only logged, and the cell keeps the old number.
             objRacun = var_DatabaseObject.DBase_Konobar_Update_RACUN_FISKALIZACIJA_ARCHIVE(objRacun)
+
+            UltraGrid_Main.ActiveRow.Cells("rz_fis_paragon_broj").Value = mod_convert_data_DB_To_APP_Get_TEXT(objRacun.Fisk_fis_paragon_broj)
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("25808028" & vbNewLine & ex.ToString)

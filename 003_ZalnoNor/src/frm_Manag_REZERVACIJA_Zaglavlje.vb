@@ -75,7 +75,7 @@ Public Class frm_Manag_REZERVACIJA_Zaglavlje
 
             ' if date time is empty, fill with the current value
             If CurReservationObj.VrijemeRezervacije.Year = 1 Then
-                UltraCalCombo_Datum.Value = DBNull.Value
+                UltraCalCombo_Datum.Value = Now
                 txt_hour.Text = Now.Hour
                 txt_minute.Text = Now.Minute
             Else
@@ -631,6 +631,7 @@ Public Class frm_Manag_REZERVACIJA_Zaglavlje
                 ' show data
                 txt_konobar.Text = mod_convert_data_DB_To_APP_Get_TEXT(frmKonobar.sel_Row.Cells("kn_name").Value)
             End If
+            frmKonobar.Dispose()
             txt_konobar.Select()
             txt_konobar.Select()
         Catch ex As Exception
@@ -669,6 +670,7 @@ Public Class frm_Manag_REZERVACIJA_Zaglavlje
                 ' show data
                 txt_stol.Text = mod_convert_data_DB_To_APP_Get_INTEGER(frmStol.sel_Row.Cells("st_name").Value)
             End If
+            frmStol.Dispose()
             txt_stol.Select()
             txt_stol.Focus()
         Catch ex As Exception

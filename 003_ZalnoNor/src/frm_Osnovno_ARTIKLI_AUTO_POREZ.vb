@@ -371,6 +371,7 @@ Public Class frm_Osnovno_ARTIKLI_AUTO_POREZ
 
 
             End If
+            frmSelect.Dispose()
 
             'TRIGGERS LOSTFOCUS EVENT
             Me.txt_cur_porez_name.Select()
@@ -414,6 +415,7 @@ Public Class frm_Osnovno_ARTIKLI_AUTO_POREZ
 
 
             End If
+            frmSelect.Dispose()
 
             'TRIGGERS LOSTFOCUS EVENT
             Me.txt_new_porez_name.Select()
@@ -462,6 +464,7 @@ Public Class frm_Osnovno_ARTIKLI_AUTO_POREZ
 
 
             End If
+            frmSelect.Dispose()
 
             'TRIGGERS LOSTFOCUS EVENT
             Me.txt_cur_porez_name.Select()
@@ -506,6 +509,7 @@ Public Class frm_Osnovno_ARTIKLI_AUTO_POREZ
 
 
             End If
+            frmSelect.Dispose()
 
             'TRIGGERS LOSTFOCUS EVENT
             Me.txt_new_porez_name.Select()

@@ -489,9 +489,9 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
     Private Sub txt_opis_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_opis.KeyPress
         Try
 
-            ' Enter and other control characters are not inserted into the description; Enter is
-            ' handled in KeyDown as navigation instead.
-            If Char.IsControl(e.KeyChar) Then
+            ' Enter and other control characters except Backspace are not inserted into the
+            ' description; Enter is handled in KeyDown as navigation instead.
+            If Char.IsControl(e.KeyChar) AndAlso e.KeyChar <> ControlChars.Back Then
                 e.Handled = True
             End If
 

@@ -253,8 +253,8 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
                 Dim frm As New frm_Pub_MESSAGEBOX("Akcija je zaustavljena! Definirajte jedinicu mjere (JMJ) artikla!", Enum_MessageBox.MSG_ERROR)
                 frm.ShowDialog()
                 frm.Dispose()
-                Me.txt_PDV.Select()
-                Me.txt_PDV.Focus()
+                Me.txt_jmj.Select()
+                Me.txt_jmj.Focus()
                 Exit Sub
             End If
 
@@ -419,6 +419,7 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
                     str_frmArticlesDetails_MsgBox_Error_Naziv_AndroidCharError, _
                     Enum_MessageBox.MSG_ERROR)
                 frm.ShowDialog()
+                frm.Dispose()
                 Me.txt_name.Select()
                 Me.txt_name.Focus()
                 Exit Sub
@@ -430,8 +431,9 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
                     str_frmArticlesDetails_MsgBox_Error_JMJ_AndroidCharError, _
                     Enum_MessageBox.MSG_ERROR)
                 frm.ShowDialog()
-                Me.txt_name.Select()
-                Me.txt_name.Focus()
+                frm.Dispose()
+                Me.txt_jmj.Select()
+                Me.txt_jmj.Focus()
                 Exit Sub
             End If
 
@@ -441,8 +443,9 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
                     str_frmArticlesDetails_MsgBox_Error_Opis_AndroidCharError, _
                     Enum_MessageBox.MSG_ERROR)
                 frm.ShowDialog()
-                Me.txt_name.Select()
-                Me.txt_name.Focus()
+                frm.Dispose()
+                Me.txt_opis.Select()
+                Me.txt_opis.Focus()
                 Exit Sub
             End If
 
@@ -470,13 +473,14 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
                                 str_frmArticlesDetails_MsgBox_Error_AutoNorm_SirovExists, _
                                 Enum_MessageBox.MSG_ERROR)
                             frm.ShowDialog()
+                            frm.Dispose()
                             Exit Sub
                         End If
 
                         ' The article is inserted first so its ID exists for the recipe row. Any
-                        ' failure later in this block is reported by the Catch below, and the
-                        ' method then continues to the touch-screen links, the log entry and
-                        ' closing the dialog.
+                        ' failure later in this block is reported by the Catch below, and if the
+                        ' article was inserted the method then continues to the touch-screen
+                        ' links, the log entry and closing the dialog.
                         objArtikal = var_DatabaseObject.DBase_Insert_ARTIKLI(objArtikal)
                         'INSERT NORMATIVA
                         Dim objNorm As New cls_osn_SIROVINA_Item
@@ -514,6 +518,8 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
                         Dim str_Msg As String = mod_public_Get_DBase_ErrorMessage(ex.ToString)
                         Dim frm As New frm_Pub_MESSAGEBOX(str_Msg, Enum_MessageBox.MSG_ERROR)
                         frm.ShowDialog()
+                        frm.Dispose()
+                        If objArtikal.ID = -1 Then Exit Sub
                     End Try
 
                 Else        'NE TREBA NORMATIV
@@ -570,6 +576,7 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
             Dim str_Msg As String = mod_public_Get_DBase_ErrorMessage(ex.ToString)
             Dim frm As New frm_Pub_MESSAGEBOX(str_Msg, Enum_MessageBox.MSG_ERROR)
             frm.ShowDialog()
+            frm.Dispose()
             Me.txt_name.Select()
             Me.txt_name.Focus()
         End Try

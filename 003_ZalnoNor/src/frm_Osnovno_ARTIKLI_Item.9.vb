@@ -34,6 +34,7 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
                 txt_jmj.Select()
                 txt_jmj.Focus()
             End If
+            frm_Select_OSN_Item.Dispose()
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("643222133" & vbCrLf & ex.ToString)
@@ -90,6 +91,7 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
                 ' as they were.
                 Flag_TSgroup_Changed = True 'set changes
             End If
+            frm_SMULC.Dispose()
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("623434033" & vbCrLf & ex.ToString)

@@ -108,7 +108,7 @@ Public Class frm_Osnovno_ARTIKLI_KPD_List
                     lbl_sortBy.Text = str_REDOSLIJED & " " & str_SortBy_KPD_SIFRA
 
                 Case Else
-                    CurObj.SortBy_Description = 1
+                    CurObj.SortBy_Index = 1
                     CurObj.Artikli_KPD_Sifre_DView.Sort = "ar_sifra"
 
                     CurObj.SortBy_Description = str_REDOSLIJED & " " & str_SortBy_SIFRA

@@ -118,6 +118,7 @@ Partial Public Class frm_Osnovno_ARTIKLI_List
 
             Me.var_PNG_path = frm_keeper_item.var_PNG_path
             Me.var_JPG_path = frm_keeper_item.var_JPG_path
+            frm_keeper_item.Dispose()
 
 
         Catch ex As Exception
@@ -213,6 +214,7 @@ Partial Public Class frm_Osnovno_ARTIKLI_List
             'TouchScreeen grupe END
 
             frm_keeper_item.ShowDialog()
+            frm_keeper_item.Dispose()
 
         Catch ex As Exception
             Dim var_error_text As String = mod_PUBLIC_FUNCTIONS.mod_public_Get_DBase_ErrorMessage(ex.ToString)

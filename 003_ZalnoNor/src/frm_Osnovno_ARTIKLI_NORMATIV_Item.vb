@@ -602,7 +602,7 @@ Public Class frm_Osnovno_ARTIKLI_NORMATIV_Item
 
                     If DataGridView_Normativ.SelectedCells.Count = 0 Then
 
-                        Me.DataGridView_Normativ.Rows(Me.DataGridView_Normativ.Rows.Count - 2).Cells("si_ime").Selected = True
+                        Me.DataGridView_Normativ.Rows(LocCurrentRow).Cells("si_ime").Selected = True
                     End If
                 End If
             End If

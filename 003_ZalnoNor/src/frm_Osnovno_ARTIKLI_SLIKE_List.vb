@@ -355,6 +355,9 @@ Public Class frm_Osnovno_ARTIKLI_SLIKE_List
 
             End Select
 
+            ' Nakon sortiranja ponovo popunjavam slike i ikone po redovima.
+            UltraGrid_Main_InitializeRows()
+
             ' Changes UltraGrid HEADER
             Redisplay_UltraGrid_HEADER()
 

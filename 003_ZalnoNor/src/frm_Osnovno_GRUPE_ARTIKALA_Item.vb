@@ -179,6 +179,7 @@ Public Class frm_Osnovno_GRUPE_ARTIKALA_Item
                 ' empties both as well.
                 Me.lbl_kategorija_ID.Text = bInt
             End If
+            Call frm_CUSTOMER_LIST.Dispose()
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("76735006" & vbNewLine & ex.ToString)
@@ -523,6 +524,7 @@ Public Class frm_Osnovno_GRUPE_ARTIKALA_Item
             Dim txt_Message As String = mod_public_Get_DBase_ErrorMessage(ex.ToString)
             Dim msgBox As New frm_Pub_MESSAGEBOX(txt_Message, Enum_MessageBox.MSG_ERROR)
             Call msgBox.ShowDialog()
+            Call msgBox.Dispose()
             Call mod_log_ErrorFileWrite("76735017" & vbNewLine & ex.ToString)
 
         End Try

@@ -353,6 +353,7 @@ Public Class frm_Osnovno_GRUPE_PDV_Item
     Private Sub UltraButton_OK_Click(sender As System.Object, e As System.EventArgs) Handles UltraButton_OK.Click
         Try
             'Transfer All data from form controls to data object
+            Call txt_postotak_Validating(txt_postotak, New System.ComponentModel.CancelEventArgs())
             var_CurrentPDVgroup.Postotak = CDbl(txt_postotak.Text)
             var_CurrentPDVgroup.Naziv = txt_naziv.Text.Trim
             var_CurrentPDVgroup.Tip_Poreza_Int = mod_convert_data_STRING_To_INTEGER(lbl_tip_poreza_int.Text)

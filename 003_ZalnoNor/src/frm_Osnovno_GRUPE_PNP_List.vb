@@ -149,6 +149,7 @@ Public Class frm_Osnovno_GRUPE_PNP_List
 
             SET_GUI_FORMS_LABEL_HEADLINE(Me.lbl_headline)
             SET_GUI_FORMS_LABEL_F_OPTIONS(Me.lab_F_options_1)
+            SET_GUI_FORMS_LABEL_F_OPTIONS(Me.lab_F_options_2)
             SET_GUI_FORMS_ULTRA_GRID(Me.UltraGrid_Main)
 
             SET_GUI_FORMS_ULTRA_BUTTON(Me.UltraButton_Upis)

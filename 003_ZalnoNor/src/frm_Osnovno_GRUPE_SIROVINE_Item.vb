@@ -58,6 +58,7 @@ Public Class frm_Osnovno_GRUPE_SIROVINE_Item
             ElseIf e.KeyCode = Keys.F9 Then
                 ' The OK handler ignores its arguments, so passing Nothing is enough for F9 to
                 ' save.
+                Me.Validate()
                 Call UltraButton_OK_Click(Nothing, Nothing)
             End If
             '##MOD_SUPRESS ## 
@@ -156,6 +157,7 @@ Public Class frm_Osnovno_GRUPE_SIROVINE_Item
                 txt_kategorija.Text = naziv
                 lbl_kategorija_ID.Text = id_pk
             End If
+            dialog_sel_Category.Dispose()
         Catch ex As Exception
             ' ## MOD_ERR_1
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("76738006" & vbCrLf & ex.ToString())
@@ -472,6 +474,7 @@ Public Class frm_Osnovno_GRUPE_SIROVINE_Item
             Dim newErrorString As String = mod_public_Get_DBase_ErrorMessage(ex.ToString())
             Dim MsgFrm_Error1 As New frm_Pub_MESSAGEBOX(newErrorString, Enum_MessageBox.MSG_ERROR)
             MsgFrm_Error1.ShowDialog()
+            MsgFrm_Error1.Dispose()
             '##MOD_ERR_19001
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("76738017" & vbCrLf & ex.ToString())
         End Try

@@ -66,7 +66,7 @@ Public Class frm_Osnovno_GRUPE_TOUCH_ARTIKLI_List
 
     ''' <summary>
     ''' When anything changed, every article link of this group is deleted and then reinserted in
-    ''' the current view order. Nothing here cancels the close, so an exception is only logged and
+    ''' the current view order. Nothing here cancels the close, so an exception is logged and shown and
     ''' the dialog still closes. Saving also does not depend on whether Escape (OK) or the cancel
     ''' button (Cancel) closed the form.
     ''' </summary>
@@ -100,6 +100,10 @@ Public Class frm_Osnovno_GRUPE_TOUCH_ARTIKLI_List
             End If
         Catch ex As Exception
             mod_log_ErrorFileWrite("76092343331" & vbNewLine & ex.ToString)
+            Dim Local_ErrMSG As String = mod_public_Get_DBase_ErrorMessage(ex.ToString)
+            Dim Local_Var_MessageObj As New frm_Pub_MESSAGEBOX(Local_ErrMSG,
+                                                               Enum_MessageBox.MSG_ERROR)
+            Local_Var_MessageObj.ShowDialog()
         End Try
     End Sub
 
@@ -480,6 +484,7 @@ Public Class frm_Osnovno_GRUPE_TOUCH_ARTIKLI_List
 
                 Next
             End If
+            LocObj.Dispose()
 
             ' Set even when the selection dialog was cancelled, so closing after opening this
             ' option always rewrites the group.

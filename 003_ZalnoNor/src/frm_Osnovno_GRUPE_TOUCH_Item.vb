@@ -428,6 +428,7 @@ Public Class frm_Osnovno_GRUPE_TOUCH_Item
             If m_has_Android_special_chars = True Then
                 Dim tmpMessageBox As New frm_Pub_MESSAGEBOX(frm_admin_TSGrupe_Error_Naziv_AndroidCharError, Enum_MessageBox.MSG_ERROR)
                 tmpMessageBox.ShowDialog()
+                tmpMessageBox.Dispose()
                 Exit Sub
             End If
 
@@ -449,6 +450,7 @@ Public Class frm_Osnovno_GRUPE_TOUCH_Item
             Dim tmpError As String = mod_public_Get_DBase_ErrorMessage(ex.ToString)
             Dim tmpMessageBox As New frm_Pub_MESSAGEBOX(tmpError, Enum_MessageBox.MSG_ERROR)
             tmpMessageBox.ShowDialog()
+            tmpMessageBox.Dispose()
             Call mod_log_ErrorFileWrite("457780014" & vbNewLine & ex.ToString)
         End Try
     End Sub
@@ -543,6 +545,7 @@ Public Class frm_Osnovno_GRUPE_TOUCH_Item
                     lbl_index_color_color.BackColor = Me.BackColor
                 End If
             End If
+            frm_Pub_SELECT_COLOR_tmp.Dispose()
             txt_index_color.Select()
             txt_index_color.Focus()
         Catch ex As Exception

@@ -255,6 +255,7 @@ Public Class frm_Osnovno_KONOBARI_Item
             lbl_dateEnd.Text = ""
 
             lbl_note.Text = ""
+            txt_note.Text = ""
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("44309005" & vbNewLine & ex.ToString)
@@ -481,7 +482,7 @@ Public Class frm_Osnovno_KONOBARI_Item
             lbl_dateStart.Visible = False
             UltraCalCombo_Datum_START.Visible = True
             lbl_dateEnd.Visible = False
-            UltraCalCombo_Datum_START.Visible = True
+            UltraCalCombo_Datum_END.Visible = True
             lbl_note.Visible = False
             txt_note.Visible = True
 
@@ -499,12 +500,16 @@ Public Class frm_Osnovno_KONOBARI_Item
                 UltraButton_up.Visible = True
                 UltraButton_down.Visible = True
                 UltraButton_OK.Visible = True
+                btn_status_Konobar.Visible = True
+                btn_status_Voditelj.Visible = True
 
             End If
 
             ' A new record starts at the name. An existing one cannot change name or OIB, so
             ' editing starts at the password.
             If enum_FormMode = Enum_DialogMode.VIEW_NEW Then
+                txt_name.Enabled = True
+                txt_oib.Enabled = True
                 txt_name.Select()
                 txt_name.Focus()
             Else
@@ -587,6 +592,7 @@ Public Class frm_Osnovno_KONOBARI_Item
                     If frmKeyboard.DialogResult = Windows.Forms.DialogResult.OK Then
                         txt_oib.Text = frmKeyboard.keyboard_string
                     End If
+                    frmKeyboard.Dispose()
                     txt_oib.Select()
                     txt_oib.Focus()
 

@@ -239,19 +239,21 @@ Public Class frm_Osnovno_KONOBARI_List
             Dim myExists As Boolean = False
 
             Dim ii As Integer
-            Dim iRowsCount As Integer = UltraGrid_Main.Rows.Count
+            Dim myTable As DataTable = Var_CurrentList_Obj.Lista_DView.Table
+            Dim iRowsCount As Integer = myTable.Rows.Count
             Dim iCurrentROW_ID_VALUE As Integer = 0
-            ' Only rows the grid currently shows are scanned. Waiters hidden by the
-            ' active/inactive filter or by the name search are not compared.
+            ' All rows of the underlying table are scanned, including waiters hidden by the
+            ' active/inactive filter or by the name search. Deleted rows are skipped.
             For ii = 0 To iRowsCount - 1
-                iCurrentROW_ID_VALUE = mod_convert_data_DB_To_APP_Get_INTEGER(UltraGrid_Main.Rows(ii).Cells("kn_id_pk").Value)
+                If myTable.Rows(ii).RowState = DataRowState.Deleted Then Continue For
+                iCurrentROW_ID_VALUE = mod_convert_data_DB_To_APP_Get_INTEGER(myTable.Rows(ii)("kn_id_pk"))
 
                 ' The row with KonobarID is skipped, so a waiter being edited does not clash with
                 ' its own code.
                 If KonobarID <> iCurrentROW_ID_VALUE Then
                     ' This is an exact, case-sensitive match under the default Binary compare. An
                     ' empty InCodeText matches any other row whose kn_barcode is also empty.
-                    If InCodeText = mod_convert_data_DB_To_APP_Get_TEXT(UltraGrid_Main.Rows(ii).Cells("kn_barcode").Value) Then
+                    If InCodeText = mod_convert_data_DB_To_APP_Get_TEXT(myTable.Rows(ii)("kn_barcode")) Then
                         myExists = True
                         Exit For
                     End If

@@ -407,7 +407,7 @@ Public Class frm_Osnovno_MJESTA_IZDAVANJA_Item
             Dim msg As String = ""
             msg = mod_public_Get_DBase_ErrorMessage(ex.ToString)
             Dim f As New frm_Pub_MESSAGEBOX(msg, Enum_MessageBox.MSG_ERROR)
-            f.ShowDialog()
+            f.ShowDialog() : f.Dispose()
             mod_log_ErrorFileWrite("102099013" & vbNewLine & ex.ToString)
         End Try
     End Sub

@@ -121,6 +121,7 @@ Public Class frm_Osnovno_MJESTA_IZDAVANJA_List
             Me.BackColor = ObjSkin_FORMS.Form_BackColor
             SET_GUI_FORMS_LABEL_HEADLINE(Me.lbl_headline)
             SET_GUI_FORMS_LABEL_F_OPTIONS(Me.lab_F_options_1)
+            SET_GUI_FORMS_LABEL_F_OPTIONS(Me.lab_F_options_2)
             SET_GUI_FORMS_ULTRA_GRID(Me.UltraGrid_Main)
             SET_GUI_FORMS_ULTRA_BUTTON(Me.UltraButton_Upis)
             SET_GUI_FORMS_ULTRA_BUTTON(Me.UltraButton_Izmjena)

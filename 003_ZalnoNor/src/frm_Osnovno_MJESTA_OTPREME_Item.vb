@@ -363,6 +363,7 @@ Public Class frm_Osnovno_MJESTA_OTPREME_Item
             errormessage = mod_public_Get_DBase_ErrorMessage(ex.ToString)
             Dim mydialog = New frm_Pub_MESSAGEBOX(errormessage, Enum_MessageBox.MSG_ERROR)
             mydialog.ShowDialog()
+            mydialog.Dispose()
             mod_log_ErrorFileWrite("172099013" & vbNewLine & ex.ToString)
         End Try
     End Sub

@@ -283,7 +283,7 @@ Public Class frm_Osnovno_MJESTA_OTPREME_List
 
         Try
 
-            Dim frm As New frm_Osnovno_MJESTA_OTPREME_Item
+            Using frm As New frm_Osnovno_MJESTA_OTPREME_Item
 
             frm.DisplayData(Nothing, Enum_DialogMode.VIEW_NEW)
 
@@ -317,6 +317,8 @@ Public Class frm_Osnovno_MJESTA_OTPREME_List
 
             End If
 
+            End Using
+
         Catch ex As Exception
 
             ' User actions show the database error message as well as logging it. The other
@@ -339,7 +341,7 @@ Public Class frm_Osnovno_MJESTA_OTPREME_List
 
             Dim CurrentRow As Infragistics.Win.UltraWinGrid.UltraGridRow
 
-            Dim frm As New frm_Osnovno_MJESTA_OTPREME_Item
+            Using frm As New frm_Osnovno_MJESTA_OTPREME_Item
 
             Dim curRecord As New cls_osn_MJESTO_OTPREME_Item
 
@@ -381,6 +383,8 @@ Public Class frm_Osnovno_MJESTA_OTPREME_List
 
 
             End If
+
+            End Using
 
         Catch ex As Exception
 

@@ -341,7 +341,7 @@ Public Class frm_Osnovno_NAPOMENE_ARTIKAL_NAPOMENE_List
             End If
 
             '--- Call For select Form --------------------------
-            Dim frmMultiSel As New frm_Osnovno_NAPOMENE_List_MultiSelect
+            Using frmMultiSel As New frm_Osnovno_NAPOMENE_List_MultiSelect
             frmMultiSel.SetData(Me.V_NapomeneDTable)
             frmMultiSel.ShowDialog()
             ' Repaints this form after the modal picker closes, before the database inserts below
@@ -393,6 +393,7 @@ Public Class frm_Osnovno_NAPOMENE_ARTIKAL_NAPOMENE_List
 
                 Next
             End If
+            End Using
 
         Catch ex As Exception
 

@@ -212,6 +212,7 @@ Public Class frm_Osnovno_NAPOMENE_Item
             If bln_Name_ContainsAndroidSpecialChars = True Then
                 Dim fmsg As frm_Pub_MESSAGEBOX = New frm_Pub_MESSAGEBOX(frm_admin_OsnNapItem_Msg_Error_Naziv_AndroidCharError, Enum_MessageBox.MSG_ERROR)
                 fmsg.ShowDialog()
+                fmsg.Dispose()
                 Exit Sub
             End If
 
@@ -233,6 +234,7 @@ Public Class frm_Osnovno_NAPOMENE_Item
 
             Dim frmE As New frm_Pub_MESSAGEBOX(str_msg, Enum_MessageBox.MSG_ERROR)
             Call frmE.ShowDialog()
+            Call frmE.Dispose()
 
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("7880011" & vbNewLine & ex.ToString)
         End Try

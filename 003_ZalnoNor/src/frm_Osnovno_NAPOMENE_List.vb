@@ -292,8 +292,8 @@ Public Class frm_Osnovno_NAPOMENE_List
                 ' new note is attached to no articles yet.
                 Dim obj As DataRowView = Var_CurrentDataView.AddNew()
                 obj.Item("nr_id_pk") = objNew.Var_Nap_ID
-                ' The grid copy drops every semicolon, so "a;b" is shown as "ab".
-                obj.Item("nr_napomena") = objNew.Var_Nap_Name.Replace(";", "")
+                ' The grid copy keeps the note text exactly as it was saved.
+                obj.Item("nr_napomena") = objNew.Var_Nap_Name
                 obj.Item("BrArt") = 0
                 obj.EndEdit()
                 mod_ultra_grid_SelectRow(UltraGrid_Main, "nr_id_pk", CStr(objNew.Var_Nap_ID))

@@ -465,8 +465,9 @@ Public Class frm_Osnovno_NAPOMENE_List_MultiSelect
 
                 ' Make newly added note the current row
                 mod_ultra_grid_SelectRow(UltraGrid_Main, "nr_id_pk", CStr(frm_AddItem.Var_Nap_ID))
-                UltraGrid_Main.Text = frm_admin_OsnNap_gridCaption & " " & Var_CurrentDataView.Count
+                Call RedisplayGridHeaderText()
             End If
+            frm_AddItem.Dispose()
 
 
         Catch ex As Exception
@@ -519,6 +520,7 @@ Public Class frm_Osnovno_NAPOMENE_List_MultiSelect
                     UltraGrid_Main.DisplayLayout.RowScrollRegions(0).ScrollRowIntoView(Var_Row)
                 End If
             End If
+            frm_EditItem.Dispose()
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("447123201" & vbNewLine & ex.ToString)
@@ -559,8 +561,9 @@ Public Class frm_Osnovno_NAPOMENE_List_MultiSelect
                     ' stops the grid asking again.
                     UltraGrid_Main.ActiveRow.Delete(False)
                     mod_ultra_grid_SelectRow(UltraGrid_Main, Var_DeleteRowIndex)
-                    UltraGrid_Main.Text = frm_admin_OsnNap_gridCaption & " " & Var_CurrentDataView.Count
+                    Call RedisplayGridHeaderText()
                 End If
+                frmMSG_DB.Dispose()
             End If
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("447123200" & vbNewLine & ex.ToString)

@@ -192,6 +192,7 @@ Public Class frm_Osnovno_NARUCITELJI_Item
                 lbl_company.Text = selected_company_NAME
                 txt_company.Text = selected_company_NAME
             End If
+            myfrm.Dispose()
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("2591006" + vbNewLine + ex.ToString)
         End Try
@@ -845,6 +846,7 @@ Public Class frm_Osnovno_NARUCITELJI_Item
                 If (res_oib = False) Then
                     Dim myfrm As New frm_Pub_MESSAGEBOX(str_frmNarucitelji_MsgBox_Error_WrongOIB, Enum_MessageBox.MSG_ERROR)
                     myfrm.ShowDialog()
+                    myfrm.Dispose()
                     Return
                 End If
             End If
@@ -872,6 +874,7 @@ Public Class frm_Osnovno_NARUCITELJI_Item
 
             DataObj.Kartica = txt_kartica.Text.Trim
 
+            Call txt_ALL_Validating(txt_popust, New System.ComponentModel.CancelEventArgs())
             ' Reads back text that the Validating handler or the touch keypad has already clamped
             ' to 0..100 and formatted with two decimals.
             DataObj.Popust = mod_convert_data_STRING_To_DOUBLE(txt_popust.Text.Trim)
@@ -890,6 +893,7 @@ Public Class frm_Osnovno_NARUCITELJI_Item
                     If (check_BarCode_object.ID <> DataObj.ID) Then
                         Dim myfrm As New frm_Pub_MESSAGEBOX(str_frmNarucitelji_MsgBox_Error_KARTICA_EXISTS, Enum_MessageBox.MSG_ERROR)
                         myfrm.ShowDialog()
+                        myfrm.Dispose()
                         Return
                     End If
                 End If
@@ -914,6 +918,7 @@ Public Class frm_Osnovno_NARUCITELJI_Item
             Dim err_message As String = mod_public_Get_DBase_ErrorMessage(ex.ToString)
             Dim myfrm As New frm_Pub_MESSAGEBOX(err_message, Enum_MessageBox.MSG_ERROR)
             myfrm.ShowDialog()
+            myfrm.Dispose()
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("2591015" + vbNewLine + ex.ToString)
         End Try
     End Sub

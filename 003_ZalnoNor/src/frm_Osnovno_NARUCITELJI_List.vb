@@ -788,6 +788,9 @@ Public Class frm_Osnovno_NARUCITELJI_List
                     ' The sort used comes from the reloaded object's SortBy_Index, not from the
                     ' order chosen before the reload.
                     Apply_GridListSort()
+                    If varConfig_ADVANCED_SEARCH = True AndAlso lbl_search.Text <> "" Then
+                        Grid_START_SEARCH_ADVANCED_MAIN(lbl_search.Text)
+                    End If
                     UltraGrid_Main.Text = frm_admin_listSmall_gridCaption_NARUCITELJI & " " &
                                           CStr(UltraGrid_Main.Rows.Count)
                     Dim MyMessage_DONE_OK As New frm_Pub_MESSAGEBOX(str_frmNARUCITELJIlist_DeleteRFID_Done_OK, Enum_MessageBox.MSG_INFO)

@@ -776,6 +776,7 @@ Public Class frm_Osnovno_SIROVINEEXT_Item
                 txt_JMJ.Select()
                 txt_JMJ.Focus()
             End If
+            my_frm_select.Dispose()
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("519630717" & vbNewLine & ex.ToString)
         End Try

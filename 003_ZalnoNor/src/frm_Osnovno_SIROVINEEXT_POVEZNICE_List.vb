@@ -611,6 +611,7 @@ Public Class frm_Osnovno_SIROVINEEXT_POVEZNICE_List
                 'Select previously activerow
                 Call mod_ULTRAGRID_MAIN.mod_ultra_grid_SelectRow_Band_1(UltraGrid_Main, "sxt_id_pk", CStr(ItemForm.CurObj.ID))
             End If
+            ItemForm.Dispose()
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("519630812" & vbCrLf & ex.ToString)
@@ -647,6 +648,7 @@ Public Class frm_Osnovno_SIROVINEEXT_POVEZNICE_List
                         'Select previously activerow
                         Call mod_ULTRAGRID_MAIN.mod_ultra_grid_SelectRow_Band_1(UltraGrid_Main, "sxt_id_pk", CStr(CurObj.ID))
                     End If
+                    ItemForm.Dispose()
 
                 Else
                     '2. Notification Message
@@ -683,6 +685,7 @@ Public Class frm_Osnovno_SIROVINEEXT_POVEZNICE_List
                     Dim ItemForm As New frm_Osnovno_SIROVINEEXT_Item()
                     Call ItemForm.SetData(CurObj, mod_CONSTANTS.Enum_DialogMode.VIEW_READONLY)
                     ItemForm.ShowDialog()
+                    ItemForm.Dispose()
 
                 Else
                     '2. Notification Message

@@ -253,6 +253,7 @@ Public Class frm_Osnovno_SIROVINE_AUTO_POREZ
                 txt_cur_porez_name.Text = local_item_NAME
                 lbl_cur_porez_ID.Text = local_item_ID
             End If
+            frm_AutoPorez_LIST_SELECT_SMALL.Dispose()
             txt_cur_porez_name.Select()
             txt_cur_porez_name.Focus()
 
@@ -284,6 +285,7 @@ Public Class frm_Osnovno_SIROVINE_AUTO_POREZ
                 txt_new_porez_name.Text = local_item_NAME
                 lbl_new_porez_ID.Text = local_item_ID
             End If
+            frm_AutoPorez_LIST_SELECT_SMALL.Dispose()
             txt_new_porez_name.Select()
             txt_new_porez_name.Focus()
 
@@ -314,6 +316,7 @@ Public Class frm_Osnovno_SIROVINE_AUTO_POREZ
                 ' The dialog stays open after each validation message so the user can correct the
                 ' selection.
                 frm_MSG_BOX.ShowDialog()
+                frm_MSG_BOX.Dispose()
                 Exit Sub
             End If
 
@@ -322,6 +325,7 @@ Public Class frm_Osnovno_SIROVINE_AUTO_POREZ
                 'Nova PDV grupa nije odabrana.
                 frm_MSG_BOX = New frm_Pub_MESSAGEBOX(str_frmSirovineAutoPorez_msgErr_NewGroup_Empty, mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
                 frm_MSG_BOX.ShowDialog()
+                frm_MSG_BOX.Dispose()
                 Exit Sub
             End If
 
@@ -332,6 +336,7 @@ Public Class frm_Osnovno_SIROVINE_AUTO_POREZ
                 'Trenutna i nova PDV grupa su iste!
                 frm_MSG_BOX = New frm_Pub_MESSAGEBOX(str_frmSirovineAutoPorez_msgErr_Groups_Identical, mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
                 frm_MSG_BOX.ShowDialog()
+                frm_MSG_BOX.Dispose()
                 Exit Sub
             End If
 
@@ -357,8 +362,10 @@ Public Class frm_Osnovno_SIROVINE_AUTO_POREZ
             frm_MSG_BOX.ShowDialog()
             ' Any answer other than OK leaves the dialog open with both selections kept.
             If frm_MSG_BOX.DialogResult <> System.Windows.Forms.DialogResult.OK Then
+                frm_MSG_BOX.Dispose()
                 Exit Sub
             End If
+            frm_MSG_BOX.Dispose()
 
             ' Both fields are set before DialogResult. Setting DialogResult closes the modal form,
             ' and the caller reads these fields once ShowDialog returns.

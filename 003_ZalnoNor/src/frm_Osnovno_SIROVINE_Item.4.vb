@@ -305,6 +305,7 @@ Partial Public Class frm_Osnovno_SIROVINE_Item
             Dim curSQLErrorNumber As String = mod_public_Get_DBase_ErrorMessage(ex.ToString)
             Dim curMSG As New frm_Pub_MESSAGEBOX(curSQLErrorNumber, Enum_MessageBox.MSG_ERROR)
             curMSG.ShowDialog()
+            curMSG.Dispose()
 
             mod_log_ErrorFileWrite("77333017" & vbNewLine & ex.ToString)
         End Try
@@ -438,6 +439,7 @@ Partial Public Class frm_Osnovno_SIROVINE_Item
                 txt_group.Text = curRowNAME
                 lbl_group_ID.Text = curRowIndex
             End If
+            frmSelect.Dispose()
             txt_group.Select()
             txt_group.Focus()
         Catch ex As Exception
@@ -470,6 +472,7 @@ Partial Public Class frm_Osnovno_SIROVINE_Item
                 ' new category rather than the old one.
                 Check_SirovinaGroup_ByCategory()
             End If
+            frmSelect.Dispose()
             ' Focus always returns to the field, even after a cancel, so its GotFocus hint is
             ' shown again.
             txt_PHO.Select()
@@ -501,6 +504,7 @@ Partial Public Class frm_Osnovno_SIROVINE_Item
                 lbl_JMJ.Text = curRowNAME
 
             End If
+            frmSelect.Dispose()
             txt_JMJ.Select()
             txt_JMJ.Focus()
         Catch ex As Exception

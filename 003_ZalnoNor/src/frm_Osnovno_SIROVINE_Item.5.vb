@@ -45,6 +45,7 @@ Partial Public Class frm_Osnovno_SIROVINE_Item
         lbl_PDV_ID.Text = _gpdv_id
         lbl_PDV_Postotak.Text = _gpdv_postotak
       End If
+      frm.Dispose()
 
       txt_PDV.Select()
       txt_PDV.Focus()
@@ -79,6 +80,7 @@ Partial Public Class frm_Osnovno_SIROVINE_Item
         lbl_Type_index.Text = _stype_id.ToString
         txt_Type.Text = _stype_name
       End If
+      frm.Dispose()
 
       txt_Type.Select()
       txt_Type.Focus()

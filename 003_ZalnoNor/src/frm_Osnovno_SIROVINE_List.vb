@@ -1290,10 +1290,12 @@ Public Class frm_Osnovno_SIROVINE_List
 
                 'GET NEW LISTa
                 Dim list_obj As New cls_osn_SIROVINA_List
-                ' A new, empty list object is passed, so the sort, filter and search settings from
-                ' before the bulk change are not carried over. Reload_All_Data_From_Database keeps
-                ' them.
+                ' A new, empty list object is passed, so the filter and search settings from
+                ' before the bulk change are not carried over; only the sort order is copied back.
+                ' Reload_All_Data_From_Database keeps them all.
                 list_obj = var_DatabaseObject.DBase_Get_SIROVINE_LISTA(list_obj)
+                list_obj.SortBy_Index = Me.Var_CurrentList_Obj.SortBy_Index
+                list_obj.SortBy_Description = Me.Var_CurrentList_Obj.SortBy_Description
 
                 'SET DATA
                 SetData(list_obj)

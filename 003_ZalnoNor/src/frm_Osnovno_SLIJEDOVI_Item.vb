@@ -336,6 +336,7 @@ Public Class frm_Osnovno_SLIJEDOVI_Item
             Dim strEx As String = mod_PUBLIC_FUNCTIONS.mod_public_Get_DBase_ErrorMessage(ex.ToString)
             Dim F_MsgBox As New frm_Pub_MESSAGEBOX(strEx, Enum_MessageBox.MSG_ERROR)
             F_MsgBox.ShowDialog()
+            F_MsgBox.Dispose()
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("925013" & vbCrLf & ex.ToString)
         End Try
     End Sub

@@ -359,6 +359,7 @@ Public Class frm_Osnovno_SLIJEDOVI_List
                 UltraGrid_Main.Text = frm_admin_NarSlijed_gridCaption & " " & CStr(Var_CurrentDataView.Count)
 
             End If
+            frm_item.Dispose()
 
         Catch ex As Exception
 
@@ -411,6 +412,7 @@ Public Class frm_Osnovno_SLIJEDOVI_List
                 End If
 
             End If
+            frm_item.Dispose()
 
 
         Catch ex As Exception

@@ -394,6 +394,7 @@ Public Class frm_Osnovno_SMJENE_Item
 
             Dim frm_Msg As New frm_Pub_MESSAGEBOX(sRet, Enum_MessageBox.MSG_ERROR)
             Call frm_Msg.ShowDialog()
+            Call frm_Msg.Dispose()
 
             Call mod_log_ErrorFileWrite("4005564012" & vbNewLine & ex.ToString)
         End Try

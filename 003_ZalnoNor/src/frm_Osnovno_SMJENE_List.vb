@@ -248,6 +248,7 @@ Public Class frm_Osnovno_SMJENE_List
         CUR_ROW_VIEW.Item("sm_name") = Form_obj.varCurSmjena.Naziv
         CUR_ROW_VIEW.Item("sm_start") = Form_obj.varCurSmjena.Vrijeme_Start
         CUR_ROW_VIEW.Item("sm_end") = Form_obj.varCurSmjena.Vrijeme_End
+        CUR_ROW_VIEW.EndEdit()
 
 
         mod_ultra_grid_SelectRow(UltraGrid_Main, "sm_id_pk", CStr(Form_obj.varCurSmjena.ID))
@@ -255,6 +256,7 @@ Public Class frm_Osnovno_SMJENE_List
         UltraGrid_Main.Text = frm_Osn_Smjene_List_gridCaption & " " & CStr(Var_CurObj.Lista_DView.Count)
 
       End If
+      Form_obj.Dispose()
     Catch ex As Exception
       mod_LOG_ERRORS.mod_log_ErrorFileWrite("99503009" & vbNewLine & ex.ToString)
       Dim msgB_Obj As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
@@ -300,6 +302,7 @@ Public Class frm_Osnovno_SMJENE_List
           UltraGrid_Main.DisplayLayout.RowScrollRegions(0).ScrollRowIntoView(CUR_ROW)
         End If
       End If
+      Form_obj.Dispose()
 
     Catch ex As Exception
       mod_LOG_ERRORS.mod_log_ErrorFileWrite("99503010" & vbNewLine & ex.ToString)

@@ -257,7 +257,7 @@ Public Class frm_Osnovno_STOLOVI_Item
                     End Try
 
                     'show custom numeric keyboard
-                    memFrm_Touch_Keyboard_NUMBER.SetData(-1, str_frmTable_Keyboard_OZNAKA, False)
+                    memFrm_Touch_Keyboard_NUMBER.SetData(preVAL, str_frmTable_Keyboard_OZNAKA, False)
                     Call memFrm_Touch_Keyboard_NUMBER.ShowDialog()    'modal window
 
                     If memFrm_Touch_Keyboard_NUMBER.DialogResult = DialogResult.OK Then

@@ -289,6 +289,7 @@ Public Class frm_Osnovno_TERASE_Item
             If AndroidSpecCharContain = True Then
                 Dim fmr As New frm_Pub_MESSAGEBOX(mod_LANGUAGE.frm_admin_Terase_Error_Naziv_AndroidCharError, mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
                 fmr.ShowDialog()
+                fmr.Dispose()
                 Exit Sub
             End If
 
@@ -310,6 +311,7 @@ Public Class frm_Osnovno_TERASE_Item
 
             Dim frm_dialog_err As New frm_Pub_MESSAGEBOX(SErrorMessage, mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
             frm_dialog_err.ShowDialog()
+            frm_dialog_err.Dispose()
 
             Call mod_log_ErrorFileWrite(50230013 & vbNewLine & ex.ToString)
         End Try

@@ -268,6 +268,7 @@ Public Class frm_Osnovno_TERASE_List
                 '' set number of articles
                 UltraGrid_Main.Text = frm_admin_Terase_gridCaption & " " & Var_CurrentDataView.Count
             End If
+            TmpFormGroupItem.Dispose()
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("79107018" & vbCrLf &
                                         ex.ToString)
@@ -321,6 +322,7 @@ Public Class frm_Osnovno_TERASE_List
                     UltraGrid_Main.DisplayLayout.RowScrollRegions(0).ScrollRowIntoView(TmpRow)
                 End If
             End If
+            TmpFormGroupItem.Dispose()
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("79107019" & vbCrLf &
                                         ex.ToString)
@@ -355,15 +357,19 @@ Public Class frm_Osnovno_TERASE_List
                     TmpDeleteAskForm.DisplayData(CurrentObj.Naziv, Enum_Form_Data_DeleteAsk.TERASE, DsForShowingInformations)
                     TmpDeleteAskForm.ShowDialog()
                     If TmpDeleteAskForm.DialogResult <> Windows.Forms.DialogResult.OK Then
+                        TmpDeleteAskForm.Dispose()
                         Exit Sub
                     End If
+                    TmpDeleteAskForm.Dispose()
                 Else
                     ' if there is no additional informations for deleting - ask one more time
                     Dim TmpMsg As New frm_Pub_MESSAGEBOX(frm_admin_Terase_AskDelete, Enum_MessageBox.MSG_QUESTION)
                     TmpMsg.ShowDialog()
                     If TmpMsg.DialogResult <> Windows.Forms.DialogResult.OK Then
+                        TmpMsg.Dispose()
                         Exit Sub
                     End If
+                    TmpMsg.Dispose()
                 End If
 
                 Me.Refresh()

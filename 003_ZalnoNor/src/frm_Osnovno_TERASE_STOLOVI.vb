@@ -264,6 +264,7 @@ Public Class frm_Osnovno_TERASE_STOLOVI
                 End If
 
             End If
+            frm_X.Dispose()
 
 
 
@@ -381,6 +382,7 @@ Public Class frm_Osnovno_TERASE_STOLOVI
 
 
             End If
+            objform.Dispose()
 
 
         Catch ex As Exception

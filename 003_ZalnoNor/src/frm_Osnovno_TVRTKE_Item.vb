@@ -849,6 +849,7 @@ Public Class frm_Osnovno_TVRTKE_Item
                     If chk = False Then
                         Dim winMsgBoxPOPUP As New frm_Pub_MESSAGEBOX(str_frmTvrtke_MsgBox_Error_Wrong_OIB, Enum_MessageBox.MSG_ERROR)
                         winMsgBoxPOPUP.ShowDialog()
+                        winMsgBoxPOPUP.Dispose()
                         Exit Sub
                     End If
                 End If
@@ -861,6 +862,7 @@ Public Class frm_Osnovno_TVRTKE_Item
                 If chk = False Then
                     Dim winMsgBoxPOPUP As New frm_Pub_MESSAGEBOX(str_frmTvrtke_MsgBox_Error_Wrong_EMAIL, Enum_MessageBox.MSG_ERROR)
                     winMsgBoxPOPUP.ShowDialog()
+                    winMsgBoxPOPUP.Dispose()
                     Exit Sub
                 End If
             End If

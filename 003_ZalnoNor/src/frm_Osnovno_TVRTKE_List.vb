@@ -922,7 +922,7 @@ Public Class frm_Osnovno_TVRTKE_List
             ' "_", followed by a space and the report title.
             Dim strNazivdat As String = varConfig_FISKALIZACIJA.v_PoslProstor.Trim & "_" & varConfig_FISKALIZACIJA.v_NapUredaj.Trim & " " & str_Report_Title_TVRTKE
 
-            mod_print_pdf_CREATE_PDF(Enum_PrintIndex.PRINT_OSNOVNO_LISTA_SIROVINA, strNazivdat, Var_CurrentList_Obj)
+            mod_print_pdf_CREATE_PDF(Enum_PrintIndex.PRINT_OSNOVNO_LISTA_TVRTKI, strNazivdat, Var_CurrentList_Obj)
 
         Catch ex As Exception
             Dim Mssg As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)

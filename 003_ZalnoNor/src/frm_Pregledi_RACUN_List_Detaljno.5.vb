@@ -255,7 +255,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Detaljno
     '=================================================================================
     Public Sub StartOption_PRETRAGA()
         Try
-            Dim frm As New frm_Input_RACUN_BROJ
+            Using frm As New frm_Input_RACUN_BROJ
             frm.ShowDialog()
 
             ' Closing the dialog any other way leaves the grid and selection untouched.
@@ -298,6 +298,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Detaljno
                     frm1.ShowDialog()
                 End If
             End If
+            End Using
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("45814306" & vbNewLine & ex.ToString)
@@ -307,7 +308,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Detaljno
 
     Public Sub StartOption_REDOSLIJED()
         Try
-            Dim frm As New frm_Pub_LIST_SELECT_SORTBY
+            Using frm As New frm_Pub_LIST_SELECT_SORTBY
             frm.SetData(GetDatatable_REDOSLIJED)
             frm.ShowDialog()
             ' The repaint runs whether or not a sort order was chosen.
@@ -324,6 +325,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Detaljno
                 ' rows may not survive.
                 RedisplayAndSort_DataSource_OnGrid()
             End If
+            End Using
         Catch ex As Exception
             mod_log_ErrorFileWrite("45810006" & vbNewLine & ex.ToString)
         End Try

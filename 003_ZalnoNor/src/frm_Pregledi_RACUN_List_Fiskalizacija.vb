@@ -550,11 +550,11 @@ Public Class frm_Pregledi_RACUN_List_Fiskalizacija
     Sub StartOption_PRIKAZ()
         Try
             Select Case enum_RacuniListView
-                Case Enum_Racuni_View_Index.VIEW_1 : Call mod_ultra_grid_racun_SetAppereance_BillList_MAIN_0(UltraGrid_Main) : enum_RacuniListView = Enum_Racuni_View_Index.VIEW_1
+                Case Enum_Racuni_View_Index.VIEW_1 : Call mod_ultra_grid_racun_SetAppereance_BillList_MAIN_0(UltraGrid_Main) : enum_RacuniListView = Enum_Racuni_View_Index.VIEW_2
                 Case Enum_Racuni_View_Index.VIEW_2 : Call mod_ultra_grid_racun_SetAppereance_BillList_MAIN_2(UltraGrid_Main) : enum_RacuniListView = Enum_Racuni_View_Index.VIEW_3
                 Case Enum_Racuni_View_Index.VIEW_3 : Call mod_ultra_grid_racun_SetAppereance_BillList_MAIN_3(UltraGrid_Main) : enum_RacuniListView = Enum_Racuni_View_Index.VIEW_4
                 Case Enum_Racuni_View_Index.VIEW_4 : Call mod_ultra_grid_racun_SetAppereance_BillList_MAIN_4(UltraGrid_Main) : enum_RacuniListView = Enum_Racuni_View_Index.VIEW_5
-                Case Enum_Racuni_View_Index.VIEW_5 : Call mod_ultra_grid_racun_SetAppereance_BillList_MAIN_5(UltraGrid_Main) : enum_RacuniListView = Enum_Racuni_View_Index.VIEW_0
+                Case Enum_Racuni_View_Index.VIEW_5 : Call mod_ultra_grid_racun_SetAppereance_BillList_MAIN_5(UltraGrid_Main) : enum_RacuniListView = Enum_Racuni_View_Index.VIEW_1
             End Select
         Catch ex As Exception
             mod_log_ErrorFileWrite("44323018" & vbNewLine & ex.ToString)

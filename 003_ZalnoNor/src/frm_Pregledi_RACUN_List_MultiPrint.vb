@@ -8,6 +8,7 @@ Public Class frm_Pregledi_RACUN_List_MultiPrint
     Public Delegate Sub Delegate_DONE_ALL()
     Private v_count_TOTAL As Integer = 0
     Private v_count_CURRENT As Integer = 0
+    Private v_PrintErrMess As String = ""
     Public Delegate Sub Delegate_StartPrintBill(ByVal BillNr As String)
     ' ---------------------------------------------------------------------------------------------------------
     '                               S   T   A   R   T   
@@ -128,6 +129,7 @@ Public Class frm_Pregledi_RACUN_List_MultiPrint
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("35110007" & vbNewLine & ex.ToString)
+            v_PrintErrMess = ex.Message
             ' Closing after an error too keeps the dialog from staying open with nothing left to
             ' finish it.
             CallDelegate_CloseForm()
@@ -205,10 +207,17 @@ Public Class frm_Pregledi_RACUN_List_MultiPrint
 
     Public Sub EventHandler_CloseForm()
         Try
+            ' A failed run is reported here, on the UI thread, so the user knows the remaining
+            ' receipts were not printed.
+            If v_PrintErrMess <> "" Then
+                Dim frmMsgBox As New frm_Pub_MESSAGEBOX(v_PrintErrMess, Enum_MessageBox.MSG_ERROR)
+                frmMsgBox.ShowDialog()
+                frmMsgBox.Dispose()
+            End If
             FormCloseOK = True
             ' FormCloseOK must be set before DialogResult, because setting DialogResult closes a
             ' modal form and FormClosing would otherwise cancel the close.
-            Me.DialogResult = DialogResult.OK
+            Me.DialogResult = If(v_PrintErrMess <> "", DialogResult.Abort, DialogResult.OK)
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("35110013" & vbNewLine & ex.ToString)

@@ -32,6 +32,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
                 lbl_stol_ID.Text = mod_convert_data_DB_To_APP_Get_INTEGER(frm_SelectMedium.sel_Row.Cells("st_id_pk").Value)
                 txt_stol.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm_SelectMedium.sel_Row.Cells("st_name").Value)
             End If
+            frm_SelectMedium.Dispose()
 
             ' Focus returns to the text box whether or not a choice was made.
             txt_stol.Select()
@@ -67,6 +68,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
                 lbl_kasa_ID.Text = mod_convert_data_DB_To_APP_Get_INTEGER(frm_SelectSmall.sel_SortByRow.Cells("ks_id_pk").Value)
                 txt_kasa.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm_SelectSmall.sel_SortByRow.Cells("ks_name").Value)
             End If
+            frm_SelectSmall.Dispose()
 
             txt_kasa.Select()
             txt_kasa.Focus()
@@ -99,6 +101,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
                 lbl_artikal_ID.Text = mod_convert_data_DB_To_APP_Get_INTEGER(frm_SelectMedium.sel_Row.Cells("ar_id_pk").Value)
                 txt_artikal.Text = mod_convert_data_DB_To_APP_Get_TEXT(frm_SelectMedium.sel_Row.Cells("ar_naziv").Value)
             End If
+            frm_SelectMedium.Dispose()
 
             txt_artikal.Select()
             txt_artikal.Select()
@@ -128,6 +131,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
                 lbl_popust_ID.Text = frm_SelectSmall.sel_SortByRow.Cells("Index").Value
                 txt_popust.Text = frm_SelectSmall.sel_SortByRow.Cells("Name").Value
             End If
+            frm_SelectSmall.Dispose()
 
             txt_popust.Select()
             txt_popust.Select()
@@ -153,6 +157,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
                 lbl_napojnica_ID.Text = frm_SelectSmall.sel_SortByRow.Cells("Index").Value
                 txt_napojnica.Text = frm_SelectSmall.sel_SortByRow.Cells("Name").Value
             End If
+            frm_SelectSmall.Dispose()
 
             txt_napojnica.Select()
             txt_napojnica.Select()
@@ -178,6 +183,7 @@ Partial Public Class frm_Pregledi_RACUN_List_Special_Query
                 lbl_fiskalizacija_ID.Text = frm_SelectSmall.sel_SortByRow.Cells("Index").Value
                 txt_fiskalizacija.Text = frm_SelectSmall.sel_SortByRow.Cells("Name").Value
             End If
+            frm_SelectSmall.Dispose()
 
             txt_fiskalizacija.Select()
             txt_fiskalizacija.Select()

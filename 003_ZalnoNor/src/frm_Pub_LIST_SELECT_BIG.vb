@@ -88,6 +88,7 @@ Public Class frm_Pub_LIST_SELECT_BIG
                             ' Any answer other than OK keeps the dialog open.
                             e.Cancel = True
                         End If
+                        frm.Dispose()
 
                 End Select
             End If
@@ -552,6 +553,7 @@ Public Class frm_Pub_LIST_SELECT_BIG
                         ' On a failed test the dialog stays open so another row can be chosen.
                         Dim frmMsgBox As New frm_Pub_MESSAGEBOX(str_VEZA_NA_BAZU_PODATAKA_NIJE_USPJESNA_KNJIG_VERZIJA & " " & resultErrorText, Enum_MessageBox.MSG_ERROR)
                         frmMsgBox.ShowDialog()
+                        frmMsgBox.Dispose()
                     End If
 
                 ElseIf frm.DialogResult = System.Windows.Forms.DialogResult.Abort Then
@@ -559,7 +561,9 @@ Public Class frm_Pub_LIST_SELECT_BIG
                     ' Cancel, leaves the dialog open without a message.
                     Dim frmMsgBox As New frm_Pub_MESSAGEBOX(frm.m_bw_ErrMess, Enum_MessageBox.MSG_ERROR)
                     frmMsgBox.ShowDialog()
+                    frmMsgBox.Dispose()
                 End If
+                frm.Dispose()
 
             End If
 
@@ -568,6 +572,7 @@ Public Class frm_Pub_LIST_SELECT_BIG
             ' like in the other routines.
             Dim frm As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
             frm.ShowDialog()
+            frm.Dispose()
         End Try
 
     End Sub
@@ -594,6 +599,7 @@ Public Class frm_Pub_LIST_SELECT_BIG
             ZalnoNor.mod_LOG_ERRORS.mod_log_ErrorFileWrite("5544013" & vbNewLine & ex.ToString)
             Dim msgfrm As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
             msgfrm.ShowDialog()
+            msgfrm.Dispose()
         End Try
 
     End Sub
@@ -619,6 +625,7 @@ Public Class frm_Pub_LIST_SELECT_BIG
             ZalnoNor.mod_LOG_ERRORS.mod_log_ErrorFileWrite("5544015" & vbNewLine & ex.ToString)
             Dim msgfrm As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
             msgfrm.ShowDialog()
+            msgfrm.Dispose()
         End Try
 
     End Sub

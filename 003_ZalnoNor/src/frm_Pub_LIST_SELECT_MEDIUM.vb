@@ -44,9 +44,6 @@ Public Class frm_Pub_LIST_SELECT_MEDIUM
         Try
 
 
-            ' This caption is built from the rows bound when the form is shown, before the filter
-            ' is cleared below.
-            Me.UltraGrid_Main.Text = mod_LANGUAGE_NEW.str_frm_SelListMedium_BROJ_STAVCI_U_LISTI & " " & Me.UltraGrid_Main.Rows.Count  'OVE STINGOVE OVAKO UVIEK POSALJI !!!
             SetGridSort()
             SetAllStaticStrings()
 
@@ -56,7 +53,10 @@ Public Class frm_Pub_LIST_SELECT_MEDIUM
             ' filter too.
             If varConfig_ADVANCED_SEARCH = True Then
                 Var_Current_DView.RowFilter = ""
+                Me.lbl_search.Text = ""
             End If
+            ' This caption is built after the filter is cleared, so it counts the whole list.
+            Me.UltraGrid_Main.Text = mod_LANGUAGE_NEW.str_frm_SelListMedium_BROJ_STAVCI_U_LISTI & " " & Me.UltraGrid_Main.Rows.Count  'OVE STINGOVE OVAKO UVIEK POSALJI !!!
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("883001" + vbNewLine + ex.ToString)

@@ -134,7 +134,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
                 'sirovina code
                 str_conf_DB = mod_convert_data_DB_To_APP_Get_TEXT(var_Sirovine_List.Lista_DTable.Rows.Item(row_cnt).Item("si_sifra"))
                 ' IsNumeric also accepts decimals, which CInt rounds, so "12.6" counts as 13.
-                If IsNumeric(str_conf_DB) Then
+                If IsNumeric(str_conf_DB) AndAlso Math.Abs(CDbl(str_conf_DB)) < Integer.MaxValue Then
                     int_conf_DB = CInt(str_conf_DB)
                     If num_conf_DB < int_conf_DB Then
                         num_conf_DB = int_conf_DB

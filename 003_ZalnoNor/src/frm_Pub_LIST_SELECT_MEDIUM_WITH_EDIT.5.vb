@@ -147,7 +147,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
             oObject.KontaktOsoba = mod_convert_data_DB_To_APP_Get_TEXT(cRow.Cells("do_kontakt_osoba").Value)
             oObject.KontaktOsoba_Mob = mod_convert_data_DB_To_APP_Get_TEXT(cRow.Cells("do_kontakt_osoba_mob").Value)
             oObject.Zabiljeska = mod_convert_data_DB_To_APP_Get_TEXT(cRow.Cells("do_biljeska").Value)
-            oObject.VrijemeUnosa = mod_convert_data_DB_To_APP_Get_TEXT(cRow.Cells("do_time_inserted").Value)
+            oObject.VrijemeUnosa = mod_convert_data_DB_To_APP_Get_DATE(cRow.Cells("do_time_inserted").Value)
             oObject.Drzava = mod_convert_data_DB_To_APP_Get_TEXT(cRow.Cells("do_state").Value)
             oObject.PorezniBroj = mod_convert_data_DB_To_APP_Get_TEXT(cRow.Cells("do_porezni_broj").Value)
             oObject.Sifra = mod_convert_data_DB_To_APP_Get_TEXT(cRow.Cells("do_sifra").Value)

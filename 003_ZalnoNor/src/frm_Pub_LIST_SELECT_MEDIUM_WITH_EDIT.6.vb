@@ -380,6 +380,7 @@ Partial Public Class frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
             ' The grid row is removed only after the database delete returns without an exception.
             var_ugR.Delete(False)
             mod_ULTRAGRID_MAIN.mod_ultra_grid_SelectRow(Me.UltraGrid_Main, var_Index)
+            DisplayGridHeaderText()
 
         Catch ex As Exception
             Dim str_Message As String

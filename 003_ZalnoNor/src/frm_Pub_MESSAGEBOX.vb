@@ -89,7 +89,9 @@ Public Class frm_Pub_MESSAGEBOX
 
             Dim gr As Drawing.Graphics = lbl_message.CreateGraphics()
             For font_size As Integer = MaxFontSize To MinFontSize Step -1
-                lbl_message.Font = New Font(lbl_message.Font.FontFamily, font_size, FontStyle.Bold)
+                Dim old_font As Font = lbl_message.Font
+                lbl_message.Font = New Font(old_font.FontFamily, font_size, FontStyle.Bold)
+                If font_size < MaxFontSize Then old_font.Dispose()
 
                 ' The height of 1000 keeps the measurement from being cut off, so only the label
                 ' width decides where lines wrap.
@@ -101,6 +103,8 @@ Public Class frm_Pub_MESSAGEBOX
 
                 If lbl_message.Height > text_size.Height Then Exit For
             Next
+            gr.Dispose()
+            sf.Dispose()
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("42023343523" + vbNewLine + ex.ToString)
@@ -174,8 +178,9 @@ Public Class frm_Pub_MESSAGEBOX
                 'call LOST/ON FOCUS functions, because when forms loads, dugme je već focus-ed, ali pošto se ne zove GOT/LOST FOCUS funkcija - u nastavku
                 Call UltraButton_Cancel_LostFocus(Nothing, Nothing)
                 ' The handlers ignore sender and args, so Nothing is fine. This runs after the
-                ' constructor's Focus call, so both buttons start with lost-focus colours.
-                Call UltraButton_OK_LostFocus(Nothing, Nothing)
+                ' constructor's Focus call, so OK starts with focus colours and Cancel with
+                ' lost-focus colours.
+                Call UltraButton_OK_GotFocus(Nothing, Nothing)
 
 
             Else

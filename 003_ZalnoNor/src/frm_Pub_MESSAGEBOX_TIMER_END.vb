@@ -116,7 +116,7 @@ Public Class frm_Pub_MESSAGEBOX_TIMER_END
             Dim max_width As Integer
 
             ' Make a Graphics object to measure the text.
-            Dim gr As Graphics = lbl_message.CreateGraphics()
+            Using gr As Graphics = lbl_message.CreateGraphics()
 
             ' Tries sizes from 24 down to 8 and stops at the first one whose wrapped text height
             ' is less than the label height. If none fits, the loop leaves the font at 8.
@@ -141,6 +141,7 @@ Public Class frm_Pub_MESSAGEBOX_TIMER_END
                 ' See if it is small enough to fit.
                 If lbl_message.Height > text_size.Height Then Exit For
             Next font_size
+            End Using
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite( _

@@ -82,11 +82,23 @@ Public Class frm_Pub_PRINT_NARUDZBA
             ' The wait is in milliseconds, 1000 by default, so the caption stays visible before
             ' the form closes.
             Threading.Thread.Sleep(Thread_PrintWait)
-            DialogResult = System.Windows.Forms.DialogResult.OK
+            SetDialogResultOK()
         Catch ex As Exception
             ' The result is OK even after an error, so the dialog always closes.
-            DialogResult = System.Windows.Forms.DialogResult.OK
+            SetDialogResultOK()
         End Try
+    End Sub
+
+    Private Sub SetDialogResultOK()
+        If InvokeRequired Then
+            Try
+                BeginInvoke(New System.Windows.Forms.MethodInvoker(AddressOf SetDialogResultOK))
+            Catch ex As InvalidOperationException
+                ' The form is already closed.
+            End Try
+        Else
+            DialogResult = System.Windows.Forms.DialogResult.OK
+        End If
     End Sub
 
     Public Sub StartOption_PRINT_NAR_NARUDZBA_MAIN()

@@ -143,6 +143,7 @@ Public Class frm_Pub_SELECT_IMAGE_LIBRARY
             ' The loops run from 0 to Rows.Count - 1, so an empty table adds no images and no
             ' items, and leaves the list blank with a count of 0.
             Dim var_Cur_RowCount As Integer = Me.var_Cur_Artikli_DTable.Rows.Count - 1
+            If Me.var_Cur_ImageList IsNot Nothing Then Me.var_Cur_ImageList.Dispose()
             Me.var_Cur_ImageList = New ImageList
 
             If var_Enum_IMAGE_TYPE = Enum_IMAGE_TYPE.IMAGES Then
@@ -249,6 +250,7 @@ Public Class frm_Pub_SELECT_IMAGE_LIBRARY
     Private Sub ListView_ImageList_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_ImageList.SelectedIndexChanged
         Try
             Dim itmx As Integer
+            Dim old_image As Image = Me.picbox_selected_image.Image
             If ListView_ImageList.SelectedItems.Count <> 0 Then
 
                 ' postavimo index slike iz ListView_ImageList u pticbox, kako bi se ispisala slika
@@ -276,6 +278,7 @@ Public Class frm_Pub_SELECT_IMAGE_LIBRARY
                 Me.var_Sel_Image_PATH = ""
 
             End If
+            If old_image IsNot Nothing AndAlso old_image IsNot Me.picbox_selected_image.Image Then old_image.Dispose()
 
         Catch ex As Exception
 
@@ -479,6 +482,7 @@ Public Class frm_Pub_SELECT_IMAGE_LIBRARY
                 SetData(dt, str_folder_grupe, "")
 
             End If
+            frm_select.Dispose()
         Catch ex As Exception
             mod_log_ErrorFileWrite("62598011" & vbNewLine & ex.ToString())
         End Try

@@ -424,6 +424,8 @@ Public Class frm_Pub_SELECT_OSOBA
                 ' Switching to read-only is what enables confirming with F9 or OK.
                 SetView_ReadONLY()
             End If
+
+            tmpForm.Dispose()
         Catch ex As Exception
             mod_log_ErrorFileWrite("34310014" & vbNewLine & ex.ToString)
         End Try
@@ -456,6 +458,7 @@ Public Class frm_Pub_SELECT_OSOBA
 
                 SetView_ReadONLY()
             Else
+                Me.TimerTyping.Enabled = False
                 Me.lbl_Description.Text = str_frmOsobaSelect_Desc_NO_OSOBA_FOUND
                 SET_GUI_FORMS_LABEL_ERROR(lbl_Description)
 

@@ -158,7 +158,7 @@ Public Class frm_Pub_SELECT_PERIOD_BROJEVI_RACUNA
                         Dim tempValue As Double = CDbl(memFrm_Touch_Keyboard_NUMBER.keyboard_Value)
 
                         If tempValue = -1 Then
-                            txt_zavrsni_racun.Text = "1"
+                            txt_zavrsni_racun.Text = ""
                         Else
                             txt_zavrsni_racun.Text = CStr(tempValue)
                         End If
@@ -265,6 +265,7 @@ Public Class frm_Pub_SELECT_PERIOD_BROJEVI_RACUNA
 
                 memMESSAGEBOX = New frm_Pub_MESSAGEBOX_TIMER(str_frmSelect_Brojeviracuna_Msg_ERROR_NOT_NUMERIC, Enum_MessageBox.MSG_ERROR)
                 memMESSAGEBOX.ShowDialog()
+                memMESSAGEBOX.Dispose()
                 Exit Sub
             Else
                 ' CInt rounds fractions to even, so "12.5" becomes 12 and "13.5" becomes 14. Input
@@ -277,6 +278,7 @@ Public Class frm_Pub_SELECT_PERIOD_BROJEVI_RACUNA
                 If var_SelNr_Start > var_SelNr_End Then
                     memMESSAGEBOX = New frm_Pub_MESSAGEBOX_TIMER(str_frmSelect_Brojeviracuna_Msg_ERROR_ZAVRSNI_VECI_OD_POCETNOG, Enum_MessageBox.MSG_ERROR)
                     memMESSAGEBOX.ShowDialog()
+                    memMESSAGEBOX.Dispose()
                     Exit Sub
                 End If
 

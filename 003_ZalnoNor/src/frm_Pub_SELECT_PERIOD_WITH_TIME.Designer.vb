@@ -375,7 +375,7 @@ Partial Class frm_Pub_SELECT_PERIOD_WITH_TIME
         Appearance2.FontData.SizeInPoints = 22.0!
         Me.UltraCalCombo_DatumEnd.Appearance = Appearance2
         Me.UltraCalCombo_DatumEnd.ButtonStyle = CType(10, Infragistics.Win.UIElementButtonStyle)
-        Me.UltraCalCombo_DatumEnd.CalendarInfo = Me.UltraCalendarInfo_DatumStart
+        Me.UltraCalCombo_DatumEnd.CalendarInfo = Me.UltraCalendarInfo_DatumEnd
         Me.UltraCalCombo_DatumEnd.CalendarLook = Me.UltraCalendarLookMain
         Me.UltraCalCombo_DatumEnd.DateButtons.Add(DateButton2)
         Me.UltraCalCombo_DatumEnd.Format = "dd.MM.yyyy"

@@ -516,6 +516,7 @@ Public Class frm_Pub_SELECT_PERIOD_WITH_TIME
             If Me.var_SelectedDay_Start > Me.var_SelectedDay_End Then
                 Dim new_PopUPMessage As frm_Pub_MESSAGEBOX_TIMER = New frm_Pub_MESSAGEBOX_TIMER(str_frmQueryPeriodTime_Msg_DatesInterval, Enum_MessageBox.MSG_ERROR)
                 new_PopUPMessage.ShowDialog()
+                new_PopUPMessage.Dispose()
                 Exit Sub
             End If
 

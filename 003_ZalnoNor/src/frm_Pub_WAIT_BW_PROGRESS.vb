@@ -912,6 +912,7 @@ Public Class frm_Pub_WAIT_BW_PROGRESS
                     ' repeats unchanged on every tax row of the same payment type.
                     CurPayment_Total = CurFinObj.Get_Total_By_Placanje_ID(IDX_PayType_ID)
 
+                    isFirstTime_SelectedDate = (j = 0)
                     inObj.AddRow_PoPlacanjima_DataTable_WITH_POREZ(brojac, CurFinObj.SelectedDay, CurFinObj.tot_OSNOVICA, CurFinObj.tot_PNP, CurFinObj.tot_PDV, CurFinObj.tot_TOTAL, CurFinObj.UkupanBrojRacuna, CurFinObj.PocetniRacunFull, CurFinObj.ZavrsniRacunFull, isFirstTime_SelectedDate, CurPayment_Name, CurPayment_Total, IDX_GrupaPDV_ID, IDX_GrupaPDV_Postotak, IDX_GrupaPDV_Name, IDX_GrupaPNP_ID, IDX_GrupaPNP_Postotak, IDX_GrupaPNP_Name, IDX_Porez_Osnovica, IDX_Porez_PDV, IDX_Porez_PNP, IDX_Porez_Total)
 
                 Next
@@ -1189,15 +1190,15 @@ Public Class frm_Pub_WAIT_BW_PROGRESS
                 Select Case CurSirInfo.SirovinaObj.Kategorija_ID
 
                     Case 1 '============   PICE
-                        I_CLASS.Total_PICE += CurSir_Value
+                        I_CLASS.Total_PICE += CurSirInfo.var_Period_Otpis_UKUPNO
                     Case 2 '============   HRANA
-                        I_CLASS.Total_HRANA += CurSir_Value
+                        I_CLASS.Total_HRANA += CurSirInfo.var_Period_Otpis_UKUPNO
                     Case 3 '============   OSTALO
-                        I_CLASS.Total_OSTALO += CurSir_Value
+                        I_CLASS.Total_OSTALO += CurSirInfo.var_Period_Otpis_UKUPNO
                     Case 4 '============   TRGOVINA
-                        I_CLASS.Total_TRGOVINA += CurSir_Value
+                        I_CLASS.Total_TRGOVINA += CurSirInfo.var_Period_Otpis_UKUPNO
                 End Select
-                I_CLASS.Total += CurSir_Value
+                I_CLASS.Total += CurSirInfo.var_Period_Otpis_UKUPNO
             End If
 
         Next

@@ -140,13 +140,14 @@ Public Class frm_Pub_WAIT_EMAIL
             ' Joined with no separator, so the temp directory string must end with one.
             AttachmentPath = curDirectory & v_FileName_PDF
 
-            Dim localReport As LocalReport = New LocalReport
+            Using localReport As LocalReport = New LocalReport
 
-            Call CreateLocalReport(localReport, v_PrintObj, v_PrintIndex)
+                Call CreateLocalReport(localReport, v_PrintObj, v_PrintIndex)
 
-            Dim oRestPrint As New cls_rest_REPORT_TO_PDF
+                Dim oRestPrint As New cls_rest_REPORT_TO_PDF
 
-            Call oRestPrint.PrintReport(localReport, AttachmentPath)
+                Call oRestPrint.PrintReport(localReport, AttachmentPath)
+            End Using
             ' Attached once before the loop, so every recipient gets the same PDF.
             Call v_EmailObj.Add_Attachment(AttachmentPath)
 

@@ -767,7 +767,7 @@ Public Class frm_Pub_WAIT_FISKALIZACIJA_RACUNI
             If dokument IsNot Nothing AndAlso Not String.IsNullOrEmpty(dokument.InnerXml) AndAlso dokument.DocumentElement IsNot Nothing Then
 
                 Dim sb = New StringBuilder()
-                sb.Append("<soapenv:Envelope xmlns:soapenv=""http://schemas.xmlsoap.org/soap/envelope/"" xmlns:xsd=""http://www.w3.org/2001/XMLSchema"" xmlns:xsi=""http://www.w3.org/2001/XMLSchemainstance"">")
+                sb.Append("<soapenv:Envelope xmlns:soapenv=""http://schemas.xmlsoap.org/soap/envelope/"" xmlns:xsd=""http://www.w3.org/2001/XMLSchema"" xmlns:xsi=""http://www.w3.org/2001/XMLSchema-instance"">")
                 sb.Append("<soapenv:Body>")
                 sb.Append(String.Format("<{0}", dokument.DocumentElement.Name))
                 For i = 0 To dokument.DocumentElement.Attributes.Count - 1
@@ -827,6 +827,7 @@ Public Class frm_Pub_WAIT_FISKALIZACIJA_RACUNI
                 Dstream = Svar.GetRequestStream()
 
                 Dstream.Write(byteArray, 0, byteArray.Length)
+                Dstream.Close()
 
                 Dim answer As WebResponse = Svar.GetResponse()
                 If answer IsNot Nothing Then
@@ -835,6 +836,7 @@ Public Class frm_Pub_WAIT_FISKALIZACIJA_RACUNI
                     Dim sr As StreamReader = New StreamReader(ssr, encode)
 
                     Dim retval As String = sr.ReadToEnd()
+                    sr.Close()
 
                     Result = New XmlDocument()
                     ' With no XmlResolver, parsing never fetches external DTDs or entities named

@@ -117,12 +117,13 @@ Public Class frm_Pub_WAIT_INSIDE_THREAD
             End Select
 
             ' Must be set before DialogResult, whose close FormClosing would otherwise cancel. If
-            ' the call above throws, neither line runs and the window stays open.
+            ' the call above throws, neither line runs and the handler below allows closing.
             FormCloseOK = True
             Me.DialogResult = Windows.Forms.DialogResult.OK
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("1288304" & vbNewLine & ex.ToString)
+            FormCloseOK = True
         End Try
 
     End Sub

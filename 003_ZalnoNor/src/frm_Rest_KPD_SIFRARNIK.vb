@@ -436,7 +436,7 @@ Public Class frm_Rest_KPD_SIFRARNIK
 
     Public Sub Grid_START_SEARCH_MAIN(search_text As String)
         Try
-            Dim safe_search_text As String = Replace(search_text, "'", "''")
+            Dim safe_search_text As String = Escape_Like_Text(Replace(search_text, "'", "''"))
             ' Single quotes are doubled so the typed text stays inside the RowFilter string
             ' literal. For example, o'b becomes o''b. The filter keeps a row when the text appears
             ' anywhere in the code or the name.
@@ -451,6 +451,18 @@ Public Class frm_Rest_KPD_SIFRARNIK
             mod_log_ErrorFileWrite("54968013" & vbCrLf & ex.ToString)
         End Try
     End Sub
+
+    Private Function Escape_Like_Text(in_text As String) As String
+        Dim sb As New System.Text.StringBuilder()
+        For Each c As Char In in_text
+            If c = "*"c OrElse c = "%"c OrElse c = "["c OrElse c = "]"c Then
+                sb.Append("[").Append(c).Append("]")
+            Else
+                sb.Append(c)
+            End If
+        Next
+        Return sb.ToString()
+    End Function
 
     '##########################
     '### GUI DIO - END
@@ -579,6 +591,8 @@ Public Class frm_Rest_KPD_SIFRARNIK
             End If
         Catch ex As Exception
             mod_log_ErrorFileWrite("54968018" & vbCrLf & ex.ToString)
+        Finally
+            If tmp_usr_form IsNot Nothing Then tmp_usr_form.Dispose()
         End Try
     End Sub
 

@@ -323,6 +323,9 @@ Public Class frm_Service_Pod_Dod_KASA_Item
 
                 RetValue2 = var_DatabaseObject.DBase_Servis_Update_KASA(CurrentObj.Kasa_ID, inNaziv, inOpis)
 
+                CurrentObj.Kasa_Name = inNaziv
+                CurrentObj.Kasa_Description = inOpis
+
             ElseIf enum_FormMode = Enum_DialogMode.VIEW_NEW Then
 
                 ' The insert returns the new ID.
@@ -350,6 +353,7 @@ Public Class frm_Service_Pod_Dod_KASA_Item
 
             Dim myMsg As New frm_Pub_MESSAGEBOX(myErrorMessage, Enum_MessageBox.MSG_ERROR)
             myMsg.ShowDialog()
+            myMsg.Dispose()
 
             Call mod_LOG_ERRORS.mod_log_ErrorFileWrite("665590112" & vbCrLf & ex.ToString)
         End Try

@@ -270,6 +270,7 @@ Public Class frm_Service_AutoZadaci_ZAMJENA_SIROVINE_Query
                 Obj_Sirovina_CURRENT = mod_objects_from_row_Get_SIROVINA_From_UltraGridRow(frmTemp.sel_Row)
                 txt_cur_sirovina.Text = Obj_Sirovina_CURRENT.Naziv
             End If
+            frmTemp.Dispose()
 
             ' Returning focus also applies the focused style through txt_ALL_GotFocus.
             txt_cur_sirovina.Select()
@@ -301,6 +302,7 @@ Public Class frm_Service_AutoZadaci_ZAMJENA_SIROVINE_Query
                 Obj_Sirovina_NEW = mod_objects_from_row_Get_SIROVINA_From_UltraGridRow(frmTemp.sel_Row)
                 txt_new_sirovina.Text = Obj_Sirovina_NEW.Naziv
             End If
+            frmTemp.Dispose()
 
             txt_new_sirovina.Select()
             txt_new_sirovina.Focus()
@@ -326,6 +328,7 @@ Public Class frm_Service_AutoZadaci_ZAMJENA_SIROVINE_Query
             If Obj_Sirovina_CURRENT Is Nothing Or Obj_Sirovina_NEW Is Nothing Then
                 Dim frmMSG As New frm_Pub_MESSAGEBOX(str_frm_ZamjenaSirovina_msgErr_Group_Empty, Enum_MessageBox.MSG_ERROR)
                 frmMSG.ShowDialog()
+                frmMSG.Dispose()
                 Exit Sub
             End If
 
@@ -334,6 +337,7 @@ Public Class frm_Service_AutoZadaci_ZAMJENA_SIROVINE_Query
             If Obj_Sirovina_CURRENT.ID = Obj_Sirovina_NEW.ID Then
                 Dim frmMSG As New frm_Pub_MESSAGEBOX(str_frm_ZamjenaSirovina_msgErr_Groups_Identical, Enum_MessageBox.MSG_ERROR)
                 frmMSG.ShowDialog()
+                frmMSG.Dispose()
                 Exit Sub
             End If
 

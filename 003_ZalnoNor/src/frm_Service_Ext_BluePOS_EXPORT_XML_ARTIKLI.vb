@@ -144,15 +144,16 @@ Public Class frm_Service_Ext_BluePOS_EXPORT_XML_ARTIKLI
                         ' must decode with the same code page.
                         stream_writerXML = New StreamWriter(MyXMLFile.FileName, False, Encoding.GetEncoding(1250))
                         stream_writerXML.Write(Me.CurObj.var_XML_Artikli)
+                        stream_writerXML.Close()
                         Dim MsgBox = New frm_Pub_MESSAGEBOX(in_message:=(frmExt_Artikli_MsgBox_DATOTEKA & " " & MyXMLFile.FileName & " " & frmExt_Artikli_MsgBox_JE_USPJESNO_KREIRANA), in_enumMsgBox:=mod_CONSTANTS.Enum_MessageBox.MSG_INFO)
                         MsgBox.ShowDialog()
                     Catch ex As Exception
                         Dim MsgBox = New frm_Pub_MESSAGEBOX(in_message:=frmExt_Artikli_MsgBox_ERROR_SAVING_FILE & " " & ex.Message, in_enumMsgBox:=mod_CONSTANTS.Enum_MessageBox.MSG_ERROR)
                         MsgBox.ShowDialog()
                     End Try
-                    ' Runs after both success and failure. Close flushes the writer's buffer, so
-                    ' the text reaches the file only here, after the success message has been
-                    ' shown.
+                    ' Runs after both success and failure. On success the writer was already
+                    ' flushed and closed above, so this only releases the file after a failed
+                    ' write.
                     Try
                         ' Close the output file.
                         stream_writerXML.Close()

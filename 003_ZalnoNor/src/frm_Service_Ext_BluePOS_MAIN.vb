@@ -347,12 +347,11 @@ Public Class frm_Service_Ext_BluePOS_MAIN
                         Dim writer As System.IO.StreamWriter = Nothing
 
                         Try
-                            ' The second argument True opens the file for appending, so saving
-                            ' over an existing file adds this CSV after its old content instead of
-                            ' replacing it; saving the same period twice to one name leaves the
-                            ' rows in twice. Code page 1250 is the Windows Central European
+                            ' The second argument False opens the file for overwriting, so saving
+                            ' over an existing file replaces its old content with this CSV.
+                            ' Code page 1250 is the Windows Central European
                             ' encoding, so characters such as Č and Ž are written as single bytes.
-                            writer = New System.IO.StreamWriter(ObjSavefile.FileName, True, System.Text.Encoding.GetEncoding(1250))
+                            writer = New System.IO.StreamWriter(ObjSavefile.FileName, False, System.Text.Encoding.GetEncoding(1250))
                             writer.Write(sCode)
                         Catch ex As Exception
                             ' The failure is reported, and the code still goes on to close the
@@ -419,9 +418,9 @@ Public Class frm_Service_Ext_BluePOS_MAIN
                     Dim writer As System.IO.StreamWriter = Nothing
 
                     Try
-                        ' Appends to an existing file and writes in code page 1250, as the daily
+                        ' Overwrites an existing file and writes in code page 1250, as the daily
                         ' turnover export does.
-                        writer = New System.IO.StreamWriter(ObjSavefile.FileName, True, System.Text.Encoding.GetEncoding(1250))
+                        writer = New System.IO.StreamWriter(ObjSavefile.FileName, False, System.Text.Encoding.GetEncoding(1250))
                         writer.Write(sCode)
                     Catch ex As Exception
                         Dim memMsg As New frm_Pub_MESSAGEBOX(frmExt_Racuni_MsgBox_ERROR_SAVING_FILE + " " + ex.Message, Enum_MessageBox.MSG_ERROR)
@@ -480,9 +479,9 @@ Public Class frm_Service_Ext_BluePOS_MAIN
                     Dim writer As System.IO.StreamWriter = Nothing
 
                     Try
-                        ' Appends to an existing file and writes in code page 1250, as the daily
+                        ' Overwrites an existing file and writes in code page 1250, as the daily
                         ' turnover export does.
-                        writer = New System.IO.StreamWriter(ObjSavefile.FileName, True, System.Text.Encoding.GetEncoding(1250))
+                        writer = New System.IO.StreamWriter(ObjSavefile.FileName, False, System.Text.Encoding.GetEncoding(1250))
                         writer.Write(sCode)
                     Catch ex As Exception
                         Dim memMsg As New frm_Pub_MESSAGEBOX(frmExt_Racuni_MsgBox_ERROR_SAVING_FILE + " " + ex.Message, Enum_MessageBox.MSG_ERROR)

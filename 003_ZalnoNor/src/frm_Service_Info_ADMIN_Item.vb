@@ -249,8 +249,10 @@ Public Class frm_Service_Info_ADMIN_Item
                         Else
                             Dim ERR_FRM As New frm_Pub_MESSAGEBOX(frm_admin_Details_Msg_PSWD_STARTS_WITH_ZERO, Enum_MessageBox.MSG_ERROR)
                             ERR_FRM.ShowDialog()
+                            ERR_FRM.Dispose()
                         End If
                     End If
+                    FRM.Dispose()
 
                 Case "txt_password_repeat"
                     Dim input_name As Double = -1
@@ -282,8 +284,10 @@ Public Class frm_Service_Info_ADMIN_Item
                         Else
                             Dim ERR_FRM As New frm_Pub_MESSAGEBOX(frm_admin_Details_Msg_PSWD_STARTS_WITH_ZERO, Enum_MessageBox.MSG_ERROR)
                             ERR_FRM.ShowDialog()
+                            ERR_FRM.Dispose()
                         End If
                     End If
+                    FRM.Dispose()
 
                 Case "txt_rf_id"
                     memFrm_Touch_Keyboard_FULL.SetData(txt_rf_id.Text, txt_rf_id.MaxLength, frm_admin_Details_Keyboard_RF_ID)
@@ -346,7 +350,7 @@ Public Class frm_Service_Info_ADMIN_Item
 
             ' Together with MaxLength 6, this allows 3 to 6 characters. For example, "12" is
             ' rejected and "123" is accepted.
-            If txt_password.Text.Length < 3 Then
+            If txt_password.Text.Trim.Length < 3 Then
                 Dim FRM_MSG As New frm_Pub_MESSAGEBOX(frm_admin_Details_Msg_PASSWORD_TO_LOW, Enum_MessageBox.MSG_ERROR)
                 FRM_MSG.ShowDialog()
                 FRM_MSG.Dispose()
@@ -406,6 +410,7 @@ Public Class frm_Service_Info_ADMIN_Item
             Dim ERR_text As String = mod_public_Get_DBase_ErrorMessage(ex.ToString)
             Dim FRM_MSG As New frm_Pub_MESSAGEBOX(ERR_text, Enum_MessageBox.MSG_ERROR)
             FRM_MSG.ShowDialog()
+            FRM_MSG.Dispose()
 
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("55890010" & vbNewLine & ex.ToString)
         End Try

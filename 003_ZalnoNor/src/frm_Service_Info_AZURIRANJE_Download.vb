@@ -90,6 +90,8 @@ Partial Public Class frm_Service_Info_AZURIRANJE_Download
             cur_WebClient.DownloadFileAsync(New Uri(cur_web_path), cur_local_path_full)
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("50967005" & vbNewLine & ex.ToString)
+            m_bw_ErrMess = ex.Message
+            DONE_ALL_TRY_TO_EXIT()
         End Try
     End Sub
 

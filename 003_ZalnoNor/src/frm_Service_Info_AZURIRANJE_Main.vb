@@ -173,6 +173,7 @@ Public Class frm_Service_Info_AZURIRANJE_Main
             If result <> Enum_Program_Version_Compare.NEW_BIGGER_THEN_OLD Then
                 Dim msg As New frm_Pub_MESSAGEBOX(str_DownloadVersion_MsgBox_Download_Stopped_VerzijaUpToDate, Enum_MessageBox.MSG_ERROR)
                 msg.ShowDialog()
+                msg.Dispose()
                 Exit Sub
             End If
 

@@ -450,6 +450,7 @@ Public Class frm_Service_Info_DNEVNI_POLOG_Item
             'check whether new or update
             'updates data in database automatically!!!
 
+            txt_ammount_Validating(txt_ammount, New System.ComponentModel.CancelEventArgs())
             CurrentObj.Iznos = mod_convert_data_STRING_To_DOUBLE(txt_ammount.Text)
             ' Now carries the time of day into the combo value. The next line cuts it back to
             ' midnight, so the stored date never depends on when the dialog was opened.

@@ -17,7 +17,7 @@ Public Class frm_Service_Info_MASTER
     Private Sub Display_DEBUG_TEXT(ByVal inText As String)
         Try
             If v_master_DEBUG_ACTIVE Then
-                txt_master_debug.AppendText(Now.ToString("dd.MM.yyyy hh:mm:ss") & "     " & inText & vbCrLf)
+                txt_master_debug.AppendText(Now.ToString("dd.MM.yyyy HH:mm:ss") & "     " & inText & vbCrLf)
             End If
         Catch ex As Exception
         End Try

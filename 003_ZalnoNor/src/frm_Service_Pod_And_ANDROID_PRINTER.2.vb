@@ -56,6 +56,7 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
                     Dim Print_Display As New frm_Pub_PRINT_POS(varConfig_PRINTER_ANDROID_POS, -1.0)
                     Print_Display.SetPrintObjectAndIndex(Me.CurPrintInfoObject, Enum_PrintIndex.PRINT___T_E_S_T)
                     Print_Display.ShowDialog()
+                    Print_Display.Dispose()
                 End If
             ElseIf e.KeyCode = Keys.F9 Then
                 ' F9 saves only in edit mode. Like F6, it passes Nothing to the click handler.

@@ -439,15 +439,15 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
             End Select
 
             'SAVE AS NEW CONFIG
-            varConfig_PRINTER_ANDROID_POS = CurPrintInfoObject
-            ' The in-memory configuration is replaced just above, before this write. If
-            ' serialization throws, the program keeps the new settings while the file still holds
-            ' the old ones.
+            ' The in-memory configuration is replaced only after this write. If serialization
+            ' throws, the program keeps the old settings, matching the file.
             modFile_SaveObject_Serialized(CurPrintInfoObject, app_directory & "\" & str_CONFIG_FILE_NAME_Printer_POS_Android)
+            varConfig_PRINTER_ANDROID_POS = CurPrintInfoObject
 
         Catch ex As Exception
-            ' Errors are only logged, so the caller is not told whether the save succeeded.
+            ' Errors are logged and passed on, so the caller learns that the save failed.
             mod_log_ErrorFileWrite("1244306" & vbNewLine & ex.ToString)
+            Throw
         End Try
 
     End Sub

@@ -23,7 +23,7 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
             If SelectedPrinterRow Is Nothing Then
                 ' No printer model was picked on this screen, so identity and codes are carried
                 ' over from the current config. CurPrintInfoObject must then be set. If it is not,
-                ' the outer catch returns an object filled only up to this point.
+                ' the outer catch logs the error and passes it on.
                 tmpConfigObject.CurrentPRINTER_ID = CurPrintInfoObject.CurrentPRINTER_ID
                 tmpConfigObject.CurrentPRINTER_NAME = CurPrintInfoObject.CurrentPRINTER_NAME
                 tmpConfigObject.CurrentPRINTER_OPIS = CurPrintInfoObject.CurrentPRINTER_OPIS
@@ -217,10 +217,10 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
             '************************************************
 
         Catch ex As Exception
-            ' Each method logs its own numeric tag. Whatever was filled before the exception is
-            ' still returned to the caller.
+            ' Each method logs its own numeric tag. The exception is then passed on, so no
+            ' partly filled config reaches the caller.
             mod_log_ErrorFileWrite("1244309" & vbNewLine & ex.ToString)
-            Return tmpConfigObject
+            Throw
         End Try
     End Function
     ''' <summary>
@@ -274,8 +274,8 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
 
             '*** font za normalne informacije (0)
             tmpConfigObject.WinCurrentPRINTER_FontNormal_NAME = Me.txt_font_normal.Text.Trim
-            ' Empty or non-numeric size text throws into the outer catch, and the fields after it
-            ' stay unset. Choosing DRIVER in StartOption_INTERFACE_TYPE fills these boxes first.
+            ' Empty or non-numeric size text throws into the outer catch, which logs it and passes
+            ' it on. Choosing DRIVER in StartOption_INTERFACE_TYPE fills these boxes first.
             tmpConfigObject.WinCurrentPRINTER_FontNormal_Size = CInt(Me.txt_size_font_normal.Text.Trim)
 
             '*** font za informacije bold level1 (1)
@@ -346,7 +346,7 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("1244310" & vbNewLine & ex.ToString)
-            Return tmpConfigObject
+            Throw
         End Try
     End Function
     ''' <summary>
@@ -400,7 +400,7 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
         Try
 
 
-            Dim frm As New frm_Pub_LIST_SELECT_SMALL
+            Using frm As New frm_Pub_LIST_SELECT_SMALL
             frm.enum_CurFormSelectListSmall = Enum_SelectListSmall.PRINT_INTERFACE
             frm.SetData(PrinterTarget_DTable)
 
@@ -425,6 +425,7 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
 
                 End If
             End If
+            End Using
         Catch ex As Exception
             mod_log_ErrorFileWrite("1244312" & vbNewLine & ex.ToString)
         End Try
@@ -436,7 +437,7 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
         Try
 
 
-            Dim frm As New frm_Pub_LIST_SELECT_SMALL
+            Using frm As New frm_Pub_LIST_SELECT_SMALL
             frm.enum_CurFormSelectListSmall = Enum_SelectListSmall.COM_PORT_SPEED
             frm.SetData(ComSpeed_DTable)
 
@@ -448,6 +449,7 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
                 ' is logged, and the box is left unchanged.
                 Me.txt_port_speed.Text = CStr(varNamePrinterType)
             End If
+            End Using
         Catch ex As Exception
             mod_log_ErrorFileWrite("1244313" & vbNewLine & ex.ToString)
         End Try

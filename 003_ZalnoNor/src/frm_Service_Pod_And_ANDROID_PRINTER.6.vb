@@ -8,7 +8,7 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
 
     Sub StartOption_WINDOWS_PRINTERS()
         Try
-            Dim frm As New frm_Pub_LIST_SELECT_SMALL
+            Using frm As New frm_Pub_LIST_SELECT_SMALL
 
             frm.enum_CurFormSelectListSmall = Enum_SelectListSmall.WINDOWS_PRINTERS
 
@@ -33,6 +33,7 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
 
                 txt_naziv_printera.Text = printer_name
             End If
+            End Using
 
         Catch ex As Exception
             ' Each method logs a distinct number, so a log entry shows which step failed. Errors

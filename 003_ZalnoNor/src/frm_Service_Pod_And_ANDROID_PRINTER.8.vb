@@ -29,12 +29,16 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
             Select Case LocalTextBox.Name
 
                 Case "txt_port_nr"
-                    LocalINT = CINT(LocalTextBox.Text)
-                    ' Port numbers start at 1, so zero and negatives are raised to 1.
-                    If LocalINT <= 0 Then LocalINT = 1
-                    ' Assigning the Integer back rewrites the text in canonical form. For example
-                    ' "-3" becomes "1" and "007" becomes "7".
-                    LocalTextBox.Text = LocalINT
+                    Try
+                        LocalINT = CINT(LocalTextBox.Text)
+                        ' Port numbers start at 1, so zero and negatives are raised to 1.
+                        If LocalINT <= 0 Then LocalINT = 1
+                        ' Assigning the Integer back rewrites the text in canonical form. For example
+                        ' "-3" becomes "1" and "007" becomes "7".
+                        LocalTextBox.Text = LocalINT
+                    Catch ex As Exception
+                        LocalTextBox.Text = ""
+                    End Try
 
                 Case "txt_kasnjenje_tiska"
                     LocalINT = CINT(LocalTextBox.Text)
@@ -226,6 +230,7 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
             Select Case Char.ToUpper(e.KeyChar)
                 Case str_D
                     LocalTextBox.Text = str_D
+                    e.Handled = True
                 Case str_N
                     LocalTextBox.Text = str_N
                 Case Else
@@ -315,6 +320,7 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("1244328" & vbNewLine & ex.ToString)
+            Me.Enabled = True
         End Try
     End Sub
 

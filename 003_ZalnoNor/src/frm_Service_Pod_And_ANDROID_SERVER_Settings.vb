@@ -287,6 +287,7 @@ Public Class frm_Service_Pod_And_ANDROID_SERVER_Settings
             ' For example, a lower-case key still selects the matching value.
             If pressedChar = CChar(str_D) Then
                 KeyInput.Text = str_D
+                e.Handled = True
                 Return
             End If
 

@@ -253,12 +253,14 @@ Public Class frm_Service_Pod_Dod_ARTIKLI_FILTRIRANI
                 If msg_form.DialogResult = Windows.Forms.DialogResult.OK Then
                     varConfig_LISTA_ARTIKALA_FILTER.v_UKLJUCENO = False
                 End If
+                msg_form.Dispose()
             Else
                 Dim msg_form As New frm_Pub_MESSAGEBOX(str_frmArtikliFilter_MsgBox_AskUse_ON, Enum_MessageBox.MSG_QUESTION)
                 msg_form.ShowDialog()
                 If msg_form.DialogResult = Windows.Forms.DialogResult.OK Then
                     varConfig_LISTA_ARTIKALA_FILTER.v_UKLJUCENO = True
                 End If
+                msg_form.Dispose()
             End If
 
             ' Runs whether or not the change was confirmed, so the label always matches the stored

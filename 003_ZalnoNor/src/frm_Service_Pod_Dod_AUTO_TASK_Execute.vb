@@ -259,9 +259,9 @@ Public Class frm_Service_Pod_Dod_AUTO_TASK_Execute
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("450700310" & vbNewLine & ex.ToString)
-            ' This replaces any per-task errors collected so far. An exception here also skips the
+            ' This is appended after any per-task errors collected so far. An exception here also skips the
             ' remaining tasks, yet the form still closes with OK, so callers must check Var_Error.
-            Var_Error = ex.Message
+            Var_Error = Var_Error & "      " & ex.Message
             Form_Close_OK = True
             Tasks_Executed = True
             Me.DialogResult = System.Windows.Forms.DialogResult.OK

@@ -236,9 +236,10 @@ Public Class frm_Service_Pod_Dod_AUTO_TASK_List
 
                 Dim obj As cls_ser_TASK_Item = Me.CurObj.Get_Task_By_ID(li_ID)
 
-                Dim fo As New frm_Service_Pod_Dod_AUTO_TASK_Item
-                fo.SetData(obj)
-                fo.ShowDialog()
+                Using fo As New frm_Service_Pod_Dod_AUTO_TASK_Item
+                    fo.SetData(obj)
+                    fo.ShowDialog()
+                End Using
             End If
         Catch ex As Exception
             mod_log_ErrorFileWrite("450700509" & vbNewLine & ex.ToString)

@@ -216,7 +216,7 @@ Public Class frm_Service_Pod_Dod_JEZIK
         Try
 
             'Create new select from list form
-            Dim frm As New frm_Pub_LIST_SELECT_SMALL
+            Using frm As New frm_Pub_LIST_SELECT_SMALL
             frm.enum_CurFormSelectListSmall = Enum_SelectListSmall.LANGUAGE
 
             'set data
@@ -292,6 +292,7 @@ Public Class frm_Service_Pod_Dod_JEZIK
                 parentFrm.DisplayFiskalizacijaInfo()
 
             End If
+            End Using
 
 
         Catch ex As Exception

@@ -265,7 +265,7 @@ Public Class frm_Service_Pod_Dod_KASA_List
     Public Sub StartOption_UNOS_KASE()
         Try
 
-            Dim FormKasaNew As New frm_Service_Pod_Dod_KASA_Item
+            Using FormKasaNew As New frm_Service_Pod_Dod_KASA_Item
             FormKasaNew.enum_FormMode = Enum_DialogMode.VIEW_NEW
             FormKasaNew.ShowDialog()
             Me.Refresh()
@@ -278,6 +278,7 @@ Public Class frm_Service_Pod_Dod_KASA_List
                 DisplayGridWithData(CurrentKasaLIST)
                 mod_ultra_grid_SelectRow(Me.UltraGrid_Main, "ks_id_pk", FormKasaNew.CurrentObj.Kasa_ID)
             End If
+            End Using
 
         Catch ex As Exception
             ' Database and other errors are shown to the user as well as written to the log file.
@@ -297,9 +298,9 @@ Public Class frm_Service_Pod_Dod_KASA_List
 
         Try
             Dim CurrentRow As UltraGridRow
-            Dim FormKasaEdit As New frm_Service_Pod_Dod_KASA_Item
 
             If Me.UltraGrid_Main.ActiveRow IsNot Nothing Then
+                Using FormKasaEdit As New frm_Service_Pod_Dod_KASA_Item
                 CurrentRow = Me.UltraGrid_Main.ActiveRow
                 Dim TempKasaInfo As New cls_settings_kasa_info
                 TempKasaInfo.Kasa_ID = mod_convert_data_DB_To_APP_Get_INTEGER(CurrentRow.Cells("ks_id_pk").Value)
@@ -319,6 +320,7 @@ Public Class frm_Service_Pod_Dod_KASA_List
                     DisplayGridWithData(CurrentKasaLIST)
                     mod_ultra_grid_SelectRow(Me.UltraGrid_Main, "ks_id_pk", FormKasaEdit.CurrentObj.Kasa_ID)
                 End If
+                End Using
 
             End If
 
@@ -350,7 +352,7 @@ Public Class frm_Service_Pod_Dod_KASA_List
                 TempID_ROW = CurrentRow.Index
                 TempID_KASA = mod_convert_data_DB_To_APP_Get_INTEGER(CurrentRow.Cells("ks_id_pk").Value)
 
-                Dim FormMsg As New frm_Pub_MESSAGEBOX(str_frmPodListaKasa_AskDelete, Enum_MessageBox.MSG_QUESTION)
+                Using FormMsg As New frm_Pub_MESSAGEBOX(str_frmPodListaKasa_AskDelete, Enum_MessageBox.MSG_QUESTION)
                 FormMsg.ShowDialog()
                 Me.Refresh()
                 System.Windows.Forms.Application.DoEvents()
@@ -364,6 +366,7 @@ Public Class frm_Service_Pod_Dod_KASA_List
                     DisplayGridWithData(CurrentKasaLIST)
                     mod_ultra_grid_SelectRow(Me.UltraGrid_Main, TempID_ROW)
                 End If
+                End Using
             End If
 
         Catch ex As Exception
@@ -385,12 +388,13 @@ Public Class frm_Service_Pod_Dod_KASA_List
 
         Try
             If Me.UltraGrid_Main.ActiveRow IsNot Nothing Then
-                Dim FormMsg As New frm_Pub_MESSAGEBOX(str_frmPodListaKasa_AskToSignKasa, Enum_MessageBox.MSG_QUESTION)
+                Using FormMsg As New frm_Pub_MESSAGEBOX(str_frmPodListaKasa_AskToSignKasa, Enum_MessageBox.MSG_QUESTION)
                 FormMsg.ShowDialog()
 
                 If FormMsg.DialogResult <> Windows.Forms.DialogResult.OK Then
                     Exit Sub
                 End If
+                End Using
                 CurrentRow = Me.UltraGrid_Main.ActiveRow
                 TempKasaInfo.Kasa_ID = mod_convert_data_DB_To_APP_Get_INTEGER(CurrentRow.Cells("ks_id_pk").Value)
                 TempKasaInfo.Kasa_Name = mod_convert_data_DB_To_APP_Get_TEXT(CurrentRow.Cells("ks_name").Value)
@@ -425,11 +429,12 @@ Public Class frm_Service_Pod_Dod_KASA_List
                 Exit Sub
             End If
 
-            Dim FormMsg As New frm_Pub_MESSAGEBOX(str_frmPodListaKasa_AskToUnsignKasa, Enum_MessageBox.MSG_QUESTION)
+            Using FormMsg As New frm_Pub_MESSAGEBOX(str_frmPodListaKasa_AskToUnsignKasa, Enum_MessageBox.MSG_QUESTION)
             FormMsg.ShowDialog()
             If FormMsg.DialogResult <> Windows.Forms.DialogResult.OK Then
                 Exit Sub
             End If
+            End Using
 
             Dim TempKasaInfo As New cls_settings_kasa_info
             ' Unbinding saves a record with -1 and empty texts rather than removing the file, so

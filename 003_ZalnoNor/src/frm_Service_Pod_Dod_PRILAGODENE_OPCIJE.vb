@@ -542,7 +542,7 @@ Public Class frm_Service_Pod_Dod_PRILAGODENE_OPCIJE
                 CustomOption_List.Lista_DView = CustomOption_List.Lista_DTable.DefaultView
             End If
 
-            Dim CustomForm As New frm_Pub_LIST_SELECT_MEDIUM
+            Using CustomForm As New frm_Pub_LIST_SELECT_MEDIUM
             ' Tells the shared list form which kind of list it is showing.
             CustomForm.enum_FormSelectMedData = Enum_SelectListMedium.CUSTOM_OPTIONS_ACTION
             CustomForm.SetData(CustomOption_List.Lista_DView)
@@ -566,6 +566,7 @@ Public Class frm_Service_Pod_Dod_PRILAGODENE_OPCIJE
                 ' not just the one that changed.
                 Call modFile_SaveObject_Serialized(varConfig_CUSTOM_OPTIONS, app_directory & "\" & str_CONFIG_FILE_NAME_CustomOptions)
             End If
+            End Using
         Catch ex As Exception
             mod_log_ErrorFileWrite("14452506" & vbCrLf & ex.ToString)
         End Try

@@ -560,6 +560,30 @@ Public Class SettingsJobTests
         Assert.Equal(Not manual, mod_CONFIGURATION.varConfig_SQL_SERVER_SERVICE.USE_MANUAL_START)
     End Sub
 
+    ' The .bak backup keeps this database's newest two backups in the backup folder: the backups of another database
+    ' whose name holds this one's stay there.
+    <Fact>
+    Public Sub Bak_backup_leaves_another_databases_backups()
+        Dim folder = Path.Combine(P.Dir, "backup", "BluePOS_Backup")
+        Directory.CreateDirectory(folder)
+        Dim kept = Directory.GetFiles(folder)
+        Dim others = {"20250101_100000", "20250102_100000", "20250103_100000"}.Select(Function(t) Path.Combine(folder, "Kafic_BluePOS_" & Now.Year & "_" & t & ".bak")).ToList()
+        others.ForEach(Sub(f) File.WriteAllText(f, "Kafic"))
+        Try
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dbase_backup_mdf"),
+                   ZalnoNorProgram.OnForm(Of frm_Dbase_BACKUP_BAK_SETTINGS)(Sub(f)
+                                                                               f.UltraButton_IzradiKopiju_BAK.PerformClick()
+                                                                               f.UltraButton_Cancel.PerformClick()
+                                                                           End Sub))
+            Assert.Contains(str_Frm_BAKbackup_MsgBox_BackupDone_OK, P.Messages)
+            Assert.All(others, Sub(f) Assert.True(File.Exists(f), f))
+        Finally
+            For Each f In Directory.GetFiles(folder).Except(kept)
+                File.Delete(f)
+            Next
+        End Try
+    End Sub
+
     ' Servis > Vanjski sustavi: the Blue POS XML export of the active articles saved to the file chosen; the list of
     ' other ZalnoNor databases gets one (saved on closing, read by the start) and its connection test reaches the
     ' stand-in; an accountant's report setting changed is saved and read by the start.

@@ -90,15 +90,15 @@ Module mod_EXIT
 
                     Dim vFile_bak As String = ""
                     vFile_bak = vFile_bak & var_Config_DBASE.DBase_DBASE_NAME
-                    ' Gives names such as "POS_ddMMyyyy_HHmmss.bak". Now is read again for the
-                    ' gzip name, so both stamps differ if a second boundary passes between the
-                    ' reads.
-                    vFile_bak = vFile_bak & "_" & Now.ToString("ddMMyyyy_HHmmss")
+                    ' Gives names such as "POS_ddMMyyyy_HHmmss.bak". The gzip name takes the same
+                    ' stamp.
+                    Dim vFile_stamp As String = Now.ToString("ddMMyyyy_HHmmss")
+                    vFile_bak = vFile_bak & "_" & vFile_stamp
                     vFile_bak = vFile_bak & ".bak"
 
                     Dim vFile_gzip As String = ""
                     vFile_gzip = vFile_gzip & var_Config_DBASE.DBase_DBASE_NAME
-                    vFile_gzip = vFile_gzip & "_" & Now.ToString("ddMMyyyy_HHmmss")
+                    vFile_gzip = vFile_gzip & "_" & vFile_stamp
                     vFile_gzip = vFile_gzip & ".gzip"
 
                     frmBACKUP_DBase_Zip.v_bak_file_name = vFile_bak

@@ -107,10 +107,11 @@ Public Class SerialDeviceTests
 
     ' Scale key on the PC bill: the scale answers "W" with 1.250KG, then 0.480KG: the item's quantity
     ' and amount follow each weight (decimal quantities on), and so does the bill's total; a scale that
-    ' does not answer gives the program's message and leaves the quantity.
+    ' does not answer gives the program's message and leaves the quantity; a weight with one decimal
+    ' digit (1.5KG) is one and a half.
     <Fact>
     Public Sub Scale_weight_goes_into_the_bill_items_quantity()
-        Dim q1, q2, q3, iznos As Double
+        Dim q1, q2, q3, q4, iznos As Double
         Dim total As String = Nothing
         Dim decimalna = mod_CONFIGURATION.varConfig_RAD_RACUNI.varConfig_DECIMALNA_KOLICINA_ARTIKLA
         Dim before As Integer
@@ -141,6 +142,13 @@ Public Class SerialDeviceTests
                          q3 = CDbl(BillGrid(m).Rows(0).Cells("wkss_kolicina").Value)
                      End Sub)
             End Using
+            Using New Device(P.Dir, 7, "scale", "1.5")
+                P.Do(Sub(m)
+                         BillGrid(m).ActiveRow = BillGrid(m).Rows(0)
+                         m.UC_Konobar.StartOption_VAGA_KOLICINA_STAVKA()
+                         q4 = CDbl(BillGrid(m).Rows(0).Cells("wkss_kolicina").Value)
+                     End Sub)
+            End Using
         Finally
             mod_CONFIGURATION.varConfig_RAD_RACUNI.varConfig_DECIMALNA_KOLICINA_ARTIKLA = decimalna
         End Try
@@ -149,6 +157,7 @@ Public Class SerialDeviceTests
         Assert.Equal(4.8, iznos, 2)
         Assert.Equal((4.8).ToString("####,##0.00"), total)
         Assert.Equal(0.48, q3)
+        Assert.Equal(1.5, q4)
         SyncLock P.Messages
             Assert.Equal({str_Podes_vaga_Message_VAGA_NOT_RESPONSE}, P.Messages.Skip(before).ToArray())
         End SyncLock

@@ -110,6 +110,27 @@ Public Class AndroidJobTests
         Assert.Equal("Predjelo=Glavno jelo=", parts(7))
     End Sub
 
+    ' Server stop from the program's thread (the tool's stop) with a device connected: the device's
+    ' connection is closed; the server started again answers as before.
+    <Fact>
+    Public Sub Server_stop_closes_a_connected_device()
+        Dim got As Integer
+        Using c As New TcpClient("127.0.0.1", Program.Port)
+            Threading.Thread.Sleep(1000)
+            P.Do(Sub(m) m.MAIN_STOP_SERVER())
+            c.ReceiveTimeout = 10000
+            Try
+                got = c.GetStream().Read(New Byte(15) {}, 0, 16)
+            Catch ex As IOException
+                got = -1
+            End Try
+        End Using
+        P.Do(Sub(m) m.MAIN_START_SERVER())
+        Threading.Thread.Sleep(1000)
+        Assert.Equal(0, got)
+        Assert.Equal("BPOS_OK", Send("BPOSTEST#DEV-1"))
+    End Sub
+
     ' ORDER: waiter 1234 orders two coffees to table 5: the table opened (Konobar_Init_KONOBAR_STOL),
     ' the order saved through Konobar_Insert_NARUDZBA_ALL, the open bill updated, the order printed on
     ' the FILE order printer; the app gets SENT_OK.

@@ -492,8 +492,8 @@ Public Class frm_Manag_NARUDZBA_Utrosak_Artikala_Razlika_Full
 
             tmp_total_plus_procent = var_CurrentObj.TOT_Total_RAZLIKA
 
-            ' The POS print form receives the order total along with the data object.
-            Dim tmp_frm_Pub_PRINT_POS As New frm_Pub_PRINT_POS(varConfig_PRINTER_POS, var_CurrentObj.TOT_Total_NARUDZBE)
+            ' The POS print form receives the difference total along with the data object.
+            Dim tmp_frm_Pub_PRINT_POS As New frm_Pub_PRINT_POS(varConfig_PRINTER_POS, tmp_total_plus_procent)
             tmp_frm_Pub_PRINT_POS.SetPrintObjectAndIndex(var_CurrentObj, Enum_PrintIndex.PRINT_MANAG_NARUDZBA_UTROSAK_ARTIKALA_RAZLIKA_FULL)
             tmp_frm_Pub_PRINT_POS.ShowDialog()
 

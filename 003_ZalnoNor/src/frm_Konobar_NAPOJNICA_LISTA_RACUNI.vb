@@ -401,7 +401,7 @@ Public Class frm_Konobar_NAPOJNICA_LISTA_RACUNI
                 frmE.ShowDialog()
                 Exit Sub
             End If
-            Dim varRAZLIKA As Integer = mod_public_Get_TimeSpan(varObj.Nadnevak_Vrijeme, Now).TotalHours
+            Dim varRAZLIKA As Integer = Math.Floor(mod_public_Get_TimeSpan(varObj.Nadnevak_Vrijeme, Now).TotalHours)
             If varRAZLIKA > 47 Then
                 Dim frmE As New frm_Pub_MESSAGEBOX(frm_NapojniceList_MsgBox_Error_RacunIzdanViseOd48Sati, Enum_MessageBox.MSG_ERROR)
                 frmE.ShowDialog()

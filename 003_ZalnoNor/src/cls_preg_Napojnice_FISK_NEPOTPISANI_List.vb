@@ -42,10 +42,10 @@ Public Class cls_preg_Napojnice_FISK_NEPOTPISANI_List
             Dim Datum_Racuna As DateTime = mod_convert_data_DB_To_APP_Get_DATE(reDbBill("rz_vrijeme"))
 
             Dim T_span As TimeSpan = mod_public_Get_TimeSpan(Datum_Racuna, Now)
-            Dim ukupno_sati As Integer = CInt(T_span.TotalHours)
+            Dim ukupno_sati As Integer = CInt(Math.Floor(T_span.TotalHours))
 
-            ' CInt rounds TotalHours to the nearest hour, so 47.4 hours becomes 47 and is kept,
-            ' while 47.6 becomes 48 and is dropped.
+            ' TotalHours is floored to whole hours, so 47.9 hours becomes 47 and is kept, while
+            ' 48 hours or more is dropped.
             If ukupno_sati <= (2 * 24) - 1 Then
                 ListaRacuna_DTable_LAST_2_DANA.ImportRow(reDbBill)
             End If

@@ -387,6 +387,7 @@ Partial Public Class frm_Osnovno_ARTIKLI_List
             ' upamti prethodni put
             var_PNG_path = frmNvelItem.var_PNG_path
             var_JPG_path = frmNvelItem.var_JPG_path
+            frmNvelItem.Dispose()
 
         Catch ex As Exception
             Dim error_text As String = mod_PUBLIC_FUNCTIONS.mod_public_Get_DBase_ErrorMessage(ex.ToString)

@@ -62,6 +62,7 @@ Public Class frm_Osnovno_GRUPE_ARTIKALA_Item
             ElseIf (e.KeyCode = Keys.F9) Then
                 ' F9 goes through the same path as the OK button. The form closes only if that
                 ' handler sets DialogResult.
+                Me.Validate()
                 Call UltraButton_OK_Click(Nothing, Nothing)
                 Exit Sub
 

@@ -289,9 +289,9 @@ Public Class frm_Osnovno_GRUPE_PNP_Item
         Try
 
             Dim fName As String = ""
-            ' CDbl throws on empty or non-numeric text, for example when F9 is pressed before
-            ' Validating has run. The Catch then shows the error dialog, nothing is saved and the
-            ' form stays open.
+            ' F9 and the OK button do not move focus, so Validating is run here before the text
+            ' is read.
+            Call txt_postotak_Validating(txt_postotak, New System.ComponentModel.CancelEventArgs())
             Dim fpostotak As Double = CDbl(txt_postotak.Text)
             Dim fID As Integer = 0
 

@@ -107,6 +107,22 @@ Public Class AdminJobTests
         Assert.Contains(Log(), Function(l) l.StartsWith("EXEC Osnovno_Insert_ARTIKLI") AndAlso l.Contains("@ar_naziv=Limunada") AndAlso l.Contains("@ar_sifra=3") AndAlso l.Contains("@ar_pdv_fk=1"))
     End Sub
 
+    ' Articles: the list's search (advanced by default) with an opening bracket typed looks for that character in the
+    ' names; no article has one, so the grid shows none.
+    <Fact>
+    Public Sub Articles_searched_for_a_bracket_show_none()
+        Dim rows, rowsAfter As Integer
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_artikli_lista"),
+               OnForm(Of frm_Osnovno_ARTIKLI_List)(Sub(f)
+                                                       rows = Grid(f).Rows.Count
+                                                       f.Grid_START_SEARCH_MAIN("[")
+                                                       rowsAfter = Grid(f).Rows.Count
+                                                       f.Close()
+                                                   End Sub))
+        Assert.Equal(2, rows)
+        Assert.Equal(0, rowsAfter)
+    End Sub
+
     ' Waiters and payment types: each button of the admin control opens its list with the rows of its
     ' procedure (waiters filtered to the active ones, with the label the query adds). Tables are a licence feature:
     ' on this unregistered copy their button is locked and says so.

@@ -123,6 +123,35 @@ Public Class AdminJobTests
         Assert.Equal(0, rowsAfter)
     End Sub
 
+    ' Waiters: a new waiter given the card code of an inactive one (hidden by the list's active-only filter) is
+    ' refused with the form's message, and nothing is inserted.
+    <Fact>
+    Public Sub Waiter_with_the_card_code_of_an_inactive_waiter_refused()
+        Dim answer = Path.Combine(P.Sql.DataFolder, "Osnovno_Get_KONOBARI.txt")
+        Dim before = File.ReadAllText(answer)
+        File.WriteAllText(answer, before.Replace("ROW 2|Petra|2|PT||0|", "ROW 2|Petra|2|PT|4002|0|"))
+        Try
+            RunJob(Sub(a) a.btn_osn_konobari.PerformClick(),
+                   OnForm(Of frm_Osnovno_KONOBARI_List)(Sub(f)
+                                                            f.UltraButton_Upis.PerformClick()
+                                                            f.Close()
+                                                        End Sub),
+                   OnForm(Of frm_Osnovno_KONOBARI_Item)(Sub(f)
+                                                            f.txt_name.Text = "Ivan"
+                                                            f.txt_oznaka.Text = "IV"
+                                                            f.txt_password.Text = "3"
+                                                            f.txt_oib.Text = "33392005961"
+                                                            f.txt_card_code.Text = "4002"
+                                                            f.UltraButton_OK.PerformClick()
+                                                            f.UltraButton_Cancel.PerformClick()
+                                                        End Sub))
+        Finally
+            File.WriteAllText(answer, before)
+        End Try
+        Assert.Equal({mod_LANGUAGE.str_frmKonobar_MsgBox_Error_BarCodeExists}, Messages)
+        Assert.DoesNotContain(Log(), Function(l) l.StartsWith("EXEC Osnovno_Insert_KONOBARI"))
+    End Sub
+
     ' Waiters and payment types: each button of the admin control opens its list with the rows of its
     ' procedure (waiters filtered to the active ones, with the label the query adds). Tables are a licence feature:
     ' on this unregistered copy their button is locked and says so.

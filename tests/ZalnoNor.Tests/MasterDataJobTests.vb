@@ -174,6 +174,19 @@ Public Class MasterDataJobTests
         Assert.True(Called("Osnovno_Insert_NARUCITELJI", "@na_ime=Luka Lukić", "@na_oib=33392005961", "@na_tvrtka_fk=1", "@na_mob=098 765 432"))
     End Sub
 
+    ' A customer's discount typed above 100 and saved with OK while the box still has it (its Validating has not run) is
+    ' saved clamped to 100, as the form clamps it when the box is left.
+    <Fact>
+    Public Sub Customer_discount_above_100_saved_as_100()
+        NewRecord(Of frm_Osnovno_NARUCITELJI_List, frm_Osnovno_NARUCITELJI_Item)(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_partneri_osobe"), "UltraButton_Upis",
+            Nothing,
+            Sub(f)
+                f.txt_name.Text = "Iva Ivić"
+                f.txt_popust.Text = "150"
+            End Sub)
+        Assert.True(Called("Osnovno_Insert_NARUCITELJI", "@na_ime=Iva Ivić", "@na_popust=100"))
+    End Sub
+
     ' Locations (Izbornik > Lokacije; the control has no separate buttons for them): issue and dispatch places; a place without its code is
     ' refused, then saved with the typed code and note.
     <Fact>

@@ -187,6 +187,24 @@ Public Class MasterDataJobTests
         Assert.True(Called("Osnovno_Insert_NARUCITELJI", "@na_ime=Iva Ivić", "@na_popust=100"))
     End Sub
 
+    ' The company list printed to PDF (Tisak > PDF): the file is the company list's report, with its companies.
+    <Fact>
+    Public Sub Company_list_saved_as_pdf()
+        Dim pdf = Path.Combine(P.Dir, "tvrtke.pdf")
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_osn_partneri_tvrtke"),
+               OnForm(Of frm_Osnovno_TVRTKE_List)(Sub(f)
+                                                      Click(f, "UltraButton_Tisak")
+                                                      f.Close()
+                                                  End Sub),
+               OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_pdf.PerformClick()),
+               ZalnoNorProgram.SaveAs(pdf))
+        Assert.True(File.Exists(pdf), String.Join(" | ", P.Messages))
+        Dim content = Text.Encoding.UTF8.GetString(File.ReadAllBytes(pdf))
+        Assert.StartsWith("%PDF", content)
+        Assert.Contains("Hotel Jadran d.o.o.", content)
+        Assert.Contains("Agencija More", content)
+    End Sub
+
     ' Locations (Izbornik > Lokacije; the control has no separate buttons for them): issue and dispatch places; a place without its code is
     ' refused, then saved with the typed code and note.
     <Fact>

@@ -1984,7 +1984,7 @@ Public Class frm_Service_Pod_ExtKnj_KNJIG_IZVJESTAJI_WAIT
                         ' same row.
                         VrstaPlacanjaTOTAL = Fin_VRSTE_PLACANJA_POREZI.Get_Total_By_Placanje_ID(tmpVrstaPlacanjaId)
 
-
+                        BLACK_LINE = (Pidx = 0)
                         ListaPrometa.AddRow_PoPlacanjima_DataTable_WITH_POREZ(Index, Fin_VRSTE_PLACANJA_POREZI.SelectedDay, Fin_VRSTE_PLACANJA_POREZI.tot_OSNOVICA, Fin_VRSTE_PLACANJA_POREZI.tot_PNP, Fin_VRSTE_PLACANJA_POREZI.tot_PDV, _
                                                                               Fin_VRSTE_PLACANJA_POREZI.tot_TOTAL, Fin_VRSTE_PLACANJA_POREZI.UkupanBrojRacuna, Fin_VRSTE_PLACANJA_POREZI.PocetniRacunFull, Fin_VRSTE_PLACANJA_POREZI.ZavrsniRacunFull, _
                                                                               BLACK_LINE, VrstaPlacanjaNAZIV, VrstaPlacanjaTOTAL, _

@@ -653,6 +653,28 @@ Public Class SettingsJobTests
         Assert.Equal(Not fin, mod_CONFIGURATION.varConfig_IZVJESCA_KNJIGOVODJA.UseReport_IZVJ_FIN_OSNOVNO)
     End Sub
 
+    ' Servis > Vanjski sustavi > Blue POS: the Talravel goods receipts CSV saved over an existing file (overwrite
+    ' confirmed) replaces the file; the old content is not kept in it.
+    <Fact>
+    Public Sub Talravel_csv_saved_over_an_existing_file_replaces_it()
+        Dim csv = Path.Combine(P.Dir, "izvoz", "primke.csv")
+        Directory.CreateDirectory(Path.GetDirectoryName(csv))
+        File.WriteAllText(csv, "stari izvoz" & vbCrLf)
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_blue_pos_export"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Ext_BluePOS_MAIN)(Sub(f)
+                                                                            f.UltraButton_Export_Talravel_PRIMKE.PerformClick()
+                                                                            f.UltraButton_Cancel.PerformClick()
+                                                                        End Sub),
+                 ZalnoNorProgram.Period(New Date(2026, 3, 1), New Date(2026, 3, 31)),
+                 ZalnoNorProgram.SaveAs(csv),
+                 Function(f)
+                     If f IsNot Nothing Then f.DialogResult = DialogResult.Yes
+                     Return GetType(Form).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm")
+                 End Function)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_PRIMKE_LIST"))
+        Assert.DoesNotContain("stari izvoz", File.ReadAllText(csv))
+    End Sub
+
     ' Servis > Automatski zadaci > Sistemski popust: a discount on the whole bill (its percentage on the keypad) is saved,
     ' read by the start and described when the task opens again; switched off again. Zamjena sirovine: two raw
     ' materials chosen, the old one's stock documents shown (12 kg received) and moved to the new one by its procedure.

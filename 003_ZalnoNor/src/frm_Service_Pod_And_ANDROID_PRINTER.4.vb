@@ -133,7 +133,7 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
             clsNewInsertedDeviceObj.CurrentPRINTER_INTERFACE = Enum_PrintInterface.COM
 
             ' With no grid row selected, CurPrintInfoObject must be set. Otherwise the read below
-            ' throws and the caller gets an object that only has the interface set.
+            ' throws, and the outer catch logs the error and passes it on.
             If SelectedPrinterRow Is Nothing Then
                 'GLOBALNA VARIABLE
                 clsNewInsertedDeviceObj.CurrentPRINTER_ID = CurPrintInfoObject.CurrentPRINTER_ID
@@ -148,8 +148,8 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
          
 
             ' With Option Strict Off the text is converted here at run time. If the text is not a
-            ' number, the conversion throws and the outer handler returns the object with
-            ' everything after this point unset. Only the blank-lines field has its own fallback.
+            ' number, the conversion throws and the outer handler logs it and passes it on, so no
+            ' partly filled config is returned. Only the blank-lines field has its own fallback.
             clsNewInsertedDeviceObj.CurrentPRINTER_PORT = txt_port_nr.Text
             clsNewInsertedDeviceObj.CurrentPRINTER_PORT_SPEED = txt_port_speed.Text
 
@@ -315,7 +315,7 @@ Partial Public Class frm_Service_Pod_And_ANDROID_PRINTER
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("1244308" & vbNewLine & ex.ToString)
-            Return clsNewInsertedDeviceObj
+            Throw
         End Try
 
     End Function

@@ -219,14 +219,10 @@ Public Class frm_Osnovno_ARTIKLI_SLIKE_List
             ' Izjednačujem Data Source objekta.
             UltraGrid_Main.DataSource = curObj.Lista_DView
 
-            ' Inicijalizacija svih slika, input podataka mora biti velike velicine.
-            UltraGrid_Main_InitializeRows()
-
             ' da treba sortirati.
             curObj.SortBy_Index = 1
             ' Apply_GridListSort replaces this description with the form prefixed by
-            ' str_REDOSLIJED. The grid is bound and its image cells are filled before this first
-            ' sort is applied.
+            ' str_REDOSLIJED, and fills the bound grid's image cells once this first sort is applied.
             curObj.SortBy_Description = str_SortBy_SIFRA
             Apply_GridListSort()
 

@@ -318,9 +318,9 @@ Public Class frm_Service_Pod_Dod_RADNO_VRIJEME
             If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC Then Exit Sub
             '
             Dim txt As TextBox = CType(sender, TextBox)
-            ' txt_active is also wired to this handler, so the keypad opens for it as well. Any
-            ' result other than str_D or str_N is then turned into str_N by
-            ' txt_Active_TextChanged.
+            ' txt_active is also wired to this handler, but it holds str_D or str_N, so it
+            ' returns here before the hour keypad opens.
+            If txt Is txt_active Then Exit Sub
             Dim start_val As Integer = mod_convert_data_STRING_To_INTEGER(txt.Text.Trim)
             '
             Dim num_val As Integer = CInt(mod_INPUT.mod_Input_INSERT_INTEGER(start_val, str_Podes_RadnoVrijeme_keyboard_Msg_UNOS_SATA, False))
@@ -392,8 +392,10 @@ Public Class frm_Service_Pod_Dod_RADNO_VRIJEME
             '
             If selChar = CChar(str_D) Then
                 txt.Text = str_D
+                e.Handled = True
             ElseIf selChar = CChar(str_N) Then
                 txt.Text = str_N
+                e.Handled = True
             Else
                 If Not Char.IsControl(e.KeyChar) Then txt.Text = str_N
             End If
@@ -427,14 +429,13 @@ Public Class frm_Service_Pod_Dod_RADNO_VRIJEME
             If txt.Text.Trim <> "" Then
                 Dim value As Integer = -1
                 Try
-                    ' Unlike the keypad, out-of-range typed values become 0, not 24. For example,
-                    ' "30" typed here gives 0, while 30 on the keypad gives 24. Empty text is left
-                    ' empty.
+                    ' As with the keypad, values below 0 become 0 and values above 24 become 24.
+                    ' Empty text is left empty.
                     value = CInt(txt.Text)
                     If value < 0 Then
                         value = 0
                     ElseIf value > 24 Then
-                        value = 0
+                        value = 24
                     End If
                     txt.Text = value.ToString
                 Catch

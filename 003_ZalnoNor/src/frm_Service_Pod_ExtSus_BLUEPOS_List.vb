@@ -247,7 +247,7 @@ Public Class frm_Service_Pod_ExtSus_BLUEPOS_List
             Me.UltraButton_down.Location = New Point(Me.UltraButton_down.Location.X, 2 * ButtonHeight + 2 * var_RazmakIzmedjuBotuna)
             ' The last button's height is recalculated in the next line so that its bottom edge
             ' always meets the bottom of the panel.
-            Me.UltraButton_page_down.Location = New Point(Me.UltraButton_page_down.Location.X, 3 * ButtonHeight + 4 * var_RazmakIzmedjuBotuna)
+            Me.UltraButton_page_down.Location = New Point(Me.UltraButton_page_down.Location.X, 3 * ButtonHeight + 3 * var_RazmakIzmedjuBotuna)
             ' The last button takes whatever height is left. Rounding in ButtonHeight can leave a
             ' few pixels over or under, and this absorbs them.
             Me.UltraButton_page_down.Height = PanelHeight - Me.UltraButton_page_down.Location.Y

@@ -119,28 +119,29 @@ Public Class frm_Service_Pod_ExtSus_ERACUN_POSTAVKE
         Try
             Dim dt As DataTable = mod_DATATABLE_GET_DATA.mod_datatables_get_E_RACUNI_PROVIDERS()
 
-            Dim frm As New frm_Pub_LIST_SELECT_SMALL
-            frm.enum_CurFormSelectListSmall = Enum_SelectListSmall.ERACUN_PROVIDERS
-            frm.SetData(dt)
-            frm.ShowDialog()
+            Using frm As New frm_Pub_LIST_SELECT_SMALL
+                frm.enum_CurFormSelectListSmall = Enum_SelectListSmall.ERACUN_PROVIDERS
+                frm.SetData(dt)
+                frm.ShowDialog()
 
-            ' Repaints this window after the modal list closes, before the result is handled.
-            Me.Refresh()
-            Application.DoEvents()
+                ' Repaints this window after the modal list closes, before the result is handled.
+                Me.Refresh()
+                Application.DoEvents()
 
-            ' Any result other than OK leaves the stored provider unchanged.
-            If frm.DialogResult = DialogResult.OK Then
-                ' The selected row must have "Index" and "Name" columns, and Index values must
-                ' match Enum_ERACUN_PROVIDERI for the cast below.
-                Dim odabrani_providerID As Integer = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(frm.sel_SortByRow.Cells("Index").Value)
-                Dim odabrani_providerName As String = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_SortByRow.Cells("Name").Value)
+                ' Any result other than OK leaves the stored provider unchanged.
+                If frm.DialogResult = DialogResult.OK Then
+                    ' The selected row must have "Index" and "Name" columns, and Index values must
+                    ' match Enum_ERACUN_PROVIDERI for the cast below.
+                    Dim odabrani_providerID As Integer = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(frm.sel_SortByRow.Cells("Index").Value)
+                    Dim odabrani_providerName As String = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_SortByRow.Cells("Name").Value)
 
-                ' Index and name are set together so the stored pair stays matched.
-                mod_CONFIGURATION.varConfig_EXT_SUSTAVI_ERACUN_POSREDNIK.v_ERacun_Provider_Index = CType(odabrani_providerID, Enum_ERACUN_PROVIDERI)
-                mod_CONFIGURATION.varConfig_EXT_SUSTAVI_ERACUN_POSREDNIK.v_ERacun_Provider = odabrani_providerName
+                    ' Index and name are set together so the stored pair stays matched.
+                    mod_CONFIGURATION.varConfig_EXT_SUSTAVI_ERACUN_POSREDNIK.v_ERacun_Provider_Index = CType(odabrani_providerID, Enum_ERACUN_PROVIDERI)
+                    mod_CONFIGURATION.varConfig_EXT_SUSTAVI_ERACUN_POSREDNIK.v_ERacun_Provider = odabrani_providerName
 
-                lbl_default_provider.Text = mod_CONFIGURATION.varConfig_EXT_SUSTAVI_ERACUN_POSREDNIK.v_ERacun_Provider
-            End If
+                    lbl_default_provider.Text = mod_CONFIGURATION.varConfig_EXT_SUSTAVI_ERACUN_POSREDNIK.v_ERacun_Provider
+                End If
+            End Using
         Catch ex As Exception
             Dim msg As String = mod_PUBLIC_FUNCTIONS.mod_public_Get_DBase_ErrorMessage(ex.Message)
             Dim frm As New frm_Pub_MESSAGEBOX(msg, Enum_MessageBox.MSG_ERROR)

@@ -232,31 +232,32 @@ Public Class frm_Service_Pod_ExtSus_ERACUN_POSTAVKE_2
 
                 ''Prikazi pod forme poslovnih proces za eRacun
                 Dim selData As DataTable = mod_datatables_get_ERACUN_POSLOVNI_PROCESI()
-                Dim frm As New frm_Pub_LIST_SELECT_MEDIUM
+                Using frm As New frm_Pub_LIST_SELECT_MEDIUM
 
-                'Podesi formu
-                frm.enum_FormSelectMedData = Enum_SelectListMedium.POSLOVNI_PROCESI
-                'Postavi data
-                frm.SetData(selData.DefaultView)
+                    'Podesi formu
+                    frm.enum_FormSelectMedData = Enum_SelectListMedium.POSLOVNI_PROCESI
+                    'Postavi data
+                    frm.SetData(selData.DefaultView)
 
-                frm.ShowDialog()
+                    frm.ShowDialog()
 
-                ' Any result other than OK leaves both the cell and Flag_Is_Changed unchanged.
-                If frm.DialogResult = Windows.Forms.DialogResult.OK Then
-                    'Popunjavam postavke ID
-                    Me.UltraGrid_Main.ActiveRow.Cells("Settings_Value").Value = mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_Row.Cells("Oznaka").Value)
+                    ' Any result other than OK leaves both the cell and Flag_Is_Changed unchanged.
+                    If frm.DialogResult = Windows.Forms.DialogResult.OK Then
+                        'Popunjavam postavke ID
+                        Me.UltraGrid_Main.ActiveRow.Cells("Settings_Value").Value = mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_Row.Cells("Oznaka").Value)
 
-                    ' Unlike other rows, this one also updates the live configuration at once. On
-                    ' close, the whole configuration is still rebuilt from the grid.
-                    mod_CONFIGURATION.varConfig_EXT_SUSTAVI_ERACUN_POSTAVKE.var_CONFIG_ERacun_POSLOVNI_PROCES_DEFAULT = mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_Row.Cells("Oznaka").Value)
+                        ' Unlike other rows, this one also updates the live configuration at once. On
+                        ' close, the whole configuration is still rebuilt from the grid.
+                        mod_CONFIGURATION.varConfig_EXT_SUSTAVI_ERACUN_POSTAVKE.var_CONFIG_ERacun_POSLOVNI_PROCES_DEFAULT = mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_Row.Cells("Oznaka").Value)
 
-                    Flag_Is_Changed = True
+                        Flag_Is_Changed = True
 
-                    ' This commits the pending cell change to the bound view before the values are
-                    ' read back on close.
-                    Me.UltraGrid_Main.UpdateData()
+                        ' This commits the pending cell change to the bound view before the values are
+                        ' read back on close.
+                        Me.UltraGrid_Main.UpdateData()
 
-                End If
+                    End If
+                End Using
 
             Else
 

@@ -345,6 +345,7 @@ Public Class frm_Service_Pod_ExtSus_Kartice_M2PAY_Item
                 ' The table from mod_datatables_get_M2PAY_TIP_UREDAJA must have a "Name" column.
                 txt_tip_uredaja.Text = CType(frm.sel_SortByRow.Cells("Name").Value, String)
             End If
+            frm.Dispose()
 
         Catch ex As Exception
             Call mod_LOG_ERRORS.mod_log_ErrorFileWrite("8747345016" & vbNewLine & ex.ToString)

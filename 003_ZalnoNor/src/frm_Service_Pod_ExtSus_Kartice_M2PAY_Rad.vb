@@ -132,7 +132,7 @@ Public Class frm_Service_Pod_ExtSus_Kartice_M2PAY_Rad
     ''' <summary>
     ''' Builds a new settings object from the grid and takes the fields the grid does not show from
     ''' CurrentObj. CurrentObj must already be set by DisplayCurrentConfig. If an exception occurs,
-    ''' the object is returned as filled so far.
+    ''' Nothing is returned.
     ''' </summary>
     Public Function GetNewConfigParams() As cls_settings_ext_sust_kartice_m2pay_main
         Dim RetVal As New cls_settings_ext_sust_kartice_m2pay_main
@@ -180,12 +180,15 @@ Public Class frm_Service_Pod_ExtSus_Kartice_M2PAY_Rad
             Return RetVal
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("83847007" & vbNewLine & ex.ToString)
-            Return RetVal
+            Return Nothing
         End Try
     End Function
     Public Sub SaveNewConfigParams()
         Try
             Dim tmpObj As cls_settings_ext_sust_kartice_m2pay_main = GetNewConfigParams()
+            If tmpObj Is Nothing Then
+                Exit Sub
+            End If
 
             ' The shared config changes before the file is written. If the write fails, the new
             ' values stay in memory and the failure is only logged.

@@ -242,7 +242,7 @@ Public Class frm_Service_Pod_ExtSus_LANRERA
 
         Catch ex As Exception
 
-            Call New frm_Pub_MESSAGEBOX(mod_Public_Get_DBase_ErrorMessage(ex.ToString), Enum_MessageBox.MSG_ERROR).ShowDialog()
+            Call New frm_Pub_MESSAGEBOX(mod_Public_Get_DBase_ErrorMessage(ex.Message), Enum_MessageBox.MSG_ERROR).ShowDialog()
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("45078408" & vbNewLine & ex.ToString)
         End Try
     End Sub

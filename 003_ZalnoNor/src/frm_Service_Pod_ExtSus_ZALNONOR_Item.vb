@@ -599,7 +599,12 @@ Public Class frm_Service_Pod_ExtSus_ZALNONOR_Item
             varCurDBObj.CurrentBussinessYear = -1
             varCurDBObj.CONNECTION_NAME = Me.txt_name.Text.Trim
             varCurDBObj.CONNECTION_DESCRIPTION = Me.txt_description.Text.Trim
-            varCurDBObj.Sort = CInt(mod_CONVERT_DATA.mod_convert_data_STRING_To_DOUBLE(Me.txt_index.Text))
+            txt_index_Validating(Me.txt_index, New System.ComponentModel.CancelEventArgs())
+            If Me.txt_index.Text.Trim = "" Then
+                varCurDBObj.Sort = -1
+            Else
+                varCurDBObj.Sort = CInt(mod_CONVERT_DATA.mod_convert_data_STRING_To_DOUBLE(Me.txt_index.Text))
+            End If
 
             ' Setting DialogResult closes the modal dialog. The caller reads the edited values
             ' back from varCurDBObj.

@@ -174,8 +174,8 @@ Public Class frm_Service_Pod_ExtUre_KARTICE_KONOBAR
     ''' Each toggle needs confirmation. Declining leaves the label and Flag_Is_Changed untouched.
     ''' </summary>
     Sub StartOption_UKLJUCIVANJE_ISKLJUCIVANJE_ZVUKA()
+        Dim MSG_ASK As frm_Pub_MESSAGEBOX = Nothing
         Try
-            Dim MSG_ASK As frm_Pub_MESSAGEBOX
 
             If lbl_sound_use.Text = str_DA Then
                 MSG_ASK = New frm_Pub_MESSAGEBOX(str_Podes_Kartica_MsgBox_AskSkenerSound_OFF, Enum_MessageBox.MSG_QUESTION)
@@ -206,6 +206,8 @@ Public Class frm_Service_Pod_ExtUre_KARTICE_KONOBAR
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("12404315" & vbNewLine & ex.ToString)
+        Finally
+            If MSG_ASK IsNot Nothing Then MSG_ASK.Dispose()
         End Try
     End Sub
 

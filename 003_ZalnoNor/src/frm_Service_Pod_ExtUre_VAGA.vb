@@ -386,6 +386,7 @@ Public Class frm_Service_Pod_ExtUre_VAGA
                 Dim out_VagaType_Name As String = CType(frmSelectSmall.sel_SortByRow.Cells("VagaName").Value, String)
                 lbl_vaga_type_name.Text = out_VagaType_Name
             End If
+            frmSelectSmall.Dispose()
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("22393009" & vbNewLine & ex.ToString)
@@ -424,6 +425,7 @@ Public Class frm_Service_Pod_ExtUre_VAGA
 
                     lbl_com_nr.Text = varLimitNr
                 End If
+                frmCnt.Dispose()
 
             Else
                 '*************************************************
@@ -494,6 +496,7 @@ Public Class frm_Service_Pod_ExtUre_VAGA
                     lbl_audio.ForeColor = mod_STARTUP.ObjSkin_FORMS.Form_ForeColor_Error
 
             End Select
+            frmCnt.Dispose()
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("22393011" & vbNewLine & ex.ToString)
@@ -534,7 +537,9 @@ Public Class frm_Service_Pod_ExtUre_VAGA
                     Dim frmMsgBox1 As New frm_Pub_MESSAGEBOX(mod_LANGUAGE_NEW.str_Podes_vaga_Message_TEST_ERROR & vbNewLine & frmVAGA.ErrorText, Enum_MessageBox.MSG_ERROR)
                     frmMsgBox1.ShowDialog()
                 End If
+                frmVAGA.Dispose()
             End If
+            frmMsgBox.Dispose()
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("22393012" & vbNewLine & ex.ToString)
         End Try
@@ -564,6 +569,7 @@ Public Class frm_Service_Pod_ExtUre_VAGA
                     lbl_use_vaga.ForeColor = mod_STARTUP.ObjSkin_FORMS.Form_ForeColor_Error
 
             End Select
+            frmCnt.Dispose()
 
         Catch ex As Exception
             Dim varErrorMsg As String = mod_PUBLIC_FUNCTIONS.mod_public_Get_DBase_ErrorMessage(ex.ToString)

@@ -220,6 +220,7 @@ Public Class frm_Service_Pod_Fiskal_CETRIFIKAT
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("665900208" & vbNewLine & ex.ToString)
+            Throw
         End Try
     End Sub
 

@@ -114,6 +114,7 @@ Public Class frm_Service_Pod_Fiskal_CETRIFIKAT_POSLUZITELJ
             ' validOnly is True, so a certificate that is present but fails chain validation
             ' counts as not installed and stays installable.
             certCollection = certStore.Certificates.Find(X509FindType.FindByThumbprint, "8DA6857A261F3F1E515003D2BD07069A2C8A3C6A", True)
+            certStore.Close()
 
             If certCollection.Count = 0 Then
                 lbl_status.Text = str_NIJE_INSTALIRANO
@@ -178,8 +179,11 @@ Public Class frm_Service_Pod_Fiskal_CETRIFIKAT_POSLUZITELJ
                 certstore.Open(OpenFlags.MaxAllowed)
                 ' Windows asks the user to confirm an addition to the current user's Root store. A
                 ' refusal throws here and reaches the Catch below.
-                certstore.Add(cert)
-                certstore.Close()
+                Try
+                    certstore.Add(cert)
+                Finally
+                    certstore.Close()
+                End Try
 
                 ' Reads the store again so the status label and Is_Certifikat_Installed show the
                 ' real result.

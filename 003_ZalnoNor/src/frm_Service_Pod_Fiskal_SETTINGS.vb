@@ -172,8 +172,9 @@ Public Class frm_Service_Pod_Fiskal_SETTINGS
                 varConfig_FISKALIZACIJA = tmpObj
                 Call mod_FILESYSTEM.modFile_SaveObject_Serialized(varConfig_FISKALIZACIJA, app_directory + "\" + str_CONFIG_FILE_NAME_Fiskalizacija)
             Else
-                Dim tmpMsgBox As New frm_Pub_MESSAGEBOX(mod_LANGUAGE_NEW.str_Podes_FiskSettings_MsgBox_Error_POSL_PROSTOR_NOT_OK, Enum_MessageBox.MSG_ERROR)
-                tmpMsgBox.ShowDialog()
+                Using tmpMsgBox As New frm_Pub_MESSAGEBOX(mod_LANGUAGE_NEW.str_Podes_FiskSettings_MsgBox_Error_POSL_PROSTOR_NOT_OK, Enum_MessageBox.MSG_ERROR)
+                    tmpMsgBox.ShowDialog()
+                End Using
             End If
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("33200709" + vbNewLine + ex.ToString)

@@ -143,10 +143,11 @@ Public Class frm_Service_Pod_Fiskal_STATUS
         Try
             'Ljudska potvrda
             Dim CustomMsgBox As frm_Pub_MESSAGEBOX = New frm_Pub_MESSAGEBOX(str_Podes_FiskInfo_MsgBox_Ask_TEST, Enum_MessageBox.MSG_QUESTION)
-            CustomMsgBox.ShowDialog()
+            Dim dlgAnswer As System.Windows.Forms.DialogResult = CustomMsgBox.ShowDialog()
+            CustomMsgBox.Dispose()
             ' Any result other than OK, including closing the box, stops here before any request
             ' is sent.
-            If CustomMsgBox.DialogResult <> System.Windows.Forms.DialogResult.OK Then Exit Sub
+            If dlgAnswer <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 
             Dim Fiskal_EchoObj As New cls_fis_ECHO
             Fiskal_EchoObj.EchoMessage = "BluePOS_ECHO"
@@ -169,16 +170,20 @@ Public Class frm_Service_Pod_Fiskal_STATUS
                 'Greska u testiranju
                 Dim CustomMsgBoxErr As frm_Pub_MESSAGEBOX = New frm_Pub_MESSAGEBOX(str_Podes_FiskInfo_MsgBox_ERROR & " - " & frm_Pub_Wait_Fiskal.Var_ErrorDescription, Enum_MessageBox.MSG_ERROR)
                 CustomMsgBoxErr.ShowDialog()
+                CustomMsgBoxErr.Dispose()
             Else
                 'Uspjesan test
                 Dim CustomMsgBoxOk As frm_Pub_MESSAGEBOX = New frm_Pub_MESSAGEBOX(str_Podes_FiskInfo_MsgBox_TEST_OK, Enum_MessageBox.MSG_INFO)
                 CustomMsgBoxOk.ShowDialog()
+                CustomMsgBoxOk.Dispose()
             End If
+            frm_Pub_Wait_Fiskal.Dispose()
 
         Catch ex As Exception
             Dim strMsg As String = mod_public_Get_DBase_ErrorMessage(ex.Message)
             Dim CustomMsgBox As frm_Pub_MESSAGEBOX = New frm_Pub_MESSAGEBOX(strMsg, Enum_MessageBox.MSG_ERROR)
             CustomMsgBox.ShowDialog()
+            CustomMsgBox.Dispose()
 
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("2555434009" & vbNewLine &
                                        ex.ToString)

@@ -211,6 +211,7 @@ Public Class frm_Service_Pod_Ispis_LOGO
                 picbox_logo.Image = varConfig_COMP_LOGO_BMP
 
             End If
+            CMD.Dispose()
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("2096410" & vbCrLf & ex.ToString)
@@ -255,6 +256,7 @@ Public Class frm_Service_Pod_Ispis_LOGO
                 picbox_bill_image.Image = varConfig_BILL_IMAGE_BMP
 
             End If
+            CMD.Dispose()
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("2096410" & vbCrLf & ex.ToString)

@@ -3,9 +3,7 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_NARUDZBA_POS_Item
 
     ''' <summary>
     ''' Builds a serial-port printer configuration from the form fields and the chosen printer model
-    ''' row. Any exception below is logged and the partly filled object is still returned. Fields
-    ''' after the failing step are then left unset, and the caller cannot tell this from the return
-    ''' value.
+    ''' row. Any exception below is logged and Nothing is returned.
     ''' </summary>
     Public Function GetNewInsertedConfig_COM() As cls_settings_printer_pos_racun
 
@@ -44,9 +42,9 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_NARUDZBA_POS_Item
                 NewConfig.CurrentPRINTER_KODNA_STRANICA = CInt(txt_kodna_stranica.Text)
             End If
 
-            ' This is an exact, case-sensitive match against str_D, while the LPT version
-            ' uppercases the text first. Any other text turns correction off.
-            If txt_SpecCharCorrection.Text = str_D Then
+            ' The text is uppercased before comparing with str_D, as in the LPT version. Any other
+            ' text turns correction off.
+            If txt_SpecCharCorrection.Text.ToUpper = str_D Then
                 NewConfig.CurrentPRINTER_CORRECT_CHARS = True
             Else
                 NewConfig.CurrentPRINTER_CORRECT_CHARS = False
@@ -90,6 +88,13 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_NARUDZBA_POS_Item
             'margine
             NewConfig.WinCurrentPRINTER_Dimensions_LEFT_MARGIN = 0
             NewConfig.WinCurrentPRINTER_Dimensions_WIDTH = 0
+
+            ' With no printer row picked, as when an entry is edited without choosing its model
+            ' again, the model's control codes and widths are kept from CurPrintInfoObject.
+            If SelectedPrinterRow Is Nothing Then
+                NewConfig.PrintSettingsObj = CurPrintInfoObject.PrintSettingsObj
+                Return NewConfig
+            End If
 
             ' Each control code is stored twice: here after GetControlStringForPrinter, and below
             ' as the raw column text.
@@ -149,15 +154,14 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_NARUDZBA_POS_Item
         Catch ex As Exception
             ' The log code tells this COM builder apart from the LPT one, which logs 8190911.
             mod_log_ErrorFileWrite("8190910" & vbNewLine & ex.ToString)
-            Return NewConfig
+            Return Nothing
         End Try
 
     End Function
 
     ''' <summary>
     ''' Parallel-port version of GetNewInsertedConfig_COM. It differs only in that it stores no port
-    ''' speed and uppercases the special-character text before comparing. It returns a partly filled
-    ''' object on exception in the same way.
+    ''' speed. It returns Nothing on exception in the same way.
     ''' </summary>
     Public Function GetNewInsertedConfig_LPT() As cls_settings_printer_pos_racun
 
@@ -196,7 +200,7 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_NARUDZBA_POS_Item
                 NewConfig.CurrentPRINTER_KODNA_STRANICA = CInt(txt_kodna_stranica.Text)
             End If
 
-            ' The text is uppercased before comparing with str_D, unlike the COM version.
+            ' The text is uppercased before comparing with str_D, as in the COM version.
             If txt_SpecCharCorrection.Text.ToUpper = str_D Then
                 NewConfig.CurrentPRINTER_CORRECT_CHARS = True
             Else
@@ -236,6 +240,13 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_NARUDZBA_POS_Item
             'margine
             NewConfig.WinCurrentPRINTER_Dimensions_LEFT_MARGIN = 0
             NewConfig.WinCurrentPRINTER_Dimensions_WIDTH = 0
+
+            ' With no printer row picked, as when an entry is edited without choosing its model
+            ' again, the model's control codes and widths are kept from CurPrintInfoObject.
+            If SelectedPrinterRow Is Nothing Then
+                NewConfig.PrintSettingsObj = CurPrintInfoObject.PrintSettingsObj
+                Return NewConfig
+            End If
 
             NewConfig.PrintSettingsObj.CONTROL_TextNormal = GetControlStringForPrinter(mod_convert_data_DB_To_APP_Get_TEXT(SelectedPrinterRow.Cells("sypr_cntr_text_normal").Value))
             NewConfig.PrintSettingsObj.CONTROL_TextBold_1 = GetControlStringForPrinter(mod_convert_data_DB_To_APP_Get_TEXT(SelectedPrinterRow.Cells("sypr_cntr_text_bold_1").Value))
@@ -282,7 +293,7 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_NARUDZBA_POS_Item
         Catch ex As Exception
             ' Log code for the LPT builder; the COM builder logs 8190910.
             mod_log_ErrorFileWrite("8190911" & vbNewLine & ex.ToString)
-            Return NewConfig
+            Return Nothing
         End Try
 
     End Function

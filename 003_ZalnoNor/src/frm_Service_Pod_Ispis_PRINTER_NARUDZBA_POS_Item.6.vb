@@ -545,25 +545,30 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_NARUDZBA_POS_Item
             Cur_MjIzdavanja_Name = txt_mjesto_izdavanja_name.Text
 
             ' The configuration object is built by the method matching the chosen interface.
+            Dim NewPrintInfo As cls_settings_printer_pos_racun = CurPrintInfoObject
             Select Case txt_sucelje.Text
 
                 Case str_COM
 
-                    CurPrintInfoObject = GetNewInsertedConfig_COM()
+                    NewPrintInfo = GetNewInsertedConfig_COM()
 
                 Case str_LPT
 
-                    CurPrintInfoObject = GetNewInsertedConfig_LPT()
+                    NewPrintInfo = GetNewInsertedConfig_LPT()
 
                 Case str_DRIVER
 
-                    CurPrintInfoObject = GetNewInsertedConfig_DRIVER()
+                    NewPrintInfo = GetNewInsertedConfig_DRIVER()
 
                 Case str_DATOTEKA
 
-                    CurPrintInfoObject = GetNewInsertedConfig_DATOTEKA()
+                    NewPrintInfo = GetNewInsertedConfig_DATOTEKA()
 
             End Select
+            ' A builder that failed returns Nothing (its error is logged); the dialog then stays
+            ' open and the entry keeps its settings.
+            If NewPrintInfo Is Nothing Then Exit Sub
+            CurPrintInfoObject = NewPrintInfo
 
             ' Set last, so the dialog closes only after CurPrintInfoObject has been assigned.
             DialogResult = Windows.Forms.DialogResult.OK

@@ -231,6 +231,7 @@ Public Class frm_Service_Pod_Ispis_PRINTER_NARUDZBA_POS_List
                 Me.UltraGrid_Main.Rows(Me.UltraGrid_Main.Rows.Count - 1).Selected = True
                 Me.UltraGrid_Main.Rows(Me.UltraGrid_Main.Rows.Count - 1).Activate()
             End If
+            frm.Dispose()
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("56444019" & vbNewLine & ex.ToString)
@@ -266,6 +267,7 @@ Public Class frm_Service_Pod_Ispis_PRINTER_NARUDZBA_POS_List
                     curRow.PerformAutoSize()
                     IsFormDitry = True
                 End If
+                frm.Dispose()
             End If
 
         Catch ex As Exception
@@ -282,10 +284,11 @@ Public Class frm_Service_Pod_Ispis_PRINTER_NARUDZBA_POS_List
             End If
             ' 
             Dim frm_msg As New frm_Pub_MESSAGEBOX(str_Podes_Tiskaci_NarList_MsgBox_AskToDelete, Enum_MessageBox.MSG_QUESTION)
-            frm_msg.ShowDialog()
+            Dim msg_Result As Windows.Forms.DialogResult = frm_msg.ShowDialog()
+            frm_msg.Dispose()
 
             ' Any answer other than OK cancels the deletion.
-            If (frm_msg.DialogResult <> Windows.Forms.DialogResult.OK) Then Exit Sub
+            If (msg_Result <> Windows.Forms.DialogResult.OK) Then Exit Sub
             ' Removal uses the row's position in the grid, while editing reads the PosIndex cell.
             ' Both point at the same entry only while the grid rows stay in list order.
             Dim cur_SelectedIndex As Integer = curRow.Index
@@ -313,6 +316,7 @@ Public Class frm_Service_Pod_Ispis_PRINTER_NARUDZBA_POS_List
             ' it just above. The test therefore uses the current edits, not the file.
             frm.SetPrintObjectAndIndex(Current_Obj, Enum_PrintIndex.PRINT___T_E_S_T)
             frm.ShowDialog()
+            frm.Dispose()
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("56444021" & vbNewLine & ex.ToString)

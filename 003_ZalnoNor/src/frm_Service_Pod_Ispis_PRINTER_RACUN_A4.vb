@@ -107,21 +107,22 @@ Public Class frm_Service_Pod_Ispis_PRINTER_RACUN_A4
 
  Public Sub StartOption_SelectPrinter()
   Try
-   Dim frm_PubWinListSmall As New frm_Pub_LIST_SELECT_SMALL
-   frm_PubWinListSmall.enum_CurFormSelectListSmall = Enum_SelectListSmall.WINDOWS_PRINTERS
-   Dim DTable_WIN_PRINTER As DataTable = mod_DATATABLE_GET_DATA.mod_datatables_get_PRINTER_WINDOWS
-   frm_PubWinListSmall.SetData(DTable_WIN_PRINTER)
-   frm_PubWinListSmall.ShowDialog()
+   Using frm_PubWinListSmall As New frm_Pub_LIST_SELECT_SMALL
+       frm_PubWinListSmall.enum_CurFormSelectListSmall = Enum_SelectListSmall.WINDOWS_PRINTERS
+       Dim DTable_WIN_PRINTER As DataTable = mod_DATATABLE_GET_DATA.mod_datatables_get_PRINTER_WINDOWS
+       frm_PubWinListSmall.SetData(DTable_WIN_PRINTER)
+       frm_PubWinListSmall.ShowDialog()
 
-   ' Only OK changes anything; closing the list any other way keeps the current printer.
-   If frm_PubWinListSmall.DialogResult = Windows.Forms.DialogResult.OK Then
-    Dim Temp_WinPrinter_Name As String = frm_PubWinListSmall.sel_SortByRow.Cells("Printer_name").Value
-    varConfig_PRINTER_A4.WinCurrentPRINTER_Name = Temp_WinPrinter_Name
-    lbl_naziv_printera.Text = Temp_WinPrinter_Name
-    ' Memory and label are updated before saving; if the save throws, the new printer stays in use
-    ' but the file keeps the old one.
-    modFile_SaveObject_Serialized(varConfig_PRINTER_A4, app_directory & "\" & str_CONFIG_FILE_NAME_Printer_A4)
-   End If
+       ' Only OK changes anything; closing the list any other way keeps the current printer.
+       If frm_PubWinListSmall.DialogResult = Windows.Forms.DialogResult.OK Then
+        Dim Temp_WinPrinter_Name As String = frm_PubWinListSmall.sel_SortByRow.Cells("Printer_name").Value
+        varConfig_PRINTER_A4.WinCurrentPRINTER_Name = Temp_WinPrinter_Name
+        lbl_naziv_printera.Text = Temp_WinPrinter_Name
+        ' Memory and label are updated before saving; if the save throws, the new printer stays in use
+        ' but the file keeps the old one.
+        modFile_SaveObject_Serialized(varConfig_PRINTER_A4, app_directory & "\" & str_CONFIG_FILE_NAME_Printer_A4)
+       End If
+   End Using
   Catch ex As Exception
    mod_LOG_ERRORS.mod_log_ErrorFileWrite("3456564565" & vbCrLf & ex.ToString)
   End Try

@@ -95,6 +95,7 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_RACUN_POS
                     frm_test_print.SetPrintObjectAndIndex(CurPrintInfoObject, Enum_PrintIndex.PRINT___T_E_S_T)
                     ' This blocks until the test print dialog is closed.
                     frm_test_print.ShowDialog()
+                    frm_test_print.Dispose()
 
                 End If
 

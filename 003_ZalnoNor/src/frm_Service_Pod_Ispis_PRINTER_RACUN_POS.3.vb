@@ -299,15 +299,16 @@ Partial Class frm_Service_Pod_Ispis_PRINTER_RACUN_POS
                 Case str_DRIVER : CurPrintInfoObject = GetNewInsertedConfig_DRIVER()
             End Select
 
-            ' The global settings are replaced before the file is written. If serialization fails,
-            ' the running program uses the new values while the file keeps the old ones.
-            varConfig_PRINTER_POS = CurPrintInfoObject
+            ' The global settings are replaced only after the file is written. If serialization fails,
+            ' the running program keeps the values that the file still holds.
             modFile_SaveObject_Serialized(CurPrintInfoObject, app_directory & "\" & str_CONFIG_FILE_NAME_Printer_POS)
+            varConfig_PRINTER_POS = CurPrintInfoObject
 
         Catch ex As Exception
-            ' Save failures are only logged, and the caller gets no indication that the file was
-            ' not written.
+            ' Save failures are logged and passed on, so the caller learns that the settings
+            ' were not saved and keeps the form in edit mode.
             mod_log_ErrorFileWrite("1200309" & vbNewLine & ex.ToString)
+            Throw
         End Try
     End Sub
 

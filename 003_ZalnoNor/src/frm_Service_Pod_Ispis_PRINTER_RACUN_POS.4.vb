@@ -118,7 +118,7 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_RACUN_POS
             CurPrinterSettings.CurrentPRINTER_INTERFACE = Enum_PrintInterface.COM
 
             ' With no row selected, CurPrintInfoObject must be set. A Nothing object throws here,
-            ' and the outer handler logs it and returns a settings object that is mostly unfilled.
+            ' and the outer handler logs it and passes it on.
             If SelectedPrinterRow Is Nothing Then
                 CurPrinterSettings.CurrentPRINTER_ID = CurPrintInfoObject.CurrentPRINTER_ID
                 CurPrinterSettings.CurrentPRINTER_NAME = CurPrintInfoObject.CurrentPRINTER_NAME
@@ -131,7 +131,7 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_RACUN_POS
             End If
 
             ' The text is converted implicitly. A blank or non-numeric port or speed throws, the
-            ' error is logged as 1200311, and nothing after this line is filled.
+            ' error is logged as 1200311 and passed on to the caller.
             CurPrinterSettings.CurrentPRINTER_PORT = txt_port_nr.Text
 
             CurPrinterSettings.CurrentPRINTER_PORT_SPEED = txt_port_speed.Text
@@ -277,10 +277,10 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_RACUN_POS
             End If
             Return CurPrinterSettings
         Catch ex As Exception
-            ' Code 1200311 marks a failure in the serial builder. As with the file builder, the
-            ' settings filled so far are returned to the caller.
+            ' Code 1200311 marks a failure in the serial builder. Unlike the file builder, the
+            ' error is passed on, so no partly filled settings reach the caller.
             Call mod_log_ErrorFileWrite("1200311" & vbNewLine & ex.ToString)
-            Return CurPrinterSettings
+            Throw
         End Try
     End Function
 #End Region

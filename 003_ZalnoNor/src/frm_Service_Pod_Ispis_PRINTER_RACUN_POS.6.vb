@@ -147,6 +147,7 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_RACUN_POS
         Catch ex As Exception
             ' Each handler logs its own numeric code ahead of the exception text, so a log entry
             ' can be traced to its handler.
+            If TypeOf sender Is TextBox Then DirectCast(sender, TextBox).Text = ""
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("1200324" & vbNewLine & ex.ToString)
         End Try
     End Sub
@@ -269,6 +270,7 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_RACUN_POS
                     If (txt_port_nr.Text.Trim = "") Or (txt_port_speed.Text.Trim = "") Or (txt_tip.Text.Trim = "") Then
                         Dim MSG_frm As New frm_Pub_MESSAGEBOX(str_Podes_Tiskaci_Msgbox_ERROR_COM, Enum_MessageBox.MSG_ERROR)
                         MSG_frm.ShowDialog()
+                        MSG_frm.Dispose()
                         Exit Sub
                     End If
 
@@ -276,6 +278,7 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_RACUN_POS
                     If (txt_port_nr.Text.Trim = "") Or (txt_tip.Text.Trim = "") Then
                         Dim MSG_frm As New frm_Pub_MESSAGEBOX(str_Podes_Tiskaci_Msgbox_ERROR_LPT, Enum_MessageBox.MSG_ERROR)
                         MSG_frm.ShowDialog()
+                        MSG_frm.Dispose()
                         Exit Sub
                     End If
 
@@ -284,6 +287,7 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_RACUN_POS
                     If (txt_naziv_printera.Text.Trim = "") Or (txt_font_normal.Text.Trim = "" Or txt_size_font_normal.Text.Trim = "") Or (txt_font_bold_1.Text.Trim = "" Or txt_size_font_bold_1.Text.Trim = "") Or (txt_font_bold_2.Text.Trim = "" Or txt_size_font_bold_2.Text.Trim = "") Then
                         Dim MSG_frm As New frm_Pub_MESSAGEBOX(str_Podes_Tiskaci_Msgbox_ERROR_DRIVER, Enum_MessageBox.MSG_ERROR)
                         MSG_frm.ShowDialog()
+                        MSG_frm.Dispose()
                         Exit Sub
                     End If
 
@@ -315,6 +319,7 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_RACUN_POS
             Application.DoEvents()
 
         Catch ex As Exception
+            Me.Enabled = True
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("1200326" & vbNewLine & ex.ToString)
         End Try
     End Sub

@@ -402,7 +402,7 @@ Public Class frm_Service_Pod_Rada_OSNOVNO
 
             'POLOG_INFO_AUTOMATSKI
             ObjConfigRadOsnovno.varConfig_POLOG_AUTOMATSKI = _
-                  mod_settings_Get_GridValue_INTEGER_By_ID(UltraGrid_Main, 400)
+                  mod_settings_Get_GridValue_DOUBLE_By_ID(UltraGrid_Main, 400)
 
             'OSTALO
             'FONT_SIZE_LIST_OSNOVNO

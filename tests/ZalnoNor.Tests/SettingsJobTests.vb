@@ -302,6 +302,33 @@ Public Class SettingsJobTests
         Assert.Same(before, mod_CONFIGURATION.varConfig_PRINTER_ANDROID_POS)
     End Sub
 
+    ' Servis > Podešavanja ispisa > POS printer računa: OK with a port number too large for an Integer (COM) saves no
+    ' half-filled printer settings; the file and the live settings stay as they were and the form takes input again.
+    <Fact>
+    Public Sub Receipt_printer_with_a_port_too_large_is_not_saved_half_filled()
+        Dim file = P.Dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Printer_POS
+        Dim fileBefore = If(IO.File.Exists(file), IO.File.ReadAllBytes(file), Nothing)
+        Dim before As cls_settings_printer_pos_racun = Nothing
+        Dim enabled = False
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ispisa_printer_racun"),
+                 ZalnoNorProgram.OnForm(Of frm_Service_Pod_Ispis_PRINTER_RACUN_POS)(Sub(f)
+                                                                                      before = mod_CONFIGURATION.varConfig_PRINTER_POS
+                                                                                      f.UltraButton_Izmjena.PerformClick()
+                                                                                      f.txt_sucelje.Text = str_COM
+                                                                                      f.txt_tip.Text = "EPSON TM-T20"
+                                                                                      f.txt_port_speed.Text = "9600"
+                                                                                      f.txt_port_nr.Text = "99999999999"
+                                                                                      f.UltraButton_OK.PerformClick()
+                                                                                      enabled = f.Enabled
+                                                                                      ' The failed save is logged; that log is expected here.
+                                                                                      IO.File.Delete(mod_STARTUP.app_directory & "\" & mod_UPDATE.str_CONFIG_FILE_NAME_Errors)
+                                                                                      f.UltraButton_Cancel.PerformClick()
+                                                                                  End Sub))
+        Assert.True(enabled, "form enabled after OK")
+        Assert.Same(before, mod_CONFIGURATION.varConfig_PRINTER_POS)
+        Assert.Equal(fileBefore, If(IO.File.Exists(file), IO.File.ReadAllBytes(file), Nothing))
+    End Sub
+
     ' Servis > Podešavanja > Nivo cijena, Touch grupe, Dodatno (tables look, automatic tax, cash register, skins, language,
     ' predefined order messages, custom options, filtered articles): each change saved, read by the start, and seen where
     ' the program applies it (the skin's colours, the language's texts, the register in the start log's query).

@@ -312,22 +312,26 @@ Public Class frm_Service_Pod_Rada_PRAVA_RADA
             Dim current_config_obj As cls_settings_konobar = GetNewConfigParams()
 
             If (var_current_Status = str_frmKonobar_Status_KONOBAR) Then
-                ' The global configuration is replaced before the file is written. If the write
-                ' throws, the running program keeps the new values while the file keeps the old
-                ' ones.
-                varConfig_KONOBARSKI_DIO = current_config_obj
-                CurrentObj = varConfig_KONOBARSKI_DIO
+                ' The global configuration is replaced only after the file is written. If the
+                ' write throws, the running program and the file both keep the old values.
                 ' The file is written to app_directory plus a backslash plus the configured file
                 ' name for waiters. The manager branch writes its own file in the same way.
-                modFile_SaveObject_Serialized(varConfig_KONOBARSKI_DIO, app_directory & "\" & str_CONFIG_FILE_NAME_KonobarskiDio)
+                modFile_SaveObject_Serialized(current_config_obj, app_directory & "\" & str_CONFIG_FILE_NAME_KonobarskiDio)
+                varConfig_KONOBARSKI_DIO = current_config_obj
+                CurrentObj = varConfig_KONOBARSKI_DIO
             Else
+                modFile_SaveObject_Serialized(current_config_obj, app_directory & "\" & str_CONFIG_FILE_NAME_VoditeljskiDio)
                 varConfig_VODITELJSKI_DIO = current_config_obj
                 CurrentObj = varConfig_VODITELJSKI_DIO
-                modFile_SaveObject_Serialized(varConfig_VODITELJSKI_DIO, app_directory & "\" & str_CONFIG_FILE_NAME_VoditeljskiDio)
             End If
+            Flag_Is_Changed = False
 
         Catch ex_cls As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("1312008" & vbNewLine & ex_cls.ToString)
+            ' The user is told that the edits were not saved; the form still closes.
+            Dim FormTempMSG As New frm_Pub_MESSAGEBOX(ex_cls.Message, Enum_MessageBox.MSG_ERROR)
+            FormTempMSG.ShowDialog()
+            FormTempMSG.Dispose()
         Finally
 
         End Try

@@ -38,6 +38,9 @@ Public Class frm_Service_Pod_Rest_EMAIL_Sender_Predefined
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("4567301" & vbNewLine & ex.ToString)
+            Using frmSaveError As New frm_Pub_MESSAGEBOX(mod_public_Get_DBase_ErrorMessage(ex.Message), Enum_MessageBox.MSG_ERROR)
+                frmSaveError.ShowDialog()
+            End Using
             ' e.Cancel is never set, so the form still closes when saving fails.
             Exit Sub
         End Try
@@ -183,37 +186,39 @@ Public Class frm_Service_Pod_Rest_EMAIL_Sender_Predefined
             'get datatable email posluzitelji
             Dim pDt_EMAIL_PROVIDERS As DataTable = mod_datatables_get_EMAIL_DEFAULT_PROVIDERS()
 
-            Dim newForm As New frm_Pub_LIST_SELECT_SMALL
-            newForm.enum_CurFormSelectListSmall = Enum_SelectListSmall.EMAIL_DEFAULT_PROVIDERS
-            newForm.SetData(pDt_EMAIL_PROVIDERS)
+            Using newForm As New frm_Pub_LIST_SELECT_SMALL
+                newForm.enum_CurFormSelectListSmall = Enum_SelectListSmall.EMAIL_DEFAULT_PROVIDERS
+                newForm.SetData(pDt_EMAIL_PROVIDERS)
 
-            newForm.ShowDialog()
-            ' This repaints the area the list dialog covered before the result is read.
-            Me.Refresh()
-            Application.DoEvents()
+                newForm.ShowDialog()
+                ' This repaints the area the list dialog covered before the result is read.
+                Me.Refresh()
+                Application.DoEvents()
 
-            ' If the list is closed without OK, the current provider stays as it is.
-            If (newForm.DialogResult = Windows.Forms.DialogResult.OK) Then
+                ' If the list is closed without OK, the current provider stays as it is.
+                If (newForm.DialogResult = Windows.Forms.DialogResult.OK) Then
 
-                Dim pID_INDEX As Integer = CInt(mod_convert_data_DB_To_APP_Get_INTEGER(newForm.sel_SortByRow.Cells("Index").Value))
+                    Dim pID_INDEX As Integer = CInt(mod_convert_data_DB_To_APP_Get_INTEGER(newForm.sel_SortByRow.Cells("Index").Value))
 
-                Dim pName As String = mod_convert_data_DB_To_APP_Get_TEXT(newForm.sel_SortByRow.Cells("Name").Value)
+                    Dim pName As String = mod_convert_data_DB_To_APP_Get_TEXT(newForm.sel_SortByRow.Cells("Name").Value)
 
-                ' This changes the configuration in memory only; it reaches the file when this
-                ' form closes.
-                varConfig_EMAIL_SENDER_PREDEFINED.Email_Predefined_Index_Enum = pID_INDEX
-                varConfig_EMAIL_SENDER_PREDEFINED.Email_Predefined_Opis = pName
-                lbl_default_provider.Text = varConfig_EMAIL_SENDER_PREDEFINED.Email_Predefined_Opis
+                    ' This changes the configuration in memory only; it reaches the file when this
+                    ' form closes.
+                    varConfig_EMAIL_SENDER_PREDEFINED.Email_Predefined_Index_Enum = pID_INDEX
+                    varConfig_EMAIL_SENDER_PREDEFINED.Email_Predefined_Opis = pName
+                    lbl_default_provider.Text = varConfig_EMAIL_SENDER_PREDEFINED.Email_Predefined_Opis
 
-            End If
+                End If
+            End Using
 
         Catch ex As Exception
 
             'SHOW ERROR
             Dim msg_TO_DISPLAY As String = mod_public_Get_DBase_ErrorMessage(ex.Message)
 
-            Dim frm As New frm_Pub_MESSAGEBOX(msg_TO_DISPLAY, Enum_MessageBox.MSG_ERROR)
-            frm.ShowDialog()
+            Using frm As New frm_Pub_MESSAGEBOX(msg_TO_DISPLAY, Enum_MessageBox.MSG_ERROR)
+                frm.ShowDialog()
+            End Using
 
             'LOG - ERRORS
             mod_log_ErrorFileWrite("4567307" & vbNewLine & ex.ToString)

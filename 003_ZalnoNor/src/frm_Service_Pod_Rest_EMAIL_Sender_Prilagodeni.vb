@@ -744,6 +744,7 @@ Public Class frm_Service_Pod_Rest_EMAIL_Sender_Prilagodeni
             If varMsg <> "" Then
                 Dim varMsgBox As New frm_Pub_MESSAGEBOX(varMsg, Enum_MessageBox.MSG_ERROR)
                 varMsgBox.ShowDialog()
+                varMsgBox.Dispose()
                 Exit Sub
             Else
                 ' Disabling, then Refresh and DoEvents, lets the disabled look paint before the UI

@@ -151,25 +151,26 @@ Public Class frm_Service_Pod_Rest_EMAIL_Sender_Slanje_Postavke
         Try
             Dim dt As DataTable = mod_datatables_get_EMAIL_SEND_POSTAVKE()
             'select
-            Dim SelectListForm As New frm_Pub_LIST_SELECT_SMALL
-            SelectListForm.enum_CurFormSelectListSmall = Enum_SelectListSmall.EMAIL_SEND_POSTAVKE
-            SelectListForm.SetData(dt)
-            SelectListForm.ShowDialog()
+            Using SelectListForm As New frm_Pub_LIST_SELECT_SMALL
+                SelectListForm.enum_CurFormSelectListSmall = Enum_SelectListSmall.EMAIL_SEND_POSTAVKE
+                SelectListForm.SetData(dt)
+                SelectListForm.ShowDialog()
 
-            ' Repaints before reading the result so the area under the closed list is redrawn.
-            Me.Refresh()
-            Application.DoEvents()
+                ' Repaints before reading the result so the area under the closed list is redrawn.
+                Me.Refresh()
+                Application.DoEvents()
 
-            If SelectListForm.DialogResult = Windows.Forms.DialogResult.OK Then
-                'display - selected option
-                Dim sel_Index As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(SelectListForm.sel_SortByRow.Cells("Index").Value)
-                Dim sel_Name As String = mod_convert_data_DB_To_APP_Get_TEXT(SelectListForm.sel_SortByRow.Cells("Name").Value)
+                If SelectListForm.DialogResult = Windows.Forms.DialogResult.OK Then
+                    'display - selected option
+                    Dim sel_Index As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(SelectListForm.sel_SortByRow.Cells("Index").Value)
+                    Dim sel_Name As String = mod_convert_data_DB_To_APP_Get_TEXT(SelectListForm.sel_SortByRow.Cells("Name").Value)
 
-                ' Only the in-memory setting changes here. It is saved when the form closes.
-                varConfig_EMAIL_SENDER_SETTINS.Email_Settings_Index_Enum = sel_Index
-                lbl_slanje_emaila.Text = sel_Name
+                    ' Only the in-memory setting changes here. It is saved when the form closes.
+                    varConfig_EMAIL_SENDER_SETTINS.Email_Settings_Index_Enum = sel_Index
+                    lbl_slanje_emaila.Text = sel_Name
 
-            End If
+                End If
+            End Using
 
         Catch ex As Exception
             Dim msg As String = mod_public_Get_DBase_ErrorMessage(ex.Message)

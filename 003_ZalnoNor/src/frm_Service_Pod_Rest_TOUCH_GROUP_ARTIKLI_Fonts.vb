@@ -574,25 +574,26 @@ Public Class frm_Service_Pod_Rest_TOUCH_GROUP_ARTIKLI_Fonts
         Try
             If Not Me.UltraGrid_Main.ActiveRow Is Nothing Then
                 With Me.UltraGrid_Main.ActiveRow
-                    Dim MyDialog As FontDialog = New FontDialog()
+                    Using MyDialog As FontDialog = New FontDialog()
 
-                    If (MyDialog.ShowDialog() = Windows.Forms.DialogResult.OK) Then
-                        .Cells("FontName").Value = MyDialog.Font.Name
-                        .Cells("FontSize").Value = MyDialog.Font.Size
+                        If (MyDialog.ShowDialog() = Windows.Forms.DialogResult.OK) Then
+                            .Cells("FontName").Value = MyDialog.Font.Name
+                            .Cells("FontSize").Value = MyDialog.Font.Size
 
-                        If (MyDialog.Font.Bold = True) Then
-                            .Cells("FontBold").Value = True
-                            ' FontString is kept in step with FontBold for display. Only FontBold
-                            ' is read back when saving.
-                            .Cells("FontString").Value = str_DA
-                        Else
-                            .Cells("FontBold").Value = False
-                            .Cells("FontString").Value = str_NE
+                            If (MyDialog.Font.Bold = True) Then
+                                .Cells("FontBold").Value = True
+                                ' FontString is kept in step with FontBold for display. Only FontBold
+                                ' is read back when saving.
+                                .Cells("FontString").Value = str_DA
+                            Else
+                                .Cells("FontBold").Value = False
+                                .Cells("FontString").Value = str_NE
+                            End If
+                            ' This is the only place the dirty flag is set. Without a confirmed font
+                            ' choice, closing writes nothing.
+                            IsFormDirty = True
                         End If
-                        ' This is the only place the dirty flag is set. Without a confirmed font
-                        ' choice, closing writes nothing.
-                        IsFormDirty = True
-                    End If
+                    End Using
                 End With
             End If
         Catch ex As Exception

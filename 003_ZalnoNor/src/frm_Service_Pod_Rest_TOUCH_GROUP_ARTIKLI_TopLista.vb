@@ -184,6 +184,7 @@ Public Class frm_Service_Pod_Rest_TOUCH_GROUP_ARTIKLI_TopLista
                 lbl_redoslijed_index.Text = mFormSelectList.sel_SortByRow.Cells("RedoslijedIndex").Value
 
             End If
+            mFormSelectList.Dispose()
 
 
         Catch ex As Exception
@@ -209,6 +210,7 @@ Public Class frm_Service_Pod_Rest_TOUCH_GROUP_ARTIKLI_TopLista
                 txt_broj_artikala.Text = mFormSelectList.sel_SortByRow.Cells("BrArt_Number").Value
 
             End If
+            mFormSelectList.Dispose()
 
 
         Catch ex As Exception

@@ -1215,6 +1215,8 @@ Public Class frm_Skladiste_INVENTURA_Item
     End Sub
 
     Public Sub StartOption_KNJIZENJE()
+        Dim memRevertFlag As Boolean = False
+        Dim memOldFlag As Boolean = False
         Try
             ' An empty stocktake cannot be posted.
             If UltraGrid_Main.Rows.Count = 0 Then
@@ -1231,9 +1233,11 @@ Public Class frm_Skladiste_INVENTURA_Item
 
             If msgBoxDial.DialogResult = Windows.Forms.DialogResult.OK Then
                 ' The posted flag is set before saving so that the stored record is marked as
-                ' posted. If the save throws, the error is only logged, the form stays open and
-                ' the flag stays True on the object.
+                ' posted. If the save throws, the error is shown, the form stays open and the
+                ' flag is set back to its earlier value.
+                memOldFlag = Current_Obj.Proknjizeno
                 Current_Obj.Proknjizeno = True
+                memRevertFlag = True
 
                 ' An ID of -1 means the stocktake has not been stored yet. Insert returns the
                 ' stored object, which then replaces Current_Obj; Update returns a row count that
@@ -1243,6 +1247,7 @@ Public Class frm_Skladiste_INVENTURA_Item
                 Else
                     Dim rowAffect As Integer = var_DatabaseObject.DBase_Skladiste_Update_INVENTURA_ALL(Current_Obj)
                 End If
+                memRevertFlag = False
 
                 mod_activity_INSERT_ACTIVITY(Enum_Info_AKTIVNOST_KONOBARA.SKLAD_INVENTURA_KNJIZENJE, "Knjiženje inventure", "Broj: " & Current_Obj.Broj.ToString & ", Fin.razlika iznos: " & Current_Obj.Total_Fin_Razlika.ToString("####,##0.00"))
 
@@ -1254,6 +1259,10 @@ Public Class frm_Skladiste_INVENTURA_Item
             End If
 
         Catch ex As Exception
+            If memRevertFlag Then Current_Obj.Proknjizeno = memOldFlag
+
+            Dim msgBox As New frm_Pub_MESSAGEBOX(ex.ToString, Enum_MessageBox.MSG_ERROR)
+            msgBox.ShowDialog()
 
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("44217029" & vbNewLine & ex.ToString)
         End Try

@@ -534,20 +534,21 @@ Public Class frm_Skladiste_IZDATNICA_AutoKorekcija_Item
     Public Sub StartOption_AUTO_KOREKCIJA()
         Try
             '1. ASK QUESTION
-            Dim Frm_Msg As New frm_Pub_MESSAGEBOX(frm_Skladiste_IZDATNICA_AutoKorekcija_Item_MsgBox_Ask, Enum_MessageBox.MSG_QUESTION)
-            Call Frm_Msg.ShowDialog()
-            If Frm_Msg.DialogResult = DialogResult.OK Then
+            Using Frm_Msg As New frm_Pub_MESSAGEBOX(frm_Skladiste_IZDATNICA_AutoKorekcija_Item_MsgBox_Ask, Enum_MessageBox.MSG_QUESTION)
+                Call Frm_Msg.ShowDialog()
+                If Frm_Msg.DialogResult = DialogResult.OK Then
 
-                Dim AK_Objekt As cls_sklad_IZDATNICA_Item
-                AK_Objekt = mod_object_to_object_Get_IZDATNICA_From_IZDATNICA_AUTOKOREKCIJA(Current_Obj)
+                    Dim AK_Objekt As cls_sklad_IZDATNICA_Item
+                    AK_Objekt = mod_object_to_object_Get_IZDATNICA_From_IZDATNICA_AUTOKOREKCIJA(Current_Obj)
 
-                Dim Retval As Integer
-                Retval = var_DatabaseObject.DBase_Skladiste_Update_IZDATNICA_ALL(AK_Objekt)
+                    Dim Retval As Integer
+                    Retval = var_DatabaseObject.DBase_Skladiste_Update_IZDATNICA_ALL(AK_Objekt)
 
-                ' Setting DialogResult closes the modal form and tells the caller the save step
-                ' ran.
-                Me.DialogResult = Windows.Forms.DialogResult.OK
-            End If
+                    ' Setting DialogResult closes the modal form and tells the caller the save step
+                    ' ran.
+                    Me.DialogResult = Windows.Forms.DialogResult.OK
+                End If
+            End Using
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("63915012" & vbNewLine & ex.ToString)
@@ -556,18 +557,19 @@ Public Class frm_Skladiste_IZDATNICA_AutoKorekcija_Item
 
     Public Sub StartOption_REDOSLIJED()
         Try
-            Dim Current_Frm As New frm_Pub_LIST_SELECT_SORTBY
-            Call Current_Frm.SetData(CreateSortBy_Datatable)
-            Call Current_Frm.ShowDialog()
+            Using Current_Frm As New frm_Pub_LIST_SELECT_SORTBY
+                Call Current_Frm.SetData(CreateSortBy_Datatable)
+                Call Current_Frm.ShowDialog()
 
-            ' Cancelling the sort picker leaves the current order untouched.
-            If Current_Frm.DialogResult = Windows.Forms.DialogResult.OK Then
-                'reaktiviraj SortBy Enum Value
-                Current_Obj.SortBy_Index = Current_Frm.sel_SortByRow.Cells("SortIndex").Value
+                ' Cancelling the sort picker leaves the current order untouched.
+                If Current_Frm.DialogResult = Windows.Forms.DialogResult.OK Then
+                    'reaktiviraj SortBy Enum Value
+                    Current_Obj.SortBy_Index = Current_Frm.sel_SortByRow.Cells("SortIndex").Value
 
-                'odradi Apply SORTING
-                Call Apply_GridListSort()
-            End If
+                    'odradi Apply SORTING
+                    Call Apply_GridListSort()
+                End If
+            End Using
 
         Catch ex As Exception
             Call mod_log_ErrorFileWrite("63915013" & vbNewLine & ex.ToString)

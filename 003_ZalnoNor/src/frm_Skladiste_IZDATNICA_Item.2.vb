@@ -131,6 +131,7 @@ Partial Public Class frm_Skladiste_IZDATNICA_Item
                         e.Cancel = True
 
                     End If
+                    objNewDialog.Dispose()
 
                 Else
 
@@ -150,6 +151,7 @@ Partial Public Class frm_Skladiste_IZDATNICA_Item
                         e.Cancel = True
 
                     End If
+                    objNewDialog.Dispose()
 
                 End If
 

@@ -350,6 +350,7 @@ Partial Public Class frm_Skladiste_IZDATNICA_Item
                 Apply_GridListSort()
                 Redisplay_GridHeader()
             End If
+            FrmSort.Dispose()
 
 
         Catch ex As Exception
@@ -383,6 +384,7 @@ Partial Public Class frm_Skladiste_IZDATNICA_Item
                 Me.IsFormDirty = True
 
             End If
+            frm_Izdatnica_Zaglavlje.Dispose()
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("56340813" & vbCrLf & ex.ToString)

@@ -191,6 +191,7 @@ Partial Public Class frm_Skladiste_IZDATNICA_Item
                         nwRowSir.Item("is_tot_pdv") = mod_convert_data_APP_To_DB_Get_INTEGER(NewIzdatnicaStavka.Ukupno_PDV)
                         nwRowSir.Item("is_tot_ukupno") = mod_convert_data_APP_To_DB_Get_INTEGER(NewIzdatnicaStavka.Ukupno_BRUTO)
                         nwRowSir.Item("is_tot_pov_nak") = mod_convert_data_APP_To_DB_Get_INTEGER(NewIzdatnicaStavka.Ukupno_POV_NAK)
+                        nwRowSir.EndEdit()
 
                     End If
                 Next
@@ -367,7 +368,9 @@ Partial Public Class frm_Skladiste_IZDATNICA_Item
             End If
 
         Catch ex As Exception
-            ' On this path errors are only logged. The user sees no message.
+            ' On this path errors are shown to the user and also written to the log.
+            Dim frm_info As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
+            frm_info.ShowDialog()
             mod_log_ErrorFileWrite("56340814" & vbNewLine & ex.ToString)
         End Try
     End Sub

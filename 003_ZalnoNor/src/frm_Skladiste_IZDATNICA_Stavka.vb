@@ -75,9 +75,9 @@ Public Class frm_Skladiste_IZDATNICA_Stavka
                 txt_osnovna_cijena.Text = CurrentObject.NabInfo_Cijena_Prosjecna_Po_JMJ.ToString("####,##0.00")
             End If
 
-            ' The first recalculation runs as if the price had changed, so the net, VAT and gross
-            ' are rebuilt from price times quantity on every open.
-            Recalculate_And_Reload_Data(txt_osnovna_cijena)
+            ' For a new line the first recalculation runs as if the price had changed, so the net,
+            ' VAT and gross are rebuilt from price times quantity. Existing lines keep their totals.
+            If enum_FormMode = Enum_DialogMode.VIEW_NEW Then Recalculate_And_Reload_Data(txt_osnovna_cijena)
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("77812001" & vbNewLine & ex.ToString)
@@ -149,6 +149,7 @@ Public Class frm_Skladiste_IZDATNICA_Stavka
                 End If
 
             End If
+            frm_Select_Small.Dispose()
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("77812004" & vbNewLine & ex.ToString)
@@ -328,7 +329,7 @@ Public Class frm_Skladiste_IZDATNICA_Stavka
                 ' When only the quantity changes, the return fee follows the per-unit fee times
                 ' the quantity, for example 0.50 * 6 = 3.00. In the other branches the fee is
                 ' taken as typed in txt_uk_pov_nak.
-                CurrentObject.Ukupno_POV_NAK = v_JedPovNak * CurrentObject.Kolicina
+                CurrentObject.Ukupno_POV_NAK = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(v_JedPovNak * CurrentObject.Kolicina, 2)
                 CurrentObject.Ukupno_OSNOVICA = CurrentObject.Cijena * CurrentObject.Kolicina
                 'round 2
                 CurrentObject.Ukupno_OSNOVICA = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(CurrentObject.Ukupno_OSNOVICA, 2)

@@ -174,26 +174,27 @@ Public Class frm_Skladiste_IZDATNICA_Zaglavlje
                 MJESTA_OTPREMElist.Lista_DView = MJESTA_OTPREMElist.Lista_DTable.DefaultView
             End If
 
-            Dim frm_help As New frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
-            frm_help.enum_FormSelectMediumEditData = Enum_SelectListMediumEdit.MJESTA_OTPREME
-            frm_help.SetData(MJESTA_OTPREMElist.Lista_DView)
-            frm_help.ShowDialog()
+            Using frm_help As New frm_Pub_LIST_SELECT_MEDIUM_WITH_EDIT
+                frm_help.enum_FormSelectMediumEditData = Enum_SelectListMediumEdit.MJESTA_OTPREME
+                frm_help.SetData(MJESTA_OTPREMElist.Lista_DView)
+                frm_help.ShowDialog()
 
-            ' The form is repainted before the result is read, so it redraws cleanly after the
-            ' modal list closes.
-            Me.Refresh()
-            Application.DoEvents()
+                ' The form is repainted before the result is read, so it redraws cleanly after the
+                ' modal list closes.
+                Me.Refresh()
+                Application.DoEvents()
 
-            ' The ID and name change only on OK; cancelling the list keeps the previous choice.
-            If frm_help.DialogResult = Windows.Forms.DialogResult.OK Then
+                ' The ID and name change only on OK; cancelling the list keeps the previous choice.
+                If frm_help.DialogResult = Windows.Forms.DialogResult.OK Then
 
 
-                CurIzdatnicaObj.MjestoOtpremeID = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(frm_help.sel_Row.Cells("mo_id_pk").Value)
-                CurIzdatnicaObj.MjestoOtpremeName = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(frm_help.sel_Row.Cells("mo_oznaka").Value)
+                    CurIzdatnicaObj.MjestoOtpremeID = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(frm_help.sel_Row.Cells("mo_id_pk").Value)
+                    CurIzdatnicaObj.MjestoOtpremeName = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(frm_help.sel_Row.Cells("mo_oznaka").Value)
 
-                txt_mjesto_otpreme.Text = frm_help.sel_Row.Cells("mo_oznaka").Value
+                    txt_mjesto_otpreme.Text = frm_help.sel_Row.Cells("mo_oznaka").Value
 
-            End If
+                End If
+            End Using
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("7901206" + vbCrLf + ex.ToString)

@@ -75,25 +75,27 @@ Partial Public Class frm_Skladiste_OTPIS_Item
                     ' Changes that were saved but not yet posted get their own message. Any other
                     ' exit reason uses the message about leaving without saving.
                     If enum_ExitPoruka = Enum_Info_SKLADISNI_DOKUMENT_EXIT_PORUKA.EXIT_SNIMANJE_PROMJENA_NEPROKNJIZENO Then
-                        Dim msgInfo As New frm_Pub_MESSAGEBOX(mod_LANGUAGE_NEW.frm_Otpis_AskToExit_PORUKA_SNIMANJE_ALI_NIJE_PROKNJIZENO, Enum_MessageBox.MSG_QUESTION)
-                        msgInfo.ShowDialog()
-                        If msgInfo.DialogResult = Windows.Forms.DialogResult.OK Then
+                        Using msgInfo As New frm_Pub_MESSAGEBOX(mod_LANGUAGE_NEW.frm_Otpis_AskToExit_PORUKA_SNIMANJE_ALI_NIJE_PROKNJIZENO, Enum_MessageBox.MSG_QUESTION)
+                            msgInfo.ShowDialog()
+                            If msgInfo.DialogResult = Windows.Forms.DialogResult.OK Then
 
-                            StartOption_EXIT()
-                        Else
-                            ' Anything but OK cancels the close and the form stays open with its
-                            ' changes.
-                            e.Cancel = True
-                        End If
+                                StartOption_EXIT()
+                            Else
+                                ' Anything but OK cancels the close and the form stays open with its
+                                ' changes.
+                                e.Cancel = True
+                            End If
+                        End Using
                     Else
-                        Dim msgInfo As New frm_Pub_MESSAGEBOX(mod_LANGUAGE.frm_Otpis_AskToExit_PORUKA_BEZ_SNIMANJA_PROMJENA, Enum_MessageBox.MSG_QUESTION)
-                        msgInfo.ShowDialog()
-                        If msgInfo.DialogResult = Windows.Forms.DialogResult.OK Then
+                        Using msgInfo As New frm_Pub_MESSAGEBOX(mod_LANGUAGE.frm_Otpis_AskToExit_PORUKA_BEZ_SNIMANJA_PROMJENA, Enum_MessageBox.MSG_QUESTION)
+                            msgInfo.ShowDialog()
+                            If msgInfo.DialogResult = Windows.Forms.DialogResult.OK Then
 
-                            StartOption_EXIT()
-                        Else
-                            e.Cancel = True
-                        End If
+                                StartOption_EXIT()
+                            Else
+                                e.Cancel = True
+                            End If
+                        End Using
                     End If
 
                 End If

@@ -302,24 +302,25 @@ Partial Public Class frm_Skladiste_OTPIS_Item
     Sub StartOption_REDOSLIJED()
         Try
             'frm
-            Dim frm As New frm_Pub_LIST_SELECT_SORTBY
-            frm.SetData(CreateSortByList)
-            ' The sort changes only on OK. The new index comes from the SortIndex cell of the
-            ' chosen row. The list is re-sorted before the header is redrawn so that the two
-            ' match.
-            frm.ShowDialog()
+            Using frm As New frm_Pub_LIST_SELECT_SORTBY
+                frm.SetData(CreateSortByList)
+                ' The sort changes only on OK. The new index comes from the SortIndex cell of the
+                ' chosen row. The list is re-sorted before the header is redrawn so that the two
+                ' match.
+                frm.ShowDialog()
 
-            'RESULT
-            If frm.DialogResult = Windows.Forms.DialogResult.OK Then
-                'new sort
-                Current_Obj.SortBy_Index = CInt(frm.sel_SortByRow.Cells("SortIndex").Value)
+                'RESULT
+                If frm.DialogResult = Windows.Forms.DialogResult.OK Then
+                    'new sort
+                    Current_Obj.SortBy_Index = CInt(frm.sel_SortByRow.Cells("SortIndex").Value)
 
-                'resort
-                Apply_GridListSort()
+                    'resort
+                    Apply_GridListSort()
 
-                'redisplay
-                Redisplay_GridHeader()
-            End If
+                    'redisplay
+                    Redisplay_GridHeader()
+                End If
+            End Using
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("2534013" & vbNewLine & ex.ToString)
         End Try
@@ -330,24 +331,25 @@ Partial Public Class frm_Skladiste_OTPIS_Item
     Sub StartOption_IZMJENA_ZAGLAVLJA()
         Try
             'start form
-            Dim frm As New frm_Skladiste_OTPIS_Zaglavlje
-            frm.SetData(Current_Obj)
-            ' On any result other than OK, Current_Obj and the dirty flag stay unchanged. On OK,
-            ' Current_Obj is replaced by the dialog's CurOtpisObj, the header is redrawn, and the
-            ' form is marked dirty.
-            frm.ShowDialog()
+            Using frm As New frm_Skladiste_OTPIS_Zaglavlje
+                frm.SetData(Current_Obj)
+                ' On any result other than OK, Current_Obj and the dirty flag stay unchanged. On OK,
+                ' Current_Obj is replaced by the dialog's CurOtpisObj, the header is redrawn, and the
+                ' form is marked dirty.
+                frm.ShowDialog()
 
-            'OK
-            If frm.DialogResult = Windows.Forms.DialogResult.OK Then
-                'set new
-                Current_Obj = frm.CurOtpisObj
+                'OK
+                If frm.DialogResult = Windows.Forms.DialogResult.OK Then
+                    'set new
+                    Current_Obj = frm.CurOtpisObj
 
-                'redisplay data
-                Redisplay_OtpisHeader()
+                    'redisplay data
+                    Redisplay_OtpisHeader()
 
-                'set dirty
-                IsFormDirty = True
-            End If
+                    'set dirty
+                    IsFormDirty = True
+                End If
+            End Using
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("2504013" & vbNewLine & ex.ToString)
         End Try

@@ -353,7 +353,7 @@ Public Class frm_Skladiste_OTPIS_List
             Me.UltraButton_Ispravak.Location = New Point(var_SingleButtonWidth + var_RazmakIzmedjuBotuna, Me.UltraButton_Ispravak.Location.Y)
             Me.UltraButton_PregledPodataka.Location = New Point(2 * var_SingleButtonWidth + 2 * var_RazmakIzmedjuBotuna, Me.UltraButton_PregledPodataka.Location.Y)
             Me.UltraButton_AutoOtpis.Location = New Point(3 * var_SingleButtonWidth + 3 * var_RazmakIzmedjuBotuna, Me.UltraButton_AutoOtpis.Location.Y)
-            Me.UltraButton_Auto_Korekcija.Location = New Point(4 * var_SingleButtonWidth + 4 * var_RazmakIzmedjuBotuna, Me.UltraButton_Tisak.Location.Y)
+            Me.UltraButton_Auto_Korekcija.Location = New Point(4 * var_SingleButtonWidth + 4 * var_RazmakIzmedjuBotuna, Me.UltraButton_Auto_Korekcija.Location.Y)
             Me.UltraButton_Tisak.Location = New Point(5 * var_SingleButtonWidth + 5 * var_RazmakIzmedjuBotuna, Me.UltraButton_Tisak.Location.Y)
             Me.UltraButton_Cancel.Location = New Point(6 * var_SingleButtonWidth + 6 * var_RazmakIzmedjuBotuna, Me.UltraButton_Cancel.Location.Y)
 

@@ -79,27 +79,29 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Item
                     ' close.
                     If (enum_ExitPoruka = Enum_Info_SKLADISNI_DOKUMENT_EXIT_PORUKA.EXIT_SNIMANJE_PROMJENA_NEPROKNJIZENO) Then
 
-                        Dim frmMSGOn As New frm_Pub_MESSAGEBOX(mod_LANGUAGE_NEW.frm_Primka_AskToExit_PORUKA_SNIMANJE_ALI_NIJE_PROKNJIZENO, Enum_MessageBox.MSG_QUESTION)
-                        frmMSGOn.ShowDialog()
+                        Using frmMSGOn As New frm_Pub_MESSAGEBOX(mod_LANGUAGE_NEW.frm_Primka_AskToExit_PORUKA_SNIMANJE_ALI_NIJE_PROKNJIZENO, Enum_MessageBox.MSG_QUESTION)
+                            frmMSGOn.ShowDialog()
 
-                        If frmMSGOn.DialogResult = Windows.Forms.DialogResult.OK Then
-                            StartOption_EXIT()
-                        Else
-                            ' Setting Cancel keeps the form open, so the caller's modal call does
-                            ' not return yet.
-                            e.Cancel = True
-                            Exit Sub
-                        End If
+                            If frmMSGOn.DialogResult = Windows.Forms.DialogResult.OK Then
+                                StartOption_EXIT()
+                            Else
+                                ' Setting Cancel keeps the form open, so the caller's modal call does
+                                ' not return yet.
+                                e.Cancel = True
+                                Exit Sub
+                            End If
+                        End Using
                     Else
-                        Dim frmMSGOnB4 As New frm_Pub_MESSAGEBOX(frm_Primka_AskToExit_PORUKA_BEZ_SNIMANJA_PROMJENA, Enum_MessageBox.MSG_QUESTION)
-                        frmMSGOnB4.ShowDialog()
+                        Using frmMSGOnB4 As New frm_Pub_MESSAGEBOX(frm_Primka_AskToExit_PORUKA_BEZ_SNIMANJA_PROMJENA, Enum_MessageBox.MSG_QUESTION)
+                            frmMSGOnB4.ShowDialog()
 
-                        If frmMSGOnB4.DialogResult = Windows.Forms.DialogResult.OK Then
-                            StartOption_EXIT()
-                        Else
-                            e.Cancel = True
-                            Exit Sub
-                        End If
+                            If frmMSGOnB4.DialogResult = Windows.Forms.DialogResult.OK Then
+                                StartOption_EXIT()
+                            Else
+                                e.Cancel = True
+                                Exit Sub
+                            End If
+                        End Using
                     End If
                 End If
             Else
@@ -307,7 +309,7 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Item
 
             ' ------------
 
-            lbl_Count_Offset_POV_NAK.Text = Current_Obj.Iznos_Count_PovratnaNaknada.ToString("####,##0.00")
+            lbl_Count_Offset_POV_NAK.Text = Current_Obj.Iznos_Offset_PovratnaNaknada.ToString("####,##0.00")
             lbl_Count_Offset_NETTO.Text = Current_Obj.Iznos_Offset_Netto.ToString("####,##0.00")
             lbl_Count_Offset_PDV.Text = Current_Obj.Iznos_Offset_PDV.ToString("####,##0.00")
             lbl_Count_Offset_TOTAL.Text = Current_Obj.Iznos_Offset_Total.ToString("####,##0.00")

@@ -102,15 +102,18 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Item
             ' are hidden.
             mod_log_ErrorFileWrite("85201007" & vbNewLine & ex.ToString)
 
+            lbl_Count_POV_NAK.Text = "0,00"
             lbl_Count_RABAT.Text = "0,00"
             lbl_Count_NETTO.Text = "0,00"
             lbl_Count_PDV.Text = "0,00"
             lbl_Count_TOTAL.Text = "0,00"
 
+            lbl_Count_Offset_POV_NAK.Text = "(0,00)"
             lbl_Count_Offset_NETTO.Text = "(0,00)"
             lbl_Count_Offset_PDV.Text = "(0,00)"
             lbl_Count_Offset_TOTAL.Text = "(0,00)"
 
+            lbl_Count_Offset_POV_NAK.Visible = False
             lbl_Count_Offset_NETTO.Visible = False
             lbl_Count_Offset_PDV.Visible = False
             lbl_Count_Offset_TOTAL.Visible = False

@@ -215,6 +215,7 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Item
                 Apply_GridListSort()
                 Redisplay_GridHeader()
             End If
+            tmp_form.Dispose()
         Catch ex As Exception
             mod_log_ErrorFileWrite("85271019" & vbNewLine & ex.ToString)
         End Try
@@ -236,6 +237,7 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Item
                 RecalculateAndRedisplay_Count_Data()
                 IsFormDirty = True
             End If
+            tmp_primka_Item_Form.Dispose()
         Catch ex As Exception
             mod_log_ErrorFileWrite("85201019" & vbNewLine & ex.ToString)
         End Try

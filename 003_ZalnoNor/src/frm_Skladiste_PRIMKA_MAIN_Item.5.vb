@@ -101,8 +101,8 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Item
                         ' rounded here. Example: 9.00 + 2.25 + 0.50 = 11.75.
                         NewStavkaObj.jed_NabavnaCijena_Bruto = (NewStavkaObj.jed_NabavnaCijena_Netto + NewStavkaObj.jed_PDV_iznos) + NewStavkaObj.SirovinaObj.PovratnaNaknada
 
-                        NewStavkaObj.Ukupno_RABAT = mod_public_ROUND_DOUBLE(NewStavkaObj.Rabat_Iznos * NewStavkaObj.Kolicina, 2)
                         NewStavkaObj.Rabat_Iznos = (NewStavkaObj.NabavnaCijena_Osnovno - NewStavkaObj.jed_NabavnaCijena_Netto)
+                        NewStavkaObj.Ukupno_RABAT = mod_public_ROUND_DOUBLE(NewStavkaObj.Rabat_Iznos * NewStavkaObj.Kolicina, 2)
 
                         ' Totals are copied as stored on the previous receipt line, not recomputed
                         ' from the prefilled unit values.
@@ -187,7 +187,9 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Item
 
                     Me.IsFormDirty = True
                 End If
+                frm_AA_STAVKA_ADD.Dispose()
             End If
+            frm_AA.Dispose()
         Catch ex As Exception
             ' The full exception text is shown and logged, then swallowed, so the form stays open.
             ' The log codes tell the add path from the edit path.
@@ -309,6 +311,7 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Item
 
                     Me.IsFormDirty = True
                 End If
+                frm_AA_STAVKA_EDIT.Dispose()
             End With
         Catch ex As Exception
             Dim eFrm As New frm_Pub_MESSAGEBOX(ex.ToString, Enum_MessageBox.MSG_ERROR)

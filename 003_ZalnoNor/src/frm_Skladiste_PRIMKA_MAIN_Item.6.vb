@@ -31,7 +31,7 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Item
             SIROVINA_Obj.Kategorija_ID = CInt(mod_convert_data_DB_To_APP_Get_INTEGER(SelectedRow.Cells("si_kategorija_fk").Value))
             SIROVINA_Obj.GrupaSir_Naziv = mod_convert_data_DB_To_APP_Get_TEXT(SelectedRow.Cells("gs_name").Value)
             SIROVINA_Obj.GrupaSir_ID = CInt(mod_convert_data_DB_To_APP_Get_INTEGER(SelectedRow.Cells("si_grupa_fk").Value))
-            SIROVINA_Obj.PovratnaNaknada = CDbl(mod_convert_data_DB_To_APP_Get_INTEGER(SelectedRow.Cells("si_povratna_naknada").Value))
+            SIROVINA_Obj.PovratnaNaknada = CDbl(mod_convert_data_DB_To_APP_Get_DOUBLE(SelectedRow.Cells("si_povratna_naknada").Value))
 
             'ova_olovka je samo za prosljedjivanje dje daljeg odredista
             'tu se NE obracunavaju rabatiiiii
@@ -233,9 +233,9 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Item
             ' ID -1 marks a receipt not yet in the database. The insert result replaces
             ' Current_Obj, so the activity entry below reads the stored values.
             If PRIMKA_obj.ID = -1 Then
-                Current_Obj = var_DatabaseObject.DBase_Skladiste_Insert_PRIMKA_ALL(Current_Obj)
+                Current_Obj = var_DatabaseObject.DBase_Skladiste_Insert_PRIMKA_ALL(PRIMKA_obj)
             Else
-                Insert_ID = var_DatabaseObject.DBase_Skladiste_Update_PRIMKA_ALL(Current_Obj)
+                Insert_ID = var_DatabaseObject.DBase_Skladiste_Update_PRIMKA_ALL(PRIMKA_obj)
             End If
 
 

@@ -925,9 +925,9 @@ Public Class frm_Skladiste_PRIMKA_MAIN_List
             If CurObj.QueryObj.DateStart.Year = 1 Then
                 ' Year 1 is the year of a default DateTime, so no date range is added to the name.
                 ' Otherwise the range is appended as dd.MM.yyyy-dd.MM.yyyy.
-                var_FileName = str_Report_Title_LISTA_PRIMKE
+                var_FileName &= str_Report_Title_LISTA_PRIMKE
             Else
-                var_FileName = str_Report_Title_LISTA_PRIMKE & " " & CurObj.QueryObj.DateStart.ToString("dd.MM.yyyy") & "-" & CurObj.QueryObj.DateEnd.ToString("dd.MM.yyyy")
+                var_FileName &= str_Report_Title_LISTA_PRIMKE & " " & CurObj.QueryObj.DateStart.ToString("dd.MM.yyyy") & "-" & CurObj.QueryObj.DateEnd.ToString("dd.MM.yyyy")
             End If
             ' CREATE PDF
             mod_print_pdf_CREATE_PDF(Enum_PrintIndex.PRINT_SKLADISTE_LISTA_PRIMKI, var_FileName, CurObj)

@@ -283,35 +283,36 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Stavka
 
     Private Sub StartOption_Select_PDV_Grupa()
         Try
-            Dim frm As New frm_Pub_LIST_SELECT_SMALL
-            frm.enum_CurFormSelectListSmall = mod_CONSTANTS.Enum_SelectListSmall.PDV_GRUPE
+            Using frm As New frm_Pub_LIST_SELECT_SMALL
+                frm.enum_CurFormSelectListSmall = mod_CONSTANTS.Enum_SelectListSmall.PDV_GRUPE
 
-            frm.SetData(Me.GRUPE_PDV_dtable)
+                frm.SetData(Me.GRUPE_PDV_dtable)
 
-            frm.ShowDialog()
+                frm.ShowDialog()
 
-            ' Any result other than OK leaves the VAT group and the totals untouched.
-            If frm.DialogResult = System.Windows.Forms.DialogResult.OK Then
+                ' Any result other than OK leaves the VAT group and the totals untouched.
+                If frm.DialogResult = System.Windows.Forms.DialogResult.OK Then
 
-                ' The cell names gpdv_id_pk, gpdv_name and gpdv_postotak must exist in
-                ' GRUPE_PDV_dtable, or the lookup throws and the group stays unchanged.
-                Dim id_New As String = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(frm.sel_SortByRow.Cells("gpdv_id_pk").Value)
-                Dim Name_New As String = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_SortByRow.Cells("gpdv_name").Value)
-                Dim Postotak_New As Double = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(frm.sel_SortByRow.Cells("gpdv_postotak").Value)
+                    ' The cell names gpdv_id_pk, gpdv_name and gpdv_postotak must exist in
+                    ' GRUPE_PDV_dtable, or the lookup throws and the group stays unchanged.
+                    Dim id_New As String = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_INTEGER(frm.sel_SortByRow.Cells("gpdv_id_pk").Value)
+                    Dim Name_New As String = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_TEXT(frm.sel_SortByRow.Cells("gpdv_name").Value)
+                    Dim Postotak_New As Double = mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(frm.sel_SortByRow.Cells("gpdv_postotak").Value)
 
-                ' A change is detected by name only. Picking a group whose name equals the current
-                ' one leaves the ID and percent as they were and skips recalculation.
-                If lbl_kup_pdv_grupa.Text <> Name_New Then
-                    lbl_kup_pdv_grupa.Text = Name_New
-                    txt_kup_pdv_grupa.Text = Name_New
-                    lbl_kup_pdv_ID.Text = id_New
-                    lbl_kup_pdv_postotak.Text = Postotak_New
+                    ' A change is detected by name only. Picking a group whose name equals the current
+                    ' one leaves the ID and percent as they were and skips recalculation.
+                    If lbl_kup_pdv_grupa.Text <> Name_New Then
+                        lbl_kup_pdv_grupa.Text = Name_New
+                        txt_kup_pdv_grupa.Text = Name_New
+                        lbl_kup_pdv_ID.Text = id_New
+                        lbl_kup_pdv_postotak.Text = Postotak_New
 
-                    ' This runs only after all four VAT fields hold the new group, so the
-                    ' recalculation sees consistent values.
-                    Call Recalculate_And_Reload_Data(Me.txt_kup_pdv_grupa)
+                        ' This runs only after all four VAT fields hold the new group, so the
+                        ' recalculation sees consistent values.
+                        Call Recalculate_And_Reload_Data(Me.txt_kup_pdv_grupa)
+                    End If
                 End If
-            End If
+            End Using
 
         Catch ex As Exception
             Call mod_LOG_ERRORS.mod_log_ErrorFileWrite("744008" & vbNewLine & ex.ToString)

@@ -35,10 +35,11 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Stavka
                 CurrentObject.Ukupno_BRUTO = CurrentObject.Ukupno_OSNOVICA + CurrentObject.Ukupno_PDV + CurrentObject.Ukupno_POVRATNA_NAKNADA
 
                 ' Turns the net price back into the pre-discount price. Example: net 90.00 with
-                ' 10% discount gives 100 * 90 / 90 = 100.00. At 100% discount the divisor is zero,
-                ' and Double division yields Infinity or NaN instead of throwing, so the Catch
-                ' does not see it.
-                CurrentObject.NabavnaCijena_Osnovno = mod_public_ROUND_DOUBLE(100 * CurrentObject.jed_NabavnaCijena_Netto / (100 - CurrentObject.Rabat_Postotak), 2)
+                ' 10% discount gives 100 * 90 / 90 = 100.00. At 100% discount the divisor would be
+                ' zero, so the previous base price is kept.
+                If CurrentObject.Rabat_Postotak <> 100 Then
+                    CurrentObject.NabavnaCijena_Osnovno = mod_public_ROUND_DOUBLE(100 * CurrentObject.jed_NabavnaCijena_Netto / (100 - CurrentObject.Rabat_Postotak), 2)
+                End If
                 CurrentObject.jed_PDV_iznos = mod_public_ROUND_DOUBLE(CurrentObject.jed_NabavnaCijena_Netto * CurrentObject.PDV_Grupa_Postotak / 100, 2)
                 ' Unit gross uses the article's own per-unit deposit, while the totals use the
                 ' deposit total typed on the form.
@@ -83,7 +84,9 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Stavka
                 CurrentObject.jed_PDV_iznos = mod_public_ROUND_DOUBLE(CurrentObject.jed_NabavnaCijena_Netto * CurrentObject.PDV_Grupa_Postotak / 100, 2)
                 CurrentObject.jed_NabavnaCijena_Bruto = CurrentObject.jed_NabavnaCijena_Netto + CurrentObject.jed_PDV_iznos + CurrentObject.SirovinaObj.PovratnaNaknada
 
-                CurrentObject.NabavnaCijena_Osnovno = mod_public_ROUND_DOUBLE(100 * CurrentObject.jed_NabavnaCijena_Netto / (100 - CurrentObject.Rabat_Postotak), 2)
+                If CurrentObject.Rabat_Postotak <> 100 Then
+                    CurrentObject.NabavnaCijena_Osnovno = mod_public_ROUND_DOUBLE(100 * CurrentObject.jed_NabavnaCijena_Netto / (100 - CurrentObject.Rabat_Postotak), 2)
+                End If
                 CurrentObject.Rabat_Iznos = CurrentObject.NabavnaCijena_Osnovno - CurrentObject.jed_NabavnaCijena_Netto
                 CurrentObject.Ukupno_RABAT = mod_public_ROUND_DOUBLE(CurrentObject.Rabat_Iznos * CurrentObject.Kolicina, 2)
 
@@ -107,7 +110,9 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Stavka
                 CurrentObject.jed_PDV_iznos = mod_public_ROUND_DOUBLE(CurrentObject.jed_NabavnaCijena_Netto * CurrentObject.PDV_Grupa_Postotak / 100, 2)
                 CurrentObject.jed_NabavnaCijena_Bruto = CurrentObject.jed_NabavnaCijena_Netto + CurrentObject.jed_PDV_iznos + CurrentObject.SirovinaObj.PovratnaNaknada
 
-                CurrentObject.NabavnaCijena_Osnovno = mod_public_ROUND_DOUBLE(100 * CurrentObject.jed_NabavnaCijena_Netto / (100 - CurrentObject.Rabat_Postotak), 2)
+                If CurrentObject.Rabat_Postotak <> 100 Then
+                    CurrentObject.NabavnaCijena_Osnovno = mod_public_ROUND_DOUBLE(100 * CurrentObject.jed_NabavnaCijena_Netto / (100 - CurrentObject.Rabat_Postotak), 2)
+                End If
 
                 CurrentObject.Rabat_Iznos = CurrentObject.NabavnaCijena_Osnovno - CurrentObject.jed_NabavnaCijena_Netto
                 CurrentObject.Ukupno_RABAT = mod_public_ROUND_DOUBLE(CurrentObject.Rabat_Iznos * CurrentObject.Kolicina, 2)
@@ -135,7 +140,9 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Stavka
                 CurrentObject.jed_PDV_iznos = mod_public_ROUND_DOUBLE(CurrentObject.jed_NabavnaCijena_Netto * CurrentObject.PDV_Grupa_Postotak / 100, 2)
                 CurrentObject.jed_NabavnaCijena_Bruto = CurrentObject.jed_NabavnaCijena_Netto + CurrentObject.jed_PDV_iznos + CurrentObject.SirovinaObj.PovratnaNaknada
 
-                CurrentObject.NabavnaCijena_Osnovno = mod_public_ROUND_DOUBLE(100 * CurrentObject.jed_NabavnaCijena_Netto / (100 - CurrentObject.Rabat_Postotak), 2)
+                If CurrentObject.Rabat_Postotak <> 100 Then
+                    CurrentObject.NabavnaCijena_Osnovno = mod_public_ROUND_DOUBLE(100 * CurrentObject.jed_NabavnaCijena_Netto / (100 - CurrentObject.Rabat_Postotak), 2)
+                End If
 
                 CurrentObject.Rabat_Iznos = CurrentObject.NabavnaCijena_Osnovno - CurrentObject.jed_NabavnaCijena_Netto
                 CurrentObject.Ukupno_RABAT = mod_public_ROUND_DOUBLE(CurrentObject.Rabat_Iznos * CurrentObject.Kolicina, 2)

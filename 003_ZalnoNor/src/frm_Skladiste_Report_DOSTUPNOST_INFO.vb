@@ -1,6 +1,7 @@
 Public Class frm_Skladiste_Report_DOSTUPNOST_INFO
 
     Private Enum_UseIndex As mod_CONSTANTS.Enum_ProvjeraDostupnostiSkladista
+    Private bCloseBillOffered As Boolean = False
     Public Sub New(ByVal in_Enum_UseIndex As mod_CONSTANTS.Enum_ProvjeraDostupnostiSkladista)
         Try
             Me.InitializeComponent()
@@ -34,9 +35,9 @@ Public Class frm_Skladiste_Report_DOSTUPNOST_INFO
         Try
             Select Case e.KeyCode
                 Case Keys.F9
-                    ' F9 returns OK only in MANJE_OD_NULE_SA_ZAKLJUCKOM mode. In every other mode
-                    ' it does nothing, whatever the button or option text shows.
-                    If Enum_UseIndex = mod_CONSTANTS.Enum_ProvjeraDostupnostiSkladista.MANJE_OD_NULE_SA_ZAKLJUCKOM Then
+                    ' F9 returns OK in MANJE_OD_NULE_SA_ZAKLJUCKOM mode, and in
+                    ' MANJE_OD_NULE_BEZ_ZAKLJUCKA mode when SetData offered closing the bill.
+                    If Enum_UseIndex = mod_CONSTANTS.Enum_ProvjeraDostupnostiSkladista.MANJE_OD_NULE_SA_ZAKLJUCKOM OrElse bCloseBillOffered Then
                         Me.DialogResult = System.Windows.Forms.DialogResult.OK
                     End If
                 Case Keys.Escape
@@ -131,6 +132,7 @@ Public Class frm_Skladiste_Report_DOSTUPNOST_INFO
                     ' In this mode closing is offered only when no ingredient is short. Otherwise
                     ' the dialog acts like INFO_ONLY.
                     If Inobj.Broj_Sirovina_NEDOSTUPNI = 0 Then
+                        bCloseBillOffered = True
                         ' On PC the close button stays hidden, as Display_GUI left it, and only
                         ' the option text changes.
                         If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM <> Enum_PROGRAM_TYPE.PC Then

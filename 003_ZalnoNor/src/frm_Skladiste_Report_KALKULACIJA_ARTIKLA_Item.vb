@@ -349,6 +349,7 @@ Public Class frm_Skladiste_Report_KALKULACIJA_ARTIKLA_Item
                 Case Enum_PrintSelect_Index.PRINT_EMAIL_SEND
                     StartOption_EMAIL_SEND()
             End Select
+            new_frm_Pub_PRINT_SELECT.Dispose()
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("8930010" + vbNewLine + ex.ToString)

@@ -246,9 +246,10 @@ Public Class frm_Skladiste_Report_KARTICA_SIROVINE_RACUNI
                 Dim Racun As cls_main_RACUN = var_DatabaseObject.DBase_Pregledi_Get_RACUN_BY_ID(Racun_ID)
 
                 If Not Racun Is Nothing Then
-                    Dim Frm_Item As frm_Pregledi_RACUN_Item = New frm_Pregledi_RACUN_Item
-                    Frm_Item.SetData(Racun)
-                    Frm_Item.ShowDialog()
+                    Using Frm_Item As frm_Pregledi_RACUN_Item = New frm_Pregledi_RACUN_Item
+                        Frm_Item.SetData(Racun)
+                        Frm_Item.ShowDialog()
+                    End Using
                 End If
             End If
         Catch ex As Exception

@@ -73,7 +73,7 @@ Partial Public Class frm_Skladiste_Report_SKLADISTE_DETALJNO
             Me.UltraButton_Graf_LeftAll.Location = New System.Drawing.Point((5 * btn_width) + (5 * var_RazmakIzmedjuBotuna), Me.UltraButton_Graf_LeftAll.Location.Y)
             Me.UltraButton_Graf_Left.Location = New System.Drawing.Point((6 * btn_width) + (6 * var_RazmakIzmedjuBotuna), Me.UltraButton_Graf_Left.Location.Y)
             Me.UltraButton_Graf_Right.Location = New System.Drawing.Point((7 * btn_width) + (7 * var_RazmakIzmedjuBotuna), Me.UltraButton_Graf_Right.Location.Y)
-            Me.UltraButton_Graf_RightAll.Location = New System.Drawing.Point((8 * btn_width) + (8 * var_RazmakIzmedjuBotuna), Me.UltraButton_Cancel.Location.Y)
+            Me.UltraButton_Graf_RightAll.Location = New System.Drawing.Point((8 * btn_width) + (8 * var_RazmakIzmedjuBotuna), Me.UltraButton_Graf_RightAll.Location.Y)
 
             ' The last button takes the remaining width. With the numbers above it starts at 8 *
             ' 96 + 40 = 808 and gets 900 - 808 = 92, narrower than the rest.

@@ -34,7 +34,7 @@ Partial Public Class frm_Skladiste_Report_SKLADISTE_OSNOVNO
             Me.UltraButton_Graf_LeftAll.Location = New Point(5 * sirinaBotuna + 5 * var_RazmakIzmedjuBotuna, Me.UltraButton_Graf_LeftAll.Location.Y)
             Me.UltraButton_Graf_Left.Location = New Point(6 * sirinaBotuna + 6 * var_RazmakIzmedjuBotuna, Me.UltraButton_Graf_Left.Location.Y)
             Me.UltraButton_Graf_Right.Location = New Point(7 * sirinaBotuna + 7 * var_RazmakIzmedjuBotuna, Me.UltraButton_Graf_Right.Location.Y)
-            Me.UltraButton_Graf_RightAll.Location = New Point(8 * sirinaBotuna + 8 * var_RazmakIzmedjuBotuna, Me.UltraButton_Cancel.Location.Y)
+            Me.UltraButton_Graf_RightAll.Location = New Point(8 * sirinaBotuna + 8 * var_RazmakIzmedjuBotuna, Me.UltraButton_Graf_RightAll.Location.Y)
             ' The last button runs to the panel edge and absorbs the rounding. In the 900 example
             ' it starts at 8*96 + 8*5 = 808 and gets 92 instead of 96.
             Me.UltraButton_Graf_RightAll.Width = sirinaPaneal - Me.UltraButton_Graf_RightAll.Location.X
@@ -239,9 +239,9 @@ Partial Public Class frm_Skladiste_Report_SKLADISTE_OSNOVNO
             End If
 
             If Me.var_CurrentObj.Filter_Search_Text <> "" Then
-                ' The search matches the text anywhere in the name. Only quotes are escaped, so
-                ' DataView wildcard rules apply to * % [ ] typed by the user.
-                varRowFilter = varRowFilter & "SirName LIKE'%" & Replace(Me.var_CurrentObj.Filter_Search_Text, "'", "''") & "%'"
+                ' The search matches the text anywhere in the name. Quotes are escaped, and
+                ' * % [ ] typed by the user are matched literally.
+                varRowFilter = varRowFilter & "SirName LIKE'%" & Replace(EscapeLikeText(Me.var_CurrentObj.Filter_Search_Text), "'", "''") & "%'"
             End If
 
             ' If the expression throws here, the catch logs it and row colours are not
@@ -255,6 +255,18 @@ Partial Public Class frm_Skladiste_Report_SKLADISTE_OSNOVNO
             mod_log_ErrorFileWrite("2004500200" & vbNewLine & ex.ToString)
         End Try
     End Sub
+
+    Private Function EscapeLikeText(ByVal text As String) As String
+        Dim result As String = ""
+        For Each c As Char In text
+            If c = "["c OrElse c = "]"c OrElse c = "*"c OrElse c = "%"c Then
+                result = result & "[" & c & "]"
+            Else
+                result = result & c
+            End If
+        Next
+        Return result
+    End Function
 #End Region
 
 #Region "PUBLIC_BUTTONS"

@@ -501,6 +501,7 @@ Public Class frm_Skladiste_Servis_NEUSKLADENE_SIROVINE
 
 			UltraGrid_Main.Text = mod_LANGUAGE.frmItemNr_GridCaption & " " & UltraGrid_Main.Rows.Count
 		End If
+		frmPLS.Dispose()
 
 
     Catch ex As Exception

@@ -253,6 +253,7 @@ Public Class frm_Osnovno_NACINI_PLACANJA_Item
 
             Dim frm_msg As New frm_Pub_MESSAGEBOX(str_buff, Enum_MessageBox.MSG_ERROR)
             frm_msg.ShowDialog()
+            frm_msg.Dispose()
             mod_LOG_ERRORS.mod_log_ErrorFileWrite(ex.ToString)
         End Try
     End Sub
@@ -749,6 +750,7 @@ Public Class frm_Osnovno_NACINI_PLACANJA_Item
             Dim var_temp_message = mod_PUBLIC_FUNCTIONS.mod_public_Get_DBase_ErrorMessage(ex.ToString)
             Dim frm_msg As New frm_Pub_MESSAGEBOX(var_temp_message, Enum_MessageBox.MSG_ERROR)
             frm_msg.ShowDialog()
+            frm_msg.Dispose()
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("77323016" & vbCrLf & ex.ToString)
         End Try
     End Sub

@@ -56,13 +56,17 @@ Module mod_BACKUP_RESTORE_CSV
         ' Opened in append mode with UTF-16 (Encoding.Unicode). The seconds in the name keep
         ' separate runs in separate files.
         f_XML = New StreamWriter(s_zip_file_backup, True, System.Text.Encoding.Unicode)
-        f_XML.Write(in_res_CSV)
-        f_XML.Close()
+        Try
+            f_XML.Write(in_res_CSV)
+        Finally
+            f_XML.Close()
+        End Try
 
         'zip the file
-        Dim file_zip As New Ionic.Zip.ZipFile
-        file_zip.AddFile(s_zip_file_backup)
-        file_zip.Save(s_zip_file_archive)
+        Using file_zip As New Ionic.Zip.ZipFile
+            file_zip.AddFile(s_zip_file_backup)
+            file_zip.Save(s_zip_file_archive)
+        End Using
 
         ' Only the zip is kept; the plain CSV is removed once the archive has been saved.
         If File.Exists(s_zip_file_backup) Then
@@ -160,7 +164,7 @@ Module mod_BACKUP_RESTORE_CSV
                     Case "DATETIME"
                         s_val = mod_convert_data_DB_To_XML_Get_DATE(x_Row(in_Col_Name(idx)))
                     Case "DECIMAL"
-                        ' Decimal goes through Double, so it gets the same two-decimal text as
+                        ' Decimal goes through Double, so it gets the same text as
                         ' Double.
                         s_val = mod_convert_data_DB_To_XML_Get_DOUBLE(x_Row(in_Col_Name(idx)))
                     Case "DOUBLE"
@@ -316,8 +320,10 @@ Module mod_BACKUP_RESTORE_CSV
         dt_tbl.Rows.Add(12, "ARTIKLI", "ART", 0, False)
         dt_tbl.Rows.Add(13, "GRUPE_TOUCH_SCREEN_ARTIKLI", "GTA", 0, False)
         dt_tbl.Rows.Add(14, "POCETNO_STANJE", "POCST", 0, False)
-        dt_tbl.Rows.Add(15, "NARUDZBENICA_STAVKE", "NARZ", 0, False)
-        dt_tbl.Rows.Add(16, "NARUDZBENICA_ZAGLAVLJE", "NARS", 0, False)
+        ' The header is listed before its items, so the clear script deletes the items first. Each
+        ' keeps the row prefix that earlier backups wrote for it (NARS header, NARZ items).
+        dt_tbl.Rows.Add(15, "NARUDZBENICA_ZAGLAVLJE", "NARS", 0, False)
+        dt_tbl.Rows.Add(16, "NARUDZBENICA_STAVKE", "NARZ", 0, False)
         dt_tbl.Rows.Add(17, "INVENTURA_ZAGLAVLJE", "INVZ", 0, False)
         dt_tbl.Rows.Add(18, "INVENTURA_STAVKE", "INVS", 0, False)
         dt_tbl.Rows.Add(19, "IZDATNICE_ZAGLAVLJE", "IZDZ", 0, False)
@@ -650,9 +656,9 @@ Module mod_BACKUP_RESTORE_CSV
                 Return DBNull.Value
             End If
 
-            ' CInt throws OverflowException outside the Int32 range. That range does not cover
-            ' every value an INT64 column can hold on export.
-            Return CInt(in_Val)
+            ' CLng covers the Int64 range, so every value an INT64 column can hold on export
+            ' is read back.
+            Return CLng(in_Val)
 
         Catch ex As Exception
             Throw New Exception(ex.Message)
@@ -670,12 +676,12 @@ Module mod_BACKUP_RESTORE_CSV
                 Return DBNull.Value
             End If
 
-            ' Export writes decimals with a dot. Swapping it for a comma lets CDbl, which parses
-            ' with the current culture, read the value where the comma is the decimal separator,
-            ' so the round trip depends on that culture setting.
-            in_Val = in_Val.Replace(".", ",")
+            ' Export writes decimals with a dot. A comma is turned into a dot and the value is
+            ' parsed with the invariant culture, so the round trip does not depend on the
+            ' current culture setting.
+            in_Val = in_Val.Replace(",", ".")
 
-            Dim iValueInteger As Double = CDbl(in_Val)
+            Dim iValueInteger As Double = Double.Parse(in_Val, NumberStyles.Float, CultureInfo.InvariantCulture)
 
             Return iValueInteger
         Catch ex As Exception
@@ -690,9 +696,12 @@ Module mod_BACKUP_RESTORE_CSV
                 Return DBNull.Value
             End If
 
-            ' CDate parses with the current culture, which must accept the "dd.MM.yyyy HH:mm:ss"
-            ' form written on export.
-            Dim dDatum As Date = CDate(in_Val)
+            ' The "dd.MM.yyyy HH:mm:ss" form written on export is parsed with the invariant
+            ' culture; other text falls back to CDate with the current culture.
+            Dim dDatum As Date
+            If Not Date.TryParseExact(in_Val, "dd.MM.yyyy HH:mm:ss", CultureInfo.InvariantCulture, DateTimeStyles.None, dDatum) Then
+                dDatum = CDate(in_Val)
+            End If
             Return dDatum
         Catch ex As Exception
             Throw New Exception(ex.Message)
@@ -771,10 +780,9 @@ Module mod_BACKUP_RESTORE_CSV
             End If
 
             Dim db_value As Double = CDbl(in_Val)
-            ' Decimal and double values are always written in the invariant culture with exactly
-            ' two decimals, so 3.14159 becomes "3.14" and 2 becomes "2.00". Further digits are not
-            ' kept in the backup.
-            Dim val As String = db_value.ToString("0.00", CultureInfo.InvariantCulture)
+            ' Decimal and double values are always written in the invariant culture in round-trip
+            ' form, so 3.14159 stays "3.14159" and 2 becomes "2".
+            Dim val As String = db_value.ToString("R", CultureInfo.InvariantCulture)
             val = val.Replace(",", ".")
             Return val
 
@@ -791,9 +799,9 @@ Module mod_BACKUP_RESTORE_CSV
             End If
 
             Dim db_value As Date = CDate(in_Val)
-            ' Seconds are the finest unit kept, and milliseconds are dropped. In a custom format
-            ' the ':' is the current culture's time separator.
-            Dim val As String = db_value.ToString("dd.MM.yyyy HH:mm:ss")
+            ' Seconds are the finest unit kept, and milliseconds are dropped. The invariant
+            ' culture keeps ':' as the time separator.
+            Dim val As String = db_value.ToString("dd.MM.yyyy HH:mm:ss", CultureInfo.InvariantCulture)
 
             Return val
 

@@ -45,8 +45,8 @@ Public Module mod_BARCODE
 
             ret_result.Kolicina = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(ret_result.Kolicina, 2)
 
-            ' The catch swallows every exception, so a failed lookup returns a result that is only
-            ' partly filled.
+            ' The catch swallows every exception, so a failed lookup returns a result without an
+            ' article row, which the callers report as an unknown code.
             Return ret_result
 
         Catch ex As Exception
@@ -92,9 +92,9 @@ Public Module mod_BARCODE
 
             ret_result.Article_Row = mod_KONOBAR.modKonobar_Get_ARTIKAL_ByBarCode_Row(ret_result.CalculatedBarCode)
 
-            ' This runs with precision 2 on every branch, after the weighted value was already
-            ' handled with precision 3.
-            ret_result.Kolicina = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(ret_result.Kolicina, 2)
+            ' This runs with precision 3 on every branch, the same precision the weighted value
+            ' was handled with.
+            ret_result.Kolicina = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(ret_result.Kolicina, 3)
 
             Return ret_result
 
@@ -178,7 +178,7 @@ Public Module mod_BARCODE
 
             ret_result.Article_Row = mod_KONOBAR.modKonobar_Get_ARTIKAL_ByBarCode_Row(ret_result.CalculatedBarCode)
 
-            ret_result.Kolicina = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(ret_result.Kolicina, 2)
+            ret_result.Kolicina = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(ret_result.Kolicina, 3)
 
             Return ret_result
 

@@ -114,7 +114,7 @@ Public Module mod_CJENIK_ONLINE
         StringBuilderXML.Append("<" & v_master_dist_WEB_SERVICE_FUNCTION_Test_User & " xmlns=""" & v_master_dist_WEB_SERVICE_Namespace & """>")
 
         StringBuilderXML.Append("<in_licence_ID>" & in_lic_ID & "</in_licence_ID>")
-        StringBuilderXML.Append("<in_password_ID>" & in_password & "</in_password_ID>")
+        StringBuilderXML.Append("<in_password_ID>" & mod_qr_kod_cjenik_XML_CDATA(in_password) & "</in_password_ID>")
 
 
         StringBuilderXML.Append("</" & v_master_dist_WEB_SERVICE_FUNCTION_Test_User & ">")
@@ -144,34 +144,34 @@ Public Module mod_CJENIK_ONLINE
         StringBuilderXML.Append("<" & v_master_dist_WEB_SERVICE_FUNCTION_Update_Cjenik & " xmlns=""" & v_master_dist_WEB_SERVICE_Namespace & """>")
 
         StringBuilderXML.Append("<in_licence_ID>" & in_lic_ID.ToString() & "</in_licence_ID>")
-        StringBuilderXML.Append("<in_password>" & in_password & "</in_password>")
+        StringBuilderXML.Append("<in_password>" & mod_qr_kod_cjenik_XML_CDATA(in_password) & "</in_password>")
 
         StringBuilderXML.Append("<in_Obj>")
 
         StringBuilderXML.Append("<var_Object_Type>" & in_obj.var_Object_Type & "</var_Object_Type>")
 
-        StringBuilderXML.Append("<var_Object_Name>" & in_obj.var_Object_Name & "</var_Object_Name>")
+        StringBuilderXML.Append("<var_Object_Name>" & mod_qr_kod_cjenik_XML_CDATA(in_obj.var_Object_Name) & "</var_Object_Name>")
 
-        StringBuilderXML.Append("<var_Object_Address_Name>" & in_obj.var_Object_Address_Name & "</var_Object_Address_Name>")
-        StringBuilderXML.Append("<var_Object_Address_Number>" & in_obj.var_Object_Address_Number & "</var_Object_Address_Number>")
+        StringBuilderXML.Append("<var_Object_Address_Name>" & mod_qr_kod_cjenik_XML_CDATA(in_obj.var_Object_Address_Name) & "</var_Object_Address_Name>")
+        StringBuilderXML.Append("<var_Object_Address_Number>" & mod_qr_kod_cjenik_XML_CDATA(in_obj.var_Object_Address_Number) & "</var_Object_Address_Number>")
 
-        StringBuilderXML.Append("<var_Object_Place_Name>" & in_obj.var_Object_Place_Name & "</var_Object_Place_Name>")
-        StringBuilderXML.Append("<var_Object_Place_PostanskiBroj>" & in_obj.var_Object_Place_PostanskiBroj & "</var_Object_Place_PostanskiBroj>")
+        StringBuilderXML.Append("<var_Object_Place_Name>" & mod_qr_kod_cjenik_XML_CDATA(in_obj.var_Object_Place_Name) & "</var_Object_Place_Name>")
+        StringBuilderXML.Append("<var_Object_Place_PostanskiBroj>" & mod_qr_kod_cjenik_XML_CDATA(in_obj.var_Object_Place_PostanskiBroj) & "</var_Object_Place_PostanskiBroj>")
 
-        StringBuilderXML.Append("<var_Tvrtka_Name>" & in_obj.var_Tvrtka_Name & "</var_Tvrtka_Name>")
+        StringBuilderXML.Append("<var_Tvrtka_Name>" & mod_qr_kod_cjenik_XML_CDATA(in_obj.var_Tvrtka_Name) & "</var_Tvrtka_Name>")
 
-        StringBuilderXML.Append("<var_Tvrtka_Address_Name>" & in_obj.var_Tvrtka_Address_Name & "</var_Tvrtka_Address_Name>")
-        StringBuilderXML.Append("<var_Tvrtka_Address_Number>" & in_obj.var_Tvrtka_Address_Number & "</var_Tvrtka_Address_Number>")
+        StringBuilderXML.Append("<var_Tvrtka_Address_Name>" & mod_qr_kod_cjenik_XML_CDATA(in_obj.var_Tvrtka_Address_Name) & "</var_Tvrtka_Address_Name>")
+        StringBuilderXML.Append("<var_Tvrtka_Address_Number>" & mod_qr_kod_cjenik_XML_CDATA(in_obj.var_Tvrtka_Address_Number) & "</var_Tvrtka_Address_Number>")
 
-        StringBuilderXML.Append("<var_Tvrtka_Place_Name>" & in_obj.var_Tvrtka_Place_Name & "</var_Tvrtka_Place_Name>")
-        StringBuilderXML.Append("<var_Tvrtka_Place_PostanskiBroj>" & in_obj.var_Tvrtka_Place_PostanskiBroj & "</var_Tvrtka_Place_PostanskiBroj>")
-
-
-        StringBuilderXML.Append("<var_Tvrtka_OIB>" & in_obj.var_Tvrtka_OIB & "</var_Tvrtka_OIB>")
+        StringBuilderXML.Append("<var_Tvrtka_Place_Name>" & mod_qr_kod_cjenik_XML_CDATA(in_obj.var_Tvrtka_Place_Name) & "</var_Tvrtka_Place_Name>")
+        StringBuilderXML.Append("<var_Tvrtka_Place_PostanskiBroj>" & mod_qr_kod_cjenik_XML_CDATA(in_obj.var_Tvrtka_Place_PostanskiBroj) & "</var_Tvrtka_Place_PostanskiBroj>")
 
 
-        StringBuilderXML.Append("<var_in_Grupe_Full_Text>" & in_obj.var_in_Grupe_Full_Text & "</var_in_Grupe_Full_Text>")
-        StringBuilderXML.Append("<var_in_Artikli_Full_Text>" & in_obj.var_in_Artikli_Full_Text & "</var_in_Artikli_Full_Text>")
+        StringBuilderXML.Append("<var_Tvrtka_OIB>" & mod_qr_kod_cjenik_XML_CDATA(in_obj.var_Tvrtka_OIB) & "</var_Tvrtka_OIB>")
+
+
+        StringBuilderXML.Append("<var_in_Grupe_Full_Text>" & mod_qr_kod_cjenik_XML_CDATA(in_obj.var_in_Grupe_Full_Text) & "</var_in_Grupe_Full_Text>")
+        StringBuilderXML.Append("<var_in_Artikli_Full_Text>" & mod_qr_kod_cjenik_XML_CDATA(in_obj.var_in_Artikli_Full_Text) & "</var_in_Artikli_Full_Text>")
 
 
         StringBuilderXML.Append("</in_Obj>")
@@ -457,39 +457,43 @@ Public Module mod_CJENIK_ONLINE
 
 
                 'POŠALJI SOAP REQUEST
-                Dim soapRequestStream As System.IO.Stream = soapHttpRequest.GetRequestStream()
-                soapRequestStream.Write(messageBody, 0, messageBody.Length)
+                Using soapRequestStream As System.IO.Stream = soapHttpRequest.GetRequestStream()
+                    soapRequestStream.Write(messageBody, 0, messageBody.Length)
+                End Using
 
 
                 'DOHVAT RESPONSE
-                Dim soapResponse As Net.WebResponse = soapHttpRequest.GetResponse()
+                Using soapResponse As Net.WebResponse = soapHttpRequest.GetResponse()
 
 
-                'Receive the soap response
-                If (soapResponse IsNot Nothing) Then
+                    'Receive the soap response
+                    If (soapResponse IsNot Nothing) Then
 
-                    Dim soapResponseStream As System.IO.Stream
+                        Dim soapResponseStream As System.IO.Stream
 
-                    soapResponseStream = soapResponse.GetResponseStream()
+                        soapResponseStream = soapResponse.GetResponseStream()
 
-                    Dim enc As Text.Encoding = Text.Encoding.GetEncoding("utf-8")
+                        Dim enc As Text.Encoding = Text.Encoding.GetEncoding("utf-8")
 
-                    Dim reader As System.IO.StreamReader = New System.IO.StreamReader(soapResponseStream, enc)
+                        Dim soapResult As String
+                        Using reader As System.IO.StreamReader = New System.IO.StreamReader(soapResponseStream, enc)
 
-                    Dim soapResult As String = reader.ReadToEnd()
-                    soapResponse.Close()
+                            soapResult = reader.ReadToEnd()
+                        End Using
+                        soapResponse.Close()
 
-                    Dim SOAPResponseXML As New Xml.XmlDocument
-                    SOAPResponseXML.XmlResolver = Nothing
-                    SOAPResponseXML.LoadXml(soapResult)
+                        Dim SOAPResponseXML As New Xml.XmlDocument
+                        SOAPResponseXML.XmlResolver = Nothing
+                        SOAPResponseXML.LoadXml(soapResult)
 
 
-                    Final_Result = SOAPResponseXML
+                        Final_Result = SOAPResponseXML
 
-                Else
-                    Throw New Exception("Greška u primanju povratne poruke.")
+                    Else
+                        Throw New Exception("Greška u primanju povratne poruke.")
 
-                End If
+                    End If
+                End Using
             End If
 
 
@@ -506,6 +510,11 @@ Public Module mod_CJENIK_ONLINE
                     soapErrResult.Load(soapErrReader)
 
                     Final_Result = soapErrResult
+
+                    Dim soapFaultNodes As Xml.XmlNodeList = soapErrResult.GetElementsByTagName("faultstring")
+                    Dim soapFaultText As String = ex.Message
+                    If soapFaultNodes.Count > 0 Then soapFaultText = soapFaultNodes.Item(0).InnerText
+                    Throw New Exception("Greška u SOAP odgovoru. - " & ex.Status & " - " & soapFaultText, ex)
 
                 End Using
             Else
@@ -530,6 +539,11 @@ Public Module mod_CJENIK_ONLINE
         Next
 
         Return varReturn
+    End Function
+
+    Private Function mod_qr_kod_cjenik_XML_CDATA(ByVal inText As String) As String
+        If inText Is Nothing Then Return ""
+        Return "<![CDATA[" & inText.Replace("]]>", "]]]]><![CDATA[>") & "]]>"
     End Function
 
 #End Region

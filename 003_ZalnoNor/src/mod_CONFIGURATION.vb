@@ -109,7 +109,9 @@ Public Module mod_CONFIGURATION
             Dim my_reader As System.IO.StreamReader
             If is_file_exist = True Then
                 my_reader = New System.IO.StreamReader(app_directory & "\" & str_CONFIG_FILE_NAME_DBNAmePrefix)
-                str_db_name = my_reader.ReadToEnd
+                Using my_reader
+                    str_db_name = my_reader.ReadToEnd
+                End Using
                 If str_db_name.Length > 30 Then
                     str_db_name = str_db_name.Substring(0, 29)
                 End If

@@ -17,7 +17,7 @@ Public Module mod_CONVERT_DATA
             ' Gives a comma decimal separator and no thousands separator. For example, 1234.5
             ' formats as "1,234.50", the swaps make "1.234,50", and removing the dots leaves
             ' "1234,50".
-            Dim result As String = iImput.ToString("0,0.00", System.Globalization.CultureInfo.InvariantCulture)
+            Dim result As String = iImput.ToString("#,0.00", System.Globalization.CultureInfo.InvariantCulture)
             result = result.Replace(",", "#")
             result = result.Replace(".", ",")
             result = result.Replace("#", ".")

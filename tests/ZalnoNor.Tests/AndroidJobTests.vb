@@ -172,7 +172,7 @@ Public Class AndroidJobTests
     <Fact>
     Public Sub Open_tables_and_bill_details_of_a_table()
         Assert.Equal("TBLS#5", Send("ORDER_OPEN_TABLES#DEV-1#1234"))
-        Assert.Equal("20,00#101;Kava;02,00;10,00;20,00", Send("ORDER_BILL_DETAILS#DEV-1#1234;5"))
+        Assert.Equal("20,00#101;Kava;2,00;10,00;20,00", Send("ORDER_BILL_DETAILS#DEV-1#1234;5"))
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Management_Get_OTVORENI_RACUN_BY_ID @wks_id_pk=41"))
     End Sub
 

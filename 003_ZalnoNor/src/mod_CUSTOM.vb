@@ -77,12 +77,12 @@ Public Module mod_CUSTOM
             Try
                 mod_custom_BELNERIO_ENSICO_WORKSTATION_NAME = mod_custom_ConfigArray_GET_VALUE_BY_NAME(FullText_Array, "v_Belnerio_Ensico_WorkStationName")
             Catch ex As Exception
-                mod_custom_BELNERIO_ENSICO_WORKSTATION_NAME = False
+                mod_custom_BELNERIO_ENSICO_WORKSTATION_NAME = "POS"
             End Try
             Try
                 mod_custom_BELNERIO_ENSICO_URI = mod_custom_ConfigArray_GET_VALUE_BY_NAME(FullText_Array, "v_Belnerio_Ensico_Uri")
             Catch ex As Exception
-                mod_custom_BELNERIO_ENSICO_URI = False
+                mod_custom_BELNERIO_ENSICO_URI = "http://203.0.113.10:5556/Server/PointOfSale.asmx?WSDL"
             End Try
             ' These keys are not added by the check. One failure resets all four, and a missing
             ' IsUsed key gives "" and makes CBool throw.
@@ -130,6 +130,9 @@ Public Module mod_CUSTOM
         ' uses CRLF. The lookup functions trim each element before matching, which removes it.
         ' Trimming the whole text first drops blank lines at the start and end.
         FullText_Array = FullText.Trim.Split(Chr(13))
+        If FullText.Length > 0 AndAlso Not FullText.EndsWith(vbLf) AndAlso Not FullText.EndsWith(vbCr) Then
+            FullText += vbNewLine
+        End If
         Dim chckDone As Boolean
         chckDone = False
         Dim isOK As Boolean
@@ -225,10 +228,10 @@ Public Module mod_CUSTOM
             ' another key can match the longer key's line if that line comes first.
             If pom_s.StartsWith(in_Name) Then
                 Dim pom_s_path() As String
-                ' Only the text between the first and second "=" is returned, so "v_X = a=b"
-                ' yields "a". A matching line without "=" throws IndexOutOfRangeException, which
+                ' All text after the first "=" is returned, so "v_X = a=b"
+                ' yields "a=b". A matching line without "=" throws IndexOutOfRangeException, which
                 ' lands in the caller's Catch.
-                pom_s_path = pom_s.Split("=")
+                pom_s_path = pom_s.Split(New Char() {"="c}, 2)
                 ret_String = pom_s_path(1).Trim
                 Exit For
             End If

@@ -199,7 +199,7 @@ Module mod_DATABASE_YEAR_CURRENT
 
                 ' Points the config at the newest listed database.
                 ' mod_database_Action_NOVA_POSLOVNA_GODINA renames the source to the previous
-                ' calendar year when the current-year database is missing.
+                ' calendar year when that year's database exists, and otherwise to the newest one.
                 NewestDBrow = mod_database_DATABASE_GET_LATEST(var_Databases_DTable)
                 LatesterDBname = mod_convert_data_DB_To_APP_Get_TEXT(NewestDBrow("DbaseName"))
                 LatesterDByear = mod_convert_data_DB_To_APP_Get_INTEGER(NewestDBrow("DbaseYear"))
@@ -503,10 +503,18 @@ Module mod_DATABASE_YEAR_CURRENT
             '------------------------------
 
             'Datibase KREIRANJE 
-            var_Config_DBASE.DBase_DBASE_NAME = DBNamePrefix & (Now_BussYear - 1).ToString
-            ' The source is always the previous calendar year's database, prefix plus (Y-1),
-            ' whatever the config pointed to before.
-            var_Config_DBASE.CurrentBussinessYear = (Now_BussYear - 1).ToString
+            If mod_database_DATABASE_EXISTS_BY_BUSSINESS_YEAR(Now_BussYear - 1) Then
+                var_Config_DBASE.DBase_DBASE_NAME = DBNamePrefix & (Now_BussYear - 1).ToString
+                ' The source is the previous calendar year's database, prefix plus (Y-1), when it
+                ' exists, and otherwise the newest listed database.
+                var_Config_DBASE.CurrentBussinessYear = (Now_BussYear - 1).ToString
+            Else
+                Dim NewestDBrow As DataRow = mod_database_DATABASE_GET_LATEST(var_Databases_DTable)
+                If NewestDBrow IsNot Nothing Then
+                    var_Config_DBASE.DBase_DBASE_NAME = mod_convert_data_DB_To_APP_Get_TEXT(NewestDBrow("DbaseName"))
+                    var_Config_DBASE.CurrentBussinessYear = mod_convert_data_DB_To_APP_Get_INTEGER(NewestDBrow("DbaseYear"))
+                End If
+            End If
             var_Config_DBASE.Recalculate_CONNECTION_STRING()
             'Prije prebacivanja na nove postavke baze napavi lookup novog stanja vezanog za novi DB
 
@@ -952,10 +960,12 @@ Module mod_DATABASE_YEAR_CURRENT
             'add fill command; 
             Array_List_SQL.Add(FILL_SYS_DATA)
 
-            ' The copy below runs whatever this form returns. The form's result is checked only
-            ' afterwards to choose the return value.
+            ' The copy below runs only when this form returns OK.
             Dim frm_Progress_New_db As New frm_Dbase_EXECUTE_SQL_SCRIPS_PROGRESS(In_DBsettings_DESTINATION, Array_List_SQL, "OTVARANJE POSLOVNE GODINE U TIJEKU. PRIČEKAJTE...")
             frm_Progress_New_db.ShowDialog()
+            If frm_Progress_New_db.DialogResult <> vbOK Then
+                Return frm_Progress_New_db.Error_Description_Full
+            End If
 
 
             'copy old tables 

@@ -308,7 +308,7 @@ Module mod_DATATABLE_GET_DATA
             datatbl.Columns.Add("Index", Type.GetType("System.Int32"))
             datatbl.Columns.Add("Name", Type.GetType("System.String"))
             datatbl.Rows.Add(1, str_DA)
-            datatbl.Rows.Add(1, str_NE)
+            datatbl.Rows.Add(0, str_NE)
             Return datatbl
         Catch ex As Exception
             mod_log_ErrorFileWrite("340907" & vbNewLine & ex.ToString)

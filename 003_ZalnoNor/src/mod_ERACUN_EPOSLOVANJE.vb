@@ -5,6 +5,7 @@ Module mod_ERACUN_EPOSLOVANJE
 
     Public var_eracun_WEB_ADDRESS_EPOSLOVANJE_E_RACUN As String = "https://eracun.eposlovanje.hr/apis/v2/send"
     Public var_eracun_eposlovanje_SOFTWARE_ID As String = "BluePOS-001"
+    Private ReadOnly var_eracun_eposlovanje_HTTP_CLIENT As New System.Net.Http.HttpClient
 
 
     Public Function mod_e_racun_EPoslovanje_E_RACUN_SEND(in_XML_TEXT As String) As String
@@ -23,7 +24,7 @@ Module mod_ERACUN_EPOSLOVANJE
                     }
 
             Dim serializedParent = SerializeObject(JSON)
-            Dim httpClient = New System.Net.Http.HttpClient
+            Dim httpClient = var_eracun_eposlovanje_HTTP_CLIENT
             Dim content As Object = New System.Net.Http.StringContent(serializedParent, System.Text.Encoding.UTF8, "application/json")
             ' .Result blocks the calling thread until the service answers.
             Dim response = httpClient.PostAsync(var_eracun_WEB_ADDRESS_EPOSLOVANJE_E_RACUN, content).Result
@@ -37,6 +38,7 @@ Module mod_ERACUN_EPOSLOVANJE
             Else
 
                 Dim KeyIndexOf = responseString.IndexOf("Messages")
+                If KeyIndexOf < 0 OrElse responseString.Length < KeyIndexOf + 14 Then Return responseString
                 Dim KeyIndexOfCloseed = responseString.IndexOf("""", (KeyIndexOf + 14))
                 ' Offset 12 skips the 8 letters of "Messages" and the 4 characters after it;
                 ' everything from there to the end of the body is returned.
@@ -45,7 +47,7 @@ Module mod_ERACUN_EPOSLOVANJE
             End If
 
         Catch ex As Exception
-            Return ex.InnerException.ToString
+            Return If(ex.InnerException, ex).ToString
         End Try
 
     End Function

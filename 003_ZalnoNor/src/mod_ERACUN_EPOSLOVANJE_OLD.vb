@@ -15,24 +15,26 @@ Module mod_ERACUN_EPOSLOVANJE_OLD
             Dim json As String = ""
             json = JsonConvert.SerializeObject(add_new)
 
-            Dim http_clinet_send As New System.Net.Http.HttpClient ''.NET
-            Dim content As Object
-            content = New StringContent(json, Text.Encoding.UTF8, "application/json")
+            Using http_clinet_send As New System.Net.Http.HttpClient ''.NET
+                Dim content As Object
+                content = New StringContent(json, Text.Encoding.UTF8, "application/json")
 
 
-            Dim tsk3_result As HttpResponseMessage = http_clinet_send.PostAsync(
-                        var_eracun_WEB_ADDRESS_EPOSLOVANJE_E_RACUN, content).Result()
+                Using tsk3_result As HttpResponseMessage = http_clinet_send.PostAsync(
+                                var_eracun_WEB_ADDRESS_EPOSLOVANJE_E_RACUN, content).Result()
 
-            Dim mList As Object = tsk3_result.Content.ReadAsStringAsync().Result
-            If mList.Contains("ElectronicId") Then
-                Return "" 'OK
-            End If
+                    Dim mList As Object = tsk3_result.Content.ReadAsStringAsync().Result
+                    If mList.Contains("ElectronicId") Then
+                        Return "" 'OK
+                    End If
 
 
-            Dim posStart As Object = mList.IndexOf("Messages")
-            Dim endPos As Object = mList.IndexOf("""", posStart + 14)
-            Dim Returned_mList As String = mList.Substring(posStart + 12)
-            Return Returned_mList
+                    Dim posStart As Object = mList.IndexOf("Messages")
+                    Dim endPos As Object = mList.IndexOf("""", posStart + 14)
+                    Dim Returned_mList As String = mList.Substring(posStart + 12)
+                    Return Returned_mList
+                End Using
+            End Using
         Catch ex As Exception
             If ex.InnerException Is Nothing Then
                 Return ex.ToString

@@ -65,13 +65,16 @@ Public Module mod_ERACUN_IE_RACUN
 
             ' All headers must be set before the request stream is opened. After GetRequestStream
             ' they can no longer be changed.
-            Dim dataStream As IO.Stream = web_req.GetRequestStream()
-            dataStream.Write(byteArray, 0, byteArray.Length)
+            Using dataStream As IO.Stream = web_req.GetRequestStream()
+                dataStream.Write(byteArray, 0, byteArray.Length)
+            End Using
 
-            Dim web_resp As WebResponse = web_req.GetResponse()
-
-            Dim reader As New IO.StreamReader(web_resp.GetResponseStream(), System.Text.Encoding.UTF8)
-            Dim strResponse As String = reader.ReadToEnd()
+            Dim strResponse As String
+            Using web_resp As WebResponse = web_req.GetResponse()
+                Using reader As New IO.StreamReader(web_resp.GetResponseStream(), System.Text.Encoding.UTF8)
+                    strResponse = reader.ReadToEnd()
+                End Using
+            End Using
 
             ' Success is any body containing "importid" in any letter case. Every other body is
             ' read as an error with a "data" field.

@@ -346,7 +346,7 @@ Module mod_ERACUN_UBL21
             End If
 
             oINVOICE_LINE.var_Price_PriceAmount = mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(ar_cijena_osnovica)
-            oINVOICE_LINE.var_Price_BaseQuantity = mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(ar_kolicina)
+            oINVOICE_LINE.var_Price_BaseQuantity = mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(1)
 
             ' Inside the VAT system every price gets a charge entry with amount 0. Its base is the
             ' net unit price.
@@ -428,8 +428,8 @@ Module mod_ERACUN_UBL21
         ' written, even when empty.
         If Not inObj.var_DueDate = "" Then sMAIN.AppendLine("<cbc:DueDate>" & inObj.var_DueDate & "</cbc:DueDate>")
         sMAIN.AppendLine("<cbc:InvoiceTypeCode>" & inObj.var_InvoiceTypeCode & "</cbc:InvoiceTypeCode>")
-        sMAIN.AppendLine("<cbc:Note>" & inObj.var_Note_1 & "</cbc:Note>")
-        sMAIN.AppendLine("<cbc:Note>" & inObj.var_Note_2 & "</cbc:Note>")
+        sMAIN.AppendLine("<cbc:Note>" & System.Security.SecurityElement.Escape(inObj.var_Note_1) & "</cbc:Note>")
+        sMAIN.AppendLine("<cbc:Note>" & System.Security.SecurityElement.Escape(inObj.var_Note_2) & "</cbc:Note>")
         ' TaxPointDate and TaxCurrencyCode are only written for a supplier inside the VAT system.
         If in_U_Sustavu_PDV Then sMAIN.AppendLine("<cbc:TaxPointDate>" & inObj.var_TaxPointDate & "</cbc:TaxPointDate>")
         sMAIN.AppendLine("<cbc:DocumentCurrencyCode>" & inObj.var_DocumentCurrencyCode & "</cbc:DocumentCurrencyCode>")
@@ -523,7 +523,7 @@ Module mod_ERACUN_UBL21
         sMAIN.AppendLine("            <cbc:ID>" & inObj.v_PartyIdentification & "</cbc:ID>")
         sMAIN.AppendLine("        </cac:PartyIdentification>")
         sMAIN.AppendLine("        <cac:PartyName>")
-        sMAIN.AppendLine("            <cbc:Name>" & inObj.v_PartyName & "</cbc:Name>")
+        sMAIN.AppendLine("            <cbc:Name>" & System.Security.SecurityElement.Escape(inObj.v_PartyName) & "</cbc:Name>")
         sMAIN.AppendLine("        </cac:PartyName>")
         sMAIN.AppendLine("        <cac:PostalAddress>")
         sMAIN.AppendLine("            <cbc:StreetName>" & inObj.v_PostalAddress_StreetName & "</cbc:StreetName>")
@@ -540,7 +540,7 @@ Module mod_ERACUN_UBL21
         sMAIN.AppendLine("            </cac:TaxScheme>")
         sMAIN.AppendLine("        </cac:PartyTaxScheme>")
         sMAIN.AppendLine("        <cac:PartyLegalEntity>")
-        sMAIN.AppendLine("            <cbc:RegistrationName>" & inObj.v_PartyLegalEntity_RegistrationName & "</cbc:RegistrationName>")
+        sMAIN.AppendLine("            <cbc:RegistrationName>" & System.Security.SecurityElement.Escape(inObj.v_PartyLegalEntity_RegistrationName) & "</cbc:RegistrationName>")
         sMAIN.AppendLine("            <cbc:CompanyID>" & inObj.v_PartyLegalEntity_CompanyID & "</cbc:CompanyID>")
         sMAIN.AppendLine("        </cac:PartyLegalEntity>")
         sMAIN.AppendLine("    </cac:Party>")
@@ -587,6 +587,7 @@ Module mod_ERACUN_UBL21
             sREZ.AppendLine("    <cbc:AllowanceChargeReason>" & inObj.var_AllowanceChargeReason & "</cbc:AllowanceChargeReason>")
             sREZ.AppendLine("    <cbc:MultiplierFactorNumeric>" & inObj.var_MultiplierFactorNumeric & "</cbc:MultiplierFactorNumeric>")
             sREZ.AppendLine("    <cbc:Amount currencyID = ""EUR"">" & inObj.var_Amount & "</cbc:Amount>")
+            sREZ.AppendLine("    <cbc:BaseAmount currencyID = ""EUR"">" & inObj.var_BaseAmount & "</cbc:BaseAmount>")
 
             sREZ.AppendLine("    <cac:TaxCategory>")
             sREZ.AppendLine("        <cbc:ID schemeID = ""UN/ECE 5305"">" & inObj.var_TaxCategory_ID & "</cbc:ID>")
@@ -688,8 +689,8 @@ Module mod_ERACUN_UBL21
             Next
 
             sREZ.AppendLine("    <cac:Item>")
-            sREZ.AppendLine("        <cbc:Description>" & oLIST.var_Item_Description & "</cbc:Description>")
-            sREZ.AppendLine("        <cbc:Name>" & oLIST.var_Item_Name & "</cbc:Name>")
+            sREZ.AppendLine("        <cbc:Description>" & System.Security.SecurityElement.Escape(oLIST.var_Item_Description) & "</cbc:Description>")
+            sREZ.AppendLine("        <cbc:Name>" & System.Security.SecurityElement.Escape(oLIST.var_Item_Name) & "</cbc:Name>")
             sREZ.AppendLine("        <cac:StandardItemIdentification>")
             sREZ.AppendLine("            <cbc:ID schemeID = ""0141"">" & oLIST.var_Item_StandardItemIdentification & "</cbc:ID>")
             sREZ.AppendLine("        </cac:StandardItemIdentification>")
@@ -805,11 +806,13 @@ Module mod_ERACUN_UBL21
 
 
         '--ALLOWANCE_CHARGE
-        oListInvoice = in_XmlDocument.GetElementsByTagName("cac:AllowanceCharge")
+        oListInvoice = in_XmlDocument.GetElementsByTagName("Invoice")(0).ChildNodes
 
         Dim oALLOWANCE_CHARGE_List As New List(Of cls_Eracun_UBL21_Sub_ALLOWANCE_CHARGE)
 
         For Each [oN] As Xml.XmlNode In oListInvoice
+
+            If Not [oN].Name = "cac:AllowanceCharge" Then Continue For
 
             Dim oALLOWANCE_CHARGE As New cls_Eracun_UBL21_Sub_ALLOWANCE_CHARGE
 

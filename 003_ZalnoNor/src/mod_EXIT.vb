@@ -64,7 +64,7 @@ Module mod_EXIT
                     Dim FrmDlg_Q As New frm_Pub_MESSAGEBOX(str_Frm_BAKbackup_MsgBox_BackupDone_ERROR & " - " & frmBACKUP_DBase.ErrorMessage, Enum_MessageBox.MSG_ERROR)
                     FrmDlg_Q.ShowDialog()
                 Else
-                    Dim frmDlg_MsgBoxTimer As New frm_Pub_MESSAGEBOX_TIMER(str_Frm_BAKbackup_MsgBox_BackupDone_OK, Enum_MessageBox.MSG_ERROR)
+                    Dim frmDlg_MsgBoxTimer As New frm_Pub_MESSAGEBOX_TIMER(str_Frm_BAKbackup_MsgBox_BackupDone_OK, Enum_MessageBox.MSG_INFO)
                     frmDlg_MsgBoxTimer.ShowDialog()
                 End If
             Else
@@ -102,8 +102,13 @@ Module mod_EXIT
                     vFile_gzip = vFile_gzip & ".gzip"
 
                     frmBACKUP_DBase_Zip.v_bak_file_name = vFile_bak
-                    frmBACKUP_DBase_Zip.v_bak_folder_path = varConfig_MDF_BACKUP.Directory_Destination & str_CONFIG_TEMP_SubFolder & "\"
-                    frmBACKUP_DBase_Zip.v_bak_full_path = varConfig_MDF_BACKUP.Directory_Destination & str_CONFIG_TEMP_SubFolder & "\" & vFile_bak
+                    ' The temp folder takes the same single trailing backslash as the gzip folder.
+                    frmBACKUP_DBase_Zip.v_bak_folder_path = varConfig_MDF_BACKUP.Directory_Destination
+                    If Not frmBACKUP_DBase_Zip.v_bak_folder_path.EndsWith("\") Then
+                        frmBACKUP_DBase_Zip.v_bak_folder_path = frmBACKUP_DBase_Zip.v_bak_folder_path & "\"
+                    End If
+                    frmBACKUP_DBase_Zip.v_bak_folder_path = frmBACKUP_DBase_Zip.v_bak_folder_path & str_CONFIG_TEMP_SubFolder & "\"
+                    frmBACKUP_DBase_Zip.v_bak_full_path = frmBACKUP_DBase_Zip.v_bak_folder_path & vFile_bak
 
                     frmBACKUP_DBase_Zip.v_gzip_file_name = vFile_gzip
                     frmBACKUP_DBase_Zip.v_gzip_full_path = frmBACKUP_DBase_Zip.v_gzip_folder_name & vFile_gzip
@@ -114,7 +119,7 @@ Module mod_EXIT
 
                     ' An empty m_bw_ErrMess counts as success.
                     If frmBACKUP_DBase_Zip.m_bw_ErrMess = "" Then
-                        Dim frmDlg_MsgBoxTimer As New frm_Pub_MESSAGEBOX_TIMER(str_Frm_BAKbackup_MsgBox_BackupDone_OK, Enum_MessageBox.MSG_ERROR)
+                        Dim frmDlg_MsgBoxTimer As New frm_Pub_MESSAGEBOX_TIMER(str_Frm_BAKbackup_MsgBox_BackupDone_OK, Enum_MessageBox.MSG_INFO)
                         frmDlg_MsgBoxTimer.ShowDialog()
                     Else
                         Dim FrmDlg_Q As New frm_Pub_MESSAGEBOX(frmMAIN_MsgBox_AutoBAK_Error & "  " & frmBACKUP_DBase_Zip.m_bw_ErrMess, Enum_MessageBox.MSG_ERROR)

@@ -1,5 +1,6 @@
 Imports System.Text
 Imports System.IO
+Imports System.Security
 
 
 Module mod_EXTERNAL
@@ -269,12 +270,12 @@ Module mod_EXTERNAL
             xml = xml.AppendLine()
 
             xml = xml.Append(TAB_CHAR).Append("<").Append(str_XML_tag_NAZIV).Append(">")
-            xml = xml.Append(artik_naziv)
+            xml = xml.Append(SecurityElement.Escape(artik_naziv))
             xml = xml.Append("</").Append(str_XML_tag_NAZIV).Append(">")
             xml = xml.AppendLine()
 
             xml = xml.Append(TAB_CHAR).Append("<").Append(str_XML_tag_JMJ).Append(">")
-            xml = xml.Append(artik_jmj)
+            xml = xml.Append(SecurityElement.Escape(artik_jmj))
             xml = xml.Append("</").Append(str_XML_tag_JMJ).Append(">")
             xml = xml.AppendLine()
 
@@ -284,7 +285,7 @@ Module mod_EXTERNAL
             xml = xml.AppendLine()
 
             xml = xml.Append(TAB_CHAR).Append("<").Append(str_XML_tag_GRUPA_PDV).Append(">")
-            xml = xml.Append(gpdv_name)
+            xml = xml.Append(SecurityElement.Escape(gpdv_name))
             xml = xml.Append("</").Append(str_XML_tag_GRUPA_PDV).Append(">")
             xml = xml.AppendLine()
 
@@ -294,7 +295,7 @@ Module mod_EXTERNAL
             xml = xml.AppendLine()
 
             xml = xml.Append(TAB_CHAR).Append("<").Append(str_XML_tag_GRUPA_PNP).Append(">")
-            xml = xml.Append(gpnp_name)
+            xml = xml.Append(SecurityElement.Escape(gpnp_name))
             xml = xml.Append("</").Append(str_XML_tag_GRUPA_PNP).Append(">")
             xml = xml.AppendLine()
 
@@ -308,25 +309,25 @@ Module mod_EXTERNAL
             xml = xml.Append(TAB_CHAR).Append("<").Append(str_XML_tag_KATEGORIJA).Append(">")
             ' Optional elements are still always written, so every Art has the same children. A
             ' missing value shows up as an empty element rather than as an absent one.
-            xml = xml.Append(kategorija_name)
+            xml = xml.Append(SecurityElement.Escape(kategorija_name))
             xml = xml.Append("</").Append(str_XML_tag_KATEGORIJA).Append(">")
             xml = xml.AppendLine()
 
             'OPTIONAL
             xml = xml.Append(TAB_CHAR).Append("<").Append(str_XML_tag_GRUPA_PICA).Append(">")
-            xml = xml.Append(grupa_pica_name)
+            xml = xml.Append(SecurityElement.Escape(grupa_pica_name))
             xml = xml.Append("</").Append(str_XML_tag_GRUPA_PICA).Append(">")
             xml = xml.AppendLine()
 
             'OPTIONAL
             xml = xml.Append(TAB_CHAR).Append("<").Append(str_XML_tag_TOUCH_SCREEN_GRUPA).Append(">")
-            xml = xml.Append(touch_screen_grupa_name)
+            xml = xml.Append(SecurityElement.Escape(touch_screen_grupa_name))
             xml = xml.Append("</").Append(str_XML_tag_TOUCH_SCREEN_GRUPA).Append(">")
             xml = xml.AppendLine()
 
             'OPTIONAL
             xml = xml.Append(TAB_CHAR).Append("<").Append(str_XML_tag_LOKACIJA_ISPORUKE).Append(">")
-            xml = xml.Append(lokacija_isporuke_name)
+            xml = xml.Append(SecurityElement.Escape(lokacija_isporuke_name))
             xml = xml.Append("</").Append(str_XML_tag_LOKACIJA_ISPORUKE).Append(">")
             xml = xml.AppendLine()
 
@@ -644,7 +645,7 @@ Module mod_EXTERNAL
                 xml = xml.AppendLine()
 
                 xml = xml.Append(TAB_CHAR).Append("<").Append(str_XML_tag_PLACANJE_NAME).Append(">")
-                xml = xml.Append(placanje_nacin_name)
+                xml = xml.Append(SecurityElement.Escape(placanje_nacin_name))
                 xml = xml.Append("</").Append(str_XML_tag_PLACANJE_NAME).Append(">")
                 xml = xml.AppendLine()
 
@@ -654,7 +655,7 @@ Module mod_EXTERNAL
                 xml = xml.AppendLine()
 
                 xml = xml.Append(TAB_CHAR).Append("<").Append(str_XML_tag_KONOBAR_NAME).Append(">")
-                xml = xml.Append(konobar_name)
+                xml = xml.Append(SecurityElement.Escape(konobar_name))
                 xml = xml.Append("</").Append(str_XML_tag_KONOBAR_NAME).Append(">")
                 xml = xml.AppendLine()
 
@@ -664,7 +665,7 @@ Module mod_EXTERNAL
                 xml = xml.AppendLine()
 
                 xml = xml.Append(TAB_CHAR).Append("<").Append(str_XML_tag_STOL_NAME).Append(">")
-                xml = xml.Append(stol_name_string)
+                xml = xml.Append(SecurityElement.Escape(stol_name_string))
                 xml = xml.Append("</").Append(str_XML_tag_STOL_NAME).Append(">")
                 xml = xml.AppendLine()
 
@@ -674,12 +675,12 @@ Module mod_EXTERNAL
                 xml = xml.AppendLine()
 
                 xml = xml.Append(TAB_CHAR).Append("<").Append(str_XML_tag_KASA_NAME).Append(">")
-                xml = xml.Append(kasa_name)
+                xml = xml.Append(SecurityElement.Escape(kasa_name))
                 xml = xml.Append("</").Append(str_XML_tag_KASA_NAME).Append(">")
                 xml = xml.AppendLine()
 
                 xml = xml.Append(TAB_CHAR).Append("<").Append(str_XML_tag_NAPOMENA).Append(">")
-                xml = xml.Append(napomena_name)
+                xml = xml.Append(SecurityElement.Escape(napomena_name))
                 xml = xml.Append("</").Append(str_XML_tag_NAPOMENA).Append(">")
                 xml = xml.AppendLine()
 
@@ -696,37 +697,37 @@ Module mod_EXTERNAL
                     xml = xml.AppendLine()
 
                     xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_TVRTKA_NAME).Append(">")
-                    xml = xml.Append(tvrtka_name)
+                    xml = xml.Append(SecurityElement.Escape(tvrtka_name))
                     xml = xml.Append("</").Append(str_XML_tag_TVRTKA_NAME).Append(">")
                     xml = xml.AppendLine()
 
                     xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_TVRTKA_ADRESA).Append(">")
-                    xml = xml.Append(tvrtka_adresa)
+                    xml = xml.Append(SecurityElement.Escape(tvrtka_adresa))
                     xml = xml.Append("</").Append(str_XML_tag_TVRTKA_ADRESA).Append(">")
                     xml = xml.AppendLine()
 
                     xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_TVRTKA_MJESTO).Append(">")
-                    xml = xml.Append(tvrtka_mjesto)
+                    xml = xml.Append(SecurityElement.Escape(tvrtka_mjesto))
                     xml = xml.Append("</").Append(str_XML_tag_TVRTKA_MJESTO).Append(">")
                     xml = xml.AppendLine()
 
                     xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_TVRTKA_MB).Append(">")
-                    xml = xml.Append(tvrtka_mat_broj)
+                    xml = xml.Append(SecurityElement.Escape(tvrtka_mat_broj))
                     xml = xml.Append("</").Append(str_XML_tag_TVRTKA_MB).Append(">")
                     xml = xml.AppendLine()
 
                     xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_TVRTKA_OIB).Append(">")
-                    xml = xml.Append(tvrtka_oib)
+                    xml = xml.Append(SecurityElement.Escape(tvrtka_oib))
                     xml = xml.Append("</").Append(str_XML_tag_TVRTKA_OIB).Append(">")
                     xml = xml.AppendLine()
 
                     xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_TVRTKA_STATE).Append(">")
-                    xml = xml.Append(tvrtka_state)
+                    xml = xml.Append(SecurityElement.Escape(tvrtka_state))
                     xml = xml.Append("</").Append(str_XML_tag_TVRTKA_STATE).Append(">")
                     xml = xml.AppendLine()
 
                     xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_TVRTKA_POR_BROJ).Append(">")
-                    xml = xml.Append(tvrtka_por_broj)
+                    xml = xml.Append(SecurityElement.Escape(tvrtka_por_broj))
                     xml = xml.Append("</").Append(str_XML_tag_TVRTKA_POR_BROJ).Append(">")
                     xml = xml.AppendLine()
 
@@ -754,7 +755,7 @@ Module mod_EXTERNAL
                     xml = xml.AppendLine()
 
                     xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_NARUCITELJ_NAME).Append(">")
-                    xml = xml.Append(narucitelj_name)
+                    xml = xml.Append(SecurityElement.Escape(narucitelj_name))
                     xml = xml.Append("</").Append(str_XML_tag_NARUCITELJ_NAME).Append(">")
                     xml = xml.AppendLine()
 
@@ -815,7 +816,7 @@ Module mod_EXTERNAL
                 xml = xml.AppendLine()
 
                 xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_PLACANJE_1_NAZIV).Append(">")
-                xml = xml.Append(nacin_placanja_1_naziv)
+                xml = xml.Append(SecurityElement.Escape(nacin_placanja_1_naziv))
                 xml = xml.Append("</").Append(str_XML_tag_PLACANJE_1_NAZIV).Append(">")
                 xml = xml.AppendLine()
 
@@ -830,7 +831,7 @@ Module mod_EXTERNAL
                 xml = xml.AppendLine()
 
                 xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_PLACANJE_2_NAZIV).Append(">")
-                xml = xml.Append(nacin_placanja_2_naziv)
+                xml = xml.Append(SecurityElement.Escape(nacin_placanja_2_naziv))
                 xml = xml.Append("</").Append(str_XML_tag_PLACANJE_2_NAZIV).Append(">")
                 xml = xml.AppendLine()
 
@@ -845,7 +846,7 @@ Module mod_EXTERNAL
                 xml = xml.AppendLine()
 
                 xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_PLACANJE_3_NAZIV).Append(">")
-                xml = xml.Append(nacin_placanja_3_naziv)
+                xml = xml.Append(SecurityElement.Escape(nacin_placanja_3_naziv))
                 xml = xml.Append("</").Append(str_XML_tag_PLACANJE_3_NAZIV).Append(">")
                 xml = xml.AppendLine()
 
@@ -888,22 +889,22 @@ Module mod_EXTERNAL
                 xml = xml.AppendLine()
 
                 xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_FISK_PARAGON).Append(">")
-                xml = xml.Append(fiskal_paragon_broj)
+                xml = xml.Append(SecurityElement.Escape(fiskal_paragon_broj))
                 xml = xml.Append("</").Append(str_XML_tag_FISK_PARAGON).Append(">")
                 xml = xml.AppendLine()
 
                 xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_FISK_STORNO_NACIN_PLACANJA).Append(">")
-                xml = xml.Append(fiskal_np)
+                xml = xml.Append(SecurityElement.Escape(fiskal_np))
                 xml = xml.Append("</").Append(str_XML_tag_FISK_STORNO_NACIN_PLACANJA).Append(">")
                 xml = xml.AppendLine()
 
                 xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_FISK_OZN_POS_PROS).Append(">")
-                xml = xml.Append(fiskal_ozn_pos_pros)
+                xml = xml.Append(SecurityElement.Escape(fiskal_ozn_pos_pros))
                 xml = xml.Append("</").Append(str_XML_tag_FISK_OZN_POS_PROS).Append(">")
                 xml = xml.AppendLine()
 
                 xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_FISK_OZN_NAP_URED).Append(">")
-                xml = xml.Append(fiskal_ozn_nap_uredaja)
+                xml = xml.Append(SecurityElement.Escape(fiskal_ozn_nap_uredaja))
                 xml = xml.Append("</").Append(str_XML_tag_FISK_OZN_NAP_URED).Append(">")
                 xml = xml.AppendLine()
 
@@ -913,7 +914,7 @@ Module mod_EXTERNAL
                 xml = xml.AppendLine()
 
                 xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_FISK_STORNO_SIGN).Append(">")
-                xml = xml.Append(fiskal_storno_sign)
+                xml = xml.Append(SecurityElement.Escape(fiskal_storno_sign))
                 xml = xml.Append("</").Append(str_XML_tag_FISK_STORNO_SIGN).Append(">")
                 xml = xml.AppendLine()
 
@@ -923,7 +924,7 @@ Module mod_EXTERNAL
                 xml = xml.AppendLine()
 
                 xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_FISK_RACUN_SOURCE_BROJ_FULL).Append(">")
-                xml = xml.Append(fiskal_rn_source_broj_full)
+                xml = xml.Append(SecurityElement.Escape(fiskal_rn_source_broj_full))
                 xml = xml.Append("</").Append(str_XML_tag_FISK_RACUN_SOURCE_BROJ_FULL).Append(">")
                 xml = xml.AppendLine()
 
@@ -954,12 +955,12 @@ Module mod_EXTERNAL
             xml = xml.AppendLine()
 
             xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_STAVKA_ARTIKAL_NAZIV).Append(">")
-            xml = xml.Append(artik_naziv)
+            xml = xml.Append(SecurityElement.Escape(artik_naziv))
             xml = xml.Append("</").Append(str_XML_tag_STAVKA_ARTIKAL_NAZIV).Append(">")
             xml = xml.AppendLine()
 
             xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_STAVKA_PDV_GRUPA).Append(">")
-            xml = xml.Append(gpdv_name)
+            xml = xml.Append(SecurityElement.Escape(gpdv_name))
             xml = xml.Append("</").Append(str_XML_tag_STAVKA_PDV_GRUPA).Append(">")
             xml = xml.AppendLine()
 
@@ -970,7 +971,7 @@ Module mod_EXTERNAL
             xml = xml.AppendLine()
 
             xml = xml.Append(TAB_CHAR).Append(TAB_CHAR).Append(TAB_CHAR).Append("<").Append(str_XML_tag_STAVKA_PNP_GRUPA).Append(">")
-            xml = xml.Append(gpnp_name)
+            xml = xml.Append(SecurityElement.Escape(gpnp_name))
             xml = xml.Append("</").Append(str_XML_tag_STAVKA_PNP_GRUPA).Append(">")
             xml = xml.AppendLine()
 

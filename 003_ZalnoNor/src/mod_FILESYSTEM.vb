@@ -246,12 +246,15 @@ Module mod_FILESYSTEM
     'serialization
     Function modFile_SaveObject_Serialized(ByVal in_object As Object, ByVal full_path As String) As Boolean
         Dim formatter As New BinaryFormatter
-        Dim strm As New FileStream(full_path, FileMode.OpenOrCreate, FileAccess.Write)
+        Dim strm As New FileStream(full_path, FileMode.Create, FileAccess.Write)
 
-        formatter.Serialize(strm, in_object)
+        Try
+            formatter.Serialize(strm, in_object)
 
-        strm.Flush()
-        strm.Close()
+            strm.Flush()
+        Finally
+            strm.Close()
+        End Try
 
         formatter = Nothing
         strm = Nothing
@@ -281,8 +284,11 @@ Module mod_FILESYSTEM
             Dim Result As Object
             Dim formatter As New BinaryFormatter
             Dim stream As New FileStream(full_path, FileMode.Open, FileAccess.Read)
-            Result = formatter.Deserialize(stream)
-            stream.Close()
+            Try
+                Result = formatter.Deserialize(stream)
+            Finally
+                stream.Close()
+            End Try
             stream = Nothing
             formatter = Nothing
 
@@ -305,11 +311,14 @@ Module mod_FILESYSTEM
         Try
             Dim bDataSet As DataSet = New DataSet
             Dim fs1 As New FileStream(full_path, FileMode.Open)
-            Dim xmlSettings As New Xml.XmlReaderSettings()
-            xmlSettings.DtdProcessing = Xml.DtdProcessing.Prohibit
-            xmlSettings.XmlResolver = Nothing
-            bDataSet.ReadXml(Xml.XmlReader.Create(fs1, xmlSettings))
-            fs1.Close()
+            Try
+                Dim xmlSettings As New Xml.XmlReaderSettings()
+                xmlSettings.DtdProcessing = Xml.DtdProcessing.Prohibit
+                xmlSettings.XmlResolver = Nothing
+                bDataSet.ReadXml(Xml.XmlReader.Create(fs1, xmlSettings))
+            Finally
+                fs1.Close()
+            End Try
             fs1 = Nothing
 
             Return bDataSet

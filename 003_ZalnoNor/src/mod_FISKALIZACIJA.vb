@@ -261,10 +261,9 @@ Public Module mod_FISKALIZACIJA
                                 Dim msgbox = New frm_Pub_MESSAGEBOX(strMessageBox_END, Enum_MessageBox.MSG_INFO)
                                 msgbox.ShowDialog()
 
-                                ' Either batch finishing with zero errors is enough to set and
-                                ' save the flag, even if the other batch was declined or had no
-                                ' rows.
-                                If (count_ERRORS = 0) Then
+                                ' The receipts batch sets and saves the flag only when it
+                                ' finishes with zero errors and no unsigned tips are reported.
+                                If (count_ERRORS = 0 AndAlso CurObj_NepotpisaniRacuni_Info_2.Nepotpisane_Napojnice_COUNT = 0) Then
 
                                     varConfig_WORK_VARIABLES.var_Work_FISKALIZACIJA_PREDHODNIH_GODINA_PROVJERENA = True
                                     ' Saved to disk at once so the setting survives a restart.
@@ -322,7 +321,7 @@ Public Module mod_FISKALIZACIJA
             End If
 
         Catch ex As Exception
-
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite(ex.ToString)
         End Try
 
     End Sub

@@ -311,9 +311,10 @@ Module mod_GUI_MAIN
             inChart.Axis.Y.TickmarkStyle = Infragistics.UltraChart.Shared.Styles.AxisTickStyle.Smart
             inChart.Axis.Y.RangeType = Infragistics.UltraChart.Shared.Styles.AxisRangeType.Automatic
 
-            ' Clearing the line texts leaves any existing spline texts in place, and both lists
-            ' get new entries below.
+            ' Both the line and the spline texts are cleared, and both lists get new entries
+            ' below.
             inChart.LineChart.ChartText.Clear()
+            inChart.SplineChart.ChartText.Clear()
 
             'SET THE CHART TEXT
             Dim RowCount As Integer

@@ -66,8 +66,10 @@ Public Module mod_IMAGES_ARTIKLI_LIBRARY
             ' Icons are returned as loaded, not as _bmp. The save routine always writes them at 48
             ' x 48.
             If (in_Enum_IMAGE_TYPE = Enum_IMAGE_TYPE.IMAGES) Then
+                If _img IsNot Nothing Then _img.Dispose()
                 Return _bmp
             Else
+                If _bmp IsNot Nothing Then _bmp.Dispose()
                 Return _img
             End If
         Catch ex As Exception
@@ -108,8 +110,10 @@ Public Module mod_IMAGES_ARTIKLI_LIBRARY
                 End If
             Next
             If (in_Enum_IMAGE_TYPE = Enum_IMAGE_TYPE.IMAGES) Then
+                If _img IsNot Nothing Then _img.Dispose()
                 Return _bmp
             Else
+                If _bmp IsNot Nothing Then _bmp.Dispose()
                 Return _img
             End If
         Catch ex As Exception
@@ -140,8 +144,9 @@ Public Module mod_IMAGES_ARTIKLI_LIBRARY
         mod_FILESYSTEM.modFile_DirectoryCreate(PubVar_ImagesActive_EXTRACT_FOLDER_ICONS_FULL_PATH)
 
         'save file
-        Dim _bm As New Bitmap(in_Image, _size)
-        _bm.Save(_full_path, _format)
+        Using _bm As New Bitmap(in_Image, _size)
+            _bm.Save(_full_path, _format)
+        End Using
     End Sub
     '#######################################################################
     '## Get image deleted

@@ -269,6 +269,7 @@ Module mod_KONVERZIJA_EURO
 
             row("ps_added_jed_nab_cijena_neto") = var_Iznos_Neto_Jedinicna_ROUND_KUNA
             row("ps_si_cijena_osnovna_netto") = var_CIJENA_KUNA_NETO_ROUND
+            row("ps_added_rabat_ukupno") = mod_public_ROUND_DOUBLE(mod_KONVERZIJA_EURO_Convert_K_U_N_A___TO___E_U_R_O(mod_CONVERT_DATA.mod_convert_data_DB_To_APP_Get_DOUBLE(row("ps_added_rabat_ukupno"))), 2)
 
             row("ps_tot_osnovica") = var_Iznos_Neto_Ukupno_KUNA
             row("ps_tot_povratna_naknada") = var_Iznos_POV_NAKNADA_Ukupno_KUNA
@@ -357,15 +358,16 @@ Module mod_KONVERZIJA_EURO
                 ' 13, 13.27 gives 13.50, 13.80 gives 14.
                 var_PRED_ZAOKRUZIVANJE_DECIMAL = mod_public_ROUND_DOUBLE(in_Val - var_PRED_ZAOKRUZIVANJE_CIJELI, 2)
 
-                ' A fraction that rounds to 0.00 leaves out_value as in_Val, so 12.003 comes back
-                ' as 12.003.
-                If var_PRED_ZAOKRUZIVANJE_DECIMAL = 0R Then Exit Select
+                ' A fraction that rounds to 0.00 keeps only the whole part, so 12.003 comes back
+                ' as 12.
+                If var_PRED_ZAOKRUZIVANJE_DECIMAL = 0R Then out_value = var_PRED_ZAOKRUZIVANJE_CIJELI
 
                 If var_PRED_ZAOKRUZIVANJE_DECIMAL < 0.25 Then '00, do 25
 
-                    ' Here any price under 0.25 becomes 0, because this mode has no minimum as the
-                    ' others do.
+                    ' Here a result of 0 becomes 0.50, so a small price never turns free, as in
+                    ' the other modes.
                     out_value = var_PRED_ZAOKRUZIVANJE_CIJELI
+                    If out_value = 0R Then out_value = 0.5R
                     Exit Select
 
                 End If

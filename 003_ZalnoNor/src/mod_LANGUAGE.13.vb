@@ -732,13 +732,13 @@ Partial Public Module mod_LANGUAGE
 
         'DESCRIPTION
         str_FrmDeleteError_Desc_DOBAVLJACI = "Blue POS doesn't allow deletion of chosen supplier. If has been detected that in database exists one or more invoices which are linked with supplier you are trying to delete."
-        str_FrmDeleteError_Desc_MJESTA_OTPREME = "Blue POS doesn't allow deletion of chosen delivery location. If has been detected that in database exists one or more deliveries which are linked with delivery location you are trying to delete."
+        str_FrmDeleteError_Desc_MJESTA_OTPREME = "Blue POS doesn't allow deletion of chosen remote location. If has been detected that in database exists one or more deliveries which are linked with remote location you are trying to delete."
         str_FrmDeleteError_Desc_NARUCITELJI = "Blue POS doesn't allow deletion of chosen person. If has been detected that in database exists one or more bills which are linked with person you are trying to delete."
         str_FrmDeleteError_Desc_TVRTKE = "Blue POS doesn't allow deletion of chosen company. If has been detected that in database contain bills or person which are linked with company you are trying to delete."
         str_FrmDeleteError_Desc_STOLOVI = "Blue POS doesn't allow deletion of chosen table. If has been detected that in database contain bills or open bills which are linked with table you are trying to delete."
         str_FrmDeleteError_Desc_KONOBAR = "Blue POS doesn't allow deletion of chosen waiter. If has been detected that in database contain bills or open bills which are linked with waiter you are trying to delete."
-        str_FrmDeleteError_Desc_GRUPE_PNP = "Blue POS doesn't allow deletion of chosen VAT group. If has been detected that in database exist item, bill, invoice, delivery or deduction which are linked with VAT group you are trying to delete."
-        str_FrmDeleteError_Desc_GRUPE_PDV = "Blue POS doesn't allow deletion of chosen PNP group. If has been detected that in database exist item or bill which are linked with PNP group you are trying to delete."
+        str_FrmDeleteError_Desc_GRUPE_PNP = "Blue POS doesn't allow deletion of chosen PNP group. If has been detected that in database exist item or bill which are linked with PNP group you are trying to delete."
+        str_FrmDeleteError_Desc_GRUPE_PDV = "Blue POS doesn't allow deletion of chosen VAT group. If has been detected that in database exist item, bill, invoice, delivery or deduction which are linked with VAT group you are trying to delete."
         str_FrmDeleteError_Desc_ARTIKAL = "Blue POS doesn't allow deletion of chosen article. If has been detected that in database contain bills or open bills which are linked with articles you are trying to delete."
         str_FrmDeleteError_Desc_SIROVINA = "Blue POS doesn't allow deletion of chosen material. If has been detected that in database exist invoice, delivery or deduction which are linked with materials you are trying to delete."
 

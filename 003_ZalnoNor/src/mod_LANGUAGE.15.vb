@@ -78,8 +78,8 @@ Partial Public Module mod_LANGUAGE
         frm_Izdatnica_Knjizenje_NemaStavki = "Insert delivery in system not allowed. Delivery doesn't contain any material in list."
         frm_Izdatnica_AddSirovinaNorAlowed_EmptyData = "Inserting material not allowed. Date of delivery not set."
         frm_Izdatnica_Knjizenje_NemaExternihBaza = "Action is stopped. There is no external databases defined in Blue POS system."
-        frm_Izdatnica_ExportPrimkaDescription = "AUTO IMPORT FROM DEDUCTION"
-        frm_Izdatnica_ExportPrimka_OK = "Deduction has been successfully imported into external Blue POS system as invoice."
+        frm_Izdatnica_ExportPrimkaDescription = "AUTO IMPORT FROM DELIVERY"
+        frm_Izdatnica_ExportPrimka_OK = "Delivery has been successfully imported into external Blue POS system as invoice."
 
         ' Deduction form titles for edit and overview.
         frm_Otpis_MainLabel_IZMJENA_OTPISA = "EDIT DEDUCTION"
@@ -232,7 +232,7 @@ Partial Public Module mod_LANGUAGE
         frm_StanjeSklad_StatLabel = "Total financial buying VPC value:"
         frm_StanjeSklad_Foption_1 = "F1 - Graph    F2 - Order     F3 - Material groups    F4 - Material category    F5 - Graph text"
         frm_StanjeSklad_Foption_2 = "F6 - Total graph view    (+/-) - Zoom graph    (<-/->) - Graph movement    F7 - Print    F8 - Graph home"
-        frm_StanjeSklad_Foption_3 = "F9 - Graph end    F11 - Cancella ricerca    F12 - Filter    ENTER - Material details    ESC - Exit"
+        frm_StanjeSklad_Foption_3 = "F9 - Graph end    F11 - Cancel search    F12 - Filter    ENTER - Material details    ESC - Exit"
         frm_StanjeSklad_CountLabel = "Number of materials in list:"
         frm_StanjeSklad_GrupaSirReset = "Clear group"
         frm_StanjeSklad_Chart_Empty = "No info for selected report in Blue POS system."
@@ -245,7 +245,7 @@ Partial Public Module mod_LANGUAGE
         frm_Sklad_PosObr_NabavaUtrosakDoDana_MainString = "SUPPLY AND CONSUMPTION OF MATERIALS"
         frm_Sklad_PosObr_NabavaUtrosakDoDana_LblStat_1 = "Tot.Fin. purchase value:"
         frm_Sklad_PosObr_NabavaUtrosakDoDana_LblStat_2 = "Tot. consumption Fin. value:"
-        frm_Sklad_PosObr_NabavaUtrosakDoDana_Foptions_1 = "F2 - Order    F3 Materials group    F2 - Materials category"
+        frm_Sklad_PosObr_NabavaUtrosakDoDana_Foptions_1 = "F2 - Order    F3 Materials group    F4 - Materials category"
         frm_Sklad_PosObr_NabavaUtrosakDoDana_Foptions_2 = "F1 - Graph    F5 - Graph text    F6 - Total graph view    (+/-) - Zoom graph    (<-/->) - Graph movement"
         frm_Sklad_PosObr_NabavaUtrosakDoDana_Foptions_3 = "F7 - Print    F8 - Graph home    F9 - Graph end    ENTER - Material details    ESC - Exit"
         frm_Sklad_PosObr_NabavaUtrosakDoDana_Chart_Empty = "No info for selected report in Blue POS system."

@@ -181,7 +181,7 @@ Partial Module mod_LANGUAGE
         str_SelectStol_LblStat_2 = "New table sign:"
         str_SelectStol_Foptions = "F2 - Refresh data    F4 - Chose terrace    ENTER - Confirm new table    ESC - Quit"
         str_SelectStol_Msg_StolEmpty = "Insert table sign!"
-        str_SelectStol_Msg_StolNotNumber = "able sign must be number!"
+        str_SelectStol_Msg_StolNotNumber = "Table sign must be number!"
         str_SelectStol_Msg_WrongStol = "Inserted table not exist in database!"
         ' Ends in a colon and names no waiter itself, so the text alone is incomplete.
         str_SelectStol_Msg_StolTaken = "Inserted table is already occupied by waiter:"

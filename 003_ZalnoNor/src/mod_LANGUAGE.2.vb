@@ -544,8 +544,8 @@ Partial Public Module mod_LANGUAGE
         str_FrmDeleteError_Desc_TVRTKE = "Blue POS ne dozvoljava brisanje odabrane tvrtke. Detektirano je da u bazi podataka kase postoje računi ili osobe koji su vezani za tvrtku koja se želi izbrisati."
         str_FrmDeleteError_Desc_STOLOVI = "Blue POS ne dozvoljava brisanje odabranog stola. Detektirano je da u bazi podataka kase postoje računi ili otvoreni računi koji su vezani za stol koji se želi izbrisati."
         str_FrmDeleteError_Desc_KONOBAR = "Blue POS ne dozvoljava brisanje odabranog konobara. Detektirano je da u bazi podataka kase postoje računi ili otvoreni računi koji su vezani za konobara koji se želi izbrisati."
-        str_FrmDeleteError_Desc_GRUPE_PNP = "Blue POS ne dozvoljava brisanje odabrane PDV grupe. Detektirano je da u bazi podataka kase postoji artikal, račun, primka, otpis ili izdatnica koja je vezana za PDV grupu koja se želi izbrisati."
-        str_FrmDeleteError_Desc_GRUPE_PDV = "Blue POS ne dozvoljava brisanje odabrane PNP grupe. Detektirano je da u bazi podataka kase postoji artikal ili račun koji je vezan za PNP grupu koja se želi izbrisati."
+        str_FrmDeleteError_Desc_GRUPE_PNP = "Blue POS ne dozvoljava brisanje odabrane PNP grupe. Detektirano je da u bazi podataka kase postoji artikal ili račun koji je vezan za PNP grupu koja se želi izbrisati."
+        str_FrmDeleteError_Desc_GRUPE_PDV = "Blue POS ne dozvoljava brisanje odabrane PDV grupe. Detektirano je da u bazi podataka kase postoji artikal, račun, primka, otpis ili izdatnica koja je vezana za PDV grupu koja se želi izbrisati."
         str_FrmDeleteError_Desc_ARTIKAL = "Blue POS ne dozvoljava brisanje odabranog artikla. Detektirano je da u bazi podataka kase postoje računi ili otvoreni računi koji su vezani za artikal koji se želi izbrisati."
         str_FrmDeleteError_Desc_SIROVINA = "Blue POS ne dozvoljava brisanje odabrane sirovine. Detektirano je da u bazi podataka kase postoji primka, izdatnica ili otpis koji je vezan za sirovinu koja se želi izbrisati."
         str_FrmDeleteError_DOBAVLJACI_Cntr_PRIMKA = "Broj primki koji su vezani za odabranog dobavljača:"
@@ -565,8 +565,8 @@ Partial Public Module mod_LANGUAGE
         str_FrmDeleteError_ARTIKLI_Cntr_OTV_RACUNI = "Broj otvorenih računa koji su vezani za odabrani artikal:"
         str_FrmDeleteError_ARTIKLI_Cntr_RACUNI = "Broj računa koji su vezani za odabrani artikal:"
         str_FrmDeleteError_SIROVINE_Cntr_PRIMKE = "Broj primki koji su vezani za odabranu sirovinu:"
-        str_FrmDeleteError_SIROVINE_Cntr_OTPIS = "Broj izdatnica koji su vezani za odabranu sirovinu:"
-        str_FrmDeleteError_SIROVINE_Cntr_IZDATNICE = "Broj otpisa koji su vezani za odabranu sirovinu:"
+        str_FrmDeleteError_SIROVINE_Cntr_OTPIS = "Broj otpisa koji su vezani za odabranu sirovinu:"
+        str_FrmDeleteError_SIROVINE_Cntr_IZDATNICE = "Broj izdatnica koji su vezani za odabranu sirovinu:"
 
         'FORMA: str_FrmDeleteAsk
         str_FrmDeleteAsk_LblMain = "UPOZORENJE!"

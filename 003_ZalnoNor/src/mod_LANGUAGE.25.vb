@@ -658,8 +658,8 @@ Partial Public Module mod_LANGUAGE
         ' For tables and waiters, the blocking condition named in the text is an open account.
         str_FrmDeleteError_Desc_STOLOVI = "Blue POS non permette cancellazione della tavola selezionata. Il sistema avvertisce che nel database della cassa c'è uno o più conto aperto legato alla tavola che si vuole cancellare."
         str_FrmDeleteError_Desc_KONOBAR = "Blue POS non permette cancellazione del cameriere selezionato. Il sistema avvertisce che nel database della cassa c'è uno o più conti aperti legati al cameriere che si vuole cancellare."
-        str_FrmDeleteError_Desc_GRUPE_PNP = "Blue POS non permette cancellazione del gruppo IVA selezionato. Il sistema avvertisce che nel database della cassa c'è articolo, conto, ricevuta, cancellazione o bolla di condegna legato al gruppo IVA che su vuole cancellare."
-        str_FrmDeleteError_Desc_GRUPE_PDV = "Blue POS non permette cancellazione del gruppo PNP selezionato. Il sistema avvertisce che nel database della cassa c'è articolo o conto legato al gruppo PNP che su vuole cancellare."
+        str_FrmDeleteError_Desc_GRUPE_PNP = "Blue POS non permette cancellazione del gruppo PNP selezionato. Il sistema avvertisce che nel database della cassa c'è articolo o conto legato al gruppo PNP che su vuole cancellare."
+        str_FrmDeleteError_Desc_GRUPE_PDV = "Blue POS non permette cancellazione del gruppo IVA selezionato. Il sistema avvertisce che nel database della cassa c'è articolo, conto, ricevuta, cancellazione o bolla di condegna legato al gruppo IVA che su vuole cancellare."
         str_FrmDeleteError_Desc_ARTIKAL = "Blue POS non permette cancellazione dell'articolo selezionato. Il sistema avvertisce che nel database della cassa c'è uno o più conti o conti aperti legati all'articolo che su vuole cancellare."
         str_FrmDeleteError_Desc_SIROVINA = "Blue POS non permette cancellazione della materia prima selezionata. Il sistema avvertisce che nel database della cassa c'è una o più ricevute, bolle di consegna o cancellazioni legati alla materia prima che si vuole cancellare."
 

@@ -417,7 +417,7 @@ Partial Public Module mod_LANGUAGE
         str_Podes_FiskSettings_LblStat_OZNAKA_SLIJEDNOSTI_main = "SEGNO ORDINE"
         ' The sequence mark chooses whether bill numbers are assigned centrally per premises or
         ' separately for each payment device.
-        str_Podes_FiskSettings_LblStat_OZNAKA_SLIJEDNOSTI_desc = "Segno ordine Num. conti o se il Num. dei conti si assegna centralmente al livello di pubblico esercizio o individualmente per ogni macchina di pagamento. (P) - per Pubblico eseczizio, (P) - per macchina di pagamanto."
+        str_Podes_FiskSettings_LblStat_OZNAKA_SLIJEDNOSTI_desc = "Segno ordine Num. conti o se il Num. dei conti si assegna centralmente al livello di pubblico esercizio o individualmente per ogni macchina di pagamento. (P) - per Pubblico eseczizio, (N) - per macchina di pagamanto."
         str_Podes_FiskSettings_LblStat_OZNAKA_NAPLATNOG_UREDAJA_main = "SEGNO DI MACCHINA PAGAMENTO"
         ' The text sets the device-mark rule: digits 0 to 9 only, no leading zeros, and unique
         ' within at least one premises. The mark also forms part of the bill number. For example,

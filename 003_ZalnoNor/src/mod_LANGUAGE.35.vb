@@ -295,8 +295,8 @@ Partial Public Module mod_LANGUAGE
         str_frmPrintA4_lbl_KATEGORIJA_SIROVINA = "Kategegorija sirovine:"
         ' Each of these discount labels is an independent field. Reordering or rewording one never
         ' shifts the text of its neighbours.
-        str_frmPrintA4_lbl_UKUPNO_BEZ_POPUSTA = "Lista računa sa popustom"
-        str_frmPrintA4_lbl_ODOBRENI_POPUST = "Ukupno bez popusta:"
+        str_frmPrintA4_lbl_UKUPNO_BEZ_POPUSTA = "Ukupno bez popusta:"
+        str_frmPrintA4_lbl_ODOBRENI_POPUST = "Odobreni popust:"
         str_frmPrintA4_lbl_UKUPNO = "Ukupno:"
         str_frmPrintA4_lbl_IZNOS_BEZ_POPUSTA = "Uk. bez popusta:"
         str_frmPrintA4_lbl_VRIJEDNOST_POPUSTA = "Iznos popusta:"

@@ -164,7 +164,7 @@ Partial Public Module mod_LANGUAGE
         str_PT_NAZIV_PLACANJA = "Pay type name:"
         str_PT_GRUPA_SIROVINE = "Material group:"
         str_PT_VREMENSKI_INTERVAL = "Time interval:"
-        str_PT_OZNAKA = "Oznaka:"
+        str_PT_OZNAKA = "Sign:"
         str_PT_SUCELJE = "Port:"
         str_PT_BROJ_PORTA = "Port no.:"
         str_PT_TIP_PISACA = "Printer type:"

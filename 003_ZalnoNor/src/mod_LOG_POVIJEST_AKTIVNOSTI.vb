@@ -30,11 +30,13 @@ Module mod_LOG_POVIJEST_AKTIVNOSTI
                 Dim includeInLog As Boolean = CBool(Is_Current_Konobar_Activity_Included(in_aktivnost_Enum))
                 If includeInLog = True Then
                     ' The waiter's name wins when both a waiter and an admin are set. If neither
-                    ' is set, Korisnik keeps the name from the previous entry.
+                    ' is set, Korisnik is left empty.
                     If pub_act_Konobar_ID <> -1 Then
                         pub_LogItemObj.Korisnik = pub_act_Konobar_Name
                     ElseIf pub_act_Admin_ID <> -1 Then
                         pub_LogItemObj.Korisnik = pub_act_Admin_Name
+                    Else
+                        pub_LogItemObj.Korisnik = ""
                     End If
 
                     ' Stamped with the local machine time at the moment of writing.

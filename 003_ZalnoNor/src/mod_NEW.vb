@@ -56,11 +56,13 @@ Public Module mod_NEW
     End Sub
 
     ''' <summary>
-    ''' No error reaches the caller. If reading the file fails, varPub_KPS_Sifrarnik keeps its
-    ''' earlier value. A failure after the new object is created leaves it partly filled.
+    ''' No error reaches the caller: the start goes on without the code table. If loading fails,
+    ''' varPub_KPS_Sifrarnik keeps its earlier value, or, when none was loaded, gets an empty code
+    ''' table, which the KPD list of the articles shows with no codes resolved.
     ''' </summary>
     Public Sub Load_KPD()
 
+        Dim previous_KPS_Sifrarnik As cls_rest_KPD_SIFRARNIK = varPub_KPS_Sifrarnik
         Try
             Dim newConfig As cls_rest_KPD_SIFRARNIK_Tosave
             newConfig = modFile_GetObject_Deserialized(app_directory & "\" & str_CONFIG_FILE_NAME_KPD_Object)
@@ -75,8 +77,8 @@ Public Module mod_NEW
             varPub_KPS_Sifrarnik.var_00x00x0_DataTable = newConfig.var_00x00x0_DataTable
             varPub_KPS_Sifrarnik.var_00x00x00_DataTable = newConfig.var_00x00x00_DataTable
 
-            ' A table restored as Nothing makes DefaultView throw, and the Catch then leaves the
-            ' remaining views unset.
+            ' A table restored as Nothing makes DefaultView throw, and the Catch then restores the
+            ' earlier value or an empty code table.
             varPub_KPS_Sifrarnik.RAW_DATAVIEW = varPub_KPS_Sifrarnik.RAW_DATATABLE.DefaultView
             varPub_KPS_Sifrarnik.FULL_DATAVIEW = varPub_KPS_Sifrarnik.FULL_DATATABLE.DefaultView
             varPub_KPS_Sifrarnik.var_A_DataView = varPub_KPS_Sifrarnik.var_A_DataTable.DefaultView
@@ -87,7 +89,7 @@ Public Module mod_NEW
             varPub_KPS_Sifrarnik.var_00x00x00_DataView = varPub_KPS_Sifrarnik.var_00x00x00_DataTable.DefaultView
 
         Catch ex As Exception
-
+            varPub_KPS_Sifrarnik = If(previous_KPS_Sifrarnik, New cls_rest_KPD_SIFRARNIK)
         End Try
     End Sub
 

@@ -1495,7 +1495,7 @@ Module mod_OBJECT_TO_OBJECT
 
 
         ' **************************************************************************************
-        newINVENTURA_AK.SirovineList_DTable = in_Inventura.SirovineList_DTable
+        newINVENTURA_AK.SirovineList_DTable = in_Inventura.SirovineList_DTable.Copy
 
         ' **************************************************************************************
         newINVENTURA_AK.SirovineList_DTable.Columns.Add("ins_sir_prosj_nab_cijena_NEW", System.Type.GetType("System.Double"))

@@ -72,11 +72,10 @@ Module mod_PP_MI_PO
                 Dim writer As System.IO.StreamWriter = Nothing
 
                 Try
-                    ' The second argument opens the file in append mode. If the chosen file
-                    ' already exists, the XML is added after its existing content rather than
-                    ' replacing it. Encoding.Unicode writes UTF-16 little-endian with a byte order
-                    ' mark.
-                    writer = New System.IO.StreamWriter(saveFileDialog1.FileName, True, System.Text.Encoding.Unicode)
+                    ' The second argument turns append mode off. If the chosen file already
+                    ' exists, its content is replaced by the XML. Encoding.Unicode writes UTF-16
+                    ' little-endian with a byte order mark.
+                    writer = New System.IO.StreamWriter(saveFileDialog1.FileName, False, System.Text.Encoding.Unicode)
                     writer.Write(inXML)
 
                     ' The confirmation is shown only after Write returns without an exception. A
@@ -734,9 +733,9 @@ Module mod_PP_MI_PO
     Private Function mod_PP_MI_PO_GetString_From_Double(inDouble As Double) As String
         ' The format always gives two decimals, and a value below one keeps its leading zero, so
         ' 0.5 becomes "0,50" before the swaps.
-        Dim lcValueString As String = inDouble.ToString("####,##0.00")
-        ' The two replaces turn a culture-formatted value into a plain dot-decimal number. This
-        ' holds only where the current culture groups digits with "." and uses "," for decimals.
+        Dim lcValueString As String = inDouble.ToString("####,##0.00", New System.Globalization.CultureInfo("hr-HR"))
+        ' The two replaces turn a culture-formatted value into a plain dot-decimal number. The
+        ' value is formatted with the hr-HR culture, which groups digits with "." and uses "," for decimals.
         ' There, 1234.5 formats as "1.234,50", loses the grouping dot to give "1234,50", and ends
         ' as "1234.50".
         lcValueString = lcValueString.Replace(".", "")

@@ -30,20 +30,21 @@ Public Module mod_PRINT_PDF
             System.Windows.Forms.Application.UseWaitCursor = True
             System.Windows.Forms.Application.DoEvents()
 
-            Dim local_report As New LocalReport
-            mod_REPORT_A4.CreateLocalReport(local_report, inObj, in_Enum_PrintIndex)
+            Using local_report As New LocalReport
+                mod_REPORT_A4.CreateLocalReport(local_report, inObj, in_Enum_PrintIndex)
 
-            Dim pdf_printer As New cls_rest_REPORT_TO_PDF
+                Dim pdf_printer As New cls_rest_REPORT_TO_PDF
 
 
-            pdf_printer.PrintReport(local_report, var_path_file_name)
+                pdf_printer.PrintReport(local_report, var_path_file_name)
+            End Using
 
 
             System.Windows.Forms.Application.UseWaitCursor = False
             System.Windows.Forms.Application.DoEvents()
 
             If varConfig_PRINT_OPTIONS.Config_OPEN_FILE_AFTER_PRINT_PDF = True Then
-                Dim itmp_mssgBOX As New frm_Pub_MESSAGEBOX(str_Excel_MsgBox_FILE_CREATED & vbNewLine & var_path_file_name & ". " & str_DA_LI_ZELITE_OTVORITI_DATOTEKU, Enum_MessageBox.MSG_QUESTION)
+                Dim itmp_mssgBOX As New frm_Pub_MESSAGEBOX(str_PDF_MsgBox_FILE_CREATED & vbNewLine & var_path_file_name & ". " & str_DA_LI_ZELITE_OTVORITI_DATOTEKU, Enum_MessageBox.MSG_QUESTION)
                 itmp_mssgBOX.ShowDialog()
 
                 If itmp_mssgBOX.DialogResult = Windows.Forms.DialogResult.OK Then

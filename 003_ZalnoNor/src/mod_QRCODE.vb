@@ -176,6 +176,8 @@ Public Module mod_QRCODE
 
         Dim strmMEM As New MemoryStream
         renderer.WriteToStream(qrCode.Matrix, errIMF, strmMEM)
+        br_fore.Dispose()
+        br_back.Dispose()
         ' Image.FromStream keeps reading from strmMEM for the life of the returned image, so the
         ' stream must stay open until the image is disposed.
         in_Obj.var_image = Image.FromStream(strmMEM)

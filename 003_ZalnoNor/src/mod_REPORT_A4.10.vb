@@ -113,6 +113,8 @@ Partial Public Module mod_REPORT_A4
                 ReportParam_List.Add(New Microsoft.Reporting.WinForms.ReportParameter("GRAPH_SYS_PLACANJA_HIDDEN", False, True))
                 ReportParam_List.Add(New Microsoft.Reporting.WinForms.ReportParameter("GRAPH_PLACANJA_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(ImgData_DET_PLACANJA, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
                 ReportParam_List.Add(New Microsoft.Reporting.WinForms.ReportParameter("GRAPH_SYS_PLACANJA_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(ImgData_SYS_PLACANJA, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                If ImgData_DET_PLACANJA IsNot Nothing Then ImgData_DET_PLACANJA.Dispose()
+                If ImgData_SYS_PLACANJA IsNot Nothing Then ImgData_SYS_PLACANJA.Dispose()
             Else
                 ReportParam_List.Add(New Microsoft.Reporting.WinForms.ReportParameter("GRAPH_PLACANJA_HIDDEN", True, True))
                 ReportParam_List.Add(New Microsoft.Reporting.WinForms.ReportParameter("GRAPH_SYS_PLACANJA_HIDDEN", True, True))
@@ -137,7 +139,7 @@ Partial Public Module mod_REPORT_A4
             If varConfig_KASA_INFO.Kasa_Name <> "" Then ReportParam_List.Add(New Microsoft.Reporting.WinForms.ReportParameter("KASA_NAME", str_frmPrintA4_lbl_KASA & " " & varConfig_KASA_INFO.Kasa_Name, True))
             If tobj_Izvj_Fin_Po_Vrstama_Placanja.enum_PeriodType = Enum_Period_Type.DNEVNO Then
                 ReportParam_List.Add(New Microsoft.Reporting.WinForms.ReportParameter("MAIN_LABEL", str_frmPrintA4_MAIN_STRING_IZVJ_FIN_DNEVNO, True))
-            ElseIf tobj_Izvj_Fin_Po_Vrstama_Placanja.enum_PeriodType = Enum_Period_Type.PERIOD Then
+            ElseIf tobj_Izvj_Fin_Po_Vrstama_Placanja.enum_PeriodType = Enum_Period_Type.PERIOD OrElse tobj_Izvj_Fin_Po_Vrstama_Placanja.enum_PeriodType = Enum_Period_Type.VRIJEME Then
                 ReportParam_List.Add(New Microsoft.Reporting.WinForms.ReportParameter("MAIN_LABEL", str_frmPrintA4_MAIN_STRING_IZVJ_FIN_PERIODICNO, True))
             End If
             ReportParam_List.Add(New Microsoft.Reporting.WinForms.ReportParameter("SUBMAIN_LABEL", str_frmPrintA4_MAIN_STRING_IZVJ_FIN_PO_VRSTAMA_PLACANJA, True))

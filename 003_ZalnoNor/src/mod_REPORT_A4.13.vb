@@ -83,6 +83,7 @@ Partial Public Module mod_REPORT_A4
                 End If
                 reportparam.Add(New Microsoft.Reporting.WinForms.ReportParameter("GRAPH_KONOBARI_HIDDEN", False, True))
                 reportparam.Add(New Microsoft.Reporting.WinForms.ReportParameter("GRAPH_KONOBARI_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(rest_img, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                If rest_img IsNot Nothing Then rest_img.Dispose()
             Else
                 reportparam.Add(New Microsoft.Reporting.WinForms.ReportParameter("GRAPH_KONOBARI_HIDDEN", True, True))
             End If
@@ -99,6 +100,7 @@ Partial Public Module mod_REPORT_A4
                 End If
                 reportparam.Add(New Microsoft.Reporting.WinForms.ReportParameter("GRAPH_PLACANJA_HIDDEN", False, True))
                 reportparam.Add(New Microsoft.Reporting.WinForms.ReportParameter("GRAPH_PLACANJA_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(rest_img, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                If rest_img IsNot Nothing Then rest_img.Dispose()
             Else
                 reportparam.Add(New Microsoft.Reporting.WinForms.ReportParameter("GRAPH_PLACANJA_HIDDEN", True, True))
             End If

@@ -92,6 +92,7 @@ Partial Public Module mod_REPORT_A4
                 ' GRAPH_KONOBARI carries the chart of the basic payment types.
                 reportParameters.Add(New ReportParameter("GRAPH_KONOBARI_HIDDEN", False, True))
                 reportParameters.Add(New ReportParameter("GRAPH_KONOBARI_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(myImageResult, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                If myImageResult IsNot Nothing Then myImageResult.Dispose()
             Else
                 reportParameters.Add(New ReportParameter("GRAPH_KONOBARI_HIDDEN", True, True))
             End If
@@ -119,6 +120,7 @@ Partial Public Module mod_REPORT_A4
 
                 reportParameters.Add(New ReportParameter("GRAPH_PLACANJA_HIDDEN", False, True))
                 reportParameters.Add(New ReportParameter("GRAPH_PLACANJA_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(myImageResult, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                If myImageResult IsNot Nothing Then myImageResult.Dispose()
             Else
                 reportParameters.Add(New ReportParameter("GRAPH_PLACANJA_HIDDEN", True, True))
             End If

@@ -23,7 +23,7 @@ Partial Public Module mod_REPORT_A4
                 ' yyyyMMdd gives eight digits, so exported file names sort in date order.
                 myReport.DisplayName = "MatIzvj_ProdaniArtikli_" & tobj_Izvj_MatProdArtikliObj.SelDate.ToString("yyyyMMdd")
             ElseIf tobj_Izvj_MatProdArtikliObj.enum_PeriodType = Enum_Period_Type.PERIOD Then
-                myReport.DisplayName = "MatIzvj_ProdaniArtikli_" & tobj_Izvj_MatProdArtikliObj.SelDate_Start.ToString("yyyyMMdd") & "-" & tobj_Izvj_MatProdArtikliObj.SelDate.ToString("yyyyMMdd")
+                myReport.DisplayName = "MatIzvj_ProdaniArtikli_" & tobj_Izvj_MatProdArtikliObj.SelDate_Start.ToString("yyyyMMdd") & "-" & tobj_Izvj_MatProdArtikliObj.SelDate_End.ToString("yyyyMMdd")
             End If
 
             ' Must be set before SetParameters, which reads the parameter list from this report

@@ -173,11 +173,11 @@ Partial Public Module mod_REPORT_A4
     Public Sub CreateListReport_IZVJ_MAT_POSEBNO_IZVJESCE(ByRef myReport As LocalReport, tobj_Izvj_MatPosIzvjesceObj As cls_izvj_Mat_POSEBNO)
         Try
 
-            ' Only DNEVNO and PERIOD set the DisplayName. For VRIJEME it keeps its previous value,
-            ' although TIME_INTERVAL below does handle VRIJEME.
+            ' DNEVNO, PERIOD and VRIJEME set the DisplayName. VRIJEME uses the same date-range
+            ' name as PERIOD.
             If tobj_Izvj_MatPosIzvjesceObj.enum_PeriodType = Enum_Period_Type.DNEVNO Then
                 myReport.DisplayName = "PosebnoIzvjesce_" & tobj_Izvj_MatPosIzvjesceObj.Selected_Day.ToString("yyyyMMdd")
-            ElseIf tobj_Izvj_MatPosIzvjesceObj.enum_PeriodType = Enum_Period_Type.PERIOD Then
+            ElseIf tobj_Izvj_MatPosIzvjesceObj.enum_PeriodType = Enum_Period_Type.PERIOD OrElse tobj_Izvj_MatPosIzvjesceObj.enum_PeriodType = Enum_Period_Type.VRIJEME Then
                 myReport.DisplayName = "PosebnoIzvjesce_" & tobj_Izvj_MatPosIzvjesceObj.Selected_Day_Start.ToString("yyyyMMdd") & " - " & tobj_Izvj_MatPosIzvjesceObj.Selected_Day_End.ToString("yyyyMMdd")
             End If
 

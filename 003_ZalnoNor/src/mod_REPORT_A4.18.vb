@@ -23,7 +23,7 @@ Partial Public Module mod_REPORT_A4
             If tobj_Izvj_MatProdArtikliPoGrupamaObj.enum_PeriodType = Enum_Period_Type.DNEVNO Then
                 myReport.DisplayName = "MatIzvj_ProdaniArtikli_PoGrupama_" + tobj_Izvj_MatProdArtikliPoGrupamaObj.SelDate.ToString("yyyyMMdd")
             ElseIf tobj_Izvj_MatProdArtikliPoGrupamaObj.enum_PeriodType = Enum_Period_Type.PERIOD Then
-                myReport.DisplayName = "MatIzvj_ProdaniArtikli_PoGrupama_" + tobj_Izvj_MatProdArtikliPoGrupamaObj.SelDate_Start.ToString("yyyyMMdd") + "-" + tobj_Izvj_MatProdArtikliPoGrupamaObj.SelDate.ToString("yyyyMMdd")
+                myReport.DisplayName = "MatIzvj_ProdaniArtikli_PoGrupama_" + tobj_Izvj_MatProdArtikliPoGrupamaObj.SelDate_Start.ToString("yyyyMMdd") + "-" + tobj_Izvj_MatProdArtikliPoGrupamaObj.SelDate_End.ToString("yyyyMMdd")
             End If
             ' The embedded resource name is the prefix plus the .rdlc file name. It must match the
             ' manifest name under which the .rdlc is embedded, or the report definition is not

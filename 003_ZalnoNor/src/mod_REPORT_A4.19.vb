@@ -236,6 +236,7 @@ Partial Public Module mod_REPORT_A4
                 ' The chart goes to the report the same way as the logo: JPEG bytes as Base64
                 ' text.
                 arrColl_ReportParameters.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(tmp_ImgGraf, ImageFormat.Jpeg)), True))
+                If tmp_ImgGraf IsNot Nothing Then tmp_ImgGraf.Dispose()
             Else
                 ' With the chart turned off, GRAPH_IMAGE is never passed and no chart is drawn.
                 arrColl_ReportParameters.Add(New ReportParameter("GRAPH_HIDDEN", True, True))

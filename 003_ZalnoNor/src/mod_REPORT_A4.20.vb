@@ -62,9 +62,10 @@ Partial Public Module mod_REPORT_A4
                 Dim picCHART_REP As New cls_rest_REPORT_CHART_IMAGE
                 ' Draws an 800 x 216 line chart with "rz_dan" on the X axis and "TOTAL" as the
                 ' value. Labels use dd.MM.yyyy and ###,0.00.
-                Dim picKonacni As System.Drawing.Image = picCHART_REP.GetReport_LINE(800, 216, tobj_Izvj_DnevniPrometPoDanima_PoPorezima.ListaPrometaDTable, tobj_Izvj_DnevniPrometPoDanima_PoPorezima.ListaPrometaDView, "rz_dan", "TOTAL", "<ITEM_LABEL:dd.MM.yyyy>", "<DATA_VALUE:###,0.00>")
-                ReportParameters.Add(New ReportParameter("GRAPH_HIDDEN", False, True))
-                ReportParameters.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(picKonacni, Drawing.Imaging.ImageFormat.Jpeg)), True))
+                Using picKonacni As System.Drawing.Image = picCHART_REP.GetReport_LINE(800, 216, tobj_Izvj_DnevniPrometPoDanima_PoPorezima.ListaPrometaDTable, tobj_Izvj_DnevniPrometPoDanima_PoPorezima.ListaPrometaDView, "rz_dan", "TOTAL", "<ITEM_LABEL:dd.MM.yyyy>", "<DATA_VALUE:###,0.00>")
+                    ReportParameters.Add(New ReportParameter("GRAPH_HIDDEN", False, True))
+                    ReportParameters.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(picKonacni, Drawing.Imaging.ImageFormat.Jpeg)), True))
+                End Using
             Else
                 ReportParameters.Add(New ReportParameter("GRAPH_HIDDEN", True, True))
             End If

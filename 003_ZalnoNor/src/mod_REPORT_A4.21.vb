@@ -106,6 +106,7 @@ Partial Module mod_REPORT_A4
 
                 rptParameters.Add(New ReportParameter("GRAPH_HIDDEN", False, True))
                 rptParameters.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_PUBLIC_FUNCTIONS.mod_public_Convert_Image_To_ByteArray(objBmp_Image, Imaging.ImageFormat.Jpeg)), True))
+                objBmp_Image.Dispose()
             Else
                 rptParameters.Add(New ReportParameter("GRAPH_HIDDEN", True, True))
             End If

@@ -105,6 +105,7 @@ Partial Public Module mod_REPORT_A4
 
                 param_report_izvj_header.Add(New ReportParameter("GRAPH_HIDDEN", False, True))
                 param_report_izvj_header.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(IMG, Imaging.ImageFormat.Jpeg)), True))
+                IMG.Dispose()
             Else
                 param_report_izvj_header.Add(New ReportParameter("GRAPH_HIDDEN", True, True))
             End If

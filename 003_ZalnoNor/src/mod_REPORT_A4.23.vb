@@ -85,6 +85,7 @@ Partial Public Module mod_REPORT_A4
 
 
                 ReportExecutionInfoParameters.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(GraphImage, Imaging.ImageFormat.Jpeg)), True))
+                GraphImage.Dispose()
             Else
                 ReportExecutionInfoParameters.Add(New ReportParameter("GRAPH_HIDDEN", True, True))
             End If
@@ -264,6 +265,7 @@ Partial Public Module mod_REPORT_A4
 
 
                 ReportExecutionInfoParameters.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(GraphImage, Imaging.ImageFormat.Jpeg)), True))
+                GraphImage.Dispose()
             Else
                 ReportExecutionInfoParameters.Add(New ReportParameter("GRAPH_HIDDEN", True, True))
             End If

@@ -12,8 +12,7 @@ Partial Public Module mod_REPORT_A4
 
         ' Parameters are collected in a list and applied in a single SetParameters call at the
         ' end. Any exception before that point leaves none of them applied. The exception is
-        ' logged under code 744030 and not rethrown, so the caller receives the report with
-        ' whatever setup was already done.
+        ' logged under code 744030 and rethrown to the caller.
         Try
 
             myReport.DisplayName = "ListaRacuna_NP_" & tobj_Preg_ListaRacunaZaNacinPlacanja.NacinPlacanja_Name
@@ -128,6 +127,7 @@ Partial Public Module mod_REPORT_A4
         Catch ex As Exception
             ' The code distinguishes this builder from the per-company one, which logs 744031.
             mod_log_ErrorFileWrite("744030" & vbNewLine & ex.ToString)
+            Throw
         End Try
 
     End Sub
@@ -241,9 +241,10 @@ Partial Public Module mod_REPORT_A4
             myReport.SetParameters(ReportParamList)
 
         Catch ex As Exception
-            ' Any failure is logged with code 744031 and swallowed. SetParameters is the last
+            ' Any failure is logged with code 744031 and rethrown. SetParameters is the last
             ' step, so an earlier failure leaves no parameters applied.
             mod_log_ErrorFileWrite("744031" & vbNewLine & ex.ToString)
+            Throw
         End Try
 
     End Sub

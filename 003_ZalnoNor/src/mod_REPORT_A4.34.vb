@@ -225,7 +225,7 @@ Partial Public Module mod_REPORT_A4
             listaParametaraREPORT.Add(New ReportParameter("TIME_INTERVAL", str_frmPrintA4_lbl_ZA_PERIOD & " " & tobj_Narudzbe_UtrosakArtikala.var_UseTime_Start.ToString("dd.MM.yyyy") & " - " & tobj_Narudzbe_UtrosakArtikala.var_UseTime_end.ToString("dd.MM.yyyy"), True))
             listaParametaraREPORT.Add(New ReportParameter("GRID_SORT_BY", tobj_Narudzbe_UtrosakArtikala.SortBy_Description, True))
 
-            listaParametaraREPORT.Add(New ReportParameter("GRID_COUNT", str_frmPrintA4_BR_REDOVA & " " & tobj_Narudzbe_UtrosakArtikala.Result_DView_FULL.Count, True))
+            listaParametaraREPORT.Add(New ReportParameter("GRID_COUNT", str_frmPrintA4_BR_REDOVA & " " & tobj_Narudzbe_UtrosakArtikala.Result_DView_DETAILS.Count, True))
 
             listaParametaraREPORT.Add(New ReportParameter("GRID_HEADER_SIFRA", str_frmPrintA4_GRID_HEADER_SIFRA, True))
             listaParametaraREPORT.Add(New ReportParameter("GRID_HEADER_ARTIKAL", str_frmPrintA4_GRID_HEADER_NAZIV_ARTIKLA, True))

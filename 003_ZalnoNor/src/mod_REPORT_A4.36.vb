@@ -193,10 +193,11 @@ Partial Public Module mod_REPORT_A4
             myReport.SetParameters(myPrintParameterList)
 
         Catch ex As Exception
-            ' Every failure is logged with code 744041 and swallowed, so the caller cannot tell.
+            ' Every failure is logged with code 744041 and passed on to the caller.
             ' If it fails after the data source is added, the report may hold the new data without
             ' these parameters.
             mod_log_ErrorFileWrite("744041" & vbNewLine & ex.ToString)
+            Throw
         End Try
     End Sub
 

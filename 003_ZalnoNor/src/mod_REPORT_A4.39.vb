@@ -17,8 +17,8 @@ Partial Public Module mod_REPORT_A4
     '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Public Sub CreateListReport_SKLADISTE_IZDATNICA_LISTA(ByRef myReport As LocalReport, ByVal tobj_Sklad_ListaIzdatnica As cls_sklad_IZDATNICA_List)
-        ' Fills the issue-note list report. Any exception is written to the error log and not
-        ' rethrown, so the report can be left with its data source set but no parameters.
+        ' Fills the issue-note list report. Any exception is written to the error log and then
+        ' rethrown to the caller.
         Try
             ' Year 1 is the default Date value, so an unset start date gives the "all" display
             ' name. The period label further down keys on IsAll instead, so the two can disagree
@@ -142,12 +142,13 @@ Partial Public Module mod_REPORT_A4
         Catch ex As Exception
             ' The numeric prefix tells this method's errors apart from others in the log.
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("744046" & vbNewLine & ex.ToString)
+            Throw
         End Try
     End Sub
     '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Public Sub CreateListReport_SKLADISTE_KARTICA_SIROVINE(ByRef myReport As LocalReport, ByVal tobj_Sklad_KarticaSirovineObj As cls_sklad_REPORT_Sirovina_Info_Full)
-        ' Fills the raw-material stock card. Errors are logged and swallowed in the same way as in
+        ' Fills the raw-material stock card. Errors are logged and rethrown in the same way as in
         ' the list report.
         Try
             ' Unlike the list report, there is no "all" case here, so both dates always appear in
@@ -184,11 +185,12 @@ Partial Public Module mod_REPORT_A4
                 ' The chart is drawn at 800 by 216 pixels with Datum on the X axis and
                 ' Ukupno_Stanje as the column value. It reads DefaultView, so it follows that
                 ' view's sort and filter, while the grid is given the table itself.
-                Dim tobj_Image As Image = rest_report_chart_image.GetReport_COLUMN(800, 216, tobj_Sklad_KarticaSirovineObj.DTable_KARTICA_SIROVINE_PERIOD, tobj_Sklad_KarticaSirovineObj.DTable_KARTICA_SIROVINE_PERIOD.DefaultView, "Datum", "Ukupno_Stanje", "<DATA_VALUE:###,0.00>")
+                Using tobj_Image As Image = rest_report_chart_image.GetReport_COLUMN(800, 216, tobj_Sklad_KarticaSirovineObj.DTable_KARTICA_SIROVINE_PERIOD, tobj_Sklad_KarticaSirovineObj.DTable_KARTICA_SIROVINE_PERIOD.DefaultView, "Datum", "Ukupno_Stanje", "<DATA_VALUE:###,0.00>")
 
-                MyParamList.Add(New ReportParameter("GRAPH_HIDDEN", CStr(False), True))
-                ' The chart goes through the same JPEG Base64 path as the logo.
-                MyParamList.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(tobj_Image, Drawing.Imaging.ImageFormat.Jpeg)), True))
+                    MyParamList.Add(New ReportParameter("GRAPH_HIDDEN", CStr(False), True))
+                    ' The chart goes through the same JPEG Base64 path as the logo.
+                    MyParamList.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(tobj_Image, Drawing.Imaging.ImageFormat.Jpeg)), True))
+                End Using
             Else
                 MyParamList.Add(New ReportParameter("GRAPH_HIDDEN", CStr(True), True))
             End If
@@ -291,6 +293,7 @@ Partial Public Module mod_REPORT_A4
         Catch ex As Exception
             ' This prefix tells stock-card errors apart from the list report's.
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("744047" & vbNewLine & ex.ToString)
+            Throw
         End Try
     End Sub
 

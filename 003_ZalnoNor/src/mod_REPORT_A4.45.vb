@@ -6,9 +6,8 @@ Partial Public Module mod_REPORT_A4
 
     ''' <summary>
     ''' Binds the cigarette table and header parameters to the cigarette .rdlc on the given
-    ''' LocalReport. Any exception is only written to the error log, so the caller cannot tell a
-    ''' failed setup from a good one. The data sources may already be replaced even when parameters
-    ''' were never set.
+    ''' LocalReport. Any exception is written to the error log and rethrown to the caller.
+    ''' The data sources may already be replaced even when parameters were never set.
     ''' </summary>
     Public Sub CreateListReport_BELNERIO_CIGARETE(ByRef myReport As LocalReport, ByVal InObj As cls_custom_Belnerio_IZVJ_CIGARETE)
         Try
@@ -78,13 +77,14 @@ Partial Public Module mod_REPORT_A4
             myReport.SetParameters(myReportParameter)
         Catch ex As Exception
             mod_log_ErrorFileWrite("744049" & vbNewLine & ex.ToString)
+            Throw
         End Try
     End Sub
 
     ''' <summary>
     ''' Builds the financial report by payment method on the given LocalReport, with seven data
     ''' sources, optional charts, the logo and labels. As with the cigarette report, exceptions are
-    ''' only logged.
+    ''' logged and rethrown.
     ''' </summary>
     Public Sub CreateListReport_BELNERIO_IZVJ_FIN_PO_VRSTAMA_PLACANJA(ByRef myReport As LocalReport, ByVal tobj_Izvj_Fin_Po_Vrstama_Placanja As cls_custom_Belnerio_FIN_IZVJ_BEZ_CIGARETA)
         Try
@@ -172,6 +172,8 @@ Partial Public Module mod_REPORT_A4
                 myReportParameter.Add(New ReportParameter("GRAPH_SYS_PLACANJA_HIDDEN", False, True))
                 myReportParameter.Add(New ReportParameter("GRAPH_PLACANJA_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(SIM_IMG_RESULT_DET, Imaging.ImageFormat.Jpeg)), True))
                 myReportParameter.Add(New ReportParameter("GRAPH_SYS_PLACANJA_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(SIM_IMG_RESULT_SYS, Imaging.ImageFormat.Jpeg)), True))
+                If SIM_IMG_RESULT_DET IsNot Nothing Then SIM_IMG_RESULT_DET.Dispose()
+                If SIM_IMG_RESULT_SYS IsNot Nothing Then SIM_IMG_RESULT_SYS.Dispose()
 
             Else
                 myReportParameter.Add(New ReportParameter("GRAPH_PLACANJA_HIDDEN", True, True))
@@ -246,6 +248,7 @@ Partial Public Module mod_REPORT_A4
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("10340004" & vbNewLine & ex.ToString)
+            Throw
         End Try
     End Sub
 

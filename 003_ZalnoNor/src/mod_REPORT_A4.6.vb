@@ -83,6 +83,7 @@ Partial Public Module mod_REPORT_A4
                 parameters_List.Add(New Microsoft.Reporting.WinForms.ReportParameter("GRAPH_HIDDEN", False, True))
                 ' The chart is sent as Base64 JPEG text, the same way as the logo.
                 parameters_List.Add(New Microsoft.Reporting.WinForms.ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(Report_Image, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                Report_Image.Dispose()
             Else
                 parameters_List.Add(New Microsoft.Reporting.WinForms.ReportParameter("GRAPH_HIDDEN", True, True))
             End If

@@ -109,6 +109,8 @@ Partial Module mod_REPORT_A4
                 ' PLACANJA. The variable names differ, so keep this pairing when editing.
                 params.Add(New ReportParameter("GRAPH_KONOBARI_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(var_CurrentReport_Image_KONOBAR, Imaging.ImageFormat.Jpeg)), True))
                 params.Add(New ReportParameter("GRAPH_PLACANJA_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(var_CurrentReport_Image, Imaging.ImageFormat.Jpeg)), True))
+                var_CurrentReport_Image_KONOBAR.Dispose()
+                var_CurrentReport_Image.Dispose()
 
             Else
                 params.Add(New ReportParameter("GRAPH_KONOBARI_HIDDEN", True, True))

@@ -18,8 +18,8 @@ Partial Module mod_REPORT_A4
 #Region "PO GRUPAMA ARTIKALA"
     ''' <summary>
     ''' Binds the four report data sources and sets every report parameter for the
-    ''' sales-by-item-group report. Errors are only logged, never rethrown, so the caller gets no
-    ''' sign that setup stopped partway.
+    ''' sales-by-item-group report. Errors are logged and then rethrown, so the caller learns that
+    ''' setup stopped partway.
     ''' </summary>
     Public Sub CreateListReport_IZVJ_FIN_PO_GRUPAMA_ARTIKALA(ByRef myReport As LocalReport, tobj_Izvj_Fin_Po_Grupama_Artikala As cls_izvj_Fin_GRUPE_ARTIKALA)
 
@@ -242,6 +242,7 @@ Partial Module mod_REPORT_A4
 
         Catch ex As Exception
             mod_log_ErrorFileWrite("10340003" & vbNewLine & ex.ToString)
+            Throw
         End Try
 
 

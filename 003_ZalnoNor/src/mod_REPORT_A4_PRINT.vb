@@ -85,6 +85,7 @@ Partial Public Module mod_REPORT_A4
                 End If
                 reportParams.Add(New ReportParameter("GRAPH_HIDDEN", False, True))
                 reportParams.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(tImage, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                If tImage IsNot Nothing Then tImage.Dispose()
             Else
                 reportParams.Add(New ReportParameter("GRAPH_HIDDEN", True, True)) ' image... 
             End If

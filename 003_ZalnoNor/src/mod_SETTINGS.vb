@@ -93,23 +93,24 @@ Module mod_SETTINGS
             ' false.
             If old_Settings_Value = str_DA Then bin_Val = True Else bin_Val = False
 
-            Dim frmDLG_DA_NE As New frm_Input_DA_NE(old_Settings_Name, bin_Val)
-            frmDLG_DA_NE.ShowDialog()
+            Using frmDLG_DA_NE As New frm_Input_DA_NE(old_Settings_Name, bin_Val)
+                frmDLG_DA_NE.ShowDialog()
 
-            ' No is an answer here, not a cancel, and it stores str_NE. Only other results, such
-            ' as closing the dialog, leave the value untouched.
-            Select Case frmDLG_DA_NE.DialogResult
+                ' No is an answer here, not a cancel, and it stores str_NE. Only other results, such
+                ' as closing the dialog, leave the value untouched.
+                Select Case frmDLG_DA_NE.DialogResult
 
-                Case DialogResult.Yes
-                    inRow.Cells("Settings_Value").Value = str_DA
-                    Return True
-                Case DialogResult.No
-                    inRow.Cells("Settings_Value").Value = str_NE
-                    Return True
-                Case Else
-                    Return False
+                    Case DialogResult.Yes
+                        inRow.Cells("Settings_Value").Value = str_DA
+                        Return True
+                    Case DialogResult.No
+                        inRow.Cells("Settings_Value").Value = str_NE
+                        Return True
+                    Case Else
+                        Return False
 
-            End Select
+                End Select
+            End Using
 
         Catch ex As Exception
             ' The handler has no Return, so after logging the function ends with its default
@@ -132,19 +133,20 @@ Module mod_SETTINGS
             Dim old_Settings_Type As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(inRow.Cells("Settings_Type").Value)
             Dim old_Settings_Value As Double = mod_convert_data_DB_To_APP_Get_INTEGER(inRow.Cells("Settings_Value").Value)
 
-            Dim frmInputNUMBER As New frm_Input_NUMBER(old_Settings_Name, old_Settings_Value, Enum_InsertNumber.NR_DOUBLE)
-            frmInputNUMBER.ShowDialog()
+            Using frmInputNUMBER As New frm_Input_NUMBER(old_Settings_Name, old_Settings_Value, Enum_InsertNumber.NR_DOUBLE)
+                frmInputNUMBER.ShowDialog()
 
-            If frmInputNUMBER.DialogResult = DialogResult.OK Then
+                If frmInputNUMBER.DialogResult = DialogResult.OK Then
 
-                Dim new_Value As Double = mod_settings_Check_DOUBLE(old_Settings_ID, frmInputNUMBER.newValue)
-                ' -1 from the check is stored as an empty cell. Any other value is stored as text
-                ' with grouping and two decimals, so 1234.5 becomes "1,234.50" under the current
-                ' culture's separators. A value of -1 typed for any setting also ends up empty.
-                If new_Value = -1 Then inRow.Cells("Settings_Value").Value = "" Else inRow.Cells("Settings_Value").Value = new_Value.ToString("####,##0.00")
-                Return True
+                    Dim new_Value As Double = mod_settings_Check_DOUBLE(old_Settings_ID, frmInputNUMBER.newValue)
+                    ' -1 from the check is stored as an empty cell. Any other value is stored as text
+                    ' with grouping and two decimals, so 1234.5 becomes "1,234.50" under the current
+                    ' culture's separators. A value of -1 typed for any setting also ends up empty.
+                    If new_Value = -1 Then inRow.Cells("Settings_Value").Value = "" Else inRow.Cells("Settings_Value").Value = new_Value.ToString("####,##0.00")
+                    Return True
 
-            End If
+                End If
+            End Using
             Return False
 
         Catch ex As Exception
@@ -170,28 +172,29 @@ Module mod_SETTINGS
             ' mod_settings_Check_INTEGER.
             If old_Settings_ID = 203 Then bin_GET_NEGATIVE_NUMBERS = True Else bin_GET_NEGATIVE_NUMBERS = False
 
-            Dim frmInputNUMBER As New frm_Input_NUMBER(old_Settings_Name, old_Settings_Value, Enum_InsertNumber.NR_INTEGER)
-            frmInputNUMBER.ShowDialog()
+            Using frmInputNUMBER As New frm_Input_NUMBER(old_Settings_Name, old_Settings_Value, Enum_InsertNumber.NR_INTEGER)
+                frmInputNUMBER.ShowDialog()
 
-            If frmInputNUMBER.DialogResult = DialogResult.OK Then
+                If frmInputNUMBER.DialogResult = DialogResult.OK Then
 
-                ' CInt rounds halves to the nearest even number, so 2.5 becomes 2 and 3.5 becomes
-                ' 4. A value outside the Integer range throws, and the handler logs it and leaves
-                ' the cell unchanged.
-                Dim new_Value As Integer = mod_settings_Check_INTEGER(old_Settings_ID, CInt(frmInputNUMBER.newValue))
-                ' -1 from the check means the setting has no value, and the cell is left empty.
-                ' Setting 203 is the exception, because -1 is a real value inside its -23 to 23
-                ' range. Any other ID that yields -1, such as 4207 with a negative entry, ends up
-                ' empty.
-                If new_Value = -1 Then
-                    If bin_GET_NEGATIVE_NUMBERS Then inRow.Cells("Settings_Value").Value = new_Value Else inRow.Cells("Settings_Value").Value = ""
-                Else
-                    inRow.Cells("Settings_Value").Value = new_Value
+                    ' CInt rounds halves to the nearest even number, so 2.5 becomes 2 and 3.5 becomes
+                    ' 4. A value outside the Integer range throws, and the handler logs it and leaves
+                    ' the cell unchanged.
+                    Dim new_Value As Integer = mod_settings_Check_INTEGER(old_Settings_ID, CInt(frmInputNUMBER.newValue))
+                    ' -1 from the check means the setting has no value, and the cell is left empty.
+                    ' Setting 203 is the exception, because -1 is a real value inside its -23 to 23
+                    ' range. Any other ID that yields -1, such as 4207 with a negative entry, ends up
+                    ' empty.
+                    If new_Value = -1 Then
+                        If bin_GET_NEGATIVE_NUMBERS Then inRow.Cells("Settings_Value").Value = new_Value Else inRow.Cells("Settings_Value").Value = ""
+                    Else
+                        inRow.Cells("Settings_Value").Value = new_Value
+                    End If
+
+                    Return True
+
                 End If
-
-                Return True
-
-            End If
+            End Using
             Return False
 
         Catch ex As Exception
@@ -212,15 +215,16 @@ Module mod_SETTINGS
             Dim old_Settings_Type As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(inRow.Cells("Settings_Type").Value)
             Dim old_Settings_Value As String = mod_convert_data_DB_To_APP_Get_TEXT(inRow.Cells("Settings_Value").Value)
 
-            Dim frmInputTEXT As New frm_Input_TEXT(old_Settings_Name, 50, old_Settings_Value)
-            frmInputTEXT.ShowDialog()
+            Using frmInputTEXT As New frm_Input_TEXT(old_Settings_Name, 50, old_Settings_Value)
+                frmInputTEXT.ShowDialog()
 
-            If frmInputTEXT.DialogResult = DialogResult.OK Then
+                If frmInputTEXT.DialogResult = DialogResult.OK Then
 
-                inRow.Cells("Settings_Value").Value = mod_settings_Check_STRING(old_Settings_ID, frmInputTEXT.newValue)
-                Return True
+                    inRow.Cells("Settings_Value").Value = mod_settings_Check_STRING(old_Settings_ID, frmInputTEXT.newValue)
+                    Return True
 
-            End If
+                End If
+            End Using
             Return False
 
         Catch ex As Exception
@@ -274,36 +278,37 @@ Module mod_SETTINGS
             Dim old_Settings_Type As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(inRow.Cells("Settings_Type").Value)
             Dim old_Settings_Value As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(inRow.Cells("Settings_Value").Value)
 
-            Dim frmINPUT_TOUCH_INT = New frm_Input_NUMBER_Touch
-            frmINPUT_TOUCH_INT.Display_GUI()
+            Using frmINPUT_TOUCH_INT As New frm_Input_NUMBER_Touch
+                frmINPUT_TOUCH_INT.Display_GUI()
 
-            Dim bin_GET_NEGATIVE_NUMBERS As Boolean
-            If old_Settings_ID = 203 Then bin_GET_NEGATIVE_NUMBERS = True Else bin_GET_NEGATIVE_NUMBERS = False
+                Dim bin_GET_NEGATIVE_NUMBERS As Boolean
+                If old_Settings_ID = 203 Then bin_GET_NEGATIVE_NUMBERS = True Else bin_GET_NEGATIVE_NUMBERS = False
 
-            ' The third argument carries the same negative-number flag used later when the result
-            ' is stored.
-            frmINPUT_TOUCH_INT.SetData(old_Settings_Value, old_Settings_Name, bin_GET_NEGATIVE_NUMBERS)
-            frmINPUT_TOUCH_INT.ShowDialog()
+                ' The third argument carries the same negative-number flag used later when the result
+                ' is stored.
+                frmINPUT_TOUCH_INT.SetData(old_Settings_Value, old_Settings_Name, bin_GET_NEGATIVE_NUMBERS)
+                frmINPUT_TOUCH_INT.ShowDialog()
 
-            If frmINPUT_TOUCH_INT.DialogResult = DialogResult.OK Then
+                If frmINPUT_TOUCH_INT.DialogResult = DialogResult.OK Then
 
-                ' CInt rounds halves to even here as well, and an overflow ends in the handler
-                ' with the cell unchanged.
-                Dim new_Value As Integer = CInt(frmINPUT_TOUCH_INT.keyboard_Value)
-                Dim new_Value_VALIDATED As Integer = mod_settings_Check_INTEGER(old_Settings_ID, new_Value)
-                If new_Value_VALIDATED = -1 Then
-                    If bin_GET_NEGATIVE_NUMBERS Then
-                        If bin_GET_NEGATIVE_NUMBERS Then inRow.Cells("Settings_Value").Value = new_Value_VALIDATED Else inRow.Cells("Settings_Value").Value = ""
+                    ' CInt rounds halves to even here as well, and an overflow ends in the handler
+                    ' with the cell unchanged.
+                    Dim new_Value As Integer = CInt(frmINPUT_TOUCH_INT.keyboard_Value)
+                    Dim new_Value_VALIDATED As Integer = mod_settings_Check_INTEGER(old_Settings_ID, new_Value)
+                    If new_Value_VALIDATED = -1 Then
+                        If bin_GET_NEGATIVE_NUMBERS Then
+                            If bin_GET_NEGATIVE_NUMBERS Then inRow.Cells("Settings_Value").Value = new_Value_VALIDATED Else inRow.Cells("Settings_Value").Value = ""
+                        Else
+                            inRow.Cells("Settings_Value").Value = ""
+                        End If
                     Else
-                        inRow.Cells("Settings_Value").Value = ""
+                        inRow.Cells("Settings_Value").Value = new_Value_VALIDATED
                     End If
-                Else
-                    inRow.Cells("Settings_Value").Value = new_Value_VALIDATED
+
+                    Return True
+
                 End If
-
-                Return True
-
-            End If
+            End Using
             Return False
 
         Catch ex As Exception

@@ -18,9 +18,9 @@ Public Module mod_SQL_SKRIPTE
         strSkripta.AppendLine("values ('PDV (25%)', 25)")
         strSkripta.AppendLine("SET @RetVal_ID_25 = @@IDENTITY")
         strSkripta.AppendLine("END")
-        ' Rows whose category is NULL are not updated, since NOT (NULL = 2) is unknown rather than
+        ' Rows whose category is NULL are matched explicitly, since NOT (NULL = 2) is unknown rather than
         ' true.
-        strSkripta.AppendLine("update artikli set ar_pdv_fk= @RetVal_ID_25 where not [ar_kategorija_fk] = 2")
+        strSkripta.AppendLine("update artikli set ar_pdv_fk= @RetVal_ID_25 where [ar_kategorija_fk] IS NULL OR not [ar_kategorija_fk] = 2")
         strSkripta.AppendLine("DECLARE @RetVal_ID_13 int")
         strSkripta.AppendLine("SELECT @RetVal_ID_13 = gpdv_id_pk FROM GRUPE_PDV where gpdv_postotak = 13")
         strSkripta.AppendLine("IF @RetVal_ID_13 IS NULL")

@@ -541,24 +541,39 @@ Public Class SqlText
         Return rs
     End Function
 
-    ' Rows that meet "col = value [AND col = value ...]". Another condition: every row for a
+    ' Rows that meet "col = value [AND col = value ...]", or one of such lists joined by OR; a
+    ' condition may also be "NOT col = value" or "col IS NULL". Another condition: every row for a
     ' SELECT; an error where rows would change (UPDATE, DELETE).
     Private Function Filter(ByVal rs As ResultSet, ByVal where As String, ByVal strict As Boolean) As List(Of Object())
         If String.IsNullOrWhiteSpace(where) Then Return rs.Rows.ToList()
-        Dim conds As New List(Of KeyValuePair(Of Integer, Object))()
-        Dim nots As New List(Of Boolean)()
-        For Each part As String In Regex.Split(where, "\s+AND\s+", Opts)
-            ' NOT col = value: true where the value differs and is not NULL (NOT unknown is unknown).
-            Dim negated As Boolean = Regex.IsMatch(part.Trim(), "^NOT\s", Opts)
-            Dim m As Match = Regex.Match(Regex.Replace(part.Trim(), "^NOT\s+", "", Opts), "^\(?\s*((?:" & NamePattern & "\.)?" & NamePattern & ")\s*=\s*(.+?)\s*\)?$", Opts)
-            If Not m.Success OrElse m.Groups(1).Value.StartsWith("@") Then
-                If strict Then Throw New SqlError(102, 1, 15, "Incorrect syntax near '" & part.Trim() & "'.")
-                Return rs.Rows.ToList()
-            End If
-            conds.Add(New KeyValuePair(Of Integer, Object)(ColumnIndex(rs, m.Groups(1).Value), Literal(m.Groups(2).Value)))
-            nots.Add(negated)
+        Dim anyOf As New List(Of List(Of Func(Of Object(), Boolean)))()
+        For Each disjunct As String In Regex.Split(where, "\s+OR\s+", Opts)
+            Dim allOf As New List(Of Func(Of Object(), Boolean))()
+            For Each part As String In Regex.Split(disjunct, "\s+AND\s+", Opts)
+                Dim n As Match = Regex.Match(part.Trim(), "^\(?\s*((?:" & NamePattern & "\.)?" & NamePattern & ")\s+IS\s+NULL\s*\)?$", Opts)
+                If n.Success Then
+                    Dim ni As Integer = ColumnIndex(rs, n.Groups(1).Value)
+                    allOf.Add(Function(r) r(ni) Is DBNull.Value)
+                    Continue For
+                End If
+                ' NOT col = value: true where the value differs and is not NULL (NOT unknown is unknown).
+                Dim negated As Boolean = Regex.IsMatch(part.Trim(), "^NOT\s", Opts)
+                Dim m As Match = Regex.Match(Regex.Replace(part.Trim(), "^NOT\s+", "", Opts), "^\(?\s*((?:" & NamePattern & "\.)?" & NamePattern & ")\s*=\s*(.+?)\s*\)?$", Opts)
+                If Not m.Success OrElse m.Groups(1).Value.StartsWith("@") Then
+                    If strict Then Throw New SqlError(102, 1, 15, "Incorrect syntax near '" & part.Trim() & "'.")
+                    Return rs.Rows.ToList()
+                End If
+                Dim ci As Integer = ColumnIndex(rs, m.Groups(1).Value)
+                Dim v As Object = Literal(m.Groups(2).Value)
+                If negated Then
+                    allOf.Add(Function(r) r(ci) IsNot DBNull.Value AndAlso v IsNot DBNull.Value AndAlso Not SameValue(r(ci), v))
+                Else
+                    allOf.Add(Function(r) SameValue(r(ci), v))
+                End If
+            Next
+            anyOf.Add(allOf)
         Next
-        Return rs.Rows.Where(Function(r) Enumerable.Range(0, conds.Count).All(Function(i) If(nots(i), r(conds(i).Key) IsNot DBNull.Value AndAlso conds(i).Value IsNot DBNull.Value AndAlso Not SameValue(r(conds(i).Key), conds(i).Value), SameValue(r(conds(i).Key), conds(i).Value)))).ToList()
+        Return rs.Rows.Where(Function(r) anyOf.Any(Function(c) c.All(Function(t) t(r)))).ToList()
     End Function
 
     Private Shared Function SameValue(ByVal a As Object, ByVal b As Object) As Boolean

@@ -231,8 +231,8 @@ Public Class ServiceJobTests
     End Sub
 
     ' Servis > Automatski zadaci > Ulaz / izlaz u sustav PDV-a: entering the VAT system gives food (category 2) the 13%
-    ' group and the other articles with a category the 25% one (the missing 13% group made); leaving it gives every
-    ' article the 0% group (made). mod_SQL_SKRIPTE's batches run on the stand-in's table files.
+    ' group and every other article, one without a category too, the 25% one (the missing 13% group made); leaving it
+    ' gives every article the 0% group (made). mod_SQL_SKRIPTE's batches run on the stand-in's table files.
     <Fact>
     Public Sub Entering_and_leaving_the_VAT_system_rewrites_the_articles()
         Dim vat = Function() File.ReadAllLines(Path.Combine(P.Sql.DataFolder, "ARTIKLI.txt")).Where(Function(l) l.StartsWith("ROW ")).Select(Function(l) l.Split("|"c)(4)).ToArray()
@@ -247,7 +247,7 @@ Public Class ServiceJobTests
                 groupsAfterEntering = groups()
             End If
         Next
-        Assert.Equal({"1", "2", "-1"}, afterEntering)
+        Assert.Equal({"1", "2", "1"}, afterEntering)
         Assert.Equal({"ROW 1|PDV 25%|25.00", "ROW 2|PDV (13%)|13"}, groupsAfterEntering)
         Assert.Equal({"3", "3", "3"}, vat())
         Assert.Equal("ROW 3|PDV (0%)|0", groups().Last())

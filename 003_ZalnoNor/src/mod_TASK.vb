@@ -239,17 +239,18 @@ NextRecord:
                 i_FileStream.Close()
 
             Catch ex As Exception
-                ' A write failure is only closed off here and not passed on, so the caller still
-                ' reports success.
+                ' A write failure is closed off here and passed on to the caller.
                 If (i_StreamWriter IsNot Nothing) Then
                     i_StreamWriter.Close()
                 End If
+                Throw
             End Try
 
         Catch ex As Exception
             Dim msgBox As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)
             msgBox.ShowDialog()
             mod_log_ErrorFileWrite(CODE_EXCEPTION_450700702 & vbNewLine & ex.ToString)
+            Throw
         End Try
 
     End Sub

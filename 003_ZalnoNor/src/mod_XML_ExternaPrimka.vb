@@ -250,7 +250,7 @@ Module mod_XML_ExternaPrimka
             tmp_EAN = ""
 
             tmp_naziv = ""
-            tmp_jmj = ""
+            tmp_jmj = "Kom"
 
             tmp_price_VPC = 0
             tmp_price_POV_NAK = 0

@@ -264,7 +264,6 @@ Module mod_ZAKLJUCAK
                     If varConfig_NIVO_CIJENA_POSTAVKE.varConfig_AKCIJA_AUTO_UCITAVANJA_POPUSTIH_CIJENA1 = 1 Then
                         'glavna cijena
                         New_Racun_Otvoreni_Obj.Set_Popust_POPUSTNE_CIJENE_ALL_GLAVNA_CIJENA(CType(varConfig_NIVO_CIJENA_POSTAVKE.varConfig_SPECIFICNO_PLACANJE_POPUST_INDEX, Enum_SISTEMSKI_POPUST_TYPE))
-                        New_Racun_Otvoreni_Obj.Set_Popust_POPUSTNE_CIJENE_ALL_POPUSTNA_CIJENA(CType(varConfig_NIVO_CIJENA_POSTAVKE.varConfig_SPECIFICNO_PLACANJE_POPUST_INDEX, Enum_SISTEMSKI_POPUST_TYPE))
                     Else
                         'popusna cijena
                         New_Racun_Otvoreni_Obj.Set_Popust_POPUSTNE_CIJENE_ALL_POPUSTNA_CIJENA(CType(varConfig_NIVO_CIJENA_POSTAVKE.varConfig_SPECIFICNO_PLACANJE_POPUST_INDEX, Enum_SISTEMSKI_POPUST_TYPE))

@@ -12,7 +12,7 @@ Module mod_eracun_JSON
         Dim obcZaglavlja(-1) As clsERacun_glava
         ' JObject.Parse throws if the file text is empty or if its top level is not a JSON object.
         Dim jo As Newtonsoft.Json.Linq.JObject = JObject.Parse(strResult)
-        Dim ja As JValue = jo.SelectToken("Invoice")
+        Dim ja As JToken = jo.SelectToken("Invoice")
         Dim iCount = ja.Count
 
     End Sub

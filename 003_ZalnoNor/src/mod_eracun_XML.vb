@@ -197,7 +197,7 @@ Public Module mod_eracun_XML
               sbXML.Append("                    <cbc:ID>E</cbc:ID>")
               sbXML.Append("                    <cbc:Name>HR:E</cbc:Name>")
               sbXML.Append("                        <cbc:Percent>" & mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(0) & "</cbc:Percent>")
-              sbXML.Append("                    <cbc:TaxExemptionReason>" & strText & "</cbc:TaxExemptionReason>")
+              sbXML.Append("                    <cbc:TaxExemptionReason>" & System.Security.SecurityElement.Escape(strText) & "</cbc:TaxExemptionReason>")
 
 
               sbXML.Append("                            <hrextac:HRTaxScheme> ")
@@ -226,7 +226,7 @@ Public Module mod_eracun_XML
               sbXML.Append("                    <cbc:ID>O</cbc:ID>")
               sbXML.Append("                    <cbc:Name>HR:O</cbc:Name>")
               sbXML.Append("                        <cbc:Percent>" & mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(0) & "</cbc:Percent>")
-              sbXML.Append("                    <cbc:TaxExemptionReason>" & strText & "</cbc:TaxExemptionReason>")
+              sbXML.Append("                    <cbc:TaxExemptionReason>" & System.Security.SecurityElement.Escape(strText) & "</cbc:TaxExemptionReason>")
 
 
               sbXML.Append("                            <hrextac:HRTaxScheme> ")
@@ -243,8 +243,8 @@ Public Module mod_eracun_XML
                     ' Example: Total_Osnovica 100, NEOPOREZIVO 20, PNP 3 and PROLAZNA_STAVKA 5
                     ' give TaxExclusiveAmount 120 here and OutOfScopeOfVATAmount 8 on the next
                     ' line.
-                    sbXML.Append("                    <cbc:TaxExclusiveAmount currencyID=""EUR"">" & mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(inObj.Total_Osnovica + inObj.Total_Osnovica_NEOPOREZIVO) & "</cbc:TaxExclusiveAmount>")
-                    sbXML.Append("<hrextac:OutOfScopeOfVATAmount currencyID=""EUR"">" & mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(inObj.Total_PNP + inObj.Total_Osnovica_PROLAZNA_STAVKA) & "</hrextac:OutOfScopeOfVATAmount>")
+                    sbXML.Append("                    <cbc:TaxExclusiveAmount currencyID=""" & Var_Config_ERACUN_VALUTA_ISO & """>" & mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(inObj.Total_Osnovica + inObj.Total_Osnovica_NEOPOREZIVO) & "</cbc:TaxExclusiveAmount>")
+                    sbXML.Append("<hrextac:OutOfScopeOfVATAmount currencyID=""" & Var_Config_ERACUN_VALUTA_ISO & """>" & mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(inObj.Total_PNP + inObj.Total_Osnovica_PROLAZNA_STAVKA) & "</hrextac:OutOfScopeOfVATAmount>")
           sbXML.Append("                </hrextac:HRLegalMonetaryTotal>")
 
         End If
@@ -340,7 +340,7 @@ Public Module mod_eracun_XML
 
                 ''''POMOCNI DOKUMENT 1''''''
                 Dim strString As String = Convert.ToBase64String(File.ReadAllBytes(inObj.Fisk2_Add_Doc_PDF_Link_1))
-                Dim strFileName As String = mod_FILESYSTEM.modFile_GetFileNameFromFullPath(inObj.Fisk2_Add_Doc_PDF_Link_1)
+                Dim strFileName As String = System.Security.SecurityElement.Escape(mod_FILESYSTEM.modFile_GetFileNameFromFullPath(inObj.Fisk2_Add_Doc_PDF_Link_1))
                 sbXML.Append("<cac:AdditionalDocumentReference>")
                 sbXML.Append(" <cbc:ID>" & strFileName & "</cbc:ID>")
                 sbXML.Append("<cbc:DocumentDescription>" & strFileName & "</cbc:DocumentDescription>")
@@ -358,7 +358,7 @@ Public Module mod_eracun_XML
 
                 ''''POMOCNI DOKUMENT 2''''''
                 Dim strString As String = Convert.ToBase64String(File.ReadAllBytes(inObj.Fisk2_Add_Doc_PDF_Link_2))
-                Dim strFileName As String = mod_FILESYSTEM.modFile_GetFileNameFromFullPath(inObj.Fisk2_Add_Doc_PDF_Link_2)
+                Dim strFileName As String = System.Security.SecurityElement.Escape(mod_FILESYSTEM.modFile_GetFileNameFromFullPath(inObj.Fisk2_Add_Doc_PDF_Link_2))
                 sbXML.Append("<cac:AdditionalDocumentReference>")
                 sbXML.Append(" <cbc:ID>" & strFileName & "</cbc:ID>")
                 sbXML.Append("<cbc:DocumentDescription>" & strFileName & "</cbc:DocumentDescription>")
@@ -374,7 +374,7 @@ Public Module mod_eracun_XML
 
                 ''''POMOCNI DOKUMENT 3''''''
                 Dim strString As String = Convert.ToBase64String(File.ReadAllBytes(inObj.Fisk2_Add_Doc_PDF_Link_3))
-                Dim strFileName As String = mod_FILESYSTEM.modFile_GetFileNameFromFullPath(inObj.Fisk2_Add_Doc_PDF_Link_3)
+                Dim strFileName As String = System.Security.SecurityElement.Escape(mod_FILESYSTEM.modFile_GetFileNameFromFullPath(inObj.Fisk2_Add_Doc_PDF_Link_3))
                 sbXML.Append("<cac:AdditionalDocumentReference>")
                 sbXML.Append(" <cbc:ID>" & strFileName & "</cbc:ID>")
                 sbXML.Append("<cbc:DocumentDescription>" & strFileName & "</cbc:DocumentDescription>")
@@ -587,13 +587,13 @@ Public Module mod_eracun_XML
 
           sbXML.Append("<cac:AllowanceCharge>")
           sbXML.Append("    <cbc:ChargeIndicator>true</cbc:ChargeIndicator>")
-          sbXML.Append("    <cbc:AllowanceChargeReason>" & strText & "</cbc:AllowanceChargeReason>")
+          sbXML.Append("    <cbc:AllowanceChargeReason>" & System.Security.SecurityElement.Escape(strText) & "</cbc:AllowanceChargeReason>")
           sbXML.Append("    <cbc:Amount currencyID=""" & Var_Config_ERACUN_VALUTA_ISO & """>" & mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(P_pdv_osnovica) & "</cbc:Amount>")
           sbXML.Append("    <cac:TaxCategory> ")
           sbXML.Append("        <cbc:ID>E</cbc:ID> ")
           sbXML.Append("        <cbc:Name>HR:O</cbc:Name>")
           sbXML.Append("        <cbc:Percent>0</cbc:Percent> ")
-          sbXML.Append("        <cbc:TaxExemptionReason>" & strText & "</cbc:TaxExemptionReason> ")
+          sbXML.Append("        <cbc:TaxExemptionReason>" & System.Security.SecurityElement.Escape(strText) & "</cbc:TaxExemptionReason> ")
           sbXML.Append("        <cac:TaxScheme> ")
           sbXML.Append("             <cbc:ID>VAT</cbc:ID> ")
           sbXML.Append("        </cac:TaxScheme> ")
@@ -710,7 +710,7 @@ Public Module mod_eracun_XML
                 sbXML.Append("        <cac:TaxCategory>")
                 sbXML.Append("            <cbc:ID>E</cbc:ID>")
                 sbXML.Append("            <cbc:Percent>0</cbc:Percent>")
-                sbXML.Append("            <cbc:TaxExemptionReason>" & strTekstPROLAZNA_STAVKA & "</cbc:TaxExemptionReason>")
+                sbXML.Append("            <cbc:TaxExemptionReason>" & System.Security.SecurityElement.Escape(strTekstPROLAZNA_STAVKA) & "</cbc:TaxExemptionReason>")
                 sbXML.Append("            <cac:TaxScheme>")
                 sbXML.Append("                <cbc:ID>VAT</cbc:ID> ")
                 sbXML.Append("            </cac:TaxScheme>")
@@ -791,6 +791,9 @@ Public Module mod_eracun_XML
 
         P_naziv = mod_eracun_Remove_Illegal_XML_Characters(P_naziv)
         P_rs_narudzba_napomena = mod_eracun_Remove_Illegal_XML_Characters(P_rs_narudzba_napomena)
+        P_ar_sifra = System.Security.SecurityElement.Escape(P_ar_sifra)
+        P_ar_barcode = System.Security.SecurityElement.Escape(P_ar_barcode)
+        P_gpdv_text = System.Security.SecurityElement.Escape(P_gpdv_text)
 
 
         ' Type 4 lines are written with zero amount and zero price, and with category O below.

@@ -192,8 +192,10 @@ Public Class cls_db_API
             Throw New Exception(ex.Message, ex.InnerException)
         Finally
             CloseConnection()
-            DataAdapter.Dispose()
-            DataAdapter = Nothing
+            If Not DataAdapter Is Nothing Then
+                DataAdapter.Dispose()
+                DataAdapter = Nothing
+            End If
         End Try
 
     End Sub
@@ -204,6 +206,7 @@ Public Class cls_db_API
             InitializeDataAdapter()
             DataAdapter.Fill(oDataTable)
         Catch ex As SqlException
+            Throw New Exception(ex.Message, ex.InnerException)
         Finally
             CloseConnection()
             ' Dispose and clear the command so the next InitializeCommand builds one from the

@@ -127,6 +127,33 @@ Public Class WarehouseJobTests
         Assert.Contains("@Stavke_DTable=TABLE(NULL|NULL|1|20|2|0|1|40|10|50|0|0; NULL|NULL|2|2|1.5|0|2|3|0.39|3.39|0|0)", update)
     End Sub
 
+    ' Goods receipt item with a full discount (Skladište > Primke > Upis, Upis stavke): beer at 2.00 with a 100% discount,
+    ' then its quantity changed from 10 to 12: the base price stays 2.00 and the discount total is reckoned from it
+    ' (12 x 2.00), not turned into NaN by dividing the net price 0.00 by 100 - 100.
+    <Fact>
+    Public Sub Goods_receipt_item_with_a_full_discount_keeps_its_base_price_when_the_quantity_changes()
+        Dim price As String = Nothing, discount As String = Nothing
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_primke_upis"),
+               OnForm(Of frm_Skladiste_PRIMKA_MAIN_Item)(Sub(f)
+                                                             f.UltraButton_UpisStavke.PerformClick()
+                                                             f.Close()
+                                                         End Sub),
+               Choose("Pivo točeno"),
+               OnForm(Of frm_Skladiste_PRIMKA_MAIN_Stavka)(Sub(f)
+                                                              f.txt_kupljena_kolicina.Text = "10"
+                                                              f.txt_osnovna_nab_cijena.Text = "2"
+                                                              f.txt_kup_rabat_posto.Text = "100"
+                                                              f.Recalculate_And_Reload_Data(f.txt_kup_rabat_posto)
+                                                              f.txt_kupljena_kolicina.Text = "12"
+                                                              f.Recalculate_And_Reload_Data(f.txt_kupljena_kolicina)
+                                                              price = f.txt_osnovna_nab_cijena.Text
+                                                              discount = f.lbl_tot_rabat.Text
+                                                              f.UltraButton_Cancel.PerformClick()
+                                                          End Sub))
+        Assert.Equal((2).ToString("####,###0.0000"), price)
+        Assert.Equal((24).ToString("####,##0.00"), discount)
+    End Sub
+
     ' Stock state, basic (Skladište > Stanje osnovno): now, and at a chosen day and time; each raw material's quantity is
     ' reckoned from the answer's received, issued, written-off, sold and counted quantities (beer 30 - 5 - 1 - 4 = 20 l,
     ' lemons 4 - 1.5 = 2.5 kg).

@@ -154,6 +154,37 @@ Public Class WarehouseJobTests
         Assert.Equal((24).ToString("####,##0.00"), discount)
     End Sub
 
+    ' Goods receipt item prefilled from the raw material's last receipt item (work setting "load last item values"): beer
+    ' last bought as 10 l at 2.00 with a 10% discount comes in at a net 1.80, a unit discount of 0.20 and a discount
+    ' total of 2.00 (10 x 0.20), reckoned after the unit discount is set.
+    <Fact>
+    Public Sub Goods_receipt_item_prefilled_from_the_last_receipt_item_shows_its_discount_total()
+        Dim last = Path.Combine(P.Sql.DataFolder, "Skladiste_Get_SIROVINA_INFO_PRIMKE_STAVKE_ZADNJA.txt")
+        Dim before = File.ReadAllText(last)
+        Dim prefill = mod_CONFIGURATION.varConfig_RAD_OSNOVNO.varConfig_SKLADISTE_PRIMKA_UCITAVANJE_ZADNJIH_VRIJEDNOSTI_STAVKE
+        Dim discount As String = Nothing
+        Try
+            File.WriteAllText(last, "RESULTSET" & vbLf &
+                              "COLUMNS pr_datum_knjizenja:datetime|ps_id_pk:int|ps_pr_id_fk:int|ps_si_id_fk:int|ps_si_povratna_naknada:decimal(12,2)|ps_si_nabavljena_kolicina:decimal(12,4)|ps_si_cijena_osnovna_netto:decimal(12,4)|ps_rabat_postotak:decimal(5,2)|ps_pdv_id_fk:int|gpdv_name:nvarchar|gpdv_postotak:decimal(5,2)|ps_tot_osnovica:decimal(12,2)|ps_tot_pdv:decimal(12,2)|ps_tot_ukupno:decimal(12,2)|ps_tot_povratna_naknada:decimal(12,2)" & vbLf &
+                              "ROW 2025-02-10 10:00:00|11|6|1|0.00|10.0000|2.0000|10.00|1|PDV 25%|25.00|18.00|4.50|22.50|0.00" & vbLf)
+            mod_CONFIGURATION.varConfig_RAD_OSNOVNO.varConfig_SKLADISTE_PRIMKA_UCITAVANJE_ZADNJIH_VRIJEDNOSTI_STAVKE = True
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_primke_upis"),
+                   OnForm(Of frm_Skladiste_PRIMKA_MAIN_Item)(Sub(f)
+                                                                 f.UltraButton_UpisStavke.PerformClick()
+                                                                 f.Close()
+                                                             End Sub),
+                   Choose("Pivo točeno"),
+                   OnForm(Of frm_Skladiste_PRIMKA_MAIN_Stavka)(Sub(f)
+                                                                  discount = f.lbl_tot_rabat.Text
+                                                                  f.UltraButton_Cancel.PerformClick()
+                                                              End Sub))
+        Finally
+            mod_CONFIGURATION.varConfig_RAD_OSNOVNO.varConfig_SKLADISTE_PRIMKA_UCITAVANJE_ZADNJIH_VRIJEDNOSTI_STAVKE = prefill
+            File.WriteAllText(last, before)
+        End Try
+        Assert.Equal((2).ToString("####,##0.00"), discount)
+    End Sub
+
     ' Stock state, basic (Skladište > Stanje osnovno): now, and at a chosen day and time; each raw material's quantity is
     ' reckoned from the answer's received, issued, written-off, sold and counted quantities (beer 30 - 5 - 1 - 4 = 20 l,
     ' lemons 4 - 1.5 = 2.5 kg).

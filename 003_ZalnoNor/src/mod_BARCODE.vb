@@ -137,7 +137,7 @@ Public Module mod_BARCODE
 
             ret_result.Article_Row = mod_KONOBAR.modKonobar_Get_ARTIKAL_ByBarCode_Row(ret_result.CalculatedBarCode)
 
-            ret_result.Kolicina = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(ret_result.Kolicina, 2)
+            ret_result.Kolicina = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(ret_result.Kolicina, 3)
 
             Return ret_result
 

@@ -610,6 +610,30 @@ Public Class SettingsJobTests
         Assert.Equal(Not manual, mod_CONFIGURATION.varConfig_SQL_SERVER_SERVICE.USE_MANUAL_START)
     End Sub
 
+    ' The CSV backup keeps every decimal of a quantity: the recipe quantity 0.125 (NORMATIVI, decimal(18,3)) is
+    ' written as 0.125, not cut to two decimals.
+    <Fact>
+    Public Sub Csv_backup_keeps_three_decimal_quantities()
+        Dim folder = Path.Combine(P.Dir, "Backup_CSV", CStr(Now.Year))
+        Dim before = If(Directory.Exists(folder), Directory.GetFiles(folder, "*.zip"), New String() {})
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dbase_backup_csv"),
+                 ZalnoNorProgram.OnForm(Of frm_Dbase_BACKUP_CSV_SETTINGS)(Sub(f)
+                                                                             f.UltraButton_IzradiKopiju_CSV.PerformClick()
+                                                                             f.UltraButton_Cancel.PerformClick()
+                                                                         End Sub))
+        Dim zip = Directory.GetFiles(folder, "*.zip").Except(before).Single()
+        Dim csv As String
+        Try
+            Using archive = Ionic.Zip.ZipFile.Read(zip), text As New MemoryStream()
+                archive.Entries.Single().Extract(text)
+                csv = System.Text.Encoding.Unicode.GetString(text.ToArray())
+            End Using
+        Finally
+            File.Delete(zip)
+        End Try
+        Assert.Contains("NOR|1|0.125", csv)
+    End Sub
+
     ' The .bak backup keeps this database's newest two backups in the backup folder: the backups of another database
     ' whose name holds this one's stay there.
     <Fact>

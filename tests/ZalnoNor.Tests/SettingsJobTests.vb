@@ -634,6 +634,33 @@ Public Class SettingsJobTests
         Assert.Contains("NOR|1|0.125", csv)
     End Sub
 
+    ' Servis > Uredaji > Barkod skener: the scanner's test with the weighted code type 1 reads 281234 0 01 255 as the
+    ' article with barcode 281234 (Kroasan) and the quantity 1.255, all three decimals kept.
+    <Fact>
+    Public Sub Barcode_scanner_test_keeps_the_weighted_quantity_in_grams()
+        Dim saved As cls_settings_barcode_skener = Nothing
+        P.Do(Sub(m) saved = mod_CONFIGURATION.varConfig_BARCODE_SCANNER)
+        Try
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_uredaji_barcode"),
+                     ZalnoNorProgram.OnForm(Of frm_Service_Pod_ExtUre_BARKOD_SKENER)(Sub(f)
+                                                                                        f.lbl_barcode_type.Text = mod_LANGUAGE_NEW.str_BARCODE_TYPE_KOLICINA_1
+                                                                                        f.UltraButton_Test.PerformClick()
+                                                                                        f.UltraButton_Cancel.PerformClick()
+                                                                                    End Sub),
+                     ZalnoNorProgram.OnForm(Of frm_Input_TEXT)(Sub(f)
+                                                                  f.txt_value.Text = "281234001255"
+                                                                  f.btn_OK.PerformClick()
+                                                              End Sub))
+            Dim quantity = str_PT_KOLICINA & " " & (1.255).ToString("####,##0.000")
+            Assert.Contains(P.Messages, Function(m) m.Contains("Kroasan") AndAlso m.Contains(quantity))
+        Finally
+            P.Do(Sub(m)
+                     mod_CONFIGURATION.varConfig_BARCODE_SCANNER = saved
+                     mod_FILESYSTEM.modFile_SaveObject_Serialized(saved, mod_STARTUP.app_directory & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_barcode_scanner)
+                 End Sub)
+        End Try
+    End Sub
+
     ' The .bak backup keeps this database's newest two backups in the backup folder: the backups of another database
     ' whose name holds this one's stay there.
     <Fact>

@@ -295,8 +295,8 @@ Public Class frm_Dbase_BACKUP_BAK_SETTINGS
             'Check result and add trailing backslash if missing...
             If dRes = Windows.Forms.DialogResult.OK Then
                 lbl_destination_dir.Text = dFolder.SelectedPath
-                ' The trailing backslash is kept in the saved folder because the GZIP backup
-                ' appends the temp subfolder name to it directly.
+                ' The saved folder keeps a trailing backslash; the GZIP backup adds one itself
+                ' where a folder has none.
                 If lbl_destination_dir.Text.EndsWith("\") = False Then
                     lbl_destination_dir.Text = lbl_destination_dir.Text & "\"
                 End If
@@ -421,12 +421,16 @@ Public Class frm_Dbase_BACKUP_BAK_SETTINGS
 
                 'Set parameters for management of folders...
                 frmGzipProgres.v_bak_file_name = bakFN
-                ' No separator is added here, so Directory_Destination must already end in a
-                ' backslash. The folder picker always adds one before saving.
-                frmGzipProgres.v_bak_folder_path = varConfig_MDF_BACKUP.Directory_Destination & str_CONFIG_TEMP_SubFolder & "\"
+                ' Like the GZIP folder, the temp folder gets a backslash after Directory_Destination
+                ' when it has none.
+                frmGzipProgres.v_bak_folder_path = varConfig_MDF_BACKUP.Directory_Destination
+                If frmGzipProgres.v_bak_folder_path.EndsWith("\") = False Then
+                    frmGzipProgres.v_bak_folder_path = frmGzipProgres.v_bak_folder_path & "\"
+                End If
+                frmGzipProgres.v_bak_folder_path = frmGzipProgres.v_bak_folder_path & str_CONFIG_TEMP_SubFolder & "\"
                 ' The .bak file is written to the temp subfolder of the destination, while the
                 ' .gzip file goes to the GZIP subfolder.
-                frmGzipProgres.v_bak_full_path = varConfig_MDF_BACKUP.Directory_Destination & str_CONFIG_TEMP_SubFolder & "\" & bakFN
+                frmGzipProgres.v_bak_full_path = frmGzipProgres.v_bak_folder_path & bakFN
                 frmGzipProgres.v_gzip_file_name = GZIPFN
                 frmGzipProgres.v_gzip_full_path = frmGzipProgres.v_gzip_folder_name & GZIPFN
 

@@ -30,6 +30,7 @@ Module mod_ERACUN_EPOSLOVANJE_OLD
 
 
                     Dim posStart As Object = mList.IndexOf("Messages")
+                    If posStart < 0 OrElse mList.Length < posStart + 14 Then Return mList
                     Dim endPos As Object = mList.IndexOf("""", posStart + 14)
                     Dim Returned_mList As String = mList.Substring(posStart + 12)
                     Return Returned_mList

@@ -13,6 +13,7 @@ Module mod_ERACUN_MOJ_E_RACUN
     Public var_eracun_COUNTRY_CODE As String = "HR"
     Public var_eracun_SOFTWARE_ID_TEST As String = "Test-001"
     Public var_eracun_SOFTWARE_ID_PRODUKCIJA As String = "<SOFTWARE-ID>"
+    Private ReadOnly var_eracun_MOJ_E_RACUN_HTTP_CLIENT As New HttpClient
 
     Public Function ERacun_Send_MOJ_E_RACUN_MAIN_OLDDDDDD(inObj As cls_main_RACUN) As String
         Return ""
@@ -37,7 +38,7 @@ Module mod_ERACUN_MOJ_E_RACUN
 }
 
             Dim http_Post_DATA = JsonConvert.SerializeObject(values)
-            Dim client = New HttpClient()
+            Dim client = var_eracun_MOJ_E_RACUN_HTTP_CLIENT
             Dim contentPost = New StringContent(http_Post_DATA, Encoding.UTF8, "application/json")
             Dim httpResponseMessage As HttpResponseMessage
             If mod_eracun_XML.var_IS_DEVELOPMENT_MODE = True Then httpResponseMessage = client.PostAsync(mod_service_Get_WEB_ADDRESS(var_eracun_WEB_ADDRESS_MOJ_E_RACUN_DEMO, str_ERACUN_SETTING_MOJ_ERACUN_WEB_ADDRESS), contentPost).Result Else httpResponseMessage = client.PostAsync(mod_service_Get_WEB_ADDRESS(var_eracun_WEB_ADDRESS_MOJ_E_RACUN_PRODUKCIJA, str_ERACUN_SETTING_MOJ_ERACUN_WEB_ADDRESS), contentPost).Result
@@ -48,6 +49,7 @@ Module mod_ERACUN_MOJ_E_RACUN
                 Return ""
             Else
                 Dim tmp_I = contents.IndexOf("Messages")
+                If tmp_I < 0 OrElse contents.Length < tmp_I + 14 Then Return contents
                 Dim tmp_L = contents.IndexOf("""", tmp_I + 14)
                 Dim tmp_ERROR_TEXT As String = contents.Substring(tmp_I + 12)
                 Return tmp_ERROR_TEXT
@@ -89,7 +91,7 @@ Module mod_ERACUN_MOJ_E_RACUN
 }
 
             Dim http_Post_DATA = JsonConvert.SerializeObject(values)
-            Dim client = New HttpClient()
+            Dim client = var_eracun_MOJ_E_RACUN_HTTP_CLIENT
             Dim contentPost = New StringContent(http_Post_DATA, Encoding.UTF8, "application/json")
             Dim httpResponseMessage As HttpResponseMessage
             ' .Result blocks the calling thread until the reply arrives.

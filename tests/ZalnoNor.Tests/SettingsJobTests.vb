@@ -754,6 +754,31 @@ Public Class SettingsJobTests
         Assert.Equal(Not fin, mod_CONFIGURATION.varConfig_IZVJESCA_KNJIGOVODJA.UseReport_IZVJ_FIN_OSNOVNO)
     End Sub
 
+    ' Servis > Vanjski sustavi > Blue POS: an article named with an ampersand is exported as well-formed XML that
+    ' gives the name back.
+    <Fact>
+    Public Sub Xml_export_of_an_article_named_with_an_ampersand()
+        Dim answer = Path.Combine(P.Sql.DataFolder, "Osnovno_Get_ARTIKLI.txt")
+        Dim before = File.ReadAllText(answer)
+        Dim shownXml = ""
+        Try
+            File.WriteAllText(answer, before.Replace("|Kroasan|", "|Kroasan & kava|"))
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_blue_pos_export"),
+                     ZalnoNorProgram.OnForm(Of frm_Service_Ext_BluePOS_MAIN)(Sub(f)
+                                                                                f.UltraButton_Export_XML_Artikli.PerformClick()
+                                                                                f.UltraButton_Cancel.PerformClick()
+                                                                            End Sub),
+                     ZalnoNorProgram.OnForm(Of frm_Service_Ext_BluePOS_EXPORT_XML_ARTIKLI)(Sub(f)
+                                                                                              shownXml = f.txt_xml.Text
+                                                                                              f.UltraButton_Cancel.PerformClick()
+                                                                                          End Sub))
+        Finally
+            File.WriteAllText(answer, before)
+        End Try
+        Dim names = System.Xml.Linq.XDocument.Parse(shownXml).Descendants(mod_EXTERNAL.str_XML_tag_NAZIV).Select(Function(e) e.Value)
+        Assert.Contains("Kroasan & kava", names)
+    End Sub
+
     ' Servis > Vanjski sustavi > Blue POS: the Talravel goods receipts CSV saved over an existing file (overwrite
     ' confirmed) replaces the file; the old content is not kept in it.
     <Fact>

@@ -682,8 +682,8 @@ Partial Public Module mod_LANGUAGE
         str_FrmDeleteError_ARTIKLI_Cntr_OTV_RACUNI = "Num. conti aperti legati all'articolo selezionato:"
         str_FrmDeleteError_ARTIKLI_Cntr_RACUNI = "Num. conti legati all'articolo selezionato:"
         str_FrmDeleteError_SIROVINE_Cntr_PRIMKE = "Num. ricevute legate alla mat.prima selez.:"
-        str_FrmDeleteError_SIROVINE_Cntr_OTPIS = "Num. bol.di consegna legati alla mat.prima selezionata:"
-        str_FrmDeleteError_SIROVINE_Cntr_IZDATNICE = "Num. cancell.legate alla mat.prima selez.:"
+        str_FrmDeleteError_SIROVINE_Cntr_OTPIS = "Num. cancell.legate alla mat.prima selez.:"
+        str_FrmDeleteError_SIROVINE_Cntr_IZDATNICE = "Num. bol.di consegna legati alla mat.prima selezionata:"
 
 
         '------------------------------------------------------------

@@ -748,7 +748,7 @@ Partial Public Module mod_LANGUAGE
         ' (bills and persons), a table and a waiter two each (bills and open bills), and a
         ' material three (invoices, deductions and deliveries). A new kind of linked record needs
         ' a counter here as well as words in its description.
-        str_FrmDeleteError_MJ_OTPR_Cntr_IZDATNICA = "Nr. of deliveries linked with chosen delivery location:"
+        str_FrmDeleteError_MJ_OTPR_Cntr_IZDATNICA = "Nr. of deliveries linked with chosen remote location:"
         str_FrmDeleteError_NARUCITELJI_Cntr_RACUNI = "Nr. of bills linked with chosen person:"
         str_FrmDeleteError_TVRTKE_Cntr_RACUNI = "Nr. of bills linked with chosen company:"
         str_FrmDeleteError_TVRTKE_Cntr_NARUCITELJI = "Nr. of persons linked with chosen company:"

@@ -539,7 +539,7 @@ Partial Public Module mod_LANGUAGE
         ' be deleted because records in the database still point at it, and each Cntr label
         ' introduces one count of those records. Keep each entity's Desc and Cntr texts together.
         str_FrmDeleteError_Desc_DOBAVLJACI = "Blue POS ne dozvoljava brisanje odabranog dobavljača. Detektirano je da u bazi podataka kase postoji jedna ili više primki koje su vezane za dobavljača koji se želi izbrisati."
-        str_FrmDeleteError_Desc_MJESTA_OTPREME = "Blue POS ne dozvoljava brisanje odabrane lokacije isporuke. Detektirano je da u bazi podataka kase postoji jedna ili više izdatnica koje su vezane za lokaciju isporuke koja se želi izbrisati."
+        str_FrmDeleteError_Desc_MJESTA_OTPREME = "Blue POS ne dozvoljava brisanje odabrane udaljene lokacije. Detektirano je da u bazi podataka kase postoji jedna ili više izdatnica koje su vezane za udaljenu lokaciju koja se želi izbrisati."
         str_FrmDeleteError_Desc_NARUCITELJI = "Blue POS ne dozvoljava brisanje odabrane osobe. Detektirano je da u bazi podataka kase postoji jedan ili više računa koji su vezani za osobu koja se želi izbrisati."
         str_FrmDeleteError_Desc_TVRTKE = "Blue POS ne dozvoljava brisanje odabrane tvrtke. Detektirano je da u bazi podataka kase postoje računi ili osobe koji su vezani za tvrtku koja se želi izbrisati."
         str_FrmDeleteError_Desc_STOLOVI = "Blue POS ne dozvoljava brisanje odabranog stola. Detektirano je da u bazi podataka kase postoje računi ili otvoreni računi koji su vezani za stol koji se želi izbrisati."
@@ -549,7 +549,7 @@ Partial Public Module mod_LANGUAGE
         str_FrmDeleteError_Desc_ARTIKAL = "Blue POS ne dozvoljava brisanje odabranog artikla. Detektirano je da u bazi podataka kase postoje računi ili otvoreni računi koji su vezani za artikal koji se želi izbrisati."
         str_FrmDeleteError_Desc_SIROVINA = "Blue POS ne dozvoljava brisanje odabrane sirovine. Detektirano je da u bazi podataka kase postoji primka, izdatnica ili otpis koji je vezan za sirovinu koja se želi izbrisati."
         str_FrmDeleteError_DOBAVLJACI_Cntr_PRIMKA = "Broj primki koji su vezani za odabranog dobavljača:"
-        str_FrmDeleteError_MJ_OTPR_Cntr_IZDATNICA = "Broj izdatnica koji su vezani za odabranu lokaciju isporuke:"
+        str_FrmDeleteError_MJ_OTPR_Cntr_IZDATNICA = "Broj izdatnica koji su vezani za odabranu udaljenu lokaciju:"
         str_FrmDeleteError_NARUCITELJI_Cntr_RACUNI = "Broj računa koji su vezani za odabranu osobu:"
         str_FrmDeleteError_TVRTKE_Cntr_RACUNI = "Broj računa koji su vezani za odabranu tvrtku:"
         str_FrmDeleteError_TVRTKE_Cntr_NARUCITELJI = "Broj osoba koji su vezani za odabranu tvrtku:"

@@ -650,7 +650,7 @@ Partial Public Module mod_LANGUAGE
         str_FrmDeleteError_Foption = "ESC - Uscita"
 
         str_FrmDeleteError_Desc_DOBAVLJACI = "Blue POS non permette cancellazione del fornitore selezionato. Il sistema avvertisce che nel database della cassa c'è una o più ricevute legate al fornitore che si vuole cancellare."
-        str_FrmDeleteError_Desc_MJESTA_OTPREME = "Blue POS non permette cancellazione della locazione di connsegna selezionata lokacije isporuke. Il sistema avvertisce che nel database della cassa c'è uno o più bolle di consegna legati alla locazione di consegna che si vuole cancellare."
+        str_FrmDeleteError_Desc_MJESTA_OTPREME = "Blue POS non permette cancellazione della locazione remota selezionata. Il sistema avvertisce che nel database della cassa c'è uno o più bolle di consegna legati alla locazione remota che si vuole cancellare."
         str_FrmDeleteError_Desc_NARUCITELJI = "Blue POS non permette cancellazione della persona selezionata. Il sistema avvertisce che nel database della cassa c'è uno o più conti legati alla persona che si vuole cancellare."
         ' A company is blocked both by accounts and by people linked to it. That is why it has two
         ' counters below.
@@ -666,7 +666,7 @@ Partial Public Module mod_LANGUAGE
         ' The blocked-delete counters end in a colon so a count can follow. Some entities, such as
         ' tables and waiters, get two counters, one for all accounts and one for open accounts.
         str_FrmDeleteError_DOBAVLJACI_Cntr_PRIMKA = "Num. rivevute legate al fornitore selezionato:"
-        str_FrmDeleteError_MJ_OTPR_Cntr_IZDATNICA = "Num. bol.di consegna legati alla locaz. di consegna selezionata:"
+        str_FrmDeleteError_MJ_OTPR_Cntr_IZDATNICA = "Num. bol.di consegna legati alla locaz. remota selezionata:"
         str_FrmDeleteError_NARUCITELJI_Cntr_RACUNI = "Num. conto legato alla persona selez.:"
         str_FrmDeleteError_TVRTKE_Cntr_RACUNI = "Num. conto legato alla ditta selez.:"
         str_FrmDeleteError_TVRTKE_Cntr_NARUCITELJI = "Num. persona legata alla ditta selez.:"

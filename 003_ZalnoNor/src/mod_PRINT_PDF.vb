@@ -95,6 +95,7 @@ Public Module mod_PRINT_PDF
 
 
         pdf_printer.PrintReport(local_report, var_path_file_name)
+        local_report.Dispose()
 
     End Sub
 

@@ -163,11 +163,11 @@ Partial Public Module mod_REPORT_A4
                 listRepParam.Add(New ReportParameter("KASA_NAME", str_frmPrintA4_lbl_KASA & " " & varConfig_KASA_INFO.Kasa_Name, True))
             End If
 
-            ' Only DNEVNO and PERIOD set MAIN_LABEL. For VRIJEME the report shows its own default,
-            ' even though TIME_INTERVAL below handles that case.
+            ' DNEVNO gets the daily MAIN_LABEL; PERIOD and VRIJEME, a time range, get the periodic
+            ' one, as in TIME_INTERVAL below.
             If tobj_Izvj_Fin_Po_Vrstama_Placanja.enum_PeriodType = Enum_Period_Type.DNEVNO Then
                 listRepParam.Add(New ReportParameter("MAIN_LABEL", str_frmPrintA4_MAIN_STRING_IZVJ_FIN_DNEVNO, True))
-            ElseIf tobj_Izvj_Fin_Po_Vrstama_Placanja.enum_PeriodType = Enum_Period_Type.PERIOD Then
+            ElseIf tobj_Izvj_Fin_Po_Vrstama_Placanja.enum_PeriodType = Enum_Period_Type.PERIOD OrElse tobj_Izvj_Fin_Po_Vrstama_Placanja.enum_PeriodType = Enum_Period_Type.VRIJEME Then
                 listRepParam.Add(New ReportParameter("MAIN_LABEL", str_frmPrintA4_MAIN_STRING_IZVJ_FIN_PERIODICNO, True))
             End If
             listRepParam.Add(New ReportParameter("SUBMAIN_LABEL", str_frmPrintA4_MAIN_STRING_IZVJ_FIN_PO_VRSTAMA_PLACANJA_POREZI, True))

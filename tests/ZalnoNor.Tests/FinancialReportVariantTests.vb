@@ -149,6 +149,40 @@ Public Class FinancialReportVariantTests
         Assert.DoesNotContain("Marko", text)
     End Sub
 
+    ' Period by payment types chosen with times of day (the print option for periods with time): Tisak > A4
+    ' gives the report its periodic title (MAIN_LABEL), as a period of whole days does.
+    <Fact>
+    Public Sub Time_of_day_period_by_payment_types_to_A4_has_the_periodic_title()
+        Dim text As String = Nothing
+        Dim withTime = mod_CONFIGURATION.varConfig_PRINT_OPTIONS.Config_SHOW_IZVJESTAJI_PERIOD_VRIJEME
+        mod_CONFIGURATION.varConfig_PRINT_OPTIONS.Config_SHOW_IZVJESTAJI_PERIOD_VRIJEME = True
+        Try
+            P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_fin_period_Po_Vrstama_Placanja"),
+                     ZalnoNorProgram.OnForm(Of frm_Pub_SELECT_PERIOD_WITH_TIME)(Sub(f)
+                                                                                    f.UltraCalCombo_DatumStart.Value = Dan
+                                                                                    f.UltraCalCombo_DatumEnd.Value = Dan
+                                                                                    f.txt_hour_start.Text = "10"
+                                                                                    f.txt_minute_start.Text = "00"
+                                                                                    f.txt_hour_End.Text = "12"
+                                                                                    f.txt_minute_End.Text = "45"
+                                                                                    f.UltraButton_OK.PerformClick()
+                                                                                End Sub),
+                     ZalnoNorProgram.OnForm(Of frm_Izvj_Fin_DETALJNO)(Sub(f)
+                                                                          f.UltraButton_Tisak.PerformClick()
+                                                                          f.UltraButton_Cancel.PerformClick()
+                                                                      End Sub),
+                     ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_a4.PerformClick()),
+                     ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_A4)(Sub(f)
+                                                                     text = System.Text.Encoding.UTF8.GetString(f.ReportViewerA4.LocalReport.Render("TEXT"))
+                                                                     f.UltraButton_CANCEL.PerformClick()
+                                                                 End Sub))
+        Finally
+            mod_CONFIGURATION.varConfig_PRINT_OPTIONS.Config_SHOW_IZVJESTAJI_PERIOD_VRIJEME = withTime
+        End Try
+        Assert.Empty(P.Messages)
+        Assert.Matches("MAIN_LABEL\s*\| PERIODIČNI FINANCIJSKI PROMET", text)
+    End Sub
+
     Private Shared Function AsTable(ByVal value As Object) As DataTable
         If TypeOf value Is DataView Then Return DirectCast(value, DataView).ToTable()
         Return DirectCast(value, DataTable)

@@ -118,6 +118,7 @@ Partial Module mod_REPORT_A4
                 ' an earlier run.
                 parametersList.Add(New ReportParameter("GRAPH_HIDDEN", False, True))
                 parametersList.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(tobj_img, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
+                If tobj_img IsNot Nothing Then tobj_img.Dispose()
 
             Else
 

@@ -162,6 +162,25 @@ Public Class ReportGroupJobTests
         Assert.Equal(ZalnoNorProgram.Money(70), total)
     End Sub
 
+    ' Sold articles of a period, Tisak > A4: the report (and the file it is saved to) is named by the period's first
+    ' and last day, as its time interval prints them.
+    <Fact>
+    Public Sub Sold_articles_of_a_period_to_A4_named_by_the_period()
+        Dim name As String = Nothing
+        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_period_ProdaniArtikli"),
+                 ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
+                 ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Osnovno)(Sub(f)
+                                                                                     f.UltraButton_Tisak.PerformClick()
+                                                                                     f.UltraButton_Cancel.PerformClick()
+                                                                                 End Sub),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_a4.PerformClick()),
+                 ZalnoNorProgram.OnForm(Of frm_Pub_PRINT_A4)(Sub(f)
+                                                                 name = f.ReportViewerA4.LocalReport.DisplayName
+                                                                 f.UltraButton_CANCEL.PerformClick()
+                                                             End Sub))
+        Assert.Equal("MatIzvj_ProdaniArtikli_20240301-20240331", name)
+    End Sub
+
     ' POS reports, turnover by months: the twelve months of the business year, the answer's months
     ' filled in, the year's total; Tisak > POS printer (FILE).
     <Fact>

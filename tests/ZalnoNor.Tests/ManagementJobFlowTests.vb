@@ -703,6 +703,34 @@ Public Class ManagementJobFlowTests
         Assert.Equal(billed, fullBilled)
     End Sub
 
+    ' Orders against bills, full variant, over May 2025 (a coffee ordered at two prices): the list shows one row an
+    ' article, and Tisak > A4 prints the number of those rows.
+    <Fact>
+    Public Sub Orders_against_bills_full_variant_to_A4_counts_its_rows()
+        Dim rows As Integer = -1, pdf As String = Nothing
+        Dim orders = mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA
+        mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = True
+        Try
+            P.RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_manag_narudzbe_utrosak_artikala_razlika_full"),
+                   ZalnoNorProgram.Period(New Date(2025, 5, 1), New Date(2025, 5, 31)),
+                   OnForm(Of frm_Manag_NARUDZBA_Utrosak_Artikala_Razlika_Full)(Sub(f)
+                                                                                   rows = Grid(f).Rows.Count
+                                                                                   f.UltraButton_Tisak.PerformClick()
+                                                                                   f.UltraButton_Cancel.PerformClick()
+                                                                               End Sub),
+                   OnForm(Of frm_Pub_PRINT_SELECT)(Sub(f) f.btn_print_a4.PerformClick()),
+                   OnForm(Of frm_Pub_PRINT_A4)(Sub(f)
+                                                   pdf = Text.Encoding.UTF8.GetString(f.ReportViewerA4.LocalReport.Render("PDF"))
+                                                   f.UltraButton_CANCEL.PerformClick()
+                                               End Sub))
+        Finally
+            mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = orders
+        End Try
+        Assert.Empty(P.Messages)
+        Assert.Equal(2, rows)
+        Assert.Contains(mod_LANGUAGE.str_frmPrintA4_BR_REDOVA & " 2", pdf)
+    End Sub
+
     ' Orders, raw materials: the report of the chosen period lists the raw materials of the ordered articles by
     ' name; the difference report puts the orders' raw materials beside the bills' (the juice ordered, not billed).
     <Fact>

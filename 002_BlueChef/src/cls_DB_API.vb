@@ -160,8 +160,10 @@ Public Class cls_DB_API
             Me.CloseConnection()
             Me.Command.Dispose()
             Me.Command = Nothing
-            Me.DataAdapter.Dispose()
-            Me.DataAdapter = Nothing
+            If Not Me.DataAdapter Is Nothing Then
+                Me.DataAdapter.Dispose()
+                Me.DataAdapter = Nothing
+            End If
         End Try
     End Sub
 

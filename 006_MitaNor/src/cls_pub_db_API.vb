@@ -193,8 +193,10 @@ Public Class cls_pub_db_API : Implements IDisposable
         Catch ex As SqlException
             Throw New Exception(ex.Message, ex.InnerException)
         Finally
-            DataAdapter.Dispose()
-            DataAdapter = Nothing
+            If Not DataAdapter Is Nothing Then
+                DataAdapter.Dispose()
+                DataAdapter = Nothing
+            End If
         End Try
     End Sub
 

@@ -207,8 +207,10 @@ Public Class cls_db_API
             Throw New Exception(ex.Message, ex.InnerException)
         Finally
             Me.CloseConnection()
-            Me.DataAdapter.Dispose()
-            Me.DataAdapter = Nothing
+            If Not Me.DataAdapter Is Nothing Then
+                Me.DataAdapter.Dispose()
+                Me.DataAdapter = Nothing
+            End If
         End Try
     End Sub
 

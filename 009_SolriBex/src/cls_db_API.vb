@@ -159,8 +159,10 @@ Public Class cls_db_API
             Throw New Exception(ex.Message, ex.InnerException)
         Finally
             ' The adapter is dropped, but Command is kept for reuse.
-            DataAdapter.Dispose()
-            DataAdapter = Nothing
+            If Not DataAdapter Is Nothing Then
+                DataAdapter.Dispose()
+                DataAdapter = Nothing
+            End If
         End Try
     End Sub
     Public Sub FillDataTable(ByRef oDataTable As DataTable)

@@ -210,6 +210,42 @@ Public Class ExtraSettingsAndCustomReportTests
         Assert.Equal("Kartice (2) 100-199", shown)
     End Sub
 
+    ' Automatski zadaci: a due task whose file another program holds open (it may read it, not write it) runs, but its
+    ' "done" can't be saved; the run ends with the error message, not the success one.
+    <Fact>
+    Public Sub Auto_task_whose_file_cannot_be_saved_is_reported_as_failed()
+        Dim taskFile = Path.Combine(P.Dir, "tasks", "c_zakljucan.txt")
+        File.WriteAllText(taskFile, "Task_Name = Zakljucana datoteka" & vbCrLf & "Task_Type = SQL skripta" & vbCrLf & "Planned_Time = 01.03.2026" & vbCrLf & "Execution_Time = " & vbCrLf & "Finished = False" & vbCrLf & vbCrLf & "<body>" & vbCrLf & "UPDATE ARTIKLI SET ar_cijena = 9.99 WHERE ar_id_pk = 999" & vbCrLf)
+        Dim before = P.Messages.Count
+        Try
+            Using held As New FileStream(taskFile, FileMode.Open, FileAccess.Read, FileShare.Read)
+                P.Do(Sub(m)
+                         Dim answer As New Timer With {.Interval = 100}
+                         AddHandler answer.Tick,
+                             Sub()
+                                 For Each f In Application.OpenForms.OfType(Of frm_Service_Pod_Dod_AUTO_TASK_Execute)().Where(Function(x) x.Visible AndAlso x.Tag Is Nothing).ToList()
+                                     f.Tag = "answered"
+                                     f.UltraButton_Pokreni.PerformClick()
+                                 Next
+                             End Sub
+                         answer.Start()
+                         Try
+                             mod_TASK.mod_tasks_PROVJERA_ZADATAKA()
+                         Finally
+                             answer.Stop()
+                         End Try
+                     End Sub)
+            End Using
+            Dim shown = P.Messages.Skip(before).ToList()
+            Assert.Contains(str_frmTaskExecution_MsgBox_DONE_ERROR, shown)
+            Assert.DoesNotContain(str_frmTaskExecution_MsgBox_DONE_OK, shown)
+        Finally
+            File.Delete(taskFile)
+            ' The failed save is logged; that log is expected here.
+            File.Delete(P.Dir & "\" & mod_UPDATE.str_CONFIG_FILE_NAME_Errors)
+        End Try
+    End Sub
+
     ' Servis > Sistemske postavke > Osnovno (behind the super-admin digits): a setting turned over is saved to sadmin.bps
     ' when the form closes, and the program then ends its process (End). So it runs in a child run of this test dll
     ' (OsnovnoChild, discovered there only, as ServiceJobTests' update download); the child's cnfg file holds the change

@@ -164,7 +164,8 @@ Public Class frm_Service_Pod_ExtKnj_KNJIG_IZVJESTAJI_WAIT
     ''' <summary>
     ''' Called from Load. Fills the labels, creates the temp folder and the file suffix, then starts
     ''' the worker; all of this runs on the UI thread before any report work begins. If anything
-    ''' throws before RunWorkerAsync, the exception is only logged and the worker never starts.
+    ''' throws before RunWorkerAsync, the exception is logged, the worker never starts, and the
+    ''' form closes with the error text in m_bw_ErrMess.
     ''' </summary>
     Public Sub START_WORK()
         Try
@@ -210,6 +211,9 @@ Public Class frm_Service_Pod_ExtKnj_KNJIG_IZVJESTAJI_WAIT
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("882078003" & vbNewLine & ex.ToString)
+            m_bw_ErrMess = ex.Message
+            Me.FormCloseOK = True
+            Me.DialogResult = Windows.Forms.DialogResult.OK
         End Try
     End Sub
 #End Region
@@ -2352,7 +2356,7 @@ Public Class frm_Service_Pod_ExtKnj_KNJIG_IZVJESTAJI_WAIT
             '----------------
             'fullfilname for report
 
-            Me.TempFileName_FullPath = ReportFolder_FULL & mod_LANGUAGE.str_Report_Title_RACUNI_DETALJNO & "_" & Me.FileName_Sufix & ".pdf"
+            Me.TempFileName_FullPath = ReportFolder_FULL & mod_LANGUAGE.str_Report_Title_RACUNI_DETALJNO & "_" & Pregled_RACUNI_LISTA.PrintOption & "_" & Me.FileName_Sufix & ".pdf"
 
             'add report as a final attachment
 

@@ -826,7 +826,12 @@ Public Class frm_Pub_SPLASHSCREEN_MAIN
                     Dim myMsg As New frm_Pub_MESSAGEBOX(msgbox_startup_Certifikat_Posluzitelj_NePostoji_StartInstalacija, Enum_MessageBox.MSG_INFO)
                     myMsg.ShowDialog()
 
-                    CertStore.Add(cerFromFileSystem)
+                    ' A refused or failed addition still closes the store before the error box.
+                    Try
+                        CertStore.Add(cerFromFileSystem)
+                    Finally
+                        CertStore.Close()
+                    End Try
                     Dim myMsg1 As New frm_Pub_MESSAGEBOX(msgbox_startup_Certifikat_Posluzitelj_UspjesnoInstaliran, Enum_MessageBox.MSG_INFO)
                     myMsg1.ShowDialog()
                 Else

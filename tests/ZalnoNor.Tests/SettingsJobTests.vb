@@ -470,6 +470,36 @@ Public Class SettingsJobTests
         Assert.Equal(Now.Hour >= 9 AndAlso Now.Hour < 17, mod_public_Check_RadnoVrijeme_Errors() = "")
     End Sub
 
+    ' Radno vrijeme: an hour above 24 typed into a period box is taken as 24, as on the keypad, so 20 to 25 is saved
+    ' as 20 to 24 (not refused as 20 to 0).
+    <Fact>
+    Public Sub Working_hours_above_24_typed_become_24()
+        Dim file = P.Dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_RadnoVrijeme
+        Try
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_radno_vrijeme"),
+                   ZalnoNorProgram.OnForm(Of frm_Service_Pod_Dod_RADNO_VRIJEME)(Sub(f)
+                                                                                   f.UltraButton_Izmjena.PerformClick()
+                                                                                   f.btn_active_DA.PerformClick()
+                                                                                   f.txt_period_1_start.Text = "20"
+                                                                                   f.txt_period_1_end.Focus()
+                                                                                   f.txt_period_1_end.Text = "25"
+                                                                                   f.txt_period_2_start.Focus()
+                                                                                   f.UltraButton_OK.PerformClick()
+                                                                                   f.UltraButton_Cancel.PerformClick()
+                                                                               End Sub))
+            Assert.Empty(P.Messages)
+            Dim saved = CType(mod_FILESYSTEM.modFile_GetObject_Deserialized(file), cls_settings_radno_vrijeme)
+            Assert.Equal(20, saved.Period_1_Hours_START)
+            Assert.Equal(24, saved.Period_1_Hours_END)
+        Finally
+            P.Do(Sub(m)
+                     If IO.File.Exists(file) Then IO.File.Delete(file)
+                     mod_CONFIGURATION.varConfig_RADNO_VRIJEME = Nothing
+                     mod_CONFIGURATION.Init_Config_RADNO_VRIJEME()
+                 End Sub)
+        End Try
+    End Sub
+
     ' Servis > Informacije: the licences show this machine's hardware ID and the unregistered state (the check still
     ' refuses), about shows the version, the terms ask before closing, the calculator computes, the calendar shows
     ' today; Administratori: one added with its password is saved through its procedure and listed.

@@ -201,6 +201,43 @@ Public Class PrintAndCustomReportSettingsTests
         End Try
     End Sub
 
+    ' Printeri narudžbi: a serial printer edited without picking its model again (only its port changed) is saved with
+    ' the new port and keeps its model's control codes and widths.
+    <Fact>
+    Public Sub Order_printer_edited_keeps_its_models_codes()
+        Dim before = mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE
+        Dim com = mod_CONFIGURATION.Init_Config_Default_PrintInfoObj()
+        com.CurrentPRINTER_INTERFACE = Enum_PrintInterface.COM
+        com.CurrentPRINTER_ID = 3
+        com.CurrentPRINTER_NAME = "EPSON TM-T20"
+        com.CurrentPRINTER_PORT = 1
+        com.CurrentPRINTER_PORT_SPEED = 9600
+        com.PrintSettingsObj.CONTROL_SOURCE_Rezac = "29,86,66,0"
+        com.PrintSettingsObj.var_ChNr_NORMAL_TOTALNUMBER = 42
+        Dim printers As New cls_settings_printer_pos_narudzba()
+        printers.Printer_Add(2, "KUHINJA", com)
+        mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE = printers
+        Try
+            RunJob(Tool("tool_ser_pod_ispisa_printer_narudzba"),
+                   ZalnoNorProgram.OnForm(Of frm_Service_Pod_Ispis_PRINTER_NARUDZBA_POS_List)(Sub(f)
+                                                                                                 ZalnoNorProgram.Grid(f).ActiveRow = ZalnoNorProgram.Grid(f).Rows(0)
+                                                                                                 f.UltraButton_IZMJENI_PRINTER.PerformClick()
+                                                                                                 f.UltraButton_Cancel.PerformClick()
+                                                                                             End Sub),
+                   ZalnoNorProgram.OnForm(Of frm_Service_Pod_Ispis_PRINTER_NARUDZBA_POS_Item)(Sub(f)
+                                                                                                 f.txt_port_nr.Text = "2"
+                                                                                                 f.UltraButton_OK.PerformClick()
+                                                                                             End Sub))
+            Dim file = CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_Printer_Narudzbe), cls_settings_printer_pos_narudzba)
+            Dim edited = CType(file.PrinterInfoArrayList(0), cls_settings_printer_pos_racun)
+            Assert.Equal(2, edited.CurrentPRINTER_PORT)
+            Assert.Equal("29,86,66,0", edited.PrintSettingsObj.CONTROL_SOURCE_Rezac)
+            Assert.Equal(42, edited.PrintSettingsObj.var_ChNr_NORMAL_TOTALNUMBER)
+        Finally
+            mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE = before
+        End Try
+    End Sub
+
     ' Servis > Podešavanja ispisa > Logo tvrtke: a JPEG chosen on the open dialog is the print logo, saved to its cnfg
     ' file, read by the start and shown when the tool opens again; deleted (the question answered), the default is back
     ' and the file gone.

@@ -187,8 +187,9 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_RACUN_POS
             Return ReturnValue
 
         Catch ex As Exception
+            ' The error is passed on, so no partly filled settings reach the caller.
             mod_log_ErrorFileWrite("1200312" & vbNewLine & ex.ToString)
-            Return ReturnValue
+            Throw
         End Try
 
     End Function

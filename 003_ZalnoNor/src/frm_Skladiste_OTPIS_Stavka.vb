@@ -23,9 +23,9 @@ Public Class frm_Skladiste_OTPIS_Stavka
                 Me.txt_osnovna_cijena.Text = CurrentObject.NabInfo_Cijena_Prosjecna_Po_JMJ.ToString("####,##0.00")
             End If
 
-            ' Runs in every mode, read-only included, and rewrites the object's net, VAT and gross
-            ' from price × quantity. The deposit total is kept as it stands in its box.
-            Call Recalculate_And_Reload_Data(txt_osnovna_cijena)
+            ' For a new item this rewrites the object's net, VAT and gross from price × quantity.
+            ' The deposit total is kept as it stands in its box. Existing items keep their totals.
+            If enum_FormMode = Enum_DialogMode.VIEW_NEW Then Call Recalculate_And_Reload_Data(txt_osnovna_cijena)
 
         Catch ex As Exception
             Call mod_LOG_ERRORS.mod_log_ErrorFileWrite("43902001" + vbNewLine + ex.ToString)
@@ -262,9 +262,8 @@ Public Class frm_Skladiste_OTPIS_Stavka
                 ' cijena je glavni krivac
                 Me.CurrentObject.Cijena = mod_CONVERT_DATA.mod_convert_data_STRING_To_DOUBLE(Me.txt_osnovna_cijena.Text)
                 ' Only a quantity change derives the deposit, e.g. 0.50 per unit × 4 = 2.00. The
-                ' product is stored unrounded; 0.50 × 1.2345 keeps 0.61725 in the object while the
-                ' box shows two decimals.
-                Me.CurrentObject.Ukupno_POV_NAK = v_JedPovNak * Me.CurrentObject.Kolicina
+                ' product is rounded to the two decimals the box shows.
+                Me.CurrentObject.Ukupno_POV_NAK = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(v_JedPovNak * Me.CurrentObject.Kolicina, 2)
 
                 Me.CurrentObject.Ukupno_OSNOVICA = Me.CurrentObject.Cijena * Me.CurrentObject.Kolicina
                 ' Round to 2 decimals

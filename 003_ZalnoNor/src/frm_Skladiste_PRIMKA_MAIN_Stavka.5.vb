@@ -74,7 +74,7 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Stavka
                 CurrentObject.Rabat_Postotak = mod_convert_data_STRING_To_DOUBLE(txt_kup_rabat_posto.Text)
                 ' Only a quantity change rebuilds the deposit total from the per-unit deposit. The
                 ' other branches keep the typed total as it stands.
-                CurrentObject.Ukupno_POVRATNA_NAKNADA = v_JedPovNak * CurrentObject.Kolicina
+                CurrentObject.Ukupno_POVRATNA_NAKNADA = mod_public_ROUND_DOUBLE(v_JedPovNak * CurrentObject.Kolicina, 2)
 
                 CurrentObject.Ukupno_OSNOVICA = CurrentObject.jed_NabavnaCijena_Netto * CurrentObject.Kolicina
                 CurrentObject.Ukupno_OSNOVICA = mod_public_ROUND_DOUBLE(CurrentObject.Ukupno_OSNOVICA, 2)

@@ -302,6 +302,21 @@ Public Class SettingsJobTests
         Assert.Same(before, mod_CONFIGURATION.varConfig_PRINTER_ANDROID_POS)
     End Sub
 
+    ' Servis > Podešavanja rada > Osnovno: an automatic deposit with decimals is saved with its decimals.
+    <Fact>
+    Public Sub Work_settings_automatic_deposit_keeps_its_decimals()
+        Dim before = mod_CONFIGURATION.varConfig_RAD_OSNOVNO.varConfig_POLOG_AUTOMATSKI
+        Try
+            Edit(Of frm_Service_Pod_Rada_OSNOVNO)("tool_ser_pod_rada_osnovno", 400, Keypad("12.5"))
+            Assert.Equal(12.5, CType(Saved(mod_CONFIGURATION.str_CONFIG_FILE_NAME_Rad_Osnovno), cls_settings_rad_osnovno).varConfig_POLOG_AUTOMATSKI)
+        Finally
+            P.Do(Sub(m)
+                     mod_CONFIGURATION.varConfig_RAD_OSNOVNO.varConfig_POLOG_AUTOMATSKI = before
+                     mod_FILESYSTEM.modFile_SaveObject_Serialized(mod_CONFIGURATION.varConfig_RAD_OSNOVNO, P.Dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_Rad_Osnovno)
+                 End Sub)
+        End Try
+    End Sub
+
     ' Servis > Podešavanja ispisa > POS printer računa: OK with a port number too large for an Integer (COM) saves no
     ' half-filled printer settings; the file and the live settings stay as they were and the form takes input again.
     <Fact>

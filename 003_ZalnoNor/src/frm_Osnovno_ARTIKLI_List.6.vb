@@ -93,7 +93,7 @@ Partial Public Class frm_Osnovno_ARTIKLI_List
             ' literal; the % on both sides matches the text anywhere in ar_naziv.
             If varConfig_ADVANCED_SEARCH = True Then
                 ' filtriraj iz objekta
-                Var_CurrentList_Obj.Lista_DView.RowFilter = "ar_naziv LIKE'%" & EscapeLikeValue(search_text) & "%'"
+                Var_CurrentList_Obj.Lista_DView.RowFilter = "ar_naziv LIKE'%" & frm_Pub_LIST_SELECT_MEDIUM.EscapeRowFilterLike(search_text) & "%'"
                 ' The count is read after the RowFilter is set, so the caption shows how many rows
                 ' the filter left.
                 UltraGrid_Main.Text = frm_admin_listSmall_gridCaption_ARTIKLI & " " & UltraGrid_Main.Rows.Count
@@ -107,22 +107,6 @@ Partial Public Class frm_Osnovno_ARTIKLI_List
             Call mod_log_ErrorFileWrite("622231225" & vbNewLine & ex.ToString)
         End Try
     End Sub
-
-    Private Function EscapeLikeValue(ByVal value As String) As String
-        Dim sb As New System.Text.StringBuilder
-        If value Is Nothing Then Return ""
-        For Each c As Char In value
-            Select Case c
-                Case "["c, "]"c, "*"c, "%"c
-                    sb.Append("[").Append(c).Append("]")
-                Case "'"c
-                    sb.Append("''")
-                Case Else
-                    sb.Append(c)
-            End Select
-        Next
-        Return sb.ToString
-    End Function
 
     Private Sub UltraGrid_Main_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles UltraGrid_Main.KeyPress
         Try

@@ -241,7 +241,7 @@ Partial Public Class frm_Skladiste_Report_SKLADISTE_OSNOVNO
             If Me.var_CurrentObj.Filter_Search_Text <> "" Then
                 ' The search matches the text anywhere in the name. Quotes are escaped, and
                 ' * % [ ] typed by the user are matched literally.
-                varRowFilter = varRowFilter & "SirName LIKE'%" & Replace(EscapeLikeText(Me.var_CurrentObj.Filter_Search_Text), "'", "''") & "%'"
+                varRowFilter = varRowFilter & "SirName LIKE'%" & frm_Pub_LIST_SELECT_MEDIUM.EscapeRowFilterLike(Me.var_CurrentObj.Filter_Search_Text) & "%'"
             End If
 
             ' If the expression throws here, the catch logs it and row colours are not
@@ -255,18 +255,6 @@ Partial Public Class frm_Skladiste_Report_SKLADISTE_OSNOVNO
             mod_log_ErrorFileWrite("2004500200" & vbNewLine & ex.ToString)
         End Try
     End Sub
-
-    Private Function EscapeLikeText(ByVal text As String) As String
-        Dim result As String = ""
-        For Each c As Char In text
-            If c = "["c OrElse c = "]"c OrElse c = "*"c OrElse c = "%"c Then
-                result = result & "[" & c & "]"
-            Else
-                result = result & c
-            End If
-        Next
-        Return result
-    End Function
 #End Region
 
 #Region "PUBLIC_BUTTONS"

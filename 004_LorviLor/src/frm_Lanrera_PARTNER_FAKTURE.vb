@@ -213,13 +213,13 @@ Public Class frm_Lanrera_PARTNER_FAKTURE
             UltraGrid_Main.Select()
             UltraGrid_Main.Focus()
         Catch ex As Exception
-
+            mod_log_ErrorFileWrite(ex.ToString)
         End Try
     End Sub
 
     ''' <summary>
-    ''' Fills every detail label from one invoice. Any exception is swallowed, which can leave the
-    ''' panel partly filled.
+    ''' Fills every detail label from one invoice. Any exception is logged and the panel is
+    ''' cleared.
     ''' </summary>
     Public Sub Display_DETALJI_PRIMKA(ByVal in_Primka As cls_lanrera_PARTNER_FAKTURA)
         Try
@@ -269,7 +269,8 @@ Public Class frm_Lanrera_PARTNER_FAKTURE
             mod_ultra_grid_SelectFirstRow(UltraGrid_Main_Detalji)
 
         Catch ex As Exception
-
+            mod_log_ErrorFileWrite(ex.ToString)
+            Display_DETALJI_PRIMKA_CLEAR()
         End Try
     End Sub
 
@@ -551,50 +552,57 @@ Public Class frm_Lanrera_PARTNER_FAKTURE
     End Sub
     ''' <summary>
     ''' Asks for confirmation, then runs the import through the wait form and shows a summary. Any
-    ''' exception is swallowed, so a failure here gives no message and no log entry.
+    ''' exception is logged and reported to the user.
     ''' </summary>
     Public Sub StartOption_POHRANA_U_BLUE_POS()
         Try
-            Dim frm_pom As New frm_Lanrera__PUBLIC_messagebox(str_Lanrera_MsgBox_ASK_UNOS_PRIMKI_U_BLUEPOS, Enum_MessageBox.MSG_QUESTION)
-            frm_pom.ShowDialog()
+            Using frm_pom As New frm_Lanrera__PUBLIC_messagebox(str_Lanrera_MsgBox_ASK_UNOS_PRIMKI_U_BLUEPOS, Enum_MessageBox.MSG_QUESTION)
+                frm_pom.ShowDialog()
 
-            ' Only an OK answer starts the import. Any other result leaves the data untouched.
-            If frm_pom.DialogResult = Windows.Forms.DialogResult.OK Then
-                Dim frm_WAIT As New frm_Lanrera__WAIT_WITH_PROGRESS()
-                ' The wait form receives the same object shown in the grid, so exactly the listed
-                ' invoices are imported.
-                frm_WAIT.CurObj = CurObj
-                frm_WAIT.ShowDialog()
+                ' Only an OK answer starts the import. Any other result leaves the data untouched.
+                If frm_pom.DialogResult = Windows.Forms.DialogResult.OK Then
+                    Using frm_WAIT As New frm_Lanrera__WAIT_WITH_PROGRESS()
+                        ' The wait form receives the same object shown in the grid, so exactly the listed
+                        ' invoices are imported.
+                        frm_WAIT.CurObj = CurObj
+                        frm_WAIT.ShowDialog()
 
-                Dim msgTXT = ""
-                ' Only the error counter decides success. Duplicates and invoices outside the
-                ' business year still count as a successful run.
-                If frm_WAIT.oRes.Main_Counter_ERROR = 0 Then
-                    msgTXT = msgTXT & str_Lanrera_MsgBox_UNOS_PRIMKI_USPJESAN
-                Else
-                    msgTXT = msgTXT & str_Lanrera_MsgBox_UNOS_PRIMKI_NEUSPJESAN
+                        Dim msgTXT = ""
+                        ' Only the error counter decides success. Duplicates and invoices outside the
+                        ' business year still count as a successful run.
+                        If frm_WAIT.oRes.Main_Counter_ERROR = 0 Then
+                            msgTXT = msgTXT & str_Lanrera_MsgBox_UNOS_PRIMKI_USPJESAN
+                        Else
+                            msgTXT = msgTXT & str_Lanrera_MsgBox_UNOS_PRIMKI_NEUSPJESAN
+                        End If
+
+                        ' The counters are read after the wait dialog has closed, so they hold the final
+                        ' totals of the run.
+                        msgTXT = msgTXT & " " & str_Lanrera_PT_BROJ_UNOSA & " " & frm_WAIT.oRes.Main_Counter_INSERTED.ToString & "."
+                        msgTXT = msgTXT & " " & str_Lanrera_PT_BROJ_DUPLIKATA & " " & frm_WAIT.oRes.Main_Counter_DUPLICATED1.ToString & "."
+                        msgTXT = msgTXT & " " & str_Lanrera_PT_BROJ_IZVAN_POSL_GODINE & " " & frm_WAIT.oRes.Main_Counter_IZVAN_POSL_GODINE.ToString & "."
+                        msgTXT = msgTXT & " " & str_Lanrera_PT_BROJ_GRESAKA & " " & frm_WAIT.oRes.Main_Counter_ERROR.ToString & "."
+
+                        ' The message box type follows the error counter again, so the icon always matches
+                        ' the headline chosen above.
+                        If frm_WAIT.oRes.Main_Counter_ERROR = 0 Then
+                            Using frm_pom2 As New frm_Lanrera__PUBLIC_messagebox(msgTXT, Enum_MessageBox.MSG_INFO)
+                                frm_pom2.ShowDialog()
+                            End Using
+                        Else
+                            Using frm_pom2 As New frm_Lanrera__PUBLIC_messagebox(msgTXT, Enum_MessageBox.MSG_ERROR)
+                                frm_pom2.ShowDialog()
+                            End Using
+                        End If
+                    End Using
                 End If
-
-                ' The counters are read after the wait dialog has closed, so they hold the final
-                ' totals of the run.
-                msgTXT = msgTXT & " " & str_Lanrera_PT_BROJ_UNOSA & " " & frm_WAIT.oRes.Main_Counter_INSERTED.ToString & "."
-                msgTXT = msgTXT & " " & str_Lanrera_PT_BROJ_DUPLIKATA & " " & frm_WAIT.oRes.Main_Counter_DUPLICATED1.ToString & "."
-                msgTXT = msgTXT & " " & str_Lanrera_PT_BROJ_IZVAN_POSL_GODINE & " " & frm_WAIT.oRes.Main_Counter_IZVAN_POSL_GODINE.ToString & "."
-                msgTXT = msgTXT & " " & str_Lanrera_PT_BROJ_GRESAKA & " " & frm_WAIT.oRes.Main_Counter_ERROR.ToString & "."
-
-                ' The message box type follows the error counter again, so the icon always matches
-                ' the headline chosen above.
-                If frm_WAIT.oRes.Main_Counter_ERROR = 0 Then
-                    Dim frm_pom2 As New frm_Lanrera__PUBLIC_messagebox(msgTXT, Enum_MessageBox.MSG_INFO)
-                    frm_pom2.ShowDialog()
-                Else
-                    Dim frm_pom2 As New frm_Lanrera__PUBLIC_messagebox(msgTXT, Enum_MessageBox.MSG_ERROR)
-                    frm_pom2.ShowDialog()
-                End If
-            End If
+            End Using
 
         Catch ex As Exception
-
+            mod_log_ErrorFileWrite(ex.ToString)
+            Using frm_err As New frm_Lanrera__PUBLIC_messagebox(str_Lanrera_MsgBox_UNOS_PRIMKI_NEUSPJESAN, Enum_MessageBox.MSG_ERROR)
+                frm_err.ShowDialog()
+            End Using
         End Try
     End Sub
 

@@ -110,7 +110,7 @@ Public Class frm_Lanrera_PARTNER_IOS
             mod_ultra_grid_SelectLastRow(UltraGrid_Main)
 
         Catch ex As Exception
-
+            mod_public.mod_log_ErrorFileWrite("frm_Lanrera_PARTNER_IOS.SetData" & vbNewLine & ex.ToString)
         End Try
     End Sub
 

@@ -69,26 +69,29 @@ Public Class frm_Lanrera__PUBLIC_messagebox
             Dim charsFitted As Integer
             Dim fittedString As String
 
-            Dim labelGraphics As Graphics = Me.lbl_message.CreateGraphics()
-            ' Tries sizes from 24 down to 8 points and keeps the first whose wrapped text is
-            ' shorter than the label. If none fits, the font stays at 8 and AutoEllipsis cuts the
-            ' text.
-            For fontSizeCurrent As Integer = MaxFontSize To MinFontSize Step -1
-                Me.lbl_message.Font = New Font(Me.lbl_message.Font.FontFamily, fontSizeCurrent, FontStyle.Bold)
+            Using labelGraphics As Graphics = Me.lbl_message.CreateGraphics()
+                ' Tries sizes from 24 down to 8 points and keeps the first whose wrapped text is
+                ' shorter than the label. If none fits, the font stays at 8 and AutoEllipsis cuts the
+                ' text.
+                For fontSizeCurrent As Integer = MaxFontSize To MinFontSize Step -1
+                    Dim previousFont As Font = Me.lbl_message.Font
+                    Me.lbl_message.Font = New Font(previousFont.FontFamily, fontSizeCurrent, FontStyle.Bold)
+                    If fontSizeCurrent < MaxFontSize Then previousFont.Dispose()
 
-                ' The 1000-pixel height lets MeasureString wrap the text at the label width
-                ' without cutting it off, so the measured height shows the real space needed.
-                Dim mySize As New SizeF(lbl_message.Width, 1000.0F)
-                objectName.Trimming = StringTrimming.Character
-                objSize = labelGraphics.MeasureString(Me.lbl_message.Text, Me.lbl_message.Font, mySize, objectName, charsFitted, linesFilled)
-                fittedString = Me.lbl_message.Text.Substring(0, charsFitted)
+                    ' The 1000-pixel height lets MeasureString wrap the text at the label width
+                    ' without cutting it off, so the measured height shows the real space needed.
+                    Dim mySize As New SizeF(lbl_message.Width, 1000.0F)
+                    objectName.Trimming = StringTrimming.Character
+                    objSize = labelGraphics.MeasureString(Me.lbl_message.Text, Me.lbl_message.Font, mySize, objectName, charsFitted, linesFilled)
+                    fittedString = Me.lbl_message.Text.Substring(0, charsFitted)
 
-                ' Strictly shorter than the label, which is 96 high, so text measuring exactly 96
-                ' moves on to the next smaller size.
-                If Me.lbl_message.Height > objSize.Height Then
-                    Exit Sub
-                End If
-            Next
+                    ' Strictly shorter than the label, which is 96 high, so text measuring exactly 96
+                    ' moves on to the next smaller size.
+                    If Me.lbl_message.Height > objSize.Height Then
+                        Exit Sub
+                    End If
+                Next
+            End Using
         Catch ex As Exception
             mod_public.mod_log_ErrorFileWrite("42023343523" & vbNewLine & ex.ToString)
         End Try

@@ -211,6 +211,9 @@ Public Class cls_lanrera_PARTNER_FAKTURE
 
         Raw_JSON_Full = in_Raw_JSON_Full
 
+        Primke_List.Clear()
+        DTable_Primke.Rows.Clear()
+
         ' An empty "Rows" object gives Nothing here, so no invoice is read and the three Count_
         ' sums stay 0.
         Dim Json_Primka As JToken = Json_Obj_Primke.First
@@ -223,9 +226,8 @@ Public Class cls_lanrera_PARTNER_FAKTURE
 
             Dim New_Entry As New cls_lanrera_PARTNER_FAKTURA
 
-            ' The invoice number comes from the token path, not a data field. It equals the
-            ' property name only while the name needs no bracket escaping in the path.
-            New_Entry.str_BROJ_RACUNA = Json_Primka.Path.Replace("Rows.", "")
+            ' The invoice number is the property name, not a data field.
+            New_Entry.str_BROJ_RACUNA = CType(Json_Primka, JProperty).Name
 
             ' First of a property is its value, here the header array.
             Json_Primka_HEADER = Json_Primka.First
@@ -352,6 +354,10 @@ Public Class cls_lanrera_PARTNER_IOS
     Public Sub FILL_ALL(in_Raw_JSON_Full As String)
 
         Raw_JSON_Full = in_Raw_JSON_Full
+
+        Total_DUG = 0
+        Total_POT = 0
+        Total_SALDO = 0
 
         DTable_IOS = New DataTable
         DTable_IOS.Columns.Add("KONTO", Type.GetType("System.String"))

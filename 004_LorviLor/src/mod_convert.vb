@@ -38,10 +38,10 @@ Module mod_convert
 
             If iImput.StartsWith(".") Then
                 iImput = "0" + iImput
-                Return CDbl(iImput)
+                Return Double.Parse(iImput, System.Globalization.CultureInfo.InvariantCulture)
             End If
 
-            Return CDbl(iImput)
+            Return Double.Parse(iImput, System.Globalization.CultureInfo.InvariantCulture)
 
         Catch ex As Exception
             Return 0

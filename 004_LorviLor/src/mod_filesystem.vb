@@ -5,10 +5,13 @@ Public Module mod_filesystem
 
     Function modFile_SaveObject_Serialized(ByVal in_object As Object, ByVal full_path As String) As Boolean
         Dim binaryFormatter As New BinaryFormatter
-        Dim FS As New FileStream(full_path, FileMode.OpenOrCreate, FileAccess.Write)
-        binaryFormatter.Serialize(FS, in_object)
-        FS.Flush()
-        FS.Close()
+        Dim FS As New FileStream(full_path, FileMode.Create, FileAccess.Write)
+        Try
+            binaryFormatter.Serialize(FS, in_object)
+            FS.Flush()
+        Finally
+            FS.Close()
+        End Try
         binaryFormatter = Nothing
         FS = Nothing
         Return True
@@ -22,8 +25,11 @@ Public Module mod_filesystem
                 Dim binaryFormatter As New BinaryFormatter
                 Dim FS As New FileStream(full_path, FileMode.Open, FileAccess.Read)
                 Dim ObjReturn As Object
-                ObjReturn = binaryFormatter.Deserialize(FS)
-                FS.Close()
+                Try
+                    ObjReturn = binaryFormatter.Deserialize(FS)
+                Finally
+                    FS.Close()
+                End Try
                 FS = Nothing
                 binaryFormatter = Nothing
                 Return ObjReturn

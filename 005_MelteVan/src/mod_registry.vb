@@ -24,6 +24,7 @@ Public Module mod_registry
         If (self_key Is Nothing) Then
             Return False
         Else
+            self_key.Close()
             Return True
         End If
     End Function
@@ -46,11 +47,13 @@ Public Module mod_registry
         Dim Result As Boolean
         Dim reg_key As RegistryKey = [mod_registry_GET_KEY](str_RegKey_MAIN & "\" & main_key)
         reg_key.SetValue(sub_key_name, sub_key_value)
+        reg_key.Close()
         Return Result
     End Function
     Public Function mod_registry_SubKey_Get_Value(main_key As String, sub_key_name As String) As String
         Dim reg_key As RegistryKey = [mod_registry_GET_KEY](str_RegKey_MAIN & "\" & main_key)
         Dim Result As String = CStr(reg_key.GetValue(sub_key_name))
+        reg_key.Close()
         Return Result
     End Function
 

@@ -68,38 +68,47 @@ Module mod_sharp_lib
     Public Sub SharpZipLib_DECOMPRESS_ZIP_FILE(in_FileZipPath As String, in_OutputFolder As String, in_Password As String)
         Dim zip As ZipFile = Nothing
         Dim fs As FileStream = File.OpenRead(in_FileZipPath)
-        zip = New ZipFile(fs)
+        Try
+            zip = New ZipFile(fs)
 
-        If Not String.IsNullOrEmpty(in_Password) Then
-            zip.Password = in_Password
-        End If
-
-        ' Walk the enclosed entries.
-        For Each entry As ZipEntry In zip
-
-            If (entry.IsFile = False) Then
-                Continue For
+            If Not String.IsNullOrEmpty(in_Password) Then
+                zip.Password = in_Password
             End If
 
-            Dim entryFileName = entry.Name
+            ' Walk the enclosed entries.
+            For Each entry As ZipEntry In zip
 
-            Dim buffer = New Byte(4095) {}
-            Dim zipStream = zip.GetInputStream(entry)
+                If (entry.IsFile = False) Then
+                    Continue For
+                End If
 
-            ' Manipulate the output filename here as desired.
-            Dim fullZipToPath = Path.Combine(in_OutputFolder, entryFileName)
-            Dim directoryName = Path.GetDirectoryName(fullZipToPath)
-            If (directoryName.Length > 0) Then
-                Directory.CreateDirectory(directoryName)
-            End If
+                Dim entryFileName = entry.Name
 
-            ' Unzip file in buffered chunks. This is just as fast as unpacking
-            ' to a buffer the full size of the file, but does not waste memory.
-            Using streamWriter As FileStream = File.Create(fullZipToPath)
-                StreamUtils.Copy(zipStream, streamWriter, buffer)
-            End Using
+                Dim buffer = New Byte(4095) {}
+                Dim zipStream = zip.GetInputStream(entry)
 
-        Next
+                ' Manipulate the output filename here as desired.
+                Dim fullZipToPath = Path.GetFullPath(Path.Combine(in_OutputFolder, entryFileName))
+                Dim rootPath = Path.GetFullPath(in_OutputFolder).TrimEnd(Path.DirectorySeparatorChar, Path.AltDirectorySeparatorChar) & Path.DirectorySeparatorChar
+                If Not fullZipToPath.StartsWith(rootPath, StringComparison.OrdinalIgnoreCase) Then
+                    Throw New InvalidDataException("Zip entry resolves outside the output folder: " & entryFileName)
+                End If
+                Dim directoryName = Path.GetDirectoryName(fullZipToPath)
+                If (directoryName.Length > 0) Then
+                    Directory.CreateDirectory(directoryName)
+                End If
+
+                ' Unzip file in buffered chunks. This is just as fast as unpacking
+                ' to a buffer the full size of the file, but does not waste memory.
+                Using streamWriter As FileStream = File.Create(fullZipToPath)
+                    StreamUtils.Copy(zipStream, streamWriter, buffer)
+                End Using
+
+            Next
+        Finally
+            If zip IsNot Nothing Then zip.Close()
+            fs.Close()
+        End Try
 
     End Sub
 

@@ -415,7 +415,7 @@ Public Class cls_mal_DB
                 Res.Proknjizeno = DB_Database_To_App_GetBoolean(DS.Tables(0).Rows(0).Item("pr_proknjizeno"))
 
                 Res.StornoSign = DB_Database_To_App_GetText(DS.Tables(0).Rows(0).Item("pr_storno_sign"))
-                Res.Storno_ID = DB_Database_To_App_GetNumeric(DS.Tables(0).Rows(0).Item("pr_storno_sign"))
+                Res.Storno_ID = DB_Database_To_App_GetNumeric(DS.Tables(0).Rows(0).Item("pr_storno_id_fk"))
                 Res.Storno_pr_sys_broj = DB_Database_To_App_GetNumeric(DS.Tables(0).Rows(0).Item("pr_sys_broj_storno"))
                 Res.Storno_pr_broj = DB_Database_To_App_GetText(DS.Tables(0).Rows(0).Item("pr_broj_storno"))
 

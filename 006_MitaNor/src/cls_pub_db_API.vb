@@ -98,8 +98,7 @@ Public Class cls_pub_db_API : Implements IDisposable
 
                 Command = New SqlCommand(SQL, Connection)
                 'Determine whether the SQL can be interpreted by the SqlClient, or if it is a stored proc.  If it is a proc, set teh command type to StoredProcedure
-                If Not SQL.ToUpper.StartsWith("SELECT ") And Not SQL.ToUpper.StartsWith("INSERT ") _
-                 And Not SQL.ToUpper.StartsWith("UPDATE ") And Not SQL.ToUpper.StartsWith("DELETE ") Then
+                If System.Text.RegularExpressions.Regex.IsMatch(SQL.Trim(), "^(\[[^\]]*\]|[^\s\[])*$") Then
                     Command.CommandType = CommandType.StoredProcedure
                 End If
 
@@ -206,6 +205,7 @@ Public Class cls_pub_db_API : Implements IDisposable
             InitializeDataAdapter()
             DataAdapter.Fill(oDataTable)
         Catch ex As SqlException
+            Throw New Exception(ex.Message, ex.InnerException)
         Finally
             ' Command is cleared here too, so the next call builds a new one from the current SQL.
             Command.Dispose()
@@ -237,8 +237,10 @@ Public Class cls_pub_db_API : Implements IDisposable
         Try
             OpenConnection()
             ' The first column of the first row is converted to Integer; no rows gives Nothing,
-            ' which converts to 0.
-            Return Me.Command.ExecuteScalar()
+            ' which converts to 0, and a database NULL also gives 0.
+            Dim result As Object = Me.Command.ExecuteScalar()
+            If result Is DBNull.Value Then Return 0
+            Return result
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
         Finally

@@ -211,6 +211,8 @@ Public Class cls_pub_db_EXTERNAL
                 ' Stops at the first rejected line. No transaction is opened here, so the header
                 ' and earlier lines already sent are not rolled back by this code.
                 If DB_retMSG_Stavke <> "" Then
+                    DB_obj.Dispose()
+                    DB_obj_Stavke.Dispose()
                     Throw New Exception(DB_retMSG_Stavke)
                 End If
             Next
@@ -309,6 +311,7 @@ Public Class cls_pub_db_EXTERNAL
             End If
             ' A non-empty error text turns a finished call into an exception.
             If DB_retMSG <> "" Then
+                DB_obj.Dispose()
                 Throw New Exception(DB_retMSG)
             End If
 
@@ -397,7 +400,7 @@ Public Class cls_pub_db_EXTERNAL
                 DB_obj_Stavke.AddParameter("@nPs_tot_pdv", SqlDbType.Decimal, 20, InObj.ArtikliList_DView.Item(i).Item("ps_tot_pdv"))
                 DB_obj_Stavke.AddParameter("@nPs_tot_ukupno", SqlDbType.Decimal, 20, InObj.ArtikliList_DView.Item(i).Item("ps_tot_ukupno"))
                 'pekara nema povratne naknade, vec je ubrojana u iznos
-                DB_obj_Stavke.AddParameter("@nPs_tot_povratna_naknada", SqlDbType.Decimal, 20, 1)
+                DB_obj_Stavke.AddParameter("@nPs_tot_povratna_naknada", SqlDbType.Decimal, 20, 0)
 
                 DB_retVal_Stavke = DB_obj_Stavke.ExecuteStoredProcedure
 
@@ -407,6 +410,8 @@ Public Class cls_pub_db_EXTERNAL
                     DB_retMSG_Stavke = ""
                 End If
                 If DB_retMSG_Stavke <> "" Then
+                    DB_obj.Dispose()
+                    DB_obj_Stavke.Dispose()
                     Throw New Exception(DB_retMSG_Stavke)
                 End If
             Next
@@ -496,6 +501,8 @@ Public Class cls_pub_db_EXTERNAL
                     DB_retMSG_Stavke = ""
                 End If
                 If DB_retMSG_Stavke <> "" Then
+                    DB_obj.Dispose()
+                    DB_obj_Stavke.Dispose()
                     Throw New Exception(DB_retMSG_Stavke)
                 End If
             Next

@@ -278,6 +278,7 @@ Public Class frm_mal_DNEVNI_IZVJESTAJ_MAIN
             If frmToOpen.Cntr_ERR <> 0 Then
                 txt_debug.AppendText("*****  Broj grešaka: " & frmToOpen.Cntr_ERR & vbNewLine)
             End If
+            frmToOpen.Dispose()
             txt_debug.AppendText("*************************" + vbNewLine)
             ' The file is written from the text box after the footer is added, so it holds the
             ' header, every logged entry and the footer. It is written whether or not errors

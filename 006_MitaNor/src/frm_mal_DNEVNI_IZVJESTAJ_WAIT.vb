@@ -84,6 +84,12 @@ Public Class frm_mal_DNEVNI_IZVJESTAJ_WAIT
                 ' Counter_CURRENT, so the bar still reaches 100.
                 Try
 
+                    var_AR_NAZ = ""
+                    var_AR_SIF = 0
+                    var_NP_SORT = 0
+                    var_CIJENA = 0
+                    var_KOLICINA = 0
+
                     var_DAT = DB_Database_To_App_GetDate(MainDTable.Rows(ITERATION).Item("rz_dan"))
                     var_AR_NAZ = DB_Database_To_App_GetText(MainDTable.Rows(ITERATION).Item("ar_naziv"))
                     var_AR_SIF = DB_Database_To_App_GetNumeric(MainDTable.Rows(ITERATION).Item("ar_sifra"))
@@ -111,8 +117,8 @@ Public Class frm_mal_DNEVNI_IZVJESTAJ_WAIT
 
                 Catch ex As Exception
                     ProgObj.CurrentItem_MAIN = ""
-                    ' If a read fails partway, fields not yet read still hold the previous row's
-                    ' values.
+                    ' If a read fails partway, fields not yet read still hold the empty values set
+                    ' at the start of this row.
                     ProgObj.CurrentItem = ("GREŠKA    Naziv: " + var_AR_NAZ + " - Šifra: " + var_AR_SIF.ToString + " - Kol: " + var_KOLICINA.ToString("####,##0.00") + " - Cijena: " + var_CIJENA.ToString("####,##0.00") + " - Plaćanje: " + var_NP_SORT.ToString)
 
                     ProgObj.ErrorText = ex.Message

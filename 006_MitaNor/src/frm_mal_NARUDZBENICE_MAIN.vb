@@ -182,6 +182,7 @@ Public Class frm_mal_NARUDZBENICE_MAIN
             If oFrm.Cntr_ERR <> 0 Then
                 Me.txt_debug.AppendText("*****  Broj grešaka: " & oFrm.Cntr_ERR & vbCrLf)
             End If
+            oFrm.Dispose()
 
             Me.txt_debug.AppendText("*************************" & vbCrLf)
 

@@ -84,6 +84,7 @@ Public Class frm_mal_NARUDZBENICE_WAIT
             For i = 0 To cnt - 1
 
                 ' A failing order is logged and counted, and the loop goes on with the next one.
+                oNarudzbenica = New cls_mal_NARUDZBENICA
                 Try
                     iNarudzbeniceID = DB_Database_To_App_GetNumeric(Narudzbenice_DTable.Rows(i).Item("nz_id_pk"))
                     oNarudzbenica = oDB.DBase_Get_NARUDZBENICA_BY_ID(iNarudzbeniceID)

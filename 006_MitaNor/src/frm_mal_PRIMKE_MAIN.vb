@@ -256,6 +256,7 @@ Public Class frm_mal_PRIMKE_MAIN
 
             ' The error line is printed only when at least one error was counted.
             If frm_WAIT.Cntr_ERR <> 0 Then txt_debug.AppendText("*****  Broj grešaka: " & frm_WAIT.Cntr_ERR & vbNewLine)
+            frm_WAIT.Dispose()
             txt_debug.AppendText("*************************" & vbNewLine)
 
             'zapis log filea

@@ -58,6 +58,7 @@ Public Class frm_mal_PRIMKE_WAIT
             For i As Integer = 0 To Br_Rows_primke - 1
                 Try
                     'CITANJE PODATAKA IZ db_mal
+                    PRIMKA_ZAGLAVLJE = Nothing
                     ID_Primke = DB_Database_To_App_GetNumeric(Primke_DTable.Rows(i).Item("pr_id_pk"))
                     PRIMKA_ZAGLAVLJE = objDbase_Mal.DBase_Get_PRIMKA_BY_ID(ID_Primke)
 
@@ -79,7 +80,7 @@ Public Class frm_mal_PRIMKE_WAIT
                 Catch ex As Exception
 
                     ProgObj.CurrentItem_MAIN = ""
-                    ProgObj.CurrentItem = "GREŠKA       PRIMKA - br: " & PRIMKA_ZAGLAVLJE.Broj
+                    ProgObj.CurrentItem = "GREŠKA       PRIMKA - br: " & If(PRIMKA_ZAGLAVLJE Is Nothing, "", CStr(PRIMKA_ZAGLAVLJE.Broj))
                     ProgObj.ErrorText = ex.Message
 
                     ' Both success and failure advance the counter, so it still reaches

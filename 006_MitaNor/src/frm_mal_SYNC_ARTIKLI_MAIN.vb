@@ -204,6 +204,7 @@ Public Class frm_mal_SYNC_ARTIKLI_MAIN
 							Else
 								MessageBox.Show("Postupak sinhronizacije artikala završen je sa prisutnim greškama!", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 							End If
+							frm_SYNC_ARTIKLI_WAIT.Dispose()
 					End If
 
 		Catch ex As Exception

@@ -200,7 +200,7 @@ Public Class frm_mal_SYNC_ARTIKLI_WAIT
         Dim Item_PDV_POSTOTAK As String
         Dim Item_PDV_GRUPA_ARTIKLA As String
         Dim Item_Kategorija_Nr As Integer
-        Dim Item_Cijena_Dobavljac_Vpc As Integer
+        Dim Item_Cijena_Dobavljac_Vpc As Double
         Dim Item_PDV_DOB As Double
 
         Dim PDV_ROW As DataRow
@@ -234,8 +234,8 @@ Public Class frm_mal_SYNC_ARTIKLI_WAIT
                 Item_PDV_POSTOTAK = DB_Database_To_App_GetNumeric(Artikli_DTable.Rows(I)("pant_pdv_stopa"))
                 Item_PDV_GRUPA_ARTIKLA = DB_Database_To_App_GetText(Artikli_DTable.Rows(I)("pant_grupa"))
                 Item_Kategorija_Nr = DB_Database_To_App_GetNumeric(Artikli_DTable.Rows(I)("pant_ar_kategorija_MAL"))
-                ' This column is rounded to a whole number, so 3.60 becomes 4.
-                Item_Cijena_Dobavljac_Vpc = CInt(DB_Database_To_App_GetNumeric(Artikli_DTable.Rows(I)("pant_dobavljac_cijena_vpc")))
+                ' This column keeps its fractional part, so 3.60 stays 3.60.
+                Item_Cijena_Dobavljac_Vpc = DB_Database_To_App_GetNumeric(Artikli_DTable.Rows(I)("pant_dobavljac_cijena_vpc"))
                 Item_PDV_DOB = DB_Database_To_App_GetNumeric(Artikli_DTable.Rows(I)("pant_dobavljac_pdv_stopa"))
 
                 '' validation     
@@ -318,7 +318,11 @@ Public Class frm_mal_SYNC_ARTIKLI_WAIT
                 NewA.Naziv = Item_Naziv
                 ' This derives the net price from retail price 1. Example: 12.50 at 25 % gives 100
                 ' * 12.50 / 125 = 10.00.
-                NewA.Cijena_VPC = 100 * Item_Cijena_MPC_1 / (100 + Item_PDV_POSTOTAK)
+                If Item_PDV_POSTOTAK <> -1 Then
+                    NewA.Cijena_VPC = 100 * Item_Cijena_MPC_1 / (100 + Item_PDV_POSTOTAK)
+                Else
+                    NewA.Cijena_VPC = Item_Cijena_MPC_1
+                End If
                 NewA.Cijena_MPC_1 = Item_Cijena_MPC_1
                 NewA.Cijena_MPC_2 = Item_Cijena_MPC_2
                 NewA.Cijena_MPC_3 = Item_Cijena_MPC_3

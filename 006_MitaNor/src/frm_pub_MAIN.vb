@@ -191,27 +191,28 @@ Public Class frm_pub_MAIN
                 Exit Sub
             End If
 
-            Dim obj_frm_pub_WAIT As New frm_pub_WAIT
+            Using obj_frm_pub_WAIT As New frm_pub_WAIT
 
-            ' The action must be set before ShowDialog, because ShowDialog blocks until the wait
-            ' form closes.
-            obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.TEST_DATABASE_EXTERNAL1
-            obj_frm_pub_WAIT.ShowDialog()
-            ' Repaints this form where the wait dialog was before the next dialog opens.
-            Me.Refresh()
-            System.Windows.Forms.Application.DoEvents()
+                ' The action must be set before ShowDialog, because ShowDialog blocks until the wait
+                ' form closes.
+                obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.TEST_DATABASE_EXTERNAL1
+                obj_frm_pub_WAIT.ShowDialog()
+                ' Repaints this form where the wait dialog was before the next dialog opens.
+                Me.Refresh()
+                System.Windows.Forms.Application.DoEvents()
 
-            ' There are two failure paths. A result other than OK shows only m_bw_ErrMess. An OK
-            ' result with non-empty m_bw_ErrMess means the test ran and the connection failed.
-            If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
-                If (obj_frm_pub_WAIT.m_bw_ErrMess = "") Then
-                    MessageBox.Show("Veza na centralni server uspješna!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                ' There are two failure paths. A result other than OK shows only m_bw_ErrMess. An OK
+                ' result with non-empty m_bw_ErrMess means the test ran and the connection failed.
+                If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
+                    If (obj_frm_pub_WAIT.m_bw_ErrMess = "") Then
+                        MessageBox.Show("Veza na centralni server uspješna!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Else
+                        MessageBox.Show("Veza na centralni server nije uspješna!" & vbNewLine & obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    End If
                 Else
-                    MessageBox.Show("Veza na centralni server nije uspješna!" & vbNewLine & obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
-            Else
-                MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString(), "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -241,23 +242,25 @@ Public Class frm_pub_MAIN
     ''' </summary>
     Public Sub StartOption_Ugo_SINHRONIZACIJA_ARTIKALA()
         Try
-            Dim obj_frm_pub_WAIT As New frm_pub_WAIT
+            Using obj_frm_pub_WAIT As New frm_pub_WAIT
 
-            obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.SINHRONIZACIJA_ARTIKALA_UGO
-            obj_frm_pub_WAIT.ShowDialog()
-            Me.Refresh()
-            System.Windows.Forms.Application.DoEvents()
-            If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
-                ' The catering sync expects a DataSet from the wait form, but the retail sync
-                ' expects a DataTable. A different type makes CType throw, and the Catch below
-                ' reports it.
-                Dim DS As DataSet = CType(obj_frm_pub_WAIT.ResObj, DataSet)
-                Dim obj_frm_ugo_SYNC_ARTIKLI_MAIN As New frm_ugo_SYNC_ARTIKLI_MAIN
-                obj_frm_ugo_SYNC_ARTIKLI_MAIN.SetData(DS)
-                obj_frm_ugo_SYNC_ARTIKLI_MAIN.ShowDialog()
-            Else
-                MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
+                obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.SINHRONIZACIJA_ARTIKALA_UGO
+                obj_frm_pub_WAIT.ShowDialog()
+                Me.Refresh()
+                System.Windows.Forms.Application.DoEvents()
+                If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
+                    ' The catering sync expects a DataSet from the wait form, but the retail sync
+                    ' expects a DataTable. A different type makes CType throw, and the Catch below
+                    ' reports it.
+                    Dim DS As DataSet = CType(obj_frm_pub_WAIT.ResObj, DataSet)
+                    Using obj_frm_ugo_SYNC_ARTIKLI_MAIN As New frm_ugo_SYNC_ARTIKLI_MAIN
+                        obj_frm_ugo_SYNC_ARTIKLI_MAIN.SetData(DS)
+                        obj_frm_ugo_SYNC_ARTIKLI_MAIN.ShowDialog()
+                    End Using
+                Else
+                    MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.ToString(), "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -276,28 +279,30 @@ Public Class frm_pub_MAIN
                 Exit Sub
             End If
 
-            Dim obj_frm_pub_WAIT As New frm_pub_WAIT
+            Using obj_frm_pub_WAIT As New frm_pub_WAIT
 
-            obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.PRODANI_ARTIKALI_UGO
+                obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.PRODANI_ARTIKALI_UGO
 
-            ' The remembered day changes only after the picker returns OK, so cancelling keeps the
-            ' previous choice. The same value goes to the wait form and to the report form, so the
-            ' query and the report use one day.
-            LastSelected_Day = my_frm_pub_SELECT_DAY.var_SelectedDay
-            ' The argument must be set before ShowDialog for the same reason as the action.
-            obj_frm_pub_WAIT.ArgumentObj = LastSelected_Day
+                ' The remembered day changes only after the picker returns OK, so cancelling keeps the
+                ' previous choice. The same value goes to the wait form and to the report form, so the
+                ' query and the report use one day.
+                LastSelected_Day = my_frm_pub_SELECT_DAY.var_SelectedDay
+                ' The argument must be set before ShowDialog for the same reason as the action.
+                obj_frm_pub_WAIT.ArgumentObj = LastSelected_Day
 
-            obj_frm_pub_WAIT.ShowDialog()
-            Me.Refresh()
-            System.Windows.Forms.Application.DoEvents()
-            If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
-                Dim DT As DataTable = CType(obj_frm_pub_WAIT.ResObj, DataTable)
-                Dim obj_frm_ugo_DNEVNI_IZVJESTAJ_MAIN As New frm_ugo_DNEVNI_IZVJESTAJ_MAIN
-                obj_frm_ugo_DNEVNI_IZVJESTAJ_MAIN.SetData(LastSelected_Day, DT)
-                obj_frm_ugo_DNEVNI_IZVJESTAJ_MAIN.ShowDialog()
-            Else
-                MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
+                obj_frm_pub_WAIT.ShowDialog()
+                Me.Refresh()
+                System.Windows.Forms.Application.DoEvents()
+                If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
+                    Dim DT As DataTable = CType(obj_frm_pub_WAIT.ResObj, DataTable)
+                    Using obj_frm_ugo_DNEVNI_IZVJESTAJ_MAIN As New frm_ugo_DNEVNI_IZVJESTAJ_MAIN
+                        obj_frm_ugo_DNEVNI_IZVJESTAJ_MAIN.SetData(LastSelected_Day, DT)
+                        obj_frm_ugo_DNEVNI_IZVJESTAJ_MAIN.ShowDialog()
+                    End Using
+                Else
+                    MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString(), "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -309,20 +314,22 @@ Public Class frm_pub_MAIN
     ''' </summary>
     Public Sub StartOption_Ugo_UPLOAD_PRIMKE()
         Try
-            Dim obj_frm_pub_WAIT As New frm_pub_WAIT
+            Using obj_frm_pub_WAIT As New frm_pub_WAIT
 
-            obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.PRIMKE_UGO
-            obj_frm_pub_WAIT.ShowDialog()
-            Me.Refresh()
-            System.Windows.Forms.Application.DoEvents()
-            If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
-                Dim DT As DataTable = CType(obj_frm_pub_WAIT.ResObj, DataTable)
-                Dim obj_frm_ugo_PRIMKE_MAIN As New frm_ugo_PRIMKE_MAIN
-                obj_frm_ugo_PRIMKE_MAIN.SetData(DT)
-                obj_frm_ugo_PRIMKE_MAIN.ShowDialog()
-            Else
-                MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
+                obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.PRIMKE_UGO
+                obj_frm_pub_WAIT.ShowDialog()
+                Me.Refresh()
+                System.Windows.Forms.Application.DoEvents()
+                If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
+                    Dim DT As DataTable = CType(obj_frm_pub_WAIT.ResObj, DataTable)
+                    Using obj_frm_ugo_PRIMKE_MAIN As New frm_ugo_PRIMKE_MAIN
+                        obj_frm_ugo_PRIMKE_MAIN.SetData(DT)
+                        obj_frm_ugo_PRIMKE_MAIN.ShowDialog()
+                    End Using
+                Else
+                    MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString(), "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -338,25 +345,26 @@ Public Class frm_pub_MAIN
                 Exit Sub
             End If
 
-            Dim obj_frm_pub_WAIT As New frm_pub_WAIT
+            Using obj_frm_pub_WAIT As New frm_pub_WAIT
 
-            obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.TEST_DATABASE_BLUE_POS_UGO1
-            obj_frm_pub_WAIT.ShowDialog()
-            Me.Refresh()
-            System.Windows.Forms.Application.DoEvents()
-            If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
-                ' Unlike the server test, this test returns its outcome in ResObj as text, and
-                ' non-empty text is the connection error.
-                Dim msg As String = CStr(obj_frm_pub_WAIT.ResObj)
+                obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.TEST_DATABASE_BLUE_POS_UGO1
+                obj_frm_pub_WAIT.ShowDialog()
+                Me.Refresh()
+                System.Windows.Forms.Application.DoEvents()
+                If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
+                    ' Unlike the server test, this test returns its outcome in ResObj as text, and
+                    ' non-empty text is the connection error.
+                    Dim msg As String = CStr(obj_frm_pub_WAIT.ResObj)
 
-                If (msg = "") Then
-                    MessageBox.Show("Veza na Blue POS bazu podataka uspješna!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    If (msg = "") Then
+                        MessageBox.Show("Veza na Blue POS bazu podataka uspješna!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Else
+                        MessageBox.Show("Veza na Blue POS bazu podataka nije uspješna!" & vbNewLine & msg, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    End If
                 Else
-                    MessageBox.Show("Veza na Blue POS bazu podataka nije uspješna!" & vbNewLine & msg, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
-            Else
-                MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString(), "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -372,20 +380,22 @@ Public Class frm_pub_MAIN
     ''' </summary>
     Public Sub StartOption_Mal_SINHRONIZACIJA_ARTIKALA()
         Try
-            Dim obj_frm_pub_WAIT As New frm_pub_WAIT
+            Using obj_frm_pub_WAIT As New frm_pub_WAIT
 
-            obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.SINHRONIZACIJA_ARTIKALA_MAL
-            obj_frm_pub_WAIT.ShowDialog()
-            Me.Refresh()
-            System.Windows.Forms.Application.DoEvents()
-            If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
-                Dim DT As DataTable = CType(obj_frm_pub_WAIT.ResObj, DataTable)
-                Dim obj_frm_mal_SYNC_ARTIKLI_MAIN As New frm_mal_SYNC_ARTIKLI_MAIN
-                obj_frm_mal_SYNC_ARTIKLI_MAIN.SetData(DT)
-                obj_frm_mal_SYNC_ARTIKLI_MAIN.ShowDialog()
-            Else
-                MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
+                obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.SINHRONIZACIJA_ARTIKALA_MAL
+                obj_frm_pub_WAIT.ShowDialog()
+                Me.Refresh()
+                System.Windows.Forms.Application.DoEvents()
+                If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
+                    Dim DT As DataTable = CType(obj_frm_pub_WAIT.ResObj, DataTable)
+                    Using obj_frm_mal_SYNC_ARTIKLI_MAIN As New frm_mal_SYNC_ARTIKLI_MAIN
+                        obj_frm_mal_SYNC_ARTIKLI_MAIN.SetData(DT)
+                        obj_frm_mal_SYNC_ARTIKLI_MAIN.ShowDialog()
+                    End Using
+                Else
+                    MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.ToString(), "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -415,24 +425,26 @@ Public Class frm_pub_MAIN
                 Exit Sub
             End If
 
-            Dim obj_frm_pub_WAIT As New frm_pub_WAIT
-            obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.PRODANI_ARTIKALI_MAL
+            Using obj_frm_pub_WAIT As New frm_pub_WAIT
+                obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.PRODANI_ARTIKALI_MAL
 
-            LastSelected_Day = my_frm_pub_SELECT_DAY.var_SelectedDay
-            obj_frm_pub_WAIT.ArgumentObj = LastSelected_Day
+                LastSelected_Day = my_frm_pub_SELECT_DAY.var_SelectedDay
+                obj_frm_pub_WAIT.ArgumentObj = LastSelected_Day
 
-            obj_frm_pub_WAIT.ShowDialog()
-            Me.Refresh()
-            System.Windows.Forms.Application.DoEvents()
-            If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
-                Dim DT As DataTable = CType(obj_frm_pub_WAIT.ResObj, DataTable)
+                obj_frm_pub_WAIT.ShowDialog()
+                Me.Refresh()
+                System.Windows.Forms.Application.DoEvents()
+                If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
+                    Dim DT As DataTable = CType(obj_frm_pub_WAIT.ResObj, DataTable)
 
-                Dim obj_frm_mal_DNEVNI_IZVJESTAJ_MAIN As New frm_mal_DNEVNI_IZVJESTAJ_MAIN
-                obj_frm_mal_DNEVNI_IZVJESTAJ_MAIN.SetData(LastSelected_Day, DT)
-                obj_frm_mal_DNEVNI_IZVJESTAJ_MAIN.ShowDialog()
-            Else
-                MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
+                    Using obj_frm_mal_DNEVNI_IZVJESTAJ_MAIN As New frm_mal_DNEVNI_IZVJESTAJ_MAIN
+                        obj_frm_mal_DNEVNI_IZVJESTAJ_MAIN.SetData(LastSelected_Day, DT)
+                        obj_frm_mal_DNEVNI_IZVJESTAJ_MAIN.ShowDialog()
+                    End Using
+                Else
+                    MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString(), "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -445,21 +457,23 @@ Public Class frm_pub_MAIN
     Public Sub StartOption_Mal_UPLOAD_PRIMKE()
         Try
 
-            Dim obj_frm_pub_WAIT As New frm_pub_WAIT
+            Using obj_frm_pub_WAIT As New frm_pub_WAIT
 
-            obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.PRIMKE_MAL
-            obj_frm_pub_WAIT.ShowDialog()
-            Me.Refresh()
-            System.Windows.Forms.Application.DoEvents()
+                obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.PRIMKE_MAL
+                obj_frm_pub_WAIT.ShowDialog()
+                Me.Refresh()
+                System.Windows.Forms.Application.DoEvents()
 
-            If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
-                Dim DT As DataTable = CType(obj_frm_pub_WAIT.ResObj, DataTable)
-                Dim obj_frm_mal_PRIMKE_MAIN As New frm_mal_PRIMKE_MAIN
-                obj_frm_mal_PRIMKE_MAIN.SetData(DT)
-                obj_frm_mal_PRIMKE_MAIN.ShowDialog()
-            Else
-                MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
+                If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
+                    Dim DT As DataTable = CType(obj_frm_pub_WAIT.ResObj, DataTable)
+                    Using obj_frm_mal_PRIMKE_MAIN As New frm_mal_PRIMKE_MAIN
+                        obj_frm_mal_PRIMKE_MAIN.SetData(DT)
+                        obj_frm_mal_PRIMKE_MAIN.ShowDialog()
+                    End Using
+                Else
+                    MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString(), "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -472,21 +486,23 @@ Public Class frm_pub_MAIN
     Public Sub StartOption_Mal_UPLOAD_NARUDZBENICE()
         Try
 
-            Dim obj_frm_pub_WAIT As New frm_pub_WAIT
+            Using obj_frm_pub_WAIT As New frm_pub_WAIT
 
-            obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.NARUDZBENICE_MAL
-            obj_frm_pub_WAIT.ShowDialog()
-            Me.Refresh()
-            System.Windows.Forms.Application.DoEvents()
+                obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.NARUDZBENICE_MAL
+                obj_frm_pub_WAIT.ShowDialog()
+                Me.Refresh()
+                System.Windows.Forms.Application.DoEvents()
 
-            If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
-                Dim DT As DataTable = CType(obj_frm_pub_WAIT.ResObj, DataTable)
-                Dim obj_frm_mal_NARUDZBENICE_MAIN As New frm_mal_NARUDZBENICE_MAIN
-                obj_frm_mal_NARUDZBENICE_MAIN.SetData(DT)
-                obj_frm_mal_NARUDZBENICE_MAIN.ShowDialog()
-            Else
-                MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
+                If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
+                    Dim DT As DataTable = CType(obj_frm_pub_WAIT.ResObj, DataTable)
+                    Using obj_frm_mal_NARUDZBENICE_MAIN As New frm_mal_NARUDZBENICE_MAIN
+                        obj_frm_mal_NARUDZBENICE_MAIN.SetData(DT)
+                        obj_frm_mal_NARUDZBENICE_MAIN.ShowDialog()
+                    End Using
+                Else
+                    MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString(), "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -502,23 +518,24 @@ Public Class frm_pub_MAIN
                 Exit Sub
             End If
 
-            Dim obj_frm_pub_WAIT As New frm_pub_WAIT
+            Using obj_frm_pub_WAIT As New frm_pub_WAIT
 
-            obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.TEST_DATABASE_BLUE_POS_MAL1
-            obj_frm_pub_WAIT.ShowDialog()
-            Me.Refresh()
-            System.Windows.Forms.Application.DoEvents()
-            If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
-                Dim msg As String = CStr(obj_frm_pub_WAIT.ResObj)
+                obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.TEST_DATABASE_BLUE_POS_MAL1
+                obj_frm_pub_WAIT.ShowDialog()
+                Me.Refresh()
+                System.Windows.Forms.Application.DoEvents()
+                If (obj_frm_pub_WAIT.DialogResult = Windows.Forms.DialogResult.OK) Then
+                    Dim msg As String = CStr(obj_frm_pub_WAIT.ResObj)
 
-                If (msg = "") Then
-                    MessageBox.Show("Veza na Blue POS bazu podataka uspješna!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    If (msg = "") Then
+                        MessageBox.Show("Veza na Blue POS bazu podataka uspješna!", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Else
+                        MessageBox.Show("Veza na Blue POS bazu podataka nije uspješna!" & vbNewLine & msg, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    End If
                 Else
-                    MessageBox.Show("Veza na Blue POS bazu podataka nije uspješna!" & vbNewLine & msg, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
-            Else
-                MessageBox.Show(obj_frm_pub_WAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString(), "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)

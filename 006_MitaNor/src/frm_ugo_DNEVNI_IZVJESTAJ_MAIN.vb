@@ -281,6 +281,7 @@ Public Class frm_ugo_DNEVNI_IZVJESTAJ_MAIN
             txt_debug.AppendText("*****  DNEVNOG IZVJEŠTAJA ZAVRŠEN" + ControlChars.NewLine)
             ' The error count line is written only when at least one error was counted.
             If myForm.Cntr_ERR <> 0 Then txt_debug.AppendText("*****  Broj grešaka: " + CStr(myForm.Cntr_ERR) + ControlChars.NewLine)
+            myForm.Dispose()
             txt_debug.AppendText("*************************" + ControlChars.NewLine)
 
             'Create File

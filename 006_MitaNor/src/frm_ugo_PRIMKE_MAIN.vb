@@ -220,6 +220,7 @@ Public Class frm_ugo_PRIMKE_MAIN
             If Wait_FRM.Cntr_ERR <> 0 Then
                 txt_debug.AppendText("*****  Broj grešaka: " & Wait_FRM.Cntr_ERR & vbCrLf)
             End If
+            Wait_FRM.Dispose()
             txt_debug.AppendText("*************************" & vbCrLf)
 
             '***** LOGiranje  

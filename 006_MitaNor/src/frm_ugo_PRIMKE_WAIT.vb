@@ -52,6 +52,7 @@ Public Class frm_ugo_PRIMKE_WAIT
             Dim _Primka As New cls_ugo_PRIMKA
             For i As Integer = 0 To (_Primka_COUNT - 1)
                 Try
+                    _Primka = New cls_ugo_PRIMKA
                     _Primka_ID_PK = CInt(DB_Database_To_App_GetNumeric(Me.Primke_DTable.Rows(i).Item("pr_id_pk")))
                     _Primka = dbUgo.DBase_Get_PRIMKA_BY_ID(_Primka_ID_PK)
                     ' The external insert runs first, so a failed insert leaves the receipt header

@@ -358,6 +358,7 @@ Public Class frm_ugo_SYNC_ARTIKLI_MAIN
             Else
                 Windows.Forms.MessageBox.Show("Postupak sinhronizacije artikala završen je sa prisutnim greškama!", "Error", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
             End If
+            frm.Dispose()
         Catch ex As Exception
             Windows.Forms.MessageBox.Show(ex.ToString, "Greška", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
         End Try

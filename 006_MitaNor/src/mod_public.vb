@@ -336,10 +336,11 @@ Module mod_public
                 inNUM = inVal
             End If
 
+            inNUM = Math.Round(inNUM, 2)
             ' Math.Truncate returns a Double that is converted to Integer here. A magnitude beyond
             ' the Integer range throws, and the Catch returns an empty string.
             Dim r_integer As Integer = Math.Truncate(inNUM)
-            ' Only the fractional part is rounded to two places and then scaled to whole
+            ' The fractional part is rounded to two places and then scaled to whole
             ' hundredths. For 4.25 this gives r_integer 4 and r_decimal 0.25, so "25", and the
             ' result is "4.25".
             Dim r_decimal As Double = Math.Round((inNUM - Math.Floor(inNUM)), 2) 'dva decimalna mjesta
@@ -367,6 +368,7 @@ Module mod_public
                 inNUM = inVal
             End If
 
+            inNUM = Math.Round(inNUM, 3)
             Dim r_integer As Integer = Math.Truncate(inNUM)
             ' For the magnitude this equals the fraction above the truncated part. 7.25 gives
             ' 0.25, scaled to "250", so the result is "7.250".

@@ -73,7 +73,7 @@ Public Class cls_temp_generator_racuna_settings
             ' gives 9 + 1 = 10 days.
             Calc_BrojDana = var_timespan.Days + 1
 
-            Calc_UkupniPromet = IZNOS
+            Calc_UkupniPromet = IZNOS * Calc_BrojDana
             Calc_ProsjecniDnevniPromet = IZNOS
 
             If Counter_IZDATNICA <> 0 Then
@@ -363,7 +363,7 @@ Public Class cls_temp_generator_racuna_settings
             var_artikal = New cls_osn_artikal
 
             var_artikal.id = mod_convert_data_DB_To_APP_Get_INTEGER(ListaArtikalaDView.Item(var_index)("ar_id_pk"))
-            var_artikal.sifra = mod_convert_data_DB_To_APP_Get_INTEGER(ListaArtikalaDView.Item(var_index)("ar_sifra"))
+            var_artikal.sifra = mod_convert_data_DB_To_APP_Get_TEXT(ListaArtikalaDView.Item(var_index)("ar_sifra"))
             var_artikal.barcode = mod_convert_data_DB_To_APP_Get_TEXT(ListaArtikalaDView.Item(var_index)("ar_barcode"))
             var_artikal.naziv = mod_convert_data_DB_To_APP_Get_TEXT(ListaArtikalaDView.Item(var_index)("ar_naziv"))
             var_artikal.jmj = mod_convert_data_DB_To_APP_Get_TEXT(ListaArtikalaDView.Item(var_index)("ar_jmj"))
@@ -373,7 +373,7 @@ Public Class cls_temp_generator_racuna_settings
             var_artikal.cijena_mpc_2 = mod_convert_data_DB_To_APP_Get_DOUBLE(ListaArtikalaDView.Item(var_index)("ar_cijena_mpc_2"))
             var_artikal.cijena_mpc_3 = mod_convert_data_DB_To_APP_Get_DOUBLE(ListaArtikalaDView.Item(var_index)("ar_cijena_mpc_3"))
             var_artikal.grupa_id = mod_convert_data_DB_To_APP_Get_INTEGER(ListaArtikalaDView.Item(var_index)("ar_grupa_fk"))
-            var_artikal.povratna_naknada = mod_convert_data_DB_To_APP_Get_INTEGER(ListaArtikalaDView.Item(var_index)("ar_povratna_naknada"))
+            var_artikal.povratna_naknada = mod_convert_data_DB_To_APP_Get_DOUBLE(ListaArtikalaDView.Item(var_index)("ar_povratna_naknada"))
             var_artikal.opis = mod_convert_data_DB_To_APP_Get_TEXT(ListaArtikalaDView.Item(var_index)("ar_description"))
 
             var_artikal.pdv_naziv = mod_convert_data_DB_To_APP_Get_TEXT(ListaArtikalaDView.Item(var_index)("gpdv_name"))

@@ -33,6 +33,7 @@ Public Class cls_db
             SQLObj.ExecuteStoredProcedure()
             SQLObj.Dispose()
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Sub
@@ -235,6 +236,7 @@ Public Class cls_db
             SQLObj.InitializeCommand_SQLscript()
             SQLObj.FillDataSet(Ds, "list")
             RetDataTable = Ds.Tables(0)
+            SQLObj.Dispose()
 
             Return RetDataTable
         Catch ex As Exception
@@ -1043,8 +1045,8 @@ Public Class cls_db
     '###################################################################################
 
     Public Function Management_Insert_PONUDA(ByVal inObj As cls_man_PONUDA_Item) As cls_man_PONUDA_Item
+        Dim SQLObj As cls_db_API = Nothing
         Try
-            Dim SQLObj As cls_db_API
             Dim retVal As cls_man_PONUDA_Item = inObj
             SQLObj = New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
 
@@ -1076,6 +1078,7 @@ Public Class cls_db
             SQLObj.Dispose()
             Return inObj
         Catch ex As Exception
+            If SQLObj IsNot Nothing Then SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -1103,10 +1106,10 @@ Public Class cls_db
     End Function
 
     Public Function DBase_Skladiste_Get_PRIMKA_INIT() As cls_sklad_primka
+        Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
         Try
             Dim retval As New cls_sklad_primka
             Dim Ds As New DataSet
-            Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
             SQLObj.Command = Nothing
             SQLObj.SQL = "Skladiste_Get_INIT_PRIMKA"
             SQLObj.InitializeCommand()
@@ -1164,7 +1167,7 @@ Public Class cls_db
                 retval.Proknjizeno = mod_convert_data_DB_To_APP_Get_BOOLEAN(Ds.Tables(0).Rows(0).Item("pr_proknjizeno"))
 
                 retval.StornoSign = mod_convert_data_DB_To_APP_Get_TEXT(Ds.Tables(0).Rows(0).Item("pr_storno_sign"))
-                retval.Storno_ID = mod_convert_data_DB_To_APP_Get_INTEGER(Ds.Tables(0).Rows(0).Item("pr_storno_sign"))
+                retval.Storno_ID = mod_convert_data_DB_To_APP_Get_INTEGER(Ds.Tables(0).Rows(0).Item("pr_storno_id_fk"))
                 retval.Storno_pr_sys_broj = mod_convert_data_DB_To_APP_Get_INTEGER(Ds.Tables(0).Rows(0).Item("pr_sys_broj_storno"))
                 retval.Storno_pr_broj = mod_convert_data_DB_To_APP_Get_TEXT(Ds.Tables(0).Rows(0).Item("pr_broj_storno"))
             Else
@@ -1241,6 +1244,7 @@ Public Class cls_db
             SQLObj.Dispose()
             Return retval
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -1860,6 +1864,7 @@ Public Class cls_db
 
             SQLObj.Dispose()
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Sub
@@ -2152,6 +2157,7 @@ Public Class cls_db
             SQLObj.AddParameter("@day_start", SqlDbType.DateTime, 12, New DateTime(2000, 1, 1))
             SQLObj.AddParameter("@day_end", SqlDbType.DateTime, 12, New DateTime(2100, 1, 1))
             SQLObj.FillDataSet(DS, "res_list")
+            SQLObj.Dispose()
 
             Return DS.Tables(0)
         Catch ex As Exception

@@ -215,8 +215,8 @@ Public Class cls_db_API
     End Sub
 
     ''' <summary>
-    ''' A SqlException is swallowed, so a failed query leaves the table empty or partly filled with
-    ''' no error raised. Command is discarded, so the next call builds a new one from SQL and
+    ''' A SqlException is raised again as a general Exception, as in FillDataSet. Command is
+    ''' discarded, so the next call builds a new one from SQL and
     ''' parameters must be added again.
     ''' </summary>
     Public Sub FillDataTable(ByRef oDataTable As DataTable)
@@ -225,6 +225,7 @@ Public Class cls_db_API
             Me.InitializeDataAdapter()
             Me.DataAdapter.Fill(oDataTable)
         Catch ex As SqlException
+            Throw New Exception(ex.Message, ex.InnerException)
         Finally
             Me.CloseConnection()
             Me.Command.Dispose()

@@ -153,7 +153,7 @@ Public Class cls_temp_racun
             Kartica_Broj = ""
             Kartica_Korisnik = ""
             DatumDospijeca = New DateTime
-            Napomena = CStr(0)
+            Napomena = ""
 
             fis_uuid = ""
             fis_vrijeme_slanja = New DateTime
@@ -419,8 +419,8 @@ Public Class cls_temp_racun
             Dim _count As Integer
 
 
-            ' Totals are reset first, so repeated calls do not add up. Any exception is swallowed,
-            ' leaving whatever was summed up to that point.
+            ' Totals are reset first, so repeated calls do not add up. Any exception is shown,
+            ' since the totals then hold only what was summed up to that point.
             Me.Total_Povratna_Naknada = 0
             Me.Total_Bez_Popusta = 0
             Me.Total_PDV = 0
@@ -465,6 +465,7 @@ Public Class cls_temp_racun
             Me.Total_Osnovica = Math.Round(Me.Total_Osnovica, 2)
 
         Catch ex As Exception
+            MessageBox.Show(ex.ToString, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -472,7 +473,7 @@ Public Class cls_temp_racun
     ''' <summary>
     ''' Recomputes each visible item's amounts, VAT and discount from price, quantity, return fee
     ''' and VAT rate, writing back through the view. Exceptions, including a missing view, are
-    ''' swallowed.
+    ''' shown in a message box.
     ''' </summary>
     Public Sub Recalculate_STAVKE()
 
@@ -548,6 +549,7 @@ Public Class cls_temp_racun
 
 
         Catch ex As Exception
+            MessageBox.Show(ex.ToString, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
 

@@ -292,9 +292,9 @@ Partial Public Class frm_TestPodaci_BAZA_FULL
         Dtable_GRUPE_ARTIKALA.Rows.Add(211, -1, "DJEČJI ASORT.", 11)
 
         Dtable_GRUPE_ARTIKALA.Rows.Add(212, -1, "KUĆNE POTR.", 12)
-        Dtable_GRUPE_ARTIKALA.Rows.Add(213, -1, "USLUGE", 12)
+        Dtable_GRUPE_ARTIKALA.Rows.Add(213, -1, "USLUGE", 13)
 
-        Dtable_GRUPE_ARTIKALA.Rows.Add(214, -1, "OSTALO", 13)
+        Dtable_GRUPE_ARTIKALA.Rows.Add(214, -1, "OSTALO", 14)
 
         Return Dtable_GRUPE_ARTIKALA
 

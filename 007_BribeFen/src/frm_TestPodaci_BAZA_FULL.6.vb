@@ -48,7 +48,7 @@ Partial Public Class frm_TestPodaci_BAZA_FULL
         dat.Rows.Add(-1, "Roko Kušić", "00000000015", 21, "Direktor", "021/100-015", "021/200-015", "098/300-015", "Trenkova", "27", "TROGIR", 21220, "HRVATSKA", "HR00000000015", "")
         dat.Rows.Add(-1, "Ema Pokusić", "00000000016", 19, "Vlasnik", "021/100-016", "021/200-016", "098/300-016", "Kukuljevićeva", "15", "PODSTRANA", 21312, "HRVATSKA", "HR00000000016", "")
         dat.Rows.Add(-1, "Maja Vježbić", "00000000017", 18, "Direktor", "021/100-017", "021/200-017", "099/300-017", "Kijevska", "6", "SPLIT", 21000, "HRVATSKA", "HR00000000017", "")
-        dat.Rows.Add(-1, "Teo Modelić", "00000000018", 36, "Direktor", "021/100-018", "021/200-018", "098/300-004", "Visoka", "18", "SINJ", 21230, "HRVATSKA", "HR00000000018", "")
+        dat.Rows.Add(-1, "Teo Modelić", "00000000018", 36, "Direktor", "021/100-018", "021/200-018", "098/300-018", "Visoka", "18", "SINJ", 21230, "HRVATSKA", "HR00000000018", "")
         dat.Rows.Add(-1, "Borna Šablonić", "00000000019", 38, "Vlasnik", "021/100-019", "021/200-019", "098/300-019", "Mostarska", "109", "SPLIT", 21000, "HRVATSKA", "HR00000000019", "")
         dat.Rows.Add(-1, "Lucija Predložić", "00000000020", 37, "Direktor", "021/100-020", "021/200-020", "091/300-020", "Hercegovačka", "100", "PODSTRANA", 21312, "HRVATSKA", "HR00000000020", "")
         dat.Rows.Add(-1, "Fran Nacrtić", "00000000021", 17, "Zaposlenik", "021/100-021", "021/200-021", "098/300-021", "Sarajevska", "5", "SPLIT", 21000, "HRVATSKA", "HR00000000021", "")

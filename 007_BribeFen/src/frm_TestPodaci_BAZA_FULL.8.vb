@@ -33,46 +33,48 @@ Partial Public Class frm_TestPodaci_BAZA_FULL
 
             FILL_ALL_DATATABLES()
 
-            IsCanceled = INSERT_Dtable_KASE()
+            If INSERT_Dtable_KASE() Then IsCanceled = True
             If IsCanceled = True Then Exit Sub
 
-            IsCanceled = INSERT_Dtable_GRUPE_PDV()
+            If INSERT_Dtable_GRUPE_PDV() Then IsCanceled = True
             If IsCanceled = True Then Exit Sub
 
-            IsCanceled = INSERT_Dtable_GRUPE_ARTIKALA()
+            If INSERT_Dtable_GRUPE_ARTIKALA() Then IsCanceled = True
             If IsCanceled = True Then Exit Sub
 
-            IsCanceled = INSERT_Dtable_GRUPE_TOUCH_SCREEN()
+            If INSERT_Dtable_GRUPE_TOUCH_SCREEN() Then IsCanceled = True
             If IsCanceled = True Then Exit Sub
 
-            IsCanceled = INSERT_Dtable_MJESTA_OTPREME()
+            If INSERT_Dtable_MJESTA_OTPREME() Then IsCanceled = True
             If IsCanceled = True Then Exit Sub
 
-            IsCanceled = INSERT_Dtable_DJELATNICI()
+            If INSERT_Dtable_DJELATNICI() Then IsCanceled = True
             If IsCanceled = True Then Exit Sub
 
-            IsCanceled = INSERT_Dtable_TVRTKE()
+            If INSERT_Dtable_TVRTKE() Then IsCanceled = True
             If IsCanceled = True Then Exit Sub
 
-            IsCanceled = INSERT_Dtable_DOBAVLJACI()
+            If INSERT_Dtable_DOBAVLJACI() Then IsCanceled = True
             If IsCanceled = True Then Exit Sub
 
-            IsCanceled = INSERT_Dtable_NARUCITELJI()
+            If INSERT_Dtable_NARUCITELJI() Then IsCanceled = True
             If IsCanceled = True Then Exit Sub
 
-            IsCanceled = INSERT_Dtable_ARTIKLI()
+            If INSERT_Dtable_ARTIKLI() Then IsCanceled = True
             If IsCanceled = True Then Exit Sub
 
-            IsCanceled = INSERT_Dtable_GRUPE_TOUCH_SCREEN_ARTIKLI()
+            If INSERT_Dtable_GRUPE_TOUCH_SCREEN_ARTIKLI() Then IsCanceled = True
             If IsCanceled = True Then Exit Sub
 
-            IsCanceled = INSERT_Dtable_POCETNO_STANJE()
+            If INSERT_Dtable_POCETNO_STANJE() Then IsCanceled = True
             If IsCanceled = True Then Exit Sub
 
 
         Catch ex As Exception
-            ' An exception here skips all remaining sections. It is not added to ErrorNr, which
-            ' only ProgressChanged increments, so completion judges the run by row errors alone.
+            ' An exception here skips all remaining sections. It is reported like a row error, so
+            ' ProgressChanged adds it to ErrorNr and completion does not show success.
+            oRes.ErrorString = ex.Message
+            bw_main.ReportProgress(0, New cls_temp_progress(oRes))
             MessageBox.Show(ex.Message, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 

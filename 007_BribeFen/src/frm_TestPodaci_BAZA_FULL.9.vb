@@ -660,7 +660,7 @@ Partial Public Class frm_TestPodaci_BAZA_FULL
 
     ''' <summary>
     ''' Draws 1 to 9 (Next's upper bound is exclusive) and picks a fraction of InVPC from it. Draws
-    ''' 1-2 give 1/2, 3-4 give 1/3, 5 gives 1/4, 6 gives 1/5, 7 gives 9/20 and 8 gives 5/12. For
+    ''' 1-2 give 1/2, 3-4 give 1/3, 5 gives 1/4, 6 gives 1/5, 7 gives 9/20 and 8-9 give 5/12. For
     ''' example, InVPC 10.00 with draw 7 gives 2.50 + 2.00 = 4.50.
     ''' </summary>
     Public Function GetArticle_NabCijena_By_VPC(ByVal InVPC As Double) As Integer
@@ -679,7 +679,7 @@ Partial Public Class frm_TestPodaci_BAZA_FULL
             ReturnValue = InVPC / 5
         ElseIf curPercentage < 8 Then
             ReturnValue = (InVPC / 4) + (InVPC / 5)
-        ElseIf curPercentage < 9 Then
+        Else
             ReturnValue = (InVPC / 4) + (InVPC / 6)
         End If
 

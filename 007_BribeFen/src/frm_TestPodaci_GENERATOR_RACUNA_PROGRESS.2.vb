@@ -235,7 +235,8 @@ Partial Public Class frm_TestPodaci_GENERATOR_RACUNA_PROGRESS
             Dim currentNadnevak_EndDate As DateTime = CurrentGenerRacSettings_Obj.Nadnevak_END
             Dim TMP_MESSAGE As String = ""
             Dim MAIN_RACUNI_ProgressFinMessage As String = ""
-            Dim Res_obj As New cls_temp_generator_racuna_progress
+            oRes = New cls_temp_generator_racuna_progress
+            Dim Res_obj As cls_temp_generator_racuna_progress = oRes
             ' The day count is taken once from the settings and is not recounted from the loop
             ' dates.
             Res_obj.RACUNI_period_count_BrojDana = CurrentGenerRacSettings_Obj.Calc_BrojDana

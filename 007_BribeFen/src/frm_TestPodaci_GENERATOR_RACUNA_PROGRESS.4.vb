@@ -126,7 +126,7 @@ Partial Public Class frm_TestPodaci_GENERATOR_RACUNA_PROGRESS
                     DOCUMENT_ProgresPercent = 0
                 End If
 
-                lbl_sub_description2.Text = (oRes.DOCUMENT_SubDescription)
+                lbl_sub_description2.Text = (res.DOCUMENT_SubDescription)
 
                 lbl_nr_primke.Text = (res.DOCUMENT_Counter_Sub_PRIMKE)
                 lbl_nr_inventure.Text = (res.DOCUMENT_Counter_Sub_INVENTURE)
@@ -397,7 +397,7 @@ Partial Public Class frm_TestPodaci_GENERATOR_RACUNA_PROGRESS
 
                 CurrentStavke_Artikl_ID = mod_convert_data_DB_To_APP_Get_INTEGER(res_obj.DView_STANJE_SKLADISTA.Item(I).Item("ar_id_pk"))
                 CurrentStavke_Artikl_Naziv = mod_convert_data_DB_To_APP_Get_TEXT(res_obj.DView_STANJE_SKLADISTA.Item(I).Item("ar_naziv"))
-                CurrentStavke_Artikl_Kat_ID = mod_convert_data_DB_To_APP_Get_INTEGER(mod_main_object.Current_MAIN_object.DataTable_Artikli.Rows(I).Item("ar_kat_id_fk"))
+                CurrentStavke_Artikl_Kat_ID = Api_Function_Get_Artikl_Kat_ID(CurrentStavke_Artikl_ID)
                 '///
                 Dim tmpArtikalInfo As cls_sklad_REPORT_Artikal_Info = Me.DBobj.DBase_Skladiste_Get_ARTIKAL_INFO(#1/1/2000#, inDate, CurrentStavke_Artikl_ID)
 
@@ -672,6 +672,15 @@ Partial Public Class frm_TestPodaci_GENERATOR_RACUNA_PROGRESS
             MessageBox.Show(ex.Message, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return Nothing
         End Try
+    End Function
+
+    Private Function Api_Function_Get_Artikl_Kat_ID(inArtiklID As Integer) As Integer
+        For Each dr As DataRow In mod_main_object.Current_MAIN_object.DataTable_Artikli.Rows
+            If (mod_convert_data_DB_To_APP_Get_INTEGER(dr.Item("ar_id_pk")) = inArtiklID) Then
+                Return mod_convert_data_DB_To_APP_Get_INTEGER(dr.Item("ar_kat_id_fk"))
+            End If
+        Next
+        Return 0
     End Function
 
 

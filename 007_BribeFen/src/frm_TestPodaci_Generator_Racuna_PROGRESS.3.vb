@@ -38,12 +38,12 @@ Partial Public Class frm_TestPodaci_GENERATOR_RACUNA_PROGRESS
         '-- varijanta sa random dnevnim prometom
         oRes.RACUNI_dnev_OcekivaniPromet = Api_Function_REST_Get_Random_Promet_Value(CurrentGenerRacSettings_Obj.Calc_ProsjecniDnevniPromet, CurrentGenerRacSettings_Obj.MaxOdstupanje)
 
-        ' The negative check below reads GeneriraniPromet. The loop target is OcekivaniPromet,
-        ' which comes from a separate random call.
+        ' The negative check below reads OcekivaniPromet, the loop target. GeneriraniPromet
+        ' comes from a separate random call.
         oRes.RACUNI_dnev_GeneriraniPromet = Api_Function_REST_Get_Random_Promet_Value(CurrentGenerRacSettings_Obj.Calc_ProsjecniDnevniPromet, CurrentGenerRacSettings_Obj.MaxOdstupanje)
 
         ' Provjera da li je maks. očekivani promet manji od 0, što bi značilo da promet već postoji
-        If oRes.RACUNI_dnev_GeneriraniPromet < 0 Then
+        If oRes.RACUNI_dnev_OcekivaniPromet < 0 Then
             ' Generiraj poruku za manji promet
             ' ******************************************************************************************************************
             '                    OBAVIJEST - PRESKAČEMO generiranje računa
@@ -420,6 +420,13 @@ Partial Public Class frm_TestPodaci_GENERATOR_RACUNA_PROGRESS
                 oRes.DOCUMENT_ProgressMessage = ""
                 oRes.MAIN_Flag_IS_RACUN_OR_DOCUMENT = True
                 bw_main.ReportProgress(0, New cls_temp_generator_racuna_progress(oRes))
+            Else
+                ' A receipt can come out empty by chance; the day ends only when no article list
+                ' holds an article.
+                With CurrentGenerRacSettings_Obj
+                    If .ListaArtikalaDView_1.Count + .ListaArtikalaDView_2.Count + .ListaArtikalaDView_3.Count + _
+                       .ListaArtikalaDView_4.Count + .ListaArtikalaDView_5.Count + .ListaArtikalaDView_6.Count = 0 Then Exit Do
+                End With
             End If
 
 
@@ -517,8 +524,8 @@ Partial Public Class frm_TestPodaci_GENERATOR_RACUNA_PROGRESS
                     txt += "************   "
                     txt += "ZPC DOKUMENT   "
                     txt += "Broj: " & temp_broj_math_Obje.Broj & "    "
-                    txt += "Nadnevak: " & temp_broj_math_Obje.NadnevakVrijeme.ToString("dd.MM.yyyy") & "    "
-                    txt += "Ukupno: " & temp_broj_math_Obje.Count_Zaduzenje_UKUPNO.ToString("####,##0.00")
+                    txt += "Nadnevak: " & ZPC_Resutl_Object.NadnevakVrijeme.ToString("dd.MM.yyyy") & "    "
+                    txt += "Ukupno: " & ZPC_Resutl_Object.Count_Zaduzenje_UKUPNO.ToString("####,##0.00")
                     '************   ZPC DOKUMENT   Broj: 1    Nadnevak: 04.02.2015    Ukupno: 12.00
                     oRes.DOCUMENT_ProgressMessage = txt
                     oRes.RACUNI_ProgressMessage = ""
@@ -535,7 +542,7 @@ Partial Public Class frm_TestPodaci_GENERATOR_RACUNA_PROGRESS
                     Dim dMPC_DOUBLE, dVPC_DOUBLE As Double
                     ' Each price row updates both the database article and the settings object
                     ' with the same values.
-                    For Each nRow As DataRow In temp_broj_math_Obje.Result_DTable.Rows
+                    For Each nRow As DataRow In ZPC_Resutl_Object.Result_DTable.Rows
 
                         ' -----------------------
                         '   VPC,PDV,MPC

@@ -81,18 +81,19 @@ Public Class frm_pub_DB_CONNECT_WITHOUT_DATABASE
 
             ' The test targets master, so the login is checked without needing the application
             ' database.
-            Dim NewDIALOG As New frm_pub_WAIT()
-            NewDIALOG.ArgumentObj_1 = New_DB_Settings
-            NewDIALOG.var_Enum_DB_WAIT = Enum_DB_WAIT.TEST_DATABASE
-            NewDIALOG.ShowDialog()
+            Using NewDIALOG As New frm_pub_WAIT()
+                NewDIALOG.ArgumentObj_1 = New_DB_Settings
+                NewDIALOG.var_Enum_DB_WAIT = Enum_DB_WAIT.TEST_DATABASE
+                NewDIALOG.ShowDialog()
 
-            ' An empty result means success. Otherwise it holds the error text and the dialog
-            ' stays open for correction.
-            If NewDIALOG.ResObj.ToString = "" Then
-                Me.DialogResult = System.Windows.Forms.DialogResult.OK
-            Else
-                MessageBox.Show("Greška u spajanju na bazu podataka. " + NewDIALOG.ResObj.ToString, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
+                ' An empty result means success. Otherwise it holds the error text and the dialog
+                ' stays open for correction.
+                If NewDIALOG.ResObj.ToString = "" Then
+                    Me.DialogResult = System.Windows.Forms.DialogResult.OK
+                Else
+                    MessageBox.Show("Greška u spajanju na bazu podataka. " + NewDIALOG.ResObj.ToString, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)

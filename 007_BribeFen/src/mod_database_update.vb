@@ -63,13 +63,14 @@ Module mod_database_update
             Next
             ' The dialog receives the statements in list order, so the order built above is the
             ' order handed over.
-            Dim frm As New frm_Akcije_AZURIRANJE_BAZE_PROGRESS(In_DBsettings, SQLico, "AKCIJA AŽURIRANJA BAZE PODATAKA U TIJEKU. PRIČEKAJTE...")
-            frm.ShowDialog()
-            If frm.DialogResult = Windows.Forms.DialogResult.OK Then
-                Return ""
-            Else
-                Return frm.Error_Description_Full
-            End If
+            Using frm As New frm_Akcije_AZURIRANJE_BAZE_PROGRESS(In_DBsettings, SQLico, "AKCIJA AŽURIRANJA BAZE PODATAKA U TIJEKU. PRIČEKAJTE...")
+                frm.ShowDialog()
+                If frm.DialogResult = Windows.Forms.DialogResult.OK Then
+                    Return ""
+                Else
+                    Return frm.Error_Description_Full
+                End If
+            End Using
         Catch ex As Exception
             ' Failures raised before the dialog opens, such as reading the resources, come back as
             ' the message text.

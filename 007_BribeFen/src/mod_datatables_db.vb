@@ -39,7 +39,12 @@ Module mod_datatables_db
                   in_DView(i)("pcs_ar_old_pdv_id"), _
                   in_DView(i)("pcs_ar_old_price_mpc"), _
                   in_DView(i)("pcs_ar_new_price_vpc"), _
-                  in_DView(i)("pcs_ar_new_pdv_id") _
+                  in_DView(i)("pcs_ar_new_pdv_id"), _
+                  in_DView(i)("pcs_ar_new_price_mpc"), _
+                  in_DView(i)("pcs_ar_kolicina_skladiste"), _
+                  in_DView(i)("pcs_ar_zaduzenje_vpc"), _
+                  in_DView(i)("pcs_ar_zaduzenje_pdv"), _
+                  in_DView(i)("pcs_ar_zaduzenje_mpc") _
                  )
       End With
     Next

@@ -67,6 +67,7 @@ Public Class frm_MessageBox
             Dim strFormat As StringFormat
             Dim SizeF_message As SizeF
             Dim G_graphics As Graphics
+            Dim fnt_created As Font = Nothing
 
             G_graphics = lbl_message.CreateGraphics
 
@@ -75,6 +76,8 @@ Public Class frm_MessageBox
 
                 '===================
                 lbl_message.Font = New Font(lbl_message.Font.FontFamily, i, FontStyle.Bold)
+                If fnt_created IsNot Nothing Then fnt_created.Dispose()
+                fnt_created = lbl_message.Font
                 '===================
                 strFormat = New StringFormat
                 ' The 1000 height only bounds the measurement, so the text wraps at the label
@@ -82,6 +85,7 @@ Public Class frm_MessageBox
                 Dim labelSize As New SizeF(lbl_message.Width, 1000)
                 strFormat.Trimming = StringTrimming.Character
                 SizeF_message = G_graphics.MeasureString(lbl_message.Text, lbl_message.Font, labelSize, strFormat, charsFitted, linesFilled)
+                strFormat.Dispose()
                 str_text = lbl_message.Text.Substring(0, charsFitted)
                 '===================
                 '===================
@@ -93,10 +97,12 @@ Public Class frm_MessageBox
                 '===================
                 '===================
             Next
+            G_graphics.Dispose()
 
             ' The final size is 2 points under the one found. For example, a fit at 20 is shown at
             ' 18, and the no-fit case goes from 8 to 6, below MinFontSize.
             lbl_message.Font = New Font(lbl_message.Font.FontFamily, lbl_message.Font.Size - 2, FontStyle.Bold)
+            If fnt_created IsNot Nothing Then fnt_created.Dispose()
             '===========================================================
             '===========================================================
         Catch ex As Exception

@@ -87,8 +87,6 @@ Public Class frm_Update_PROGRESS
             '===========================================================
             System.Threading.Thread.Sleep(300)
             '===========================================================
-            Me.FormCloseOK = True
-            Me.DialogResult = Windows.Forms.DialogResult.OK
             '===========================================================
             '===========================================================
         Catch ex As Exception

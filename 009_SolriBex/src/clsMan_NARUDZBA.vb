@@ -285,20 +285,20 @@ Public Class cls_man_NARUDZBA_Full
 
         For Each item_row As DataRow In Me.OtvRacun_ArticleDTable_Full.Rows
             already_exists = False
-            current_artikal_id_fk = mod_convert_data.mod_convert_data_DB_To_APP_Get_INTEGER(item_row("wkss_artikal_id_fk"))
-            current_cijena = mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(item_row("wkss_cijena"))
+            current_artikal_id_fk = mod_convert_data.mod_convert_data_DB_To_APP_Get_INTEGER(item_row("rs_artikal_id_fk"))
+            current_cijena = mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(item_row("rs_cijena"))
 
             For Each group_row As DataRow In return_table.Rows
-                temp_artikal_id_fk = mod_convert_data.mod_convert_data_DB_To_APP_Get_INTEGER(group_row("wkss_artikal_id_fk"))
-                temp_cijena = mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(group_row("wkss_cijena"))
+                temp_artikal_id_fk = mod_convert_data.mod_convert_data_DB_To_APP_Get_INTEGER(group_row("rs_artikal_id_fk"))
+                temp_cijena = mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(group_row("rs_cijena"))
 
                 ' Prices are compared exactly as Double, so only prices that convert to the same
                 ' value merge.
                 If (current_artikal_id_fk = temp_artikal_id_fk) And (current_cijena = temp_cijena) Then
                     ' CHANGE EXISTING ROW
-                    group_row("wkss_kolicina") = mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(group_row("wkss_kolicina")) + mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(item_row("wkss_kolicina"))
-                    group_row("wkss_iznos_bez_popusta") = mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(group_row("wkss_iznos_bez_popusta")) + mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(item_row("wkss_iznos_bez_popusta"))
-                    group_row("wkss_iznos") = mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(group_row("wkss_iznos")) + mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(item_row("wkss_iznos"))
+                    group_row("rs_kolicina") = mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(group_row("rs_kolicina")) + mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(item_row("rs_kolicina"))
+                    group_row("rs_iznos_bez_popusta") = mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(group_row("rs_iznos_bez_popusta")) + mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(item_row("rs_iznos_bez_popusta"))
+                    group_row("rs_iznos") = mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(group_row("rs_iznos")) + mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(item_row("rs_iznos"))
                     already_exists = True
                     ' At most one group row can match, because new groups are created only when no
                     ' match is found.

@@ -12,9 +12,9 @@ Partial Public Class cls_db
     ''' set and its items as the second. Returns Nothing when no header row comes back.
     ''' </summary>
     Public Function DBase_Get_RACUN_BY_ID(ByVal RacunID As Integer) As cls_main_racun_archive
+        Dim db As New cls_db_API(Me.Cur_DB_Settings.CONNECTION_STRING)
         Try
 
-            Dim db As New cls_db_API(Me.Cur_DB_Settings.CONNECTION_STRING)
             Dim DS As New DataSet
             db.command = Nothing
             db.SQL = "Pregledi_Get_RACUN_BY_ID"
@@ -116,6 +116,7 @@ Partial Public Class cls_db
         Catch ex As Exception
             ' Callers get a plain Exception with ex's message and ex's own inner exception, not ex
             ' itself. The original exception type and stack trace are not passed on.
+            db.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function

@@ -420,9 +420,9 @@ Partial Public Class cls_db
     Public Function DBase_Get_PONUDA_NEXT_BROJ() As Integer
 
 
+        Dim MyCON_DB_RESOURCE As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
         Try
 
-            Dim MyCON_DB_RESOURCE As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
             Dim the_DS As DataSet = New DataSet
 
             MyCON_DB_RESOURCE.SQL = "Management_Get_PONUDA_BROJ_NEXT"
@@ -447,6 +447,7 @@ Partial Public Class cls_db
             MyCON_DB_RESOURCE.Dispose()
             Return nextBroj
         Catch ex As Exception
+            MyCON_DB_RESOURCE.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
 
@@ -572,7 +573,7 @@ Partial Public Class cls_db
 
                 ' Discount per unit is rounded to 2 decimals before anything else uses it.
                 ' Example: ps_si_cijena_osnovna_netto 10.00 with ps_rabat_postotak 15 gives 1.50.
-                RABAT_IZNOS = System.Math.Round(NETTO_JED_CIJENA * RABAT_POSTOTAK / 100, 2) 'ZAOKRUZAVAJ TOTAL AMOUNTE
+                RABAT_IZNOS = System.Math.Round(NETTO_JED_CIJENA * RABAT_POSTOTAK / 100, 2, System.MidpointRounding.AwayFromZero) 'ZAOKRUZAVAJ TOTAL AMOUNTE
 
                 ' The line discount total is not rounded again. With quantity 4 the example gives
                 ' 6.00, but a 3-decimal quantity can leave more than 2 decimals here.

@@ -226,11 +226,10 @@ Partial Public Class cls_db
 
         Dim OutObj As cls_man_NARUDZBA_Full = InObj
 
+        'INSERT JELA
+        Dim cSQL As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
+
         Try
-
-
-            'INSERT JELA
-            Dim cSQL As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
 
             cSQL.Command = Nothing
             cSQL.SQL = "Konobar_Insert_NARUDZBA_ALL"
@@ -294,6 +293,7 @@ Partial Public Class cls_db
 
         Catch ex As Exception
 
+            cSQL.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
 
         End Try
@@ -302,9 +302,9 @@ Partial Public Class cls_db
 
     Public Function DBase_Konobar_Insert_KONZUMACIJA_ALL(ByVal inKonzumacijaObj As cls_man_KONZUMACIJA_Item) As cls_man_KONZUMACIJA_Item
 
-        Try
+        Dim cSQL As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
 
-            Dim cSQL As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
+        Try
 
             cSQL.Command = Nothing
             cSQL.SQL = "Konobar_Insert_KONZUMACIJA_ALL"
@@ -366,6 +366,7 @@ Partial Public Class cls_db
 
         Catch ex As Exception
 
+            cSQL.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
 
         End Try
@@ -377,12 +378,13 @@ Partial Public Class cls_db
 #Region "Management_Add New Data"
     Public Function DBase_Management_Insert_PONUDA_ALL(ByVal inObj As cls_man_PONUDA_Item) As cls_man_PONUDA_Item
 
+        Dim cSQL As cls_db_API
+        cSQL = New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
+
         Try
 
 
-            Dim cSQL As cls_db_API
             Dim newObj As cls_man_PONUDA_Item = inObj
-            cSQL = New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
 
             '###########################################################
             'PONUDA ### PONUDA
@@ -422,6 +424,7 @@ Partial Public Class cls_db
 
         Catch ex As Exception
 
+            cSQL.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
 
         End Try
@@ -435,8 +438,8 @@ Partial Public Class cls_db
     ''' Lists every invoice header from 2000 up to 2100, which covers any realistic invoice date.
     ''' </summary>
     Public Function DBase_Get_RACUNI_ZAGLAVLJE() As DataTable
+        Dim cSQL As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
         Try
-            Dim cSQL As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
             Dim m_DBDS As New DataSet
 
             cSQL.Command = Nothing
@@ -445,11 +448,13 @@ Partial Public Class cls_db
             cSQL.AddParameter("@day_start", SqlDbType.DateTime, 12, New Date(2000, 1, 1))
             cSQL.AddParameter("@day_end", SqlDbType.DateTime, 12, New Date(2100, 1, 1))
             cSQL.FillDataSet(m_DBDS, "res_list")
+            cSQL.Dispose()
 
             ' The first result set is returned. The "res_list" table name is not used to look it
             ' up.
             Return m_DBDS.Tables(0)
         Catch ex As Exception
+            cSQL.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
 

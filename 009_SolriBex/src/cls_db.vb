@@ -23,6 +23,7 @@ Partial Public Class cls_db
             ' The rethrown exception is a plain Exception that carries only the message and the
             ' inner exception. Callers cannot catch SqlException by type, and the original stack
             ' trace is not kept.
+            DBaseObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Sub
@@ -45,6 +46,7 @@ Partial Public Class cls_db
             Return strVer
 
         Catch ex As Exception
+            DBaseObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -101,6 +103,7 @@ Partial Public Class cls_db
             ' already sorted by name.
             Return viewData.ToTable
         Catch ex As Exception
+            DBaseObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -213,6 +216,7 @@ Partial Public Class cls_db
             DBaseObj.InitializeCommand_SQLscript()
             Call DBaseObj.FillDataSet(DataSetObj, "racuni_list")
             DataTableObj = DataSetObj.Tables(0)
+            DBaseObj.Dispose()
             Return DataTableObj
 
         Catch ex As Exception

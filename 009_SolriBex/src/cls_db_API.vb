@@ -171,7 +171,7 @@ Public Class cls_db_API
             InitializeDataAdapter()
             DataAdapter.Fill(oDataTable)
         Catch ex As SqlException
-            Exit Sub
+            Throw New Exception(ex.Message, ex.InnerException)
         Finally
             ' Command is reset here, so the next call builds a fresh one from the current SQL.
             Command.Dispose()
@@ -198,8 +198,12 @@ Public Class cls_db_API
     Public Function ExecuteScalar() As Integer
         Try
             OpenConnection()
-            ' CInt turns a Nothing result, which means no rows, into 0.
-            Return CInt(Command.ExecuteScalar())
+            ' CInt turns a Nothing result, which means no rows, into 0; a database null also gives 0.
+            Dim oResult As Object = Command.ExecuteScalar()
+            If oResult Is DBNull.Value Then
+                Return 0
+            End If
+            Return CInt(oResult)
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
         Finally

@@ -149,7 +149,7 @@ Public Class cls_excel_advanced
                                              DBNull.Value,
                                              mod_convert_data.mod_convert_data_APP_To_DB_Get_TEXT(curLokIsporuke),
                                              mod_convert_data.mod_convert_data_APP_To_DB_Get_INTEGER(curGrupaPica),
-                                             DBNull.Value, True,
+                                             mod_convert_data.mod_convert_data_APP_To_DB_Get_TEXT(curOpisArtikla), True,
                                              mod_convert_data.mod_convert_data_APP_To_DB_Get_TEXT(curBarkod),
                                              mod_convert_data.mod_convert_data_APP_To_DB_Get_INTEGER(curBoja),
                                              mod_convert_data.mod_convert_data_APP_To_DB_Get_INTEGER(curVelicina),

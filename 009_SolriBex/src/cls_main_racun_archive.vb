@@ -237,7 +237,7 @@ Public Class cls_main_racun_archive
 
             mCls_Racun.Konobar_ID = Konobar_ID
             mCls_Racun.Konobar_OIB = Konobar_OIB
-            mCls_Racun.Konobar_Oznaka = Konobar_OIB
+            mCls_Racun.Konobar_Oznaka = Konobar_Oznaka
             mCls_Racun.Konobar_Status = Konobar_Status
             mCls_Racun.Konobar_Name = Konobar_Name
 
@@ -317,8 +317,8 @@ Public Class cls_main_racun_archive
             mNumber_Of_Records = mCls_Racun.StavkeRacunaDTable.Rows.Count
 
             For mRow_Index As Integer = 0 To mNumber_Of_Records - 1
-                ' Quantities are negated too, and rounded here to 2 decimals.
-                mCls_Racun.StavkeRacunaDTable.Rows(mRow_Index)("rs_kolicina") = Math.Round((mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(mCls_Racun.StavkeRacunaDTable.Rows(mRow_Index)("rs_kolicina"))) * -1, 2)
+                ' Quantities are negated too, and rounded here to 4 decimals.
+                mCls_Racun.StavkeRacunaDTable.Rows(mRow_Index)("rs_kolicina") = Math.Round((mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(mCls_Racun.StavkeRacunaDTable.Rows(mRow_Index)("rs_kolicina"))) * -1, 4)
                 mCls_Racun.StavkeRacunaDTable.Rows(mRow_Index)("rs_iznos") = Math.Round((mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(mCls_Racun.StavkeRacunaDTable.Rows(mRow_Index)("rs_iznos"))) * -1, 2)
                 mCls_Racun.StavkeRacunaDTable.Rows(mRow_Index)("rs_pdv") = Math.Round((mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(mCls_Racun.StavkeRacunaDTable.Rows(mRow_Index)("rs_pdv"))) * -1, 2)
                 mCls_Racun.StavkeRacunaDTable.Rows(mRow_Index)("rs_pnp") = Math.Round((mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(mCls_Racun.StavkeRacunaDTable.Rows(mRow_Index)("rs_pnp"))) * -1, 2)
@@ -350,7 +350,7 @@ Public Class cls_main_racun_archive
 
         mCls_Racun.Konobar_ID = Konobar_ID
         mCls_Racun.Konobar_OIB = Konobar_OIB
-        mCls_Racun.Konobar_Oznaka = Konobar_OIB
+        mCls_Racun.Konobar_Oznaka = Konobar_Oznaka
         mCls_Racun.Konobar_Status = Konobar_Status
         mCls_Racun.Konobar_Name = Konobar_Name
 
@@ -409,7 +409,9 @@ Public Class cls_main_racun_archive
         mCls_Racun.Fisk_naknadna_dostava = Fisk_naknadna_dostava
         mCls_Racun.Fisk_storno_sign = Fisk_storno_sign
         mCls_Racun.Fisk_racun_source_id = Fisk_racun_source_id
+        mCls_Racun.Fisk_racun_source_full_nr = Fisk_racun_source_full_nr
         mCls_Racun.Fisk_fis_np = Fisk_fis_np
+        mCls_Racun.Fisk_greska = Fisk_greska
 
         mCls_Racun.rz_fis_nap_uuid1 = rz_fis_nap_uuid1
         mCls_Racun.rz_fis_nap_vrijeme_slanja = rz_fis_nap_vrijeme_slanja

@@ -176,7 +176,8 @@ Public Class cls_man_KONZUMACIJA_Item
     End Sub
 
     ''' <summary>
-    ''' Reprices one row at DisPer percent off the row's current kzs_cijena. Example: 10.00 at 15
+    ''' Reprices one row at DisPer percent off the row's undiscounted price (kzs_cijena_bez_popusta,
+    ''' or kzs_cijena when that is not set). Example: 10.00 at 15
     ''' gives 8.50; with quantity 3 the undiscounted amount is 30.00 and the payable amount is
     ''' 25.50.
     ''' </summary>
@@ -196,7 +197,10 @@ Public Class cls_man_KONZUMACIJA_Item
                 Me.var_pnp_postotak = mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(in_Row("gpnp_postotak"))
             End If
 
-            Me.var_cijena_artikla_bez_popusta = mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(in_Row("kzs_cijena"))
+            Me.var_cijena_artikla_bez_popusta = mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(in_Row("kzs_cijena_bez_popusta"))
+            If Me.var_cijena_artikla_bez_popusta = 0 Then
+                Me.var_cijena_artikla_bez_popusta = mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(in_Row("kzs_cijena"))
+            End If
             Me.var_cijena_artikla = Math.Round(Me.var_cijena_artikla_bez_popusta * (100 - DisPer) / 100, 2)
             Me.var_kolicina = mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(in_Row("kzs_kolicina"))
 
@@ -208,7 +212,7 @@ Public Class cls_man_KONZUMACIJA_Item
             Me.var_pdv_iznos = Math.Round(Me.var_iznos * Me.var_pdv_postotak / (100 + Me.var_pdv_postotak + Me.var_pnp_postotak), 2)
             Me.var_pnp_iznos = Math.Round(Me.var_iznos * Me.var_pnp_postotak / (100 + Me.var_pdv_postotak + Me.var_pnp_postotak), 2)
 
-            ' The price before repricing is stored as the undiscounted price, so kzs_popust and
+            ' The undiscounted price is kept as the base for repricing, so kzs_popust and
             ' the two prices stay consistent for this row.
             in_Row("kzs_cijena_bez_popusta") = Me.var_cijena_artikla_bez_popusta
             in_Row("kzs_cijena") = Me.var_cijena_artikla

@@ -106,10 +106,10 @@ Public Class cls_sklad_inventura
             Me.Total_Fin_PovNak = 0
 
             For i = 0 To N_inv - 1
-                Me.Total_Fin_Razlika = Me.Total_Fin_Razlika + mod_convert_data_DB_To_APP_Get_DOUBLE(Me.SirovineList_DView.Item(i)("ins_fin_stanje_zateceno"))
+                Me.Total_Fin_Razlika = Me.Total_Fin_Razlika + mod_convert_data_DB_To_APP_Get_DOUBLE(Me.SirovineList_DView.Item(i)("ins_fin_stanje_razlika"))
 
                 Me.Total_Fin_Blagajna = Me.Total_Fin_Blagajna + mod_convert_data_DB_To_APP_Get_DOUBLE(Me.SirovineList_DView.Item(i)("ins_fin_stanje_kasa"))
-                Me.Total_Fin_Zateceno = Me.Total_Fin_Zateceno + mod_convert_data_DB_To_APP_Get_DOUBLE(Me.SirovineList_DView.Item(i)("ins_fin_stanje_razlika"))
+                Me.Total_Fin_Zateceno = Me.Total_Fin_Zateceno + mod_convert_data_DB_To_APP_Get_DOUBLE(Me.SirovineList_DView.Item(i)("ins_fin_stanje_zateceno"))
                 Me.Total_Fin_PovNak = Me.Total_Fin_PovNak + mod_convert_data_DB_To_APP_Get_DOUBLE(Me.SirovineList_DView.Item(i)("ins_pov_nak_razlika"))
             Next
 

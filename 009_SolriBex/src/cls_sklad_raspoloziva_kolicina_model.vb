@@ -204,8 +204,8 @@ Public Class cls_sklad_stanje_osnovno
 
     ''' <summary>
     ''' DataSet layout: table 0 lists raw materials, and tables 1 to 5 hold receipts, issues,
-    ''' write-offs, consumption and stocktaking. Any exception ends construction without notice:
-    ''' rows added so far stay, and the view stays Nothing.
+    ''' write-offs, consumption and stocktaking. Any exception ends construction and is passed on
+    ''' to the caller.
     ''' </summary>
     Public Sub New(ByVal InDSet As DataSet, ByVal v_DateStart As Date, ByVal v_DateEnd As Date)
 
@@ -285,13 +285,14 @@ Public Class cls_sklad_stanje_osnovno
             ResultListDView_STANJE_SKLADISTA = ResultList_STANJE_SKLADISTA.DefaultView
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
     ''' <summary>
     ''' This and the four lookups below return the first row matching the raw material, so each
-    ''' table is expected to hold one summed row per raw material. No match, or any error, gives 0.
+    ''' table is expected to hold one summed row per raw material. No match gives 0. An error in
+    ''' this receipts lookup is passed on to the caller. In the four lookups below, an error gives 0.
     ''' </summary>
     Function GetNabava_Primka_KOLICINA(ByVal SirID As Integer) As Double
 
@@ -309,7 +310,7 @@ Public Class cls_sklad_stanje_osnovno
 
             Return 0.0
         Catch ex As Exception
-            Return 0.0
+            Throw
         End Try
     End Function
 

@@ -222,9 +222,10 @@ Public Class cls_temp_racun
             Stavke_DTable.Columns.Add("rs_pdv", Type.GetType("System.Double"))
             Stavke_DTable.Columns.Add("rs_pnp", Type.GetType("System.Double"))
             Stavke_DTable.Columns.Add("rs_cijena_bez_popusta", Type.GetType("System.Double"))
+            Stavke_DTable.Columns.Add("rs_popust", Type.GetType("System.Double"))
             Stavke_DTable.Columns.Add("rs_iznos_bez_popusta", Type.GetType("System.Double"))
-            Stavke_DTable.Columns.Add("rs_gpdv_id_fk", Type.GetType("System.DateTime"))
-            Stavke_DTable.Columns.Add("rs_gpnp_id_fk", Type.GetType("System.DateTime"))
+            Stavke_DTable.Columns.Add("rs_gpdv_id_fk", Type.GetType("System.Int32"))
+            Stavke_DTable.Columns.Add("rs_gpnp_id_fk", Type.GetType("System.Int32"))
             Stavke_DTable.Columns.Add("ar_cijena", Type.GetType("System.Double"))
             Stavke_DTable.Columns.Add("ar_cijena_popust", Type.GetType("System.Double"))
             Stavke_DTable.Columns.Add("gpdv_postotak", Type.GetType("System.Int32"))
@@ -754,10 +755,6 @@ Public Class cls_temp_racun
 
             If Me.Racun_Tvrtka_ID <> -1 Then
                 err_string &= "Tvrtka: " & Me.Racun_Tvrtka_Name & "   "
-            End If
-
-            If Me.Racun_Narucitelj_ID <> -1 Then
-                err_string &= "Naručitelj: " & Me.Racun_Narucitelj_Name & "   "
             End If
 
             If Me.Racun_Narucitelj_ID <> -1 Then

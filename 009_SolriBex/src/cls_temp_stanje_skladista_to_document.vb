@@ -54,7 +54,7 @@ Public Class cls_temp_stanje_skladista_to_document
     ' ------------------------------------------------------------------------------
     Public Sub Recalculate_TOTALS()
         Dim var_stanjeskl_SIROVINA_ID_DEST As Integer
-        Dim var_vrijednostzal_DOUBLE As String
+        Dim var_vrijednostzal_DOUBLE As Double
         Dim var_kolicinaNaSkl_DOUBLE As Double
 
         ' These are reset first, so calling this again after edits recounts rather than adds.

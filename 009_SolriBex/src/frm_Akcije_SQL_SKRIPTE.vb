@@ -35,19 +35,20 @@ Public Class frm_Akcije_SQL_SKRIPTE
             End If
             If MessageBox.Show("pokretanje SQL skripte?", "Pitanje", MessageBoxButtons.OKCancel, MessageBoxIcon.Question) <> DialogResult.OK Then Exit Sub
 
-            Dim ofrmWAIT As New frm_pub_WAIT
-            ofrmWAIT.var_Enum_DB_WAIT = Enum_DB_WAIT.SQL_SCRIPT
-            ' The whole text, comment lines included, is handed to the wait dialog unchanged.
-            ofrmWAIT.ArgumentObj_1 = txt_SQL.Text
-            ofrmWAIT.ShowDialog()
+            Using ofrmWAIT As New frm_pub_WAIT
+                ofrmWAIT.var_Enum_DB_WAIT = Enum_DB_WAIT.SQL_SCRIPT
+                ' The whole text, comment lines included, is handed to the wait dialog unchanged.
+                ofrmWAIT.ArgumentObj_1 = txt_SQL.Text
+                ofrmWAIT.ShowDialog()
 
-            ' Only an OK result from the wait dialog counts as success; any other result,
-            ' including closing it, is reported as a failure with its error text.
-            If ofrmWAIT.DialogResult = DialogResult.OK Then
-                MessageBox.Show("Postupak izvršavanje SQL skripte uspješno završen.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Else
-                MessageBox.Show("Postupak izvršavanje SQL skripte završen sa greškom." + vbNewLine + ofrmWAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
+                ' Only an OK result from the wait dialog counts as success; any other result,
+                ' including closing it, is reported as a failure with its error text.
+                If ofrmWAIT.DialogResult = DialogResult.OK Then
+                    MessageBox.Show("Postupak izvršavanje SQL skripte uspješno završen.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Else
+                    MessageBox.Show("Postupak izvršavanje SQL skripte završen sa greškom." + vbNewLine + ofrmWAIT.m_bw_ErrMess, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString(), "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)

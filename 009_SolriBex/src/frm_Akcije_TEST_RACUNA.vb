@@ -363,6 +363,19 @@ Public Class frm_Akcije_TEST_RACUNA
                 Exit Sub
             End If
             '
+            ' Stopped by an error in the worker
+            If Not Me.m_bw_ErrMess = "" Then
+                Me.Frm_Parent.InsertLogMessage("----------------------------------------------------------------")
+                Me.Frm_Parent.InsertLogMessage("---- Postupak testiranja računa je prekinut zbog greške: " & Me.m_bw_ErrMess & " - " & Now.ToString("dd.MM.yyyy HH:mm:ss"))
+                Me.Frm_Parent.InsertLogMessage("---- Ukupan broj pogrešnih računa: " & CStr(Me.Error_Counter_TOTAL))
+                Me.Frm_Parent.InsertLogMessage("---- Broj računa bez stavki: " & CStr(Me.Error_Counter_NEMA_STAVKI))
+                Me.Frm_Parent.InsertLogMessage("---- Broj pogrešnih računa: " & CStr(Me.Error_Counter_OSTALO))
+                Me.Frm_Parent.InsertLogMessage("----------------------------------------------------------------")
+                '
+                Me.DialogResult = Windows.Forms.DialogResult.Cancel
+                Exit Sub
+            End If
+            '
             ' Full Success
             Me.Frm_Parent.InsertLogMessage("----------------------------------------------------------------")
             If Me.Error_Counter_TOTAL = 0 Then

@@ -227,33 +227,33 @@ Public Class frm_Akcije_XML_KORISNICI_LIST
         Out_String &= vbCrLf
 
         For I = 0 To Count - 1
-            Dim ObjectType As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("ObjectType"))
-            Dim ObjectName As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("ObjectName"))
-            Dim ObjectAddressName As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("ObjectAddressName"))
-            Dim ObjectAddressBroj As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("ObjectAddressBroj"))
-            Dim ObjectPlacePostBroj As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("ObjectPlacePostBroj"))
-            Dim ObjectPlaceName As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("ObjectPlaceName"))
-            Dim CompanyName As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyName"))
-            Dim CompanyAddressName As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyAddressName"))
-            Dim CompanyAddressBroj As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyAddressBroj"))
-            Dim CompanyPlacePostBroj As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyPlacePostBroj"))
-            Dim CompanyPlaceName As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyPlaceName"))
-            Dim CompanyOIB As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyOIB"))
-            Dim CompanyVlasnik As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyVlasnik"))
-            Dim CompanyIBAN As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyIBAN"))
-            Dim CompanyTel As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyTel"))
-            Dim CompanyFax As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyFax"))
+            Dim ObjectType As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("ObjectType")))
+            Dim ObjectName As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("ObjectName")))
+            Dim ObjectAddressName As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("ObjectAddressName")))
+            Dim ObjectAddressBroj As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("ObjectAddressBroj")))
+            Dim ObjectPlacePostBroj As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("ObjectPlacePostBroj")))
+            Dim ObjectPlaceName As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("ObjectPlaceName")))
+            Dim CompanyName As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyName")))
+            Dim CompanyAddressName As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyAddressName")))
+            Dim CompanyAddressBroj As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyAddressBroj")))
+            Dim CompanyPlacePostBroj As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyPlacePostBroj")))
+            Dim CompanyPlaceName As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyPlaceName")))
+            Dim CompanyOIB As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyOIB")))
+            Dim CompanyVlasnik As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyVlasnik")))
+            Dim CompanyIBAN As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyIBAN")))
+            Dim CompanyTel As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyTel")))
+            Dim CompanyFax As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("CompanyFax")))
             Dim Lic_Stolovi As Boolean = mod_convert_data.mod_convert_data_DB_To_APP_Get_BOOLEAN(in_DView.Item(I).Item("Lic_Stolovi"))
             Dim Lic_Skladiste As Boolean = mod_convert_data.mod_convert_data_DB_To_APP_Get_BOOLEAN(in_DView.Item(I).Item("Lic_Skladiste"))
             Dim Lic_Narudzbe As Boolean = mod_convert_data.mod_convert_data_DB_To_APP_Get_BOOLEAN(in_DView.Item(I).Item("Lic_Narudzbe"))
-            Dim DB_Host As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("DB_Host"))
-            Dim DB_Prefix As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("DB_Prefix"))
-            Dim DB_User As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("DB_User"))
-            Dim DB_Pass As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("DB_Pass"))
+            Dim DB_Host As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("DB_Host")))
+            Dim DB_Prefix As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("DB_Prefix")))
+            Dim DB_User As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("DB_User")))
+            Dim DB_Pass As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("DB_Pass")))
             Dim AddInfo_U_sustavu_PDV As Boolean = mod_convert_data.mod_convert_data_DB_To_APP_Get_BOOLEAN(in_DView.Item(I).Item("AddInfo_U_sustavu_PDV"))
-            Dim AddInfo_Napomena As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("AddInfo_Napomena"))
-            Dim AddInfo_Posl_Prostor As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("AddInfo_Posl_Prostor"))
-            Dim AddInfo_SifraObjekta As String = mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("AddInfo_SifraObjekta"))
+            Dim AddInfo_Napomena As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("AddInfo_Napomena")))
+            Dim AddInfo_Posl_Prostor As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("AddInfo_Posl_Prostor")))
+            Dim AddInfo_SifraObjekta As String = System.Security.SecurityElement.Escape(mod_convert_data.mod_convert_data_DB_To_APP_Get_TEXT(in_DView.Item(I).Item("AddInfo_SifraObjekta")))
             Dim AddInfo_Active As Boolean = mod_convert_data.mod_convert_data_DB_To_APP_Get_BOOLEAN(in_DView.Item(I).Item("AddInfo_Active"))
 
             Dim out_AddInfo_U_sustavu_PDV As String = mod_convert_data.mod_convert_data_BOOLEAN_To_STRING(AddInfo_U_sustavu_PDV)
@@ -345,16 +345,16 @@ Public Class frm_Akcije_XML_KORISNICI_LIST
             ' This repaints the list after the dialog closes, before the new row is added.
             Me.Refresh()
             Application.DoEvents()
-            Dim current_rows As Integer = Current_DataView.Count
             If frm.DialogResult = Windows.Forms.DialogResult.OK Then
                 Dim New_IT As cls_temp_xml_korisnik = frm.NewObj
+                Dim max_NR As Object = Current_DataView.Table.Compute("MAX(NR)", "")
                 ' AddNew creates a row through the view. EndEdit commits it to Current_DataTable;
                 ' until then the row is not part of the table.
                 Dim new_drview As DataRowView = Current_DataView.AddNew
-                ' The new entry's NR is the row count plus one. With 3 rows numbered 1 to 3, it
-                ' gets NR 4 and sorts to the end of the view. current_rows is read after the
-                ' dialog closes and before AddNew adds its row.
-                new_drview.Item("NR") = current_rows + 1
+                ' The new entry's NR is the highest existing NR plus one. With rows numbered 1 to 3,
+                ' it gets NR 4 and sorts to the end of the view. max_NR is read before AddNew
+                ' adds its row.
+                new_drview.Item("NR") = If(IsDBNull(max_NR), 0, CInt(max_NR)) + 1
                 new_drview.Item("ObjectType") = mod_convert_data.mod_convert_data_APP_To_DB_Get_TEXT(New_IT.v_OBJEKT_type)
                 new_drview.Item("ObjectName") = mod_convert_data.mod_convert_data_APP_To_DB_Get_TEXT(New_IT.v_OBJEKT_naziv)
                 new_drview.Item("ObjectAddressName") = mod_convert_data.mod_convert_data_APP_To_DB_Get_TEXT(New_IT.v_OBJEKT_adresa_naziv)

@@ -267,6 +267,7 @@ Partial Public Class frm_TestPodaci_BAZA_PROSIRENA
 
 
     Catch ex As Exception
+      Me.ErrorNr = Me.ErrorNr + 1
       MessageBox.Show(ex.Message, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Try
   End Sub

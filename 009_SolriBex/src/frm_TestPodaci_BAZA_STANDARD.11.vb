@@ -228,6 +228,7 @@ Partial Public Class frm_TestPodaci_BAZA_STANDARD
             If IsCanceled Then Return
 
         Catch ex As Exception
+            ErrorNr += 1
             MessageBox.Show(ex.Message, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try

@@ -182,13 +182,13 @@ Partial Public Class frm_TestPodaci_BAZA_STANDARD
             val = 0
             ' Random.Next excludes its upper bound. The first digit is therefore never 0, so the
             ' code keeps all 12 digits if it is ever read as a number.
-            val = RandomClass.Next(1, 9)
+            val = RandomClass.Next(1, 10)
 
             GetRandomBarCode &= val.ToString
 
             ' 0 To 10 is inclusive, so this loop runs 11 times.
             For len = 0 To 10
-                val = RandomClass.Next(0, 9)
+                val = RandomClass.Next(0, 10)
                 GetRandomBarCode &= val.ToString
             Next
 

@@ -186,6 +186,8 @@ Partial Public Class frm_TestPodaci_SKLADISTE
                     ' says which day failed.
                     oRes.ErrorString = ex.Message
                     bw_main.ReportProgress(0, New cls_temp_progress(oRes))
+                    CurDate = CurDate.AddDays(1)
+                    DayCounter += 1
                     '*********************************************************************
                     Dim stopFlag As Boolean = UserAbortFlag
                     ' The check at the end of the try block is skipped when a document throws, so
@@ -239,7 +241,6 @@ Partial Public Class frm_TestPodaci_SKLADISTE
             ' An error entry also carries the last document message for that day, and nothing else
             ' is logged for it.
             If oTempProgress.ErrorString <> "" Then
-                ErrorNr += 1
                 ErrorMessageToLog = "--------- " & oTempProgress.Curent_Item & "  " & oTempProgress.ProgressMessage & vbNewLine
                 ErrorMessageToLog &= "     " & oTempProgress.ErrorString
                 Frm_Parent.InsertLogMessage(ErrorMessageToLog)
@@ -596,9 +597,9 @@ Partial Public Class frm_TestPodaci_SKLADISTE
     Public Function GetDobavljac_ID() As Integer
         Try
             Dim count_VAL As Integer = mod_main_object.Current_MAIN_object.DataTable_Dobavljaci.Rows.Count
-            ' With one supplier Next(0, 0) returns 0. With an empty table Next(0, -1) throws and
+            ' With one supplier Next(0, 1) returns 0. With an empty table Rows(0) throws and
             ' -1 is returned.
-            Dim index_Val As Integer = RandomClass.Next(0, count_VAL - 1)
+            Dim index_Val As Integer = RandomClass.Next(0, count_VAL)
             Dim ret_ID As Integer = mod_main_object.Current_MAIN_object.DataTable_Dobavljaci.Rows(index_Val)("do_id_pk")
 
             Return ret_ID

@@ -1,15 +1,17 @@
 Public Class frm_pub_DB_CONNECT
 
+    Private _data_set As Boolean = False
+
 
 #Region "FORM_LOAD and FORM_CLOSE"
 
     ''' <summary>
-    ''' Load runs on first show, so values set earlier through SetData_Default(inOBJ) are
-    ''' overwritten by these defaults.
+    ''' Load runs on first show; defaults are applied only when no values were set earlier
+    ''' through SetData_Default(inOBJ).
     ''' </summary>
     Private Sub frm_db_connect_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            SetData_Default()
+            If Not _data_set Then SetData_Default()
         Catch ex As Exception
             MessageBox.Show(ex.ToString, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -37,6 +39,7 @@ Public Class frm_pub_DB_CONNECT
             txt_database_name.Text = inOBJ.DBase_DATABASE_NAME
             txt_user.Text = inOBJ.DBase_USER
             txt_pswd.Text = inOBJ.DBase_PASSWORD
+            _data_set = True
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -112,6 +115,7 @@ Public Class frm_pub_DB_CONNECT
             Else
                 MessageBox.Show("Greška u spajanju na bazu podataka. " & _frm.ResObj.ToString, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
+            _frm.Dispose()
 
 
         Catch ex As Exception

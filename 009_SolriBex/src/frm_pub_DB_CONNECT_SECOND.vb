@@ -130,33 +130,35 @@ Public Class frm_pub_DB_CONNECT_SECOND
 
                 End If
 
-                Dim frmdb_wait As New frm_pub_WAIT
+                Using frmdb_wait As New frm_pub_WAIT
 
-                frmdb_wait.ArgumentObj_1 = q_1
-                frmdb_wait.var_Enum_DB_WAIT = Enum_DB_WAIT.TEST_DATABASE
+                    frmdb_wait.ArgumentObj_1 = q_1
+                    frmdb_wait.var_Enum_DB_WAIT = Enum_DB_WAIT.TEST_DATABASE
 
-                ' ShowDialog blocks until the wait form closes, so ResObj is read only after the
-                ' test has finished.
-                frmdb_wait.ShowDialog()
+                    ' ShowDialog blocks until the wait form closes, so ResObj is read only after the
+                    ' test has finished.
+                    frmdb_wait.ShowDialog()
 
-                ' An empty ResObj text means the test succeeded, and any other text is the error
-                ' shown below. If ResObj is Nothing, ToString throws and the outer Catch reports
-                ' it.
-                If frmdb_wait.ResObj.ToString = "" Then
+                    ' An empty ResObj text means the test succeeded, and any other text is the error
+                    ' shown below. If ResObj is Nothing, ToString throws and the outer Catch reports
+                    ' it.
+                    If frmdb_wait.ResObj.ToString = "" Then
 
-                    ' Second_DB_Settings is assigned before DialogResult, so a caller that sees OK
-                    ' always finds the tested settings. On Cancel it keeps its previous value.
-                    Me.Second_DB_Settings = q_1
+                        ' Second_DB_Settings is assigned before DialogResult, so a caller that sees OK
+                        ' always finds the tested settings. On Cancel it keeps its previous value.
+                        Me.Second_DB_Settings = q_1
 
-                    Me.DialogResult = DialogResult.OK
+                        Me.DialogResult = DialogResult.OK
 
-                    'End the form!
+                        'End the form!
 
-                Else
+                    Else
 
-                    MessageBox.Show("Greška u spajanju na bazu podataka. " & frmdb_wait.ResObj.ToString, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("Greška u spajanju na bazu podataka. " & frmdb_wait.ResObj.ToString, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
-                End If
+                    End If
+
+                End Using
 
             End If
 

@@ -189,6 +189,9 @@ Public Class frm_pub_M_A_I_N
 
 
             '******************* MEMORY Object *********************
+            If MemFrm_GeneratorRacuna_EDIT IsNot Nothing Then
+                MemFrm_GeneratorRacuna_EDIT.Dispose()
+            End If
             MemFrm_GeneratorRacuna_EDIT = New frm_TestPodaci_GENERATOR_RACUNA_EDIT
         Catch ex As Exception
             MessageBox.Show(ex.ToString, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -441,7 +444,7 @@ Public Class frm_pub_M_A_I_N
             If frm_obj.DialogResult = Windows.Forms.DialogResult.OK Then
                 Dim db_worker As New cls_db(var_Pub_DB_Settings)
                 db_worker.DBase_MAIN_Insert_POCETNI_BROJ_RACUNA(frm_obj.SelBroj)
-                MessageBox.Show("Početni broj računa je uspješno postavljen.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Question)
+                MessageBox.Show("Početni broj računa je uspješno postavljen.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
             MessageBox.Show(ex.ToString, "Greška", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -15,8 +15,12 @@ Partial Module mod_datatables_empty
 
         Try
             tmp_select_command = New OleDbCommand("SELECT * FROM config;", main_db_connection)
-            DTable_return = mod_databases_ACCESS.FillDTable(tmp_select_command)
+            Dim tmp_filled As DataTable = mod_databases_ACCESS.FillDTable(tmp_select_command)
+            DTable_return = tmp_filled.Clone()
             DTable_return.Columns("cfg_account_id_fk").DataType = GetType(String)
+            For Each tmp_row As DataRow In tmp_filled.Rows
+                DTable_return.ImportRow(tmp_row)
+            Next
             mod_datatables_empty_Create_TABLE_CONFIG = DTable_return
         Catch ex As Exception
 

@@ -115,6 +115,9 @@ Public Module mod_main_object
             Dim TmpVNCID As Integer = -1
             Dim TmpVNCName As String = ""
 
+            Dim TmpEligibleNC As Integer = mod_main_object_Count_Split_Eligible()
+            If TmpEligibleNC < 2 Then Throw New InvalidOperationException("Za podjelu su potrebna barem dva načina plaćanja.")
+
             'first
 Fv1:
             TmpSizeNC = RandomClass.Next(0, TmpCountNC)
@@ -124,9 +127,9 @@ Fv1:
             TmpVNCName = mod_convert_data_DB_To_APP_Get_TEXT(Current_MAIN_object.DataTable_Placanje.Rows(TmpSizeNC)("np_name"))
 
 
-            ' Categories 4, 5 and 7 are never used in a split. The list needs at least two
-            ' eligible rows with different IDs, or three when a third method is drawn. Otherwise
-            ' the GoTo keeps drawing.
+            ' Categories 4, 5 and 7 are never used in a split. Fewer than two eligible rows throw
+            ' before the first draw, and a third method is drawn only when three eligible rows
+            ' exist.
             If TmpVSysID <> 4 And TmpVSysID <> 5 And TmpVSysID <> 7 Then
                 TmpP1 = TmpVNCID
                 TmpP1_SysID = TmpVSysID
@@ -160,9 +163,9 @@ Fv2:
             'if 3 paymets
             Dim IfP3 As Boolean = False
             ' A value below 30 is 30 of the 100 possible results, so about 30% of splits use three
-            ' methods.
+            ' methods when three eligible methods exist.
             Dim TmpS333 As Integer = RandomClass.Next(0, 100)
-            If TmpS333 < 30 Then IfP3 = True
+            If TmpS333 < 30 And TmpEligibleNC >= 3 Then IfP3 = True
 
             If IfP3 Then
 Fv3:
@@ -231,6 +234,15 @@ Fv3:
         End Try
     End Function
 
+
+    Private Function mod_main_object_Count_Split_Eligible() As Integer
+        Dim TmpN As Integer = 0
+        For Each TmpRow As DataRow In Current_MAIN_object.DataTable_Placanje.Rows
+            Dim TmpSys As Integer = mod_convert_data_DB_To_APP_Get_INTEGER(TmpRow("np_category_fk"))
+            If TmpSys <> 4 And TmpSys <> 5 And TmpSys <> 7 Then TmpN = TmpN + 1
+        Next
+        Return TmpN
+    End Function
 
     ''' <summary>
     ''' Uniform random waiter. Next's upper bound is exclusive, so the index stays within Rows.

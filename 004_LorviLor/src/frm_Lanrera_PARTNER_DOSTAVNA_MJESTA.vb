@@ -69,7 +69,7 @@ Public Class frm_Lanrera_PARTNER_DOSTAVNA_MJESTA
             lbl_grid_count.Text = str_Lanrera_GRID_COUNT & " " & CurObj.DTable_Artikli_DOSTAVNA_MJESTA.Rows.Count
             mod_ultra_grid_SelectLastRow(UltraGrid_Main)
         Catch ex As Exception
-
+            mod_log_ErrorFileWrite("frm_Lanrera_PARTNER_DOSTAVNA_MJESTA.SetData" & vbNewLine & ex.ToString)
         End Try
     End Sub
 

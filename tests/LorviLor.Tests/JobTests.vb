@@ -135,4 +135,24 @@ Public Class JobTests
         End Using
     End Sub
 
+    ' An invoice numbered as fiscal invoices are (number/office/register), with an item code that
+    ' starts with zeros, is found by its number and written with number and code as sent.
+    <Fact>
+    Public Sub Import_keeps_invoice_number_and_item_code_as_sent()
+        Dim invoices As cls_lanrera_PARTNER_FAKTURE
+        Using lanrera = LanreraStandIn.Start(DataFolder("lanrera_numbers"))
+            Configure(lanrera)
+            invoices = CType(Load(Enum_DB_Wait.PARTNER_FAKTURE).ResObj, cls_lanrera_PARTNER_FAKTURE)
+        End Using
+        Assert.NotNull(invoices.Get_Primka_By_BROJ_RACUNA("17/VP1/2"))
+        Using sql = SqlStandIn.Start(DataFolder("sql_new"))
+            PubVar_DB_CONNECTION_STRING = sql.ConnectionString("BluePOS_2019")
+            Dim result = Import(invoices)
+            Assert.Equal(1, result.Main_Counter_INSERTED)
+            Dim insert = sql.LogLines().Single(Function(l) l.Contains("Skladiste_Insert_PRIMKA_EXTERNAL_ALL"))
+            Assert.Contains("@pez_broj=17/VP1/2,", insert)
+            Assert.Contains("|000123|", insert)
+        End Using
+    End Sub
+
 End Class

@@ -906,9 +906,9 @@ Public Module mod_PUBLIC_FUNCTIONS
     ''' There is no Try here, so read, extract and save errors reach the caller.
     ''' </summary>
     Public Sub mod_public_DotNetZIP_DECOMPRESS_ZIP_FILE(in_FileZipPath As String, in_OutputFolder As String)
-        Dim zip1 As New ZipFile
-        zip1 = ZipFile.Read(in_FileZipPath)
-        zip1.ExtractAll(in_OutputFolder)
+        Using zip1 As ZipFile = ZipFile.Read(in_FileZipPath)
+            zip1.ExtractAll(in_OutputFolder)
+        End Using
     End Sub
     Public Sub mod_public_DotNetZIP_COMPRESS_DIRECTORY(in_DirectoryPath As String, in_OutputFilePath As String)
         Dim zip1 As New ZipFile

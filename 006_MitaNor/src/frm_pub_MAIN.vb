@@ -276,6 +276,7 @@ Public Class frm_pub_MAIN
             my_frm_pub_SELECT_DAY.ShowDialog()
 
             If (my_frm_pub_SELECT_DAY.DialogResult <> Windows.Forms.DialogResult.OK) Then
+                my_frm_pub_SELECT_DAY.Dispose()
                 Exit Sub
             End If
 
@@ -287,6 +288,7 @@ Public Class frm_pub_MAIN
                 ' previous choice. The same value goes to the wait form and to the report form, so the
                 ' query and the report use one day.
                 LastSelected_Day = my_frm_pub_SELECT_DAY.var_SelectedDay
+                my_frm_pub_SELECT_DAY.Dispose()
                 ' The argument must be set before ShowDialog for the same reason as the action.
                 obj_frm_pub_WAIT.ArgumentObj = LastSelected_Day
 
@@ -422,6 +424,7 @@ Public Class frm_pub_MAIN
             my_frm_pub_SELECT_DAY.ShowDialog()
 
             If (my_frm_pub_SELECT_DAY.DialogResult <> Windows.Forms.DialogResult.OK) Then
+                my_frm_pub_SELECT_DAY.Dispose()
                 Exit Sub
             End If
 
@@ -429,6 +432,7 @@ Public Class frm_pub_MAIN
                 obj_frm_pub_WAIT.enum_IndexDBAction = Enum_DB_Wait.PRODANI_ARTIKALI_MAL
 
                 LastSelected_Day = my_frm_pub_SELECT_DAY.var_SelectedDay
+                my_frm_pub_SELECT_DAY.Dispose()
                 obj_frm_pub_WAIT.ArgumentObj = LastSelected_Day
 
                 obj_frm_pub_WAIT.ShowDialog()

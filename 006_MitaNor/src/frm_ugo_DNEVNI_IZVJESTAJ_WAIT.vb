@@ -75,7 +75,7 @@ Public Class frm_ugo_DNEVNI_IZVJESTAJ_WAIT
                                    New cls_pub_PROGRESS(ProgObj))
 
             ' These are declared outside the loop so the error text can show them; if a read fails
-            ' partway, later fields still hold the previous row's values.
+            ' partway, later fields still hold the empty values set at the start of the row.
             Dim i_RZ_DAN As Date = Nothing
             Dim s_Naziv As String = ""
             Dim i_Sifra As Integer = 0
@@ -91,6 +91,12 @@ Public Class frm_ugo_DNEVNI_IZVJESTAJ_WAIT
             For i = 0 To iRows_COUNT - 1
                 ' A failing row is logged and counted, and the loop carries on with the next row.
                 Try
+
+                    s_Naziv = ""
+                    i_Sifra = 0
+                    i_Nacin_placanja = 0
+                    i_Cijena = 0.0#
+                    i_Kolicina = 0.0#
 
                     i_RZ_DAN = DB_Database_To_App_GetDate(MainDTable.Rows(i).Item("rz_dan"))
                     s_Naziv = DB_Database_To_App_GetText(MainDTable.Rows(i).Item("ar_naziv"))

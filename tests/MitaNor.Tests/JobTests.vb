@@ -101,6 +101,21 @@ Public Class JobTests
         End Using
     End Sub
 
+    ' An article without a VAT rate (no tax group) keeps its retail price as its net price.
+    <Fact>
+    Public Sub Article_sync_without_VAT_rate_writes_the_retail_price_as_net_price()
+        Dim dir As String = DataFolder("mal")
+        File.AppendAllText(Path.Combine(dir, "_BlueListaArtikala@cSifra_poslovnice=12.txt"), "ROW 30|3850000000304|Vrecica|kom|0.50|0.50|0.50|NULL|1|NULL|NULL|0|NULL|NULL|TOPLI NAPITCI|0.3|NULL" & vbLf)
+        Using sql = SqlStandIn.Start(dir)
+            Configure(sql, "BLUEPOS_MAL", 1)
+            PubVar_settings_IS_DEMO = False
+            Dim frm = SyncMal()
+            PubVar_settings_IS_DEMO = True
+            Assert.Equal(0, frm.Cntr_ERR)
+            Assert.Equal(1, Count(sql, "@ar_naziv=Vrecica, @ar_jmj=kom, @ar_pdv_fk=NULL, @ar_cijena_vpc=0.5, @ar_cijena_mpc_1=0.5,"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Daily_report_is_read_for_the_day_and_sent()
         Using sql = SqlStandIn.Start(DataFolder("mal"))

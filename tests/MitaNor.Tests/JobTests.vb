@@ -158,6 +158,26 @@ Public Class JobTests
         End Using
     End Sub
 
+    ' A cancelling (storno) receipt keeps the link to the receipt it cancels when it is marked sent.
+    <Fact>
+    Public Sub Storno_goods_receipt_keeps_its_storno_link_when_marked()
+        Dim dir As String = DataFolder("mal")
+        Dim answer As String = Path.Combine(dir, "Skladiste_Get_PRIMKA_BY_ID.txt")
+        File.WriteAllText(answer, File.ReadAllText(answer).Replace("|0|NULL|1|NULL|NULL|NULL|NULL|NULL|NULL|NULL", "|0|NULL|1|20|S|4|P-4/2024|NULL|NULL|NULL"))
+        Using sql = SqlStandIn.Start(dir)
+            Configure(sql, "BLUEPOS_MAL", 1)
+            Dim loaded = Load(Enum_DB_Wait.PRIMKE_MAL)
+            Dim main As New frm_mal_PRIMKE_MAIN
+            main.SetData(CType(loaded.ResObj, DataTable))
+            Dim frm As New frm_mal_PRIMKE_WAIT
+            frm.Frm_Parent = main
+            frm.Primke_DTable = main.pub_ListaPrimki_DTable
+            frm.ShowDialog()
+            Assert.Equal(0, frm.Cntr_ERR)
+            Assert.Equal(1, Count(sql, "@pr_storno_id_fk=20, @pr_storno_sign=S,"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Purchase_orders_are_sent_and_marked()
         Using sql = SqlStandIn.Start(DataFolder("mal"))

@@ -52,6 +52,7 @@ Public Class cls_db
             SQLObj.Dispose()
             Return RetVal
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -99,6 +100,7 @@ Public Class cls_db
             SQLObj.Dispose()
             Return dv.ToTable
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -450,8 +452,10 @@ Public Class cls_db
         Try
             SQLObj.OpenConnection()
             SQLObj.CloseConnection()
+            SQLObj.Dispose()
             Return ""
         Catch ex As Exception
+            SQLObj.Dispose()
             Return ex.Message
         End Try
     End Function
@@ -1087,8 +1091,8 @@ Public Class cls_db
     'SKLADISTE SECTION
     '###################################################################################
     Public Function DBase_Get_ARTIKLI_LISTA(ByVal in_barcode As String) As DataTable
+        Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
         Try
-            Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
             Dim Ds_Artikli As New DataSet
             SQLObj.Command = Nothing
             SQLObj.SQL = "Osnovno_Get_ARTIKLI"
@@ -1101,6 +1105,7 @@ Public Class cls_db
             SQLObj.Dispose()
             Return Ds_Artikli.Tables(0)
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -1254,8 +1259,8 @@ Public Class cls_db
     ''' ArtikliList_DView. Any RowFilter on that view limits which items are sent.
     ''' </summary>
     Public Function DBase_Skladiste_Insert_PRIMKA(ByVal InObj As cls_sklad_primka) As cls_sklad_primka
+        Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
         Try
-            Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
             SQLObj.Command = Nothing
             SQLObj.SQL = "Skladiste_Insert_PRIMKA_ALL"
             SQLObj.InitializeCommand()
@@ -1296,15 +1301,16 @@ Public Class cls_db
 
             Return InObj
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
 
     Public Function DBase_Skladiste_Get_INVENTURA_INIT() As cls_sklad_inventura
+        Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
         Try
             Dim retval As New cls_sklad_inventura
             Dim Ds As New DataSet
-            Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
             SQLObj.Command = Nothing
             SQLObj.SQL = "Skladiste_Get_INIT_INVENTURA"
             SQLObj.InitializeCommand()
@@ -1360,13 +1366,14 @@ Public Class cls_db
             SQLObj.Dispose()
             Return retval
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
 
     Public Function DBase_Skladiste_Insert_INVENTURA(ByVal InObj As cls_sklad_inventura) As cls_sklad_inventura
+        Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
         Try
-            Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
             SQLObj.Command = Nothing
             SQLObj.SQL = "Skladiste_Insert_INVENTURA_ALL"
             SQLObj.InitializeCommand()
@@ -1400,15 +1407,16 @@ Public Class cls_db
 
             Return InObj
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
 
     Public Function DBase_Skladiste_Get_IZDATNICA_INIT() As cls_sklad_izdatnica
+        Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
         Try
             Dim retval As New cls_sklad_izdatnica
             Dim Ds As New DataSet
-            Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
             SQLObj.Command = Nothing
             SQLObj.SQL = "Skladiste_Get_INIT_IZDATNICA"
             SQLObj.InitializeCommand()
@@ -1455,13 +1463,14 @@ Public Class cls_db
             SQLObj.Dispose()
             Return retval
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
 
     Public Function DBase_Skladiste_Insert_IZDATNICA(ByVal InObj As cls_sklad_izdatnica) As cls_sklad_izdatnica
+        Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
         Try
-            Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
             SQLObj.Command = Nothing
             SQLObj.SQL = "Skladiste_Insert_IZDATNICA_ALL"
             SQLObj.InitializeCommand()
@@ -1486,14 +1495,15 @@ Public Class cls_db
 
             Return InObj
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
 
     Public Function DBase_Skladiste_Get_STANJE_SKLADISTA_NA_DAN(ByVal DateStart As DateTime, ByVal DateEnd As DateTime) As cls_sklad_REPORT_Stanje_Osnovno
 
+        Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
         Try
-            Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
             Dim Ds As New DataSet
             SQLObj.Command = Nothing
             SQLObj.SQL = "Skladiste_Get_STANJE_SKLADISTA_KOLICINE"
@@ -1508,6 +1518,7 @@ Public Class cls_db
             SQLObj.Dispose()
             Return RetVal
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -1518,8 +1529,8 @@ Public Class cls_db
     ''' and purchase values.
     ''' </summary>
     Public Function DBase_Skladiste_Get_ARTIKAL_INFO(ByVal DateStart As DateTime, ByVal DateEnd As DateTime, ByVal Artikal_ID As Integer) As cls_sklad_REPORT_Artikal_Info
+        Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
         Try
-            Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
             Dim Ds As New DataSet
             SQLObj.Command = Nothing
             SQLObj.SQL = "Skladiste_Get_ARTIKAL_INFO"
@@ -1603,15 +1614,16 @@ Public Class cls_db
 
             Return RetVal
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
 
     Public Function DBase_Skladiste_Get_ZPC_INIT() As cls_sklad_ZPC_Item
+        Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
         Try
             Dim retval As New cls_sklad_ZPC_Item
             Dim Ds As New DataSet
-            Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
             SQLObj.Command = Nothing
             SQLObj.SQL = "Skladiste_Get_INIT_PROMJENA_CIJENE"
             SQLObj.InitializeCommand()
@@ -1662,13 +1674,14 @@ Public Class cls_db
             SQLObj.Dispose()
             Return retval
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
 
     Public Function DBase_Skladiste_Insert_ZPC(ByVal InObj As cls_sklad_ZPC_Item) As cls_sklad_ZPC_Item
+        Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
         Try
-            Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
             SQLObj.Command = Nothing
             SQLObj.SQL = "Skladiste_Insert_PROMJENA_CIJENE_ALL"
             SQLObj.InitializeCommand()
@@ -1698,6 +1711,7 @@ Public Class cls_db
 
             Return InObj
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -1747,8 +1761,8 @@ Public Class cls_db
     End Function
 
     Public Sub DBase_Update_ARTIKAL_CIJENA(ByVal in_Artikal_ID As Integer, ByVal in_PDV_ID As Integer, ByVal in_VPC As Double, ByVal in_MPC As Double)
+        Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
         Try
-            Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
             SQLObj.Command = Nothing
             SQLObj.SQL = "Osnovno_Update_ARTIKLI_CIJENA"
             SQLObj.InitializeCommand()
@@ -1763,6 +1777,7 @@ Public Class cls_db
 
             SQLObj.Dispose()
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Sub
@@ -2101,8 +2116,8 @@ Public Class cls_db
     End Function
 
     Public Function DBase_Get_KARTICA_ARTIKLA(ByVal DateStart As DateTime, ByVal DateEnd As DateTime, ByVal Artikal_ID As Integer) As cls_sklad_kartica_artikla
+        Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
         Try
-            Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
             Dim Ds As New DataSet
             SQLObj.Command = Nothing
             SQLObj.SQL = "Skladiste_Get_KARTICA_ARTIKLA"
@@ -2119,13 +2134,14 @@ Public Class cls_db
             SQLObj.Dispose()
             Return RetVal
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
 
     Public Function Management_Get_PONUDA_BROJ_NEXT() As Integer
+        Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
         Try
-            Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
             SQLObj.Command = Nothing
             SQLObj.SQL = "Management_Get_PONUDA_BROJ_NEXT"
             SQLObj.InitializeCommand()
@@ -2140,13 +2156,14 @@ Public Class cls_db
             SQLObj.Dispose()
             Return RetVal
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
 
     Public Function DBase_Get_RACUNI_ZAGLAVLJE() As DataTable
+        Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
         Try
-            Dim SQLObj As New cls_db_API(Cur_DB_Settings.CONNECTION_STRING)
             Dim DS As New DataSet
             SQLObj.Command = Nothing
             SQLObj.SQL = "Pregledi_Get_RACUNI_ZAGLAVLJE"
@@ -2161,6 +2178,7 @@ Public Class cls_db
 
             Return DS.Tables(0)
         Catch ex As Exception
+            SQLObj.Dispose()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function

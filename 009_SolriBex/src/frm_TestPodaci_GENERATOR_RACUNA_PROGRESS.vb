@@ -903,12 +903,18 @@ Public Class frm_TestPodaci_GENERATOR_RACUNA_PROGRESS
 
           bw_main.ReportProgress(0, New cls_temp_generator_racuna_progress(ProgObj))
 
+        Else
+          ' A receipt can come out empty by chance; the day ends only when no article list holds an
+          ' article.
+          With CurrentGenerRacSettings_Obj
+            If .ListaArtikalaDView_1.Count + .ListaArtikalaDView_2.Count + .ListaArtikalaDView_3.Count + _
+               .ListaArtikalaDView_4.Count + .ListaArtikalaDView_5.Count + .ListaArtikalaDView_6.Count = 0 Then Exit Do
+          End With
         End If
 
         ' Tested after every attempt, so a day ends on the first receipt that pushes the total
         ' strictly above the target, overshooting by at most that receipt. Example: target 1000,
-        ' total 980, next receipt 45, the day ends at 1025. If the article list never returns
-        ' rows, the total never grows and only a stop request ends the loop.
+        ' total 980, next receipt 45, the day ends at 1025.
         If ProgObj.dnev_count_UkupnaFinVrijednost > ProgObj.dnev_OcekivaniPromet Then
           Exit Do
         End If

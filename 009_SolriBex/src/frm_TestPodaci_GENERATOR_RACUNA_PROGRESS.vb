@@ -524,15 +524,15 @@ Public Class frm_TestPodaci_GENERATOR_RACUNA_PROGRESS
       ProgObj.dnev_TrenutniDan = inDate
       ' Both daily targets are drawn separately from the same range. With an average of 1000 and
       ' MaxOdstupanje 200, Next(800, 1200) gives 800 to 1199, since the upper bound of Random.Next
-      ' is exclusive. The receipt loop stops against dnev_OcekivaniPromet, while the daily
-      ' progress bar and the negative check below use dnev_GeneriraniPromet.
+      ' is exclusive. The receipt loop and the negative check below go by dnev_OcekivaniPromet,
+      ' while the daily progress bar uses dnev_GeneriraniPromet.
       ProgObj.dnev_OcekivaniPromet = GetRandomIntegerValue(CInt(CurrentGenerRacSettings_Obj.Calc_ProsjecniDnevniPromet), CInt(CurrentGenerRacSettings_Obj.MaxOdstupanje))
       ProgObj.dnev_GeneriraniPromet = GetRandomIntegerValue(CInt(CurrentGenerRacSettings_Obj.Calc_ProsjecniDnevniPromet), CInt(CurrentGenerRacSettings_Obj.MaxOdstupanje))
 
       ' A negative draw is only possible when MaxOdstupanje exceeds the average. The day is then
       ' logged and skipped without any receipt, but per_count_TrenutniDan has already been
       ' incremented, so overall progress still counts it.
-      If ProgObj.dnev_GeneriraniPromet < 0 Then
+      If ProgObj.dnev_OcekivaniPromet < 0 Then
         Dim tmpMessage As String
         tmpMessage = ""
         tmpMessage = tmpMessage & "--------------------------------------------------------------------------" & vbNewLine

@@ -584,17 +584,16 @@ Partial Public Class cls_db
                 ' 8.50.
                 BRUTO_JED_CIJENA = NETTO_JED_CIJENA - RABAT_IZNOS
 
-                ' VAT is taken on the discounted price and rounded with Math.Round's default
-                ' midpoint-to-even rule. Example: 8.50 at 25% is 2.125, which becomes 2.12, not
-                ' 2.13.
-                PDV_IZNOS = System.Math.Round(BRUTO_JED_CIJENA * PDV_POSTOTAK / 100, 2)
+                ' VAT is taken on the discounted price and rounded half away from zero, as the
+                ' discount is. Example: 8.50 at 25% is 2.125, which becomes 2.13.
+                PDV_IZNOS = System.Math.Round(BRUTO_JED_CIJENA * PDV_POSTOTAK / 100, 2, System.MidpointRounding.AwayFromZero)
 
                 PrimkaGLOBAL.SirovineList_DTable.Rows(i)("ps_added_rabat_iznos") = RABAT_IZNOS
                 PrimkaGLOBAL.SirovineList_DTable.Rows(i)("ps_added_rabat_ukupno") = RABAT_UKUPNO
                 PrimkaGLOBAL.SirovineList_DTable.Rows(i)("ps_added_jed_nab_cijena_neto") = BRUTO_JED_CIJENA
                 PrimkaGLOBAL.SirovineList_DTable.Rows(i)("ps_added_jed_pdv") = PDV_IZNOS
-                ' The gross unit price is the discounted net plus rounded VAT, so 8.50 + 2.12 =
-                ' 10.62 in the example.
+                ' The gross unit price is the discounted net plus rounded VAT, so 8.50 + 2.13 =
+                ' 10.63 in the example.
                 PrimkaGLOBAL.SirovineList_DTable.Rows(i)("ps_added_jed_nab_cijena_bruto") = BRUTO_JED_CIJENA + PDV_IZNOS
             Next
             'RELOOP FOR THE EFFECTS

@@ -343,7 +343,7 @@ Public Class cls_main_RACUN
 
             tmp.Konobar_ID = Me.Konobar_ID
             tmp.Konobar_OIB = Me.Konobar_OIB
-            tmp.Konobar_Oznaka = Me.Konobar_OIB
+            tmp.Konobar_Oznaka = Me.Konobar_Oznaka
             tmp.Konobar_Status = Me.Konobar_Status
             tmp.Konobar_Name = Me.Konobar_Name
             tmp.Stol_ID = Me.Stol_ID
@@ -487,7 +487,7 @@ Public Class cls_main_RACUN
 
         tmp.Konobar_ID = Me.Konobar_ID
         tmp.Konobar_OIB = Me.Konobar_OIB
-        tmp.Konobar_Oznaka = Me.Konobar_OIB
+        tmp.Konobar_Oznaka = Me.Konobar_Oznaka
         tmp.Konobar_Status = Me.Konobar_Status
         tmp.Konobar_Name = Me.Konobar_Name
         tmp.Stol_ID = Me.Stol_ID

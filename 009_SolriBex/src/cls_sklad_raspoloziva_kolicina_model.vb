@@ -291,8 +291,8 @@ Public Class cls_sklad_stanje_osnovno
 
     ''' <summary>
     ''' This and the four lookups below return the first row matching the raw material, so each
-    ''' table is expected to hold one summed row per raw material. No match gives 0. An error in
-    ''' this receipts lookup is passed on to the caller. In the four lookups below, an error gives 0.
+    ''' table is expected to hold one summed row per raw material. No match gives 0, and an error
+    ''' is passed on to the caller.
     ''' </summary>
     Function GetNabava_Primka_KOLICINA(ByVal SirID As Integer) As Double
 
@@ -330,7 +330,7 @@ Public Class cls_sklad_stanje_osnovno
 
             Return 0.0
         Catch ex As Exception
-            Return 0.0
+            Throw
         End Try
     End Function
 
@@ -350,7 +350,7 @@ Public Class cls_sklad_stanje_osnovno
 
             Return 0.0
         Catch ex As Exception
-            Return 0.0
+            Throw
         End Try
     End Function
 
@@ -372,7 +372,7 @@ Public Class cls_sklad_stanje_osnovno
 
             Return 0.0
         Catch ex As Exception
-            Return 0.0
+            Throw
         End Try
     End Function
 
@@ -393,7 +393,7 @@ Public Class cls_sklad_stanje_osnovno
 
             Return 0.0
         Catch ex As Exception
-            Return 0.0
+            Throw
         End Try
     End Function
 

@@ -368,4 +368,22 @@ Public Class JobTests
         Assert.Equal(30.0, primka.Iznos_Netto)
     End Sub
 
+    ' Excel article import: the sheet's description column reaches the article row that is written
+    ' as ar_description.
+    <Fact>
+    Public Sub Article_import_keeps_the_description()
+        Dim sheet As New DataTable
+        For Each c In {"SIFRA", "KPD", "NAZIV ARTIKLA", "CIJENA", "CIJENA POPUST 1", "CIJENA POPUST 2", "JMJ", "KATEG", "GRUPA PICA",
+                       "PDV (%)", "PNP (%)", "GRUPA ARTIKALA", "TSCR GRUPA", "LOK ISPORUKE", "BOJA 1-24", "VEL 1-3", "BARKOD", "OPIS ARTIKLA", "TIP"}
+            sheet.Columns.Add(c, GetType(Object))
+        Next
+        sheet.Rows.Add(7, "", "Pivo 0,5", 3.5, DBNull.Value, DBNull.Value, "kom", "PIĆE", "PIVO", 25, 3, "Pića", "Pivo", "Šank", 1, 1, "",
+                       "Točeno pivo", "")
+        Dim ds As New DataSet
+        ds.Tables.Add(sheet)
+        Dim excel As New cls_excel_advanced(ds)
+        Assert.Equal(1, excel.DTable_ARTIKLI.Rows.Count)
+        Assert.Equal(CObj("Točeno pivo"), excel.DTable_ARTIKLI.Rows(0)("ar_description"))
+    End Sub
+
 End Class

@@ -145,9 +145,9 @@ Partial Public Class frm_TestPodaci_BAZA_PROSIRENA
             Dim str_result As String = ""
 
             rnd_broj = 0
-            ' Random.Next excludes its upper bound, so the leading digit is 1 to 8 and the code
+            ' Random.Next excludes its upper bound, so the leading digit is 1 to 9 and the code
             ' never starts with zero.
-            rnd_broj = RandomClass.Next(1, 9)
+            rnd_broj = RandomClass.Next(1, 10)
             str_result &= rnd_broj.ToString()
 
             brojac = 0
@@ -155,8 +155,8 @@ Partial Public Class frm_TestPodaci_BAZA_PROSIRENA
             ' brojac 0 through 10, which is 11 times. Changing the bound or switching to a
             ' pre-test loop changes the code length.
             Do
-                ' Each following digit comes from Next(0, 9), which returns 0 to 8.
-                rnd_broj = RandomClass.Next(0, 9)
+                ' Each following digit comes from Next(0, 10), which returns 0 to 9.
+                rnd_broj = RandomClass.Next(0, 10)
                 str_result &= rnd_broj.ToString()
                 brojac += 1
             Loop While brojac <= 10

@@ -1133,12 +1133,12 @@ Public Module mod_DEMO_DATA
         Try
             Dim mStrItem As String = ""
             Dim mNumItem As Integer = 0
-            mNumItem = My_Random.Next(1, 9)
+            mNumItem = My_Random.Next(1, 10)
             mStrItem = mStrItem & mNumItem.ToString()
 
             ' 0 To 10 is inclusive, so eleven digits follow the leading one.
             For i As Integer = 0 To 10
-                mNumItem = My_Random.Next(0, 9)
+                mNumItem = My_Random.Next(0, 10)
                 mStrItem = mStrItem & mNumItem.ToString()
             Next
             Return_BarCode = mStrItem

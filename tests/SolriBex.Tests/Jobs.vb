@@ -386,4 +386,23 @@ Public Class JobTests
         Assert.Equal(CObj("Točeno pivo"), excel.DTable_ARTIKLI.Rows(0)("ar_description"))
     End Sub
 
+    ' Remote users XML: a name with an ampersand or angle brackets is written escaped, so the saved list
+    ' stays well-formed and the name reads back unchanged.
+    <Fact>
+    Public Sub Remote_users_list_keeps_names_with_ampersand_well_formed()
+        Dim frm As New frm_Akcije_XML_KORISNICI_LIST
+        Dim dt As DataTable = frm.GetEmpty_DTable()
+        Dim r = dt.NewRow()
+        For Each c As DataColumn In dt.Columns
+            If c.DataType Is GetType(String) Then r(c) = ""
+        Next
+        r("CompanyName") = "Kava & Čaj <d.o.o.>"
+        r("Lic_Stolovi") = True : r("Lic_Skladiste") = False : r("Lic_Narudzbe") = False
+        r("AddInfo_U_sustavu_PDV") = True : r("AddInfo_Active") = True
+        dt.Rows.Add(r)
+        Dim doc As New Xml.XmlDocument
+        doc.LoadXml(frm.Get_XML_String_From_DataView(dt.DefaultView))
+        Assert.Equal("Kava & Čaj <d.o.o.>", doc.SelectSingleNode("/BPOS_DBases/RemoteDBUser/CompanyName").InnerText)
+    End Sub
+
 End Class

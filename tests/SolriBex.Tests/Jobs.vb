@@ -405,4 +405,27 @@ Public Class JobTests
         Assert.Equal("Kava & Čaj <d.o.o.>", doc.SelectSingleNode("/BPOS_DBases/RemoteDBUser/CompanyName").InnerText)
     End Sub
 
+    ' Test of invoices: a receipt that is not found stops the run; the log tells of the error, not of a
+    ' successful test.
+    <Fact>
+    Public Sub Test_of_invoices_reports_a_run_stopped_by_a_missing_receipt()
+        Dim dir As String = NewDataFolder()
+        File.WriteAllText(Path.Combine(dir, "Pregledi_Get_RACUN_BY_ID@rz_id_pk=3.txt"), "RESULTSET" & vbLf & "COLUMNS rz_id_pk:int" & vbLf)
+        Using sql = SqlStandIn.Start(dir), ans As New Answerer(DialogResult.OK)
+            Connect(sql)
+            Dim ids As New DataTable
+            ids.Columns.Add("rz_id_pk", GetType(Integer))
+            ids.Rows.Add(1) : ids.Rows.Add(3) : ids.Rows.Add(4)
+            Dim main As New frm_pub_M_A_I_N
+            Dim frm As New frm_Akcije_TEST_RACUNA With {.Frm_Parent = main}
+            frm.SetData(ids)
+            CallPrivate(frm, "btn_OK_Click", Nothing, EventArgs.Empty)
+            WaitFor(frm)
+            Dim log As String = CType(GetType(frm_pub_M_A_I_N).GetField("page_Main", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(main), uc_main).TextBox_Output.Text
+            Assert.Contains("prekinut zbog greške", log)
+            Assert.DoesNotContain("uspješno završen", log)
+            Assert.NotEqual(DialogResult.OK, frm.DialogResult)
+        End Using
+    End Sub
+
 End Class

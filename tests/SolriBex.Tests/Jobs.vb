@@ -428,4 +428,29 @@ Public Class JobTests
         End Using
     End Sub
 
+    ' Test warehouse: a database that fails every day (here it is gone once the run starts) gives
+    ' one error a day and the run ends; the failing day used to be tried again without end (the
+    ' timer stops such a run). The worker's steps run on the test thread, as in the standard
+    ' database's test.
+    <Fact>
+    Public Sub Warehouse_generator_moves_past_a_failing_day()
+        Using sql = SqlStandIn.Start(NewDataFolder()), ans As New Answerer(DialogResult.OK)
+            Current_MAIN_object = New cls_db(Connect(sql)).DBase_MAIN_Get_ALL_WORKING_TABLES()
+            Dim frm As New frm_TestPodaci_SKLADISTE With {.Frm_Parent = New frm_pub_M_A_I_N, .ProgressWait_miliSec = 0}
+            frm.bw_main = New ComponentModel.BackgroundWorker With {.WorkerReportsProgress = True}
+            frm.SelDay_START = New Date(2025, 3, 1)
+            frm.SelDay_END = New Date(2025, 3, 2)
+            frm.Calc_BrojDana = 2
+            frm.Use_PRIMKA = True
+            sql.Dispose()
+            Using stopper As New Timer With {.Interval = 20000}
+                AddHandler stopper.Tick, Sub() frm.UserAbortFlag = True
+                stopper.Start()
+                CallPrivate(frm, "bw_main_DoWork", Nothing, Nothing)
+            End Using
+            Assert.False(frm.UserAbortFlag)
+            Assert.Equal(2, frm.ErrorNr)
+        End Using
+    End Sub
+
 End Class

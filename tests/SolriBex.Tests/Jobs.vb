@@ -453,4 +453,32 @@ Public Class JobTests
         End Using
     End Sub
 
+    ' Invoice generator, combined payment split over a list of two payment methods: always those two;
+    ' the draw of a third method used to repeat without end.
+    <Fact>
+    Public Sub Payment_split_over_two_methods_gives_both()
+        Using sql = SqlStandIn.Start(NewDataFolder())
+            Current_MAIN_object = New cls_db(Connect(sql)).DBase_MAIN_Get_ALL_WORKING_TABLES()
+        End Using
+        Current_MAIN_object.DataTable_Placanje.Rows.RemoveAt(2)
+        Dim counts As New List(Of Integer)
+        Dim split As New Threading.Thread(
+            Sub()
+                For i = 1 To 50
+                    counts.Add(mod_main_object_Get_NACINI_PLACANJA_TOTAL(100).Rows.Count)
+                Next
+            End Sub)
+        split.IsBackground = True
+        split.Start()
+        If Not split.Join(10000) Then
+            ' A draw that waits for a third method ends once a row takes a new ID, so the run can close.
+            Dim newId As Integer = 100
+            Do Until split.Join(500)
+                Current_MAIN_object.DataTable_Placanje.Rows(0)("np_id_pk") = newId
+                newId += 1
+            Loop
+        End If
+        Assert.Equal(Enumerable.Repeat(2, 50), counts)
+    End Sub
+
 End Class

@@ -252,12 +252,16 @@ Public Class cls_db_API
 
     ''' <summary>
     ''' The first column of the first row goes through CInt. No rows gives Nothing, which becomes 0,
-    ''' and 12.5 becomes 12. DBNull or a value beyond the Int32 range throws.
+    ''' and 12.5 becomes 12; a database null also gives 0. A value beyond the Int32 range throws.
     ''' </summary>
     Public Function ExecuteScalar() As Integer
         Try
             Me.OpenConnection()
-            Return CInt(Me.Command.ExecuteScalar)
+            Dim oResult As Object = Me.Command.ExecuteScalar
+            If oResult Is DBNull.Value Then
+                Return 0
+            End If
+            Return CInt(oResult)
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
         Finally

@@ -77,9 +77,9 @@ Public Module mod_main_object
         End Try
     End Function
     ''' <summary>
-    ''' Splits inTotal over two payment methods, or three in about 30 of 100 calls. The result is a
-    ''' new table with one row per method. Because the last part is the remainder, the parts add
-    ''' back to inTotal apart from rounding.
+    ''' Splits inTotal over two payment methods, or three in about 30 of 100 calls when at least three
+    ''' eligible methods exist. The result is a new table with one row per method. Because the last
+    ''' part is the remainder, the parts add back to inTotal apart from rounding.
     ''' </summary>
     Public Function mod_main_object_Get_NACINI_PLACANJA_TOTAL(ByVal inTotal As Double) As DataTable
         Try
@@ -91,7 +91,7 @@ Public Module mod_main_object
             TmpDataTable__Placanje_Temp_Result.Columns.Add("Placanje_Total", Type.GetType("System.Double"))
 
 
-            ' An empty payment list makes the first draw index row 0, which throws. The caller
+            ' An empty payment list has no eligible rows, so the check below throws. The caller
             ' then gets Nothing.
             Dim TmpCountNC As Integer = Current_MAIN_object.DataTable_Placanje.Rows.Count
             Dim TmpSizeNC As Integer

@@ -93,7 +93,6 @@ Public Class frm_Update_PROGRESS
             '=====
             Me.Var_ErrorDescription = ex.Message
             '=====
-            Me.FormCloseOK = True
         End Try
     End Sub
 

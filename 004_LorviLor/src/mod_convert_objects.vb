@@ -52,7 +52,7 @@ Public Module mod_convert_objects
 
         For Each row As DataRow In inObj.DTable_ARTIKLI.Rows
 
-            var_ARTIKL = Convert.ToString(row.Item("ARTIKL"))
+            var_ARTIKL = mod_convert_data_DB_To_APP_Get_TEXT(row.Item("ARTIKL"))
             var_KOLICINA = mod_convert_data_DB_To_APP_Get_DOUBLE(row.Item("var_KOLICINA"))
             var_IZNOS_BEZ_POREZA = mod_convert_data_DB_To_APP_Get_DOUBLE(row.Item("var_IZNOS_BEZ_POREZA"))
             var_POREZ_STOPA = mod_convert_data_DB_To_APP_Get_DOUBLE(row.Item("var_POREZ_STOPA"))

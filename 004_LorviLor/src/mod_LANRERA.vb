@@ -314,7 +314,7 @@ Public Class cls_lanrera_PARTNER_FAKTURE
 
     ''' <summary>
     ''' Returns the first invoice whose converted number equals the argument, or Nothing if none
-    ''' does. The comparison uses var_BROJ_RACUNA, not the raw path text.
+    ''' does. The comparison uses var_BROJ_RACUNA, not str_BROJ_RACUNA.
     ''' </summary>
     Public Function Get_Primka_By_BROJ_RACUNA(in_BrojRacuna As String) As cls_lanrera_PARTNER_FAKTURA
 

@@ -128,6 +128,7 @@ Public Class ReportGroupJobTests
 
     ' Sold articles, day and period: the articles of the answer in the grid, the drinks/food/total figures from its
     ' recap; Tisak > A4: the ReportViewer stand-in gets the food articles.
+    ' The period's A4 report (and the file it is saved to) is named by the period's first and last day.
     <Fact>
     Public Sub Sold_articles_daily_to_screen_and_A4()
         Dim rows As Integer = -1, total As String = Nothing, drinks As String = Nothing, food As DataView = Nothing
@@ -152,24 +153,11 @@ Public Class ReportGroupJobTests
         Assert.Equal(ZalnoNorProgram.Money(20), drinks)
         Assert.Equal("Pizza", CStr(food.Cast(Of DataRowView)().Single()("ar_naziv")))
 
-        P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_period_ProdaniArtikli"),
-                 ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
-                 ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Osnovno)(Sub(f)
-                                                                                     total = f.lbl_TOTAL.Text
-                                                                                     f.UltraButton_Cancel.PerformClick()
-                                                                                 End Sub))
-        P.Called("Izvjesca_Get_PRODANI_ARTIKLI", "@day_start=2024-03-01", "@day_end=2024-03-31")
-        Assert.Equal(ZalnoNorProgram.Money(70), total)
-    End Sub
-
-    ' Sold articles of a period, Tisak > A4: the report (and the file it is saved to) is named by the period's first
-    ' and last day, as its time interval prints them.
-    <Fact>
-    Public Sub Sold_articles_of_a_period_to_A4_named_by_the_period()
         Dim name As String = Nothing
         P.RunJob(Sub(uc) uc.UltraToolbarsManager.PerformToolClick("tool_izv_mat_period_ProdaniArtikli"),
                  ZalnoNorProgram.Period(New Date(2024, 3, 1), New Date(2024, 3, 31)),
                  ZalnoNorProgram.OnForm(Of frm_Izvj_Mat_PRODANI_ARTIKLI_Osnovno)(Sub(f)
+                                                                                     total = f.lbl_TOTAL.Text
                                                                                      f.UltraButton_Tisak.PerformClick()
                                                                                      f.UltraButton_Cancel.PerformClick()
                                                                                  End Sub),
@@ -178,6 +166,8 @@ Public Class ReportGroupJobTests
                                                                  name = f.ReportViewerA4.LocalReport.DisplayName
                                                                  f.UltraButton_CANCEL.PerformClick()
                                                              End Sub))
+        P.Called("Izvjesca_Get_PRODANI_ARTIKLI", "@day_start=2024-03-01", "@day_end=2024-03-31")
+        Assert.Equal(ZalnoNorProgram.Money(70), total)
         Assert.Equal("MatIzvj_ProdaniArtikli_20240301-20240331", name)
     End Sub
 

@@ -638,6 +638,8 @@ Public Class SettingsJobTests
         Assert.Contains("TBL#", csv)
         Assert.Contains("Mineralna voda", csv)
         Assert.Contains("Voditelj", csv)
+        ' The recipe quantity 0.125 (NORMATIVI, decimal(18,3)) is written with all its decimals, not cut to two.
+        Assert.Contains("NOR|1|0.125", csv)
 
         ' Servis > Baza podataka > SQL servis: its manual start turned over is saved and read by the start (choosing the
         ' service lists Windows services through ServiceController, which Mono does not implement: see README).
@@ -653,30 +655,6 @@ Public Class SettingsJobTests
                  mod_CONFIGURATION.Init_Config_SQL_SERVER_SERVICE()
              End Sub)
         Assert.Equal(Not manual, mod_CONFIGURATION.varConfig_SQL_SERVER_SERVICE.USE_MANUAL_START)
-    End Sub
-
-    ' The CSV backup keeps every decimal of a quantity: the recipe quantity 0.125 (NORMATIVI, decimal(18,3)) is
-    ' written as 0.125, not cut to two decimals.
-    <Fact>
-    Public Sub Csv_backup_keeps_three_decimal_quantities()
-        Dim folder = Path.Combine(P.Dir, "Backup_CSV", CStr(Now.Year))
-        Dim before = If(Directory.Exists(folder), Directory.GetFiles(folder, "*.zip"), New String() {})
-        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dbase_backup_csv"),
-                 ZalnoNorProgram.OnForm(Of frm_Dbase_BACKUP_CSV_SETTINGS)(Sub(f)
-                                                                             f.UltraButton_IzradiKopiju_CSV.PerformClick()
-                                                                             f.UltraButton_Cancel.PerformClick()
-                                                                         End Sub))
-        Dim zip = Directory.GetFiles(folder, "*.zip").Except(before).Single()
-        Dim csv As String
-        Try
-            Using archive = Ionic.Zip.ZipFile.Read(zip), text As New MemoryStream()
-                archive.Entries.Single().Extract(text)
-                csv = System.Text.Encoding.Unicode.GetString(text.ToArray())
-            End Using
-        Finally
-            File.Delete(zip)
-        End Try
-        Assert.Contains("NOR|1|0.125", csv)
     End Sub
 
     ' Servis > Uredaji > Barkod skener: the scanner's test with the weighted code type 1 reads 281234 0 01 255 as the

@@ -716,22 +716,32 @@ Public Class SettingsJobTests
         Dim xml = Path.Combine(P.Dir, "izvoz", "artikli.xml")
         Directory.CreateDirectory(Path.GetDirectoryName(xml))
         Dim shownXml = ""
-        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_blue_pos_export"),
-                 ZalnoNorProgram.OnForm(Of frm_Service_Ext_BluePOS_MAIN)(Sub(f)
-                                                                            f.UltraButton_Export_XML_Artikli.PerformClick()
-                                                                            f.UltraButton_Cancel.PerformClick()
-                                                                        End Sub),
-                 ZalnoNorProgram.OnForm(Of frm_Service_Ext_BluePOS_EXPORT_XML_ARTIKLI)(Sub(f)
-                                                                                          shownXml = f.txt_xml.Text
-                                                                                          f.UltraButton_save_XML.PerformClick()
-                                                                                          f.UltraButton_Cancel.PerformClick()
-                                                                                      End Sub),
-                 ZalnoNorProgram.SaveAs(xml))
+        ' An article named with an ampersand is exported as well-formed XML that gives the name back.
+        Dim answer = Path.Combine(P.Sql.DataFolder, "Osnovno_Get_ARTIKLI.txt")
+        Dim before = File.ReadAllText(answer)
+        Try
+            File.WriteAllText(answer, before.Replace("|Kroasan|", "|Kroasan & kava|"))
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_blue_pos_export"),
+                     ZalnoNorProgram.OnForm(Of frm_Service_Ext_BluePOS_MAIN)(Sub(f)
+                                                                                f.UltraButton_Export_XML_Artikli.PerformClick()
+                                                                                f.UltraButton_Cancel.PerformClick()
+                                                                            End Sub),
+                     ZalnoNorProgram.OnForm(Of frm_Service_Ext_BluePOS_EXPORT_XML_ARTIKLI)(Sub(f)
+                                                                                              shownXml = f.txt_xml.Text
+                                                                                              f.UltraButton_save_XML.PerformClick()
+                                                                                              f.UltraButton_Cancel.PerformClick()
+                                                                                          End Sub),
+                     ZalnoNorProgram.SaveAs(xml))
+        Finally
+            File.WriteAllText(answer, before)
+        End Try
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Osnovno_Get_ARTIKLI"))
         Assert.True(File.Exists(xml), "xml: " & String.Join(" | ", P.Messages))
         Dim written = File.ReadAllText(xml, System.Text.Encoding.GetEncoding(1250))
         Assert.Equal(shownXml, written)
         Assert.NotEmpty(System.Xml.Linq.XDocument.Parse(written).Descendants())
+        Dim names = System.Xml.Linq.XDocument.Parse(written).Descendants(mod_EXTERNAL.str_XML_tag_NAZIV).Select(Function(e) e.Value)
+        Assert.Contains("Kroasan & kava", names)
 
         RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_blue_pos_lista_baza"),
                  ZalnoNorProgram.OnForm(Of frm_Service_Pod_ExtSus_BLUEPOS_List)(Sub(f)
@@ -775,31 +785,6 @@ Public Class SettingsJobTests
                  mod_CONFIGURATION.Init_Config_IZVJESCA_KNJIGOVODJA()
              End Sub)
         Assert.Equal(Not fin, mod_CONFIGURATION.varConfig_IZVJESCA_KNJIGOVODJA.UseReport_IZVJ_FIN_OSNOVNO)
-    End Sub
-
-    ' Servis > Vanjski sustavi > Blue POS: an article named with an ampersand is exported as well-formed XML that
-    ' gives the name back.
-    <Fact>
-    Public Sub Xml_export_of_an_article_named_with_an_ampersand()
-        Dim answer = Path.Combine(P.Sql.DataFolder, "Osnovno_Get_ARTIKLI.txt")
-        Dim before = File.ReadAllText(answer)
-        Dim shownXml = ""
-        Try
-            File.WriteAllText(answer, before.Replace("|Kroasan|", "|Kroasan & kava|"))
-            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_ext_blue_pos_export"),
-                     ZalnoNorProgram.OnForm(Of frm_Service_Ext_BluePOS_MAIN)(Sub(f)
-                                                                                f.UltraButton_Export_XML_Artikli.PerformClick()
-                                                                                f.UltraButton_Cancel.PerformClick()
-                                                                            End Sub),
-                     ZalnoNorProgram.OnForm(Of frm_Service_Ext_BluePOS_EXPORT_XML_ARTIKLI)(Sub(f)
-                                                                                              shownXml = f.txt_xml.Text
-                                                                                              f.UltraButton_Cancel.PerformClick()
-                                                                                          End Sub))
-        Finally
-            File.WriteAllText(answer, before)
-        End Try
-        Dim names = System.Xml.Linq.XDocument.Parse(shownXml).Descendants(mod_EXTERNAL.str_XML_tag_NAZIV).Select(Function(e) e.Value)
-        Assert.Contains("Kroasan & kava", names)
     End Sub
 
     ' Servis > Vanjski sustavi > Blue POS: the Talravel goods receipts CSV saved over an existing file (overwrite

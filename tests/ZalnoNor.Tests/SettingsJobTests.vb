@@ -460,19 +460,10 @@ Public Class SettingsJobTests
     ' message and not saved; 9 to 17 is saved and read by the start, and the working-hours check follows it.
     <Fact>
     Public Sub Working_hours_checked_and_saved()
-        Dim edit = Sub(start As String, [end] As String) RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_radno_vrijeme"),
-                                                                ZalnoNorProgram.OnForm(Of frm_Service_Pod_Dod_RADNO_VRIJEME)(Sub(f)
-                                                                                                                                f.UltraButton_Izmjena.PerformClick()
-                                                                                                                                f.btn_active_DA.PerformClick()
-                                                                                                                                f.txt_period_1_start.Text = start
-                                                                                                                                f.txt_period_1_end.Text = [end]
-                                                                                                                                f.UltraButton_OK.PerformClick()
-                                                                                                                                f.UltraButton_Cancel.PerformClick()
-                                                                                                                            End Sub))
-        edit("17", "9")
+        EditWorkingHours("17", "9")
         Assert.Equal({str_Podes_RadnoVrijeme_Msgbox_ERROR_WRONG_HOURS}, P.Messages)
         Assert.False(File.Exists(P.Dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_RadnoVrijeme))
-        edit("9", "17")
+        EditWorkingHours("9", "17")
         Assert.Empty(P.Messages)
         P.Do(Sub(m)
                  mod_CONFIGURATION.varConfig_RADNO_VRIJEME = Nothing
@@ -485,23 +476,29 @@ Public Class SettingsJobTests
         Assert.Equal(Now.Hour >= 9 AndAlso Now.Hour < 17, mod_public_Check_RadnoVrijeme_Errors() = "")
     End Sub
 
+    ' Servis > Podešavanja > Dodatno > Radno vrijeme: Izmjena, active, the first period typed box by box (the focus moving
+    ' on validates each box, as the user's Tab does), OK.
+    Private Sub EditWorkingHours(start As String, [end] As String)
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_radno_vrijeme"),
+               ZalnoNorProgram.OnForm(Of frm_Service_Pod_Dod_RADNO_VRIJEME)(Sub(f)
+                                                                               f.UltraButton_Izmjena.PerformClick()
+                                                                               f.btn_active_DA.PerformClick()
+                                                                               f.txt_period_1_start.Text = start
+                                                                               f.txt_period_1_end.Focus()
+                                                                               f.txt_period_1_end.Text = [end]
+                                                                               f.txt_period_2_start.Focus()
+                                                                               f.UltraButton_OK.PerformClick()
+                                                                               f.UltraButton_Cancel.PerformClick()
+                                                                           End Sub))
+    End Sub
+
     ' Radno vrijeme: an hour above 24 typed into a period box is taken as 24, as on the keypad, so 20 to 25 is saved
     ' as 20 to 24 (not refused as 20 to 0).
     <Fact>
     Public Sub Working_hours_above_24_typed_become_24()
         Dim file = P.Dir & "\" & mod_CONFIGURATION.str_CONFIG_FILE_NAME_RadnoVrijeme
         Try
-            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_pod_dod_radno_vrijeme"),
-                   ZalnoNorProgram.OnForm(Of frm_Service_Pod_Dod_RADNO_VRIJEME)(Sub(f)
-                                                                                   f.UltraButton_Izmjena.PerformClick()
-                                                                                   f.btn_active_DA.PerformClick()
-                                                                                   f.txt_period_1_start.Text = "20"
-                                                                                   f.txt_period_1_end.Focus()
-                                                                                   f.txt_period_1_end.Text = "25"
-                                                                                   f.txt_period_2_start.Focus()
-                                                                                   f.UltraButton_OK.PerformClick()
-                                                                                   f.UltraButton_Cancel.PerformClick()
-                                                                               End Sub))
+            EditWorkingHours("20", "25")
             Assert.Empty(P.Messages)
             Dim saved = CType(mod_FILESYSTEM.modFile_GetObject_Deserialized(file), cls_settings_radno_vrijeme)
             Assert.Equal(20, saved.Period_1_Hours_START)

@@ -140,7 +140,8 @@ Public Class JobTests
         End Using
     End Sub
 
-    ' Remote users XML: the list is written with booleans as 1/0, as the POS reads it back.
+    ' Remote users XML: the list is written with booleans as 1/0, as the POS reads it back; a name with an
+    ' ampersand or angle brackets is written escaped, so the list stays well-formed and the name reads back unchanged.
     <Fact>
     Public Sub Remote_users_list_is_written_as_xml()
         Dim frm As New frm_Akcije_XML_KORISNICI_LIST
@@ -150,6 +151,7 @@ Public Class JobTests
             If c.DataType Is GetType(String) Then r(c) = ""
         Next
         r("ObjectName") = "Caffe Bar"
+        r("CompanyName") = "Kava & Čaj <d.o.o.>"
         r("Lic_Stolovi") = True : r("Lic_Skladiste") = False : r("Lic_Narudzbe") = True
         r("AddInfo_U_sustavu_PDV") = False : r("AddInfo_Active") = True
         dt.Rows.Add(r)
@@ -159,6 +161,7 @@ Public Class JobTests
         Assert.Equal("Caffe Bar", doc.SelectSingleNode("/BPOS_DBases/RemoteDBUser/ObjectName").InnerText)
         Assert.Equal("1", doc.SelectSingleNode("/BPOS_DBases/RemoteDBUser/Lic_Stolovi").InnerText)
         Assert.Equal("0", doc.SelectSingleNode("/BPOS_DBases/RemoteDBUser/Lic_Skladiste").InnerText)
+        Assert.Equal("Kava & Čaj <d.o.o.>", doc.SelectSingleNode("/BPOS_DBases/RemoteDBUser/CompanyName").InnerText)
     End Sub
 
     ' Remote users list as the user keeps it: two entries added (NR 1 and 2), the first deleted (Briši), the
@@ -384,25 +387,6 @@ Public Class JobTests
         Dim excel As New cls_excel_advanced(ds)
         Assert.Equal(1, excel.DTable_ARTIKLI.Rows.Count)
         Assert.Equal(CObj("Točeno pivo"), excel.DTable_ARTIKLI.Rows(0)("ar_description"))
-    End Sub
-
-    ' Remote users XML: a name with an ampersand or angle brackets is written escaped, so the saved list
-    ' stays well-formed and the name reads back unchanged.
-    <Fact>
-    Public Sub Remote_users_list_keeps_names_with_ampersand_well_formed()
-        Dim frm As New frm_Akcije_XML_KORISNICI_LIST
-        Dim dt As DataTable = frm.GetEmpty_DTable()
-        Dim r = dt.NewRow()
-        For Each c As DataColumn In dt.Columns
-            If c.DataType Is GetType(String) Then r(c) = ""
-        Next
-        r("CompanyName") = "Kava & Čaj <d.o.o.>"
-        r("Lic_Stolovi") = True : r("Lic_Skladiste") = False : r("Lic_Narudzbe") = False
-        r("AddInfo_U_sustavu_PDV") = True : r("AddInfo_Active") = True
-        dt.Rows.Add(r)
-        Dim doc As New Xml.XmlDocument
-        doc.LoadXml(frm.Get_XML_String_From_DataView(dt.DefaultView))
-        Assert.Equal("Kava & Čaj <d.o.o.>", doc.SelectSingleNode("/BPOS_DBases/RemoteDBUser/CompanyName").InnerText)
     End Sub
 
     ' Test of invoices: a receipt that is not found stops the run; the log tells of the error, not of a

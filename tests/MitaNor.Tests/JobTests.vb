@@ -98,20 +98,7 @@ Public Class JobTests
             Assert.Equal(0, frm.Cntr_ERR)
             Assert.Equal(1, Count(sql, "EXEC Osnovno_Update_ARTIKLI @ar_id_pk=1, @ar_sifra=1, @ar_kpd_sifra=NULL, @ar_barcode=1134906007677, @ar_naziv=Esspresso, @ar_jmj=šal, @ar_pdv_fk=1, @ar_cijena_vpc=6, @ar_cijena_mpc_1=7.5, @ar_cijena_mpc_2=7, @ar_cijena_mpc_3=6.5,"))
             Assert.Equal(1, Count(sql, "EXEC Osnovno_Insert_ARTIKLI @ar_sifra=21, @ar_kpd_sifra=NULL, @ar_barcode=3850000000212, @ar_naziv=Sok od naranče, @ar_jmj=kom, @ar_pdv_fk=1, @ar_cijena_vpc=12, @ar_cijena_mpc_1=15, @ar_cijena_mpc_2=14, @ar_cijena_mpc_3=13, @ar_min_kol=0, @ar_grupa_fk=50, @ar_povratna_naknada=0.5,"))
-        End Using
-    End Sub
-
-    ' An article without a VAT rate (no tax group) keeps its retail price as its net price.
-    <Fact>
-    Public Sub Article_sync_without_VAT_rate_writes_the_retail_price_as_net_price()
-        Dim dir As String = DataFolder("mal")
-        File.AppendAllText(Path.Combine(dir, "_BlueListaArtikala@cSifra_poslovnice=12.txt"), "ROW 30|3850000000304|Vrecica|kom|0.50|0.50|0.50|NULL|1|NULL|NULL|0|NULL|NULL|TOPLI NAPITCI|0.3|NULL" & vbLf)
-        Using sql = SqlStandIn.Start(dir)
-            Configure(sql, "BLUEPOS_MAL", 1)
-            PubVar_settings_IS_DEMO = False
-            Dim frm = SyncMal()
-            PubVar_settings_IS_DEMO = True
-            Assert.Equal(0, frm.Cntr_ERR)
+            ' An article without a VAT rate (no tax group) keeps its retail price as its net price.
             Assert.Equal(1, Count(sql, "@ar_naziv=Vrecica, @ar_jmj=kom, @ar_pdv_fk=NULL, @ar_cijena_vpc=0.5, @ar_cijena_mpc_1=0.5,"))
         End Using
     End Sub

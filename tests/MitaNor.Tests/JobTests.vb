@@ -59,6 +59,18 @@ Public Class JobTests
         Return frm
     End Function
 
+    ' The goods receipts upload as frm_pub_MAIN runs it: the list loads, the wait form sends and marks them.
+    Friend Shared Function SendReceipts() As frm_mal_PRIMKE_WAIT
+        Dim loaded = Load(Enum_DB_Wait.PRIMKE_MAL)
+        Dim main As New frm_mal_PRIMKE_MAIN
+        main.SetData(CType(loaded.ResObj, DataTable))
+        Dim frm As New frm_mal_PRIMKE_WAIT
+        frm.Frm_Parent = main
+        frm.Primke_DTable = main.pub_ListaPrimki_DTable
+        frm.ShowDialog()
+        Return frm
+    End Function
+
     <Fact>
     Public Sub Catering_article_sync_writes_every_raw_material()
         Using sql = SqlStandIn.Start(DataFolder("ugo"))
@@ -131,17 +143,11 @@ Public Class JobTests
     Public Sub Goods_receipts_are_sent_and_marked()
         Using sql = SqlStandIn.Start(DataFolder("mal"))
             Configure(sql, "BLUEPOS_MAL", 1)
-            Dim loaded = Load(Enum_DB_Wait.PRIMKE_MAL)
-            Dim main As New frm_mal_PRIMKE_MAIN
-            main.SetData(CType(loaded.ResObj, DataTable))
-            Dim frm As New frm_mal_PRIMKE_WAIT
-            frm.Frm_Parent = main
-            frm.Primke_DTable = main.pub_ListaPrimki_DTable
-            frm.ShowDialog()
+            Dim frm = SendReceipts()
             Assert.Equal(0, frm.Cntr_ERR)
             Assert.Equal(1, Count(sql, "Skladiste_Get_PRIMKA_BY_ID"))
             Assert.Equal(1, Count(sql, "Skladiste_Update_PRIMKA_ZAGLAVLJE"))
-            Assert.Contains("PREBAČENO    PRIMKA - br: P-5/2024", main.txt_debug.Text)
+            Assert.Contains("PREBAČENO    PRIMKA - br: P-5/2024", frm.Frm_Parent.txt_debug.Text)
         End Using
     End Sub
 
@@ -153,13 +159,7 @@ Public Class JobTests
         File.WriteAllText(answer, File.ReadAllText(answer).Replace("|0|NULL|1|NULL|NULL|NULL|NULL|NULL|NULL|NULL", "|0|NULL|1|20|S|4|P-4/2024|NULL|NULL|NULL"))
         Using sql = SqlStandIn.Start(dir)
             Configure(sql, "BLUEPOS_MAL", 1)
-            Dim loaded = Load(Enum_DB_Wait.PRIMKE_MAL)
-            Dim main As New frm_mal_PRIMKE_MAIN
-            main.SetData(CType(loaded.ResObj, DataTable))
-            Dim frm As New frm_mal_PRIMKE_WAIT
-            frm.Frm_Parent = main
-            frm.Primke_DTable = main.pub_ListaPrimki_DTable
-            frm.ShowDialog()
+            Dim frm = SendReceipts()
             Assert.Equal(0, frm.Cntr_ERR)
             Assert.Equal(1, Count(sql, "@pr_storno_id_fk=20, @pr_storno_sign=S,"))
         End Using

@@ -37,8 +37,8 @@ Public Class JobTests
         Return frm.oRes
     End Function
 
-    Friend Shared Function Invoices() As cls_lanrera_PARTNER_FAKTURE
-        Using lanrera = LanreraStandIn.Start(DataFolder("lanrera"))
+    Friend Shared Function Invoices(Optional folder As String = "lanrera") As cls_lanrera_PARTNER_FAKTURE
+        Using lanrera = LanreraStandIn.Start(DataFolder(folder))
             Configure(lanrera)
             Return CType(Load(Enum_DB_Wait.PARTNER_FAKTURE).ResObj, cls_lanrera_PARTNER_FAKTURE)
         End Using
@@ -139,11 +139,7 @@ Public Class JobTests
     ' starts with zeros, is found by its number and written with number and code as sent.
     <Fact>
     Public Sub Import_keeps_invoice_number_and_item_code_as_sent()
-        Dim invoices As cls_lanrera_PARTNER_FAKTURE
-        Using lanrera = LanreraStandIn.Start(DataFolder("lanrera_numbers"))
-            Configure(lanrera)
-            invoices = CType(Load(Enum_DB_Wait.PARTNER_FAKTURE).ResObj, cls_lanrera_PARTNER_FAKTURE)
-        End Using
+        Dim invoices = JobTests.Invoices("lanrera_numbers")
         Assert.NotNull(invoices.Get_Primka_By_BROJ_RACUNA("17/VP1/2"))
         Using sql = SqlStandIn.Start(DataFolder("sql_new"))
             PubVar_DB_CONNECTION_STRING = sql.ConnectionString("BluePOS_2019")

@@ -313,6 +313,32 @@ Public Class JobTests
         End Using
     End Sub
 
+    ' Invoice generator on a database without articles: no receipt can have items, so each day ends
+    ' with none instead of waiting for its total.
+    <Fact>
+    Public Sub Invoice_generator_ends_the_days_when_there_are_no_articles()
+        Using sql = SqlStandIn.Start(NewDataFolder()), ans As New Answerer(DialogResult.OK)
+            Current_MAIN_object = New cls_db(Connect(sql)).DBase_MAIN_Get_ALL_WORKING_TABLES()
+            Current_MAIN_object.DataTable_Artikli.Rows.Clear()
+            Dim edit As New frm_TestPodaci_GENERATOR_RACUNA_EDIT
+            edit.frm_alati_generator_racuna_edit_Load(Nothing, EventArgs.Empty)
+            edit.DateTimePicker_START.Value = New Date(2025, 3, 1)
+            edit.DateTimePicker_END.Value = New Date(2025, 3, 2)
+            edit.NumericUpDown_Iznos.Value = 100
+            edit.NumericUpDown_MaxOdstupanje.Value = 20
+            CallPrivate(edit, "btn_OK_Click", Nothing, EventArgs.Empty)
+            Dim frm As New frm_TestPodaci_GENERATOR_RACUNA_PROGRESS With {.Frm_Parent = New frm_pub_M_A_I_N}
+            frm.SetData(edit.CurrentGenerRacSettings_Obj)
+            frm.Show()
+            CallPrivate(frm, "btn_MAIN_Click", Nothing, EventArgs.Empty)
+            WaitFor(frm, 30)
+            Dim result As DialogResult = frm.DialogResult
+            frm.UserAbortFlag = True
+            Assert.Equal(DialogResult.OK, result)
+            Assert.DoesNotContain(sql.LogLines(), Function(l) l.StartsWith("EXEC Konobar_Insert_RACUN"))
+        End Using
+    End Sub
+
     ' The daily amount the generator aims at lies in [amount - deviation, amount + deviation).
     <Fact>
     Public Sub Generator_daily_amount_stays_in_its_range()

@@ -541,6 +541,9 @@ Public Class SqlText
         Return rs
     End Function
 
+    ' A condition's start in Filter: an optional "(", then the column, maybe with its table ("t.col").
+    Private Const FilterColumnStart As String = "^\(?\s*((?:" & NamePattern & "\.)?" & NamePattern & ")"
+
     ' Rows that meet "col = value [AND col = value ...]", or one of such lists joined by OR; a
     ' condition may also be "NOT col = value" or "col IS NULL". Another condition: every row for a
     ' SELECT; an error where rows would change (UPDATE, DELETE).
@@ -550,7 +553,7 @@ Public Class SqlText
         For Each disjunct As String In Regex.Split(where, "\s+OR\s+", Opts)
             Dim allOf As New List(Of Func(Of Object(), Boolean))()
             For Each part As String In Regex.Split(disjunct, "\s+AND\s+", Opts)
-                Dim n As Match = Regex.Match(part.Trim(), "^\(?\s*((?:" & NamePattern & "\.)?" & NamePattern & ")\s+IS\s+NULL\s*\)?$", Opts)
+                Dim n As Match = Regex.Match(part.Trim(), FilterColumnStart & "\s+IS\s+NULL\s*\)?$", Opts)
                 If n.Success Then
                     Dim ni As Integer = ColumnIndex(rs, n.Groups(1).Value)
                     allOf.Add(Function(r) r(ni) Is DBNull.Value)
@@ -558,7 +561,7 @@ Public Class SqlText
                 End If
                 ' NOT col = value: true where the value differs and is not NULL (NOT unknown is unknown).
                 Dim negated As Boolean = Regex.IsMatch(part.Trim(), "^NOT\s", Opts)
-                Dim m As Match = Regex.Match(Regex.Replace(part.Trim(), "^NOT\s+", "", Opts), "^\(?\s*((?:" & NamePattern & "\.)?" & NamePattern & ")\s*=\s*(.+?)\s*\)?$", Opts)
+                Dim m As Match = Regex.Match(Regex.Replace(part.Trim(), "^NOT\s+", "", Opts), FilterColumnStart & "\s*=\s*(.+?)\s*\)?$", Opts)
                 If Not m.Success OrElse m.Groups(1).Value.StartsWith("@") Then
                     If strict Then Throw New SqlError(102, 1, 15, "Incorrect syntax near '" & part.Trim() & "'.")
                     Return rs.Rows.ToList()

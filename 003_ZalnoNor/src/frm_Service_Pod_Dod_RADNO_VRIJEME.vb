@@ -310,17 +310,13 @@ Public Class frm_Service_Pod_Dod_RADNO_VRIJEME
         End Try
     End Sub
     '9.
-    Private Sub txt_ALL_Click(ByVal sender As Object, e As EventArgs) Handles txt_active.Click,
-                                                                             txt_period_1_start.Click, txt_period_1_end.Click,
+    Private Sub txt_ALL_Click(ByVal sender As Object, e As EventArgs) Handles txt_period_1_start.Click, txt_period_1_end.Click,
                                                                              txt_period_2_start.Click, txt_period_2_end.Click
         Try
             ' On a PC the hour is typed directly. Other program types open the on-screen keypad.
             If varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.PC Then Exit Sub
             '
             Dim txt As TextBox = CType(sender, TextBox)
-            ' txt_active is also wired to this handler, but it holds str_D or str_N, so it
-            ' returns here before the hour keypad opens.
-            If txt Is txt_active Then Exit Sub
             Dim start_val As Integer = mod_convert_data_STRING_To_INTEGER(txt.Text.Trim)
             '
             Dim num_val As Integer = CInt(mod_INPUT.mod_Input_INSERT_INTEGER(start_val, str_Podes_RadnoVrijeme_keyboard_Msg_UNOS_SATA, False))

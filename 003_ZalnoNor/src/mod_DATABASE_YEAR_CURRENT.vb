@@ -983,11 +983,7 @@ Module mod_DATABASE_YEAR_CURRENT
             Dim OLD_db As New cls_db_DATABASE(In_DBsettings_SOURCE)
             OLD_db.DBase_EXECUTE_SQL_SCRIPT(COPY_QUERY)
 
-            If frm_Progress_New_db.DialogResult = vbOK Then
-                Return ""
-            Else
-                Return frm_Progress_New_db.Error_Description_Full
-            End If
+            Return ""
 
         Catch ex As Exception
             Return ex.Message

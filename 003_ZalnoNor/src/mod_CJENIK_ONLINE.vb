@@ -480,7 +480,6 @@ Public Module mod_CJENIK_ONLINE
 
                             soapResult = reader.ReadToEnd()
                         End Using
-                        soapResponse.Close()
 
                         Dim SOAPResponseXML As New Xml.XmlDocument
                         SOAPResponseXML.XmlResolver = Nothing
@@ -508,8 +507,6 @@ Public Module mod_CJENIK_ONLINE
                     Dim soapErrResult As New Xml.XmlDocument
                     soapErrResult.XmlResolver = Nothing
                     soapErrResult.Load(soapErrReader)
-
-                    Final_Result = soapErrResult
 
                     Dim soapFaultNodes As Xml.XmlNodeList = soapErrResult.GetElementsByTagName("faultstring")
                     Dim soapFaultText As String = ex.Message

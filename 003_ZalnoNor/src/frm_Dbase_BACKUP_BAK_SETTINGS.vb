@@ -396,13 +396,15 @@ Public Class frm_Dbase_BACKUP_BAK_SETTINGS
                 frmGzipProgres.v_sql_user = var_Config_DBASE.DBase_USER
                 ' The progress form gets the real password, not the masked label text.
                 frmGzipProgres.v_sql_password = var_Config_DBASE.DBase_PASSWORD
-                frmGzipProgres.v_gzip_folder_name = varConfig_MDF_BACKUP.Directory_Destination
+                ' The GZIP and temp folders both sit under the destination, which gets a backslash
+                ' when it has none.
+                Dim destFolder As String = varConfig_MDF_BACKUP.Directory_Destination
+                If destFolder.EndsWith("\") = False Then
+                    destFolder = destFolder & "\"
+                End If
 
                 'GZIP folder
-                If frmGzipProgres.v_gzip_folder_name.EndsWith("\") = False Then
-                    frmGzipProgres.v_gzip_folder_name = frmGzipProgres.v_gzip_folder_name & "\"
-                End If
-                frmGzipProgres.v_gzip_folder_name = frmGzipProgres.v_gzip_folder_name & str_CONFIG_GZIP_SubFolder & "\"
+                frmGzipProgres.v_gzip_folder_name = destFolder & str_CONFIG_GZIP_SubFolder & "\"
 
                 'GZIP filename
                 Dim bakFN As String = ""
@@ -421,13 +423,7 @@ Public Class frm_Dbase_BACKUP_BAK_SETTINGS
 
                 'Set parameters for management of folders...
                 frmGzipProgres.v_bak_file_name = bakFN
-                ' Like the GZIP folder, the temp folder gets a backslash after Directory_Destination
-                ' when it has none.
-                frmGzipProgres.v_bak_folder_path = varConfig_MDF_BACKUP.Directory_Destination
-                If frmGzipProgres.v_bak_folder_path.EndsWith("\") = False Then
-                    frmGzipProgres.v_bak_folder_path = frmGzipProgres.v_bak_folder_path & "\"
-                End If
-                frmGzipProgres.v_bak_folder_path = frmGzipProgres.v_bak_folder_path & str_CONFIG_TEMP_SubFolder & "\"
+                frmGzipProgres.v_bak_folder_path = destFolder & str_CONFIG_TEMP_SubFolder & "\"
                 ' The .bak file is written to the temp subfolder of the destination, while the
                 ' .gzip file goes to the GZIP subfolder.
                 frmGzipProgres.v_bak_full_path = frmGzipProgres.v_bak_folder_path & bakFN

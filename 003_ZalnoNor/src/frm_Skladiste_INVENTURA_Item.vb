@@ -1215,8 +1215,6 @@ Public Class frm_Skladiste_INVENTURA_Item
     End Sub
 
     Public Sub StartOption_KNJIZENJE()
-        Dim memRevertFlag As Boolean = False
-        Dim memOldFlag As Boolean = False
         Try
             ' An empty stocktake cannot be posted.
             If UltraGrid_Main.Rows.Count = 0 Then
@@ -1235,19 +1233,22 @@ Public Class frm_Skladiste_INVENTURA_Item
                 ' The posted flag is set before saving so that the stored record is marked as
                 ' posted. If the save throws, the error is shown, the form stays open and the
                 ' flag is set back to its earlier value.
-                memOldFlag = Current_Obj.Proknjizeno
+                Dim memOldFlag As Boolean = Current_Obj.Proknjizeno
                 Current_Obj.Proknjizeno = True
-                memRevertFlag = True
 
                 ' An ID of -1 means the stocktake has not been stored yet. Insert returns the
                 ' stored object, which then replaces Current_Obj; Update returns a row count that
                 ' is not used.
-                If Current_Obj.ID = -1 Then
-                    Current_Obj = var_DatabaseObject.DBase_Skladiste_Insert_INVENTURA_ALL(Current_Obj)
-                Else
-                    Dim rowAffect As Integer = var_DatabaseObject.DBase_Skladiste_Update_INVENTURA_ALL(Current_Obj)
-                End If
-                memRevertFlag = False
+                Try
+                    If Current_Obj.ID = -1 Then
+                        Current_Obj = var_DatabaseObject.DBase_Skladiste_Insert_INVENTURA_ALL(Current_Obj)
+                    Else
+                        Dim rowAffect As Integer = var_DatabaseObject.DBase_Skladiste_Update_INVENTURA_ALL(Current_Obj)
+                    End If
+                Catch
+                    Current_Obj.Proknjizeno = memOldFlag
+                    Throw
+                End Try
 
                 mod_activity_INSERT_ACTIVITY(Enum_Info_AKTIVNOST_KONOBARA.SKLAD_INVENTURA_KNJIZENJE, "Knjiženje inventure", "Broj: " & Current_Obj.Broj.ToString & ", Fin.razlika iznos: " & Current_Obj.Total_Fin_Razlika.ToString("####,##0.00"))
 
@@ -1259,8 +1260,6 @@ Public Class frm_Skladiste_INVENTURA_Item
             End If
 
         Catch ex As Exception
-            If memRevertFlag Then Current_Obj.Proknjizeno = memOldFlag
-
             Dim msgBox As New frm_Pub_MESSAGEBOX(ex.ToString, Enum_MessageBox.MSG_ERROR)
             msgBox.ShowDialog()
 

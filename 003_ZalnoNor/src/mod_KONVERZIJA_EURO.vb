@@ -358,10 +358,6 @@ Module mod_KONVERZIJA_EURO
                 ' 13, 13.27 gives 13.50, 13.80 gives 14.
                 var_PRED_ZAOKRUZIVANJE_DECIMAL = mod_public_ROUND_DOUBLE(in_Val - var_PRED_ZAOKRUZIVANJE_CIJELI, 2)
 
-                ' A fraction that rounds to 0.00 keeps only the whole part, so 12.003 comes back
-                ' as 12.
-                If var_PRED_ZAOKRUZIVANJE_DECIMAL = 0R Then out_value = var_PRED_ZAOKRUZIVANJE_CIJELI
-
                 If var_PRED_ZAOKRUZIVANJE_DECIMAL < 0.25 Then '00, do 25
 
                     ' Here a result of 0 becomes 0.50, so a small price never turns free, as in

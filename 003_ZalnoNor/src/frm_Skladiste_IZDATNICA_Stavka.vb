@@ -73,11 +73,11 @@ Public Class frm_Skladiste_IZDATNICA_Stavka
                 ' SetDisplayIndex to be called before the form loads.
                 lbl_osnovna_cijena.Text = CurrentObject.NabInfo_Cijena_Prosjecna_Po_JMJ.ToString("####,##0.00")
                 txt_osnovna_cijena.Text = CurrentObject.NabInfo_Cijena_Prosjecna_Po_JMJ.ToString("####,##0.00")
-            End If
 
-            ' For a new line the first recalculation runs as if the price had changed, so the net,
-            ' VAT and gross are rebuilt from price times quantity. Existing lines keep their totals.
-            If enum_FormMode = Enum_DialogMode.VIEW_NEW Then Recalculate_And_Reload_Data(txt_osnovna_cijena)
+                ' For a new line the first recalculation runs as if the price had changed, so the net,
+                ' VAT and gross are rebuilt from price times quantity. Existing lines keep their totals.
+                Recalculate_And_Reload_Data(txt_osnovna_cijena)
+            End If
 
         Catch ex As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("77812001" & vbNewLine & ex.ToString)

@@ -106,12 +106,8 @@ Public Module mod_CONFIGURATION
         Dim str_db_name As String = ""
         Try
             Dim is_file_exist As Boolean = modFile_FileExist(app_directory & "\" & str_CONFIG_FILE_NAME_DBNAmePrefix)
-            Dim my_reader As System.IO.StreamReader
             If is_file_exist = True Then
-                my_reader = New System.IO.StreamReader(app_directory & "\" & str_CONFIG_FILE_NAME_DBNAmePrefix)
-                Using my_reader
-                    str_db_name = my_reader.ReadToEnd
-                End Using
+                str_db_name = modFile_GetFileContents(app_directory & "\" & str_CONFIG_FILE_NAME_DBNAmePrefix)
                 If str_db_name.Length > 30 Then
                     str_db_name = str_db_name.Substring(0, 29)
                 End If

@@ -330,12 +330,9 @@ Module mod_FILESYSTEM
 
     Function modFile_GetFileContents(ByVal FullPath As String) As String
 
-        Dim strContents As String
-        Dim objReader As StreamReader
-        objReader = New StreamReader(FullPath)
-        strContents = objReader.ReadToEnd()
-        objReader.Close()
-        Return strContents
+        Using objReader As New StreamReader(FullPath)
+            Return objReader.ReadToEnd()
+        End Using
 
     End Function
 

@@ -582,18 +582,18 @@ Public Module mod_eracun_XML
         For Each obj As DataRow In inObj.PDV_DTable_PROLAZNA_STAVKA.Rows
 
           P_pdv_osnovica = mod_convert_data_DB_To_APP_Get_DOUBLE(obj.Item("gpdv_osnovica"))
-          strText = mod_convert_data_DB_To_APP_Get_TEXT(obj.Item("gpdv_text_porezne_obveze"))
+          strText = System.Security.SecurityElement.Escape(mod_convert_data_DB_To_APP_Get_TEXT(obj.Item("gpdv_text_porezne_obveze")))
 
 
           sbXML.Append("<cac:AllowanceCharge>")
           sbXML.Append("    <cbc:ChargeIndicator>true</cbc:ChargeIndicator>")
-          sbXML.Append("    <cbc:AllowanceChargeReason>" & System.Security.SecurityElement.Escape(strText) & "</cbc:AllowanceChargeReason>")
+          sbXML.Append("    <cbc:AllowanceChargeReason>" & strText & "</cbc:AllowanceChargeReason>")
           sbXML.Append("    <cbc:Amount currencyID=""" & Var_Config_ERACUN_VALUTA_ISO & """>" & mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(P_pdv_osnovica) & "</cbc:Amount>")
           sbXML.Append("    <cac:TaxCategory> ")
           sbXML.Append("        <cbc:ID>E</cbc:ID> ")
           sbXML.Append("        <cbc:Name>HR:O</cbc:Name>")
           sbXML.Append("        <cbc:Percent>0</cbc:Percent> ")
-          sbXML.Append("        <cbc:TaxExemptionReason>" & System.Security.SecurityElement.Escape(strText) & "</cbc:TaxExemptionReason> ")
+          sbXML.Append("        <cbc:TaxExemptionReason>" & strText & "</cbc:TaxExemptionReason> ")
           sbXML.Append("        <cac:TaxScheme> ")
           sbXML.Append("             <cbc:ID>VAT</cbc:ID> ")
           sbXML.Append("        </cac:TaxScheme> ")

@@ -300,7 +300,7 @@ Partial Class frm_Service_Pod_Ispis_PRINTER_RACUN_POS
             End Select
 
             ' The global settings are replaced only after the file is written. If serialization fails,
-            ' the running program keeps the values that the file still holds.
+            ' the running program keeps its old values, though the file may already be cut short.
             modFile_SaveObject_Serialized(CurPrintInfoObject, app_directory & "\" & str_CONFIG_FILE_NAME_Printer_POS)
             varConfig_PRINTER_POS = CurPrintInfoObject
 

@@ -246,18 +246,13 @@ Module mod_FILESYSTEM
     'serialization
     Function modFile_SaveObject_Serialized(ByVal in_object As Object, ByVal full_path As String) As Boolean
         Dim formatter As New BinaryFormatter
-        Dim strm As New FileStream(full_path, FileMode.Create, FileAccess.Write)
-
-        Try
+        Using strm As New FileStream(full_path, FileMode.Create, FileAccess.Write)
             formatter.Serialize(strm, in_object)
 
             strm.Flush()
-        Finally
-            strm.Close()
-        End Try
+        End Using
 
         formatter = Nothing
-        strm = Nothing
 
         Return True
     End Function
@@ -283,13 +278,9 @@ Module mod_FILESYSTEM
 
             Dim Result As Object
             Dim formatter As New BinaryFormatter
-            Dim stream As New FileStream(full_path, FileMode.Open, FileAccess.Read)
-            Try
+            Using stream As New FileStream(full_path, FileMode.Open, FileAccess.Read)
                 Result = formatter.Deserialize(stream)
-            Finally
-                stream.Close()
-            End Try
-            stream = Nothing
+            End Using
             formatter = Nothing
 
             Return Result
@@ -310,16 +301,12 @@ Module mod_FILESYSTEM
 
         Try
             Dim bDataSet As DataSet = New DataSet
-            Dim fs1 As New FileStream(full_path, FileMode.Open)
-            Try
+            Using fs1 As New FileStream(full_path, FileMode.Open)
                 Dim xmlSettings As New Xml.XmlReaderSettings()
                 xmlSettings.DtdProcessing = Xml.DtdProcessing.Prohibit
                 xmlSettings.XmlResolver = Nothing
                 bDataSet.ReadXml(Xml.XmlReader.Create(fs1, xmlSettings))
-            Finally
-                fs1.Close()
-            End Try
-            fs1 = Nothing
+            End Using
 
             Return bDataSet
         Catch ex As Exception

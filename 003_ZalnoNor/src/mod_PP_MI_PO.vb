@@ -731,15 +731,8 @@ Module mod_PP_MI_PO
     End Function
 
     Private Function mod_PP_MI_PO_GetString_From_Double(inDouble As Double) As String
-        ' The format always gives two decimals, and a value below one keeps its leading zero, so
-        ' 0.5 becomes "0,50" before the swaps.
-        Dim lcValueString As String = inDouble.ToString("####,##0.00", New System.Globalization.CultureInfo("hr-HR"))
-        ' The two replaces turn a culture-formatted value into a plain dot-decimal number. The
-        ' value is formatted with the hr-HR culture, which groups digits with "." and uses "," for decimals.
-        ' There, 1234.5 formats as "1.234,50", loses the grouping dot to give "1234,50", and ends
-        ' as "1234.50".
-        lcValueString = lcValueString.Replace(".", "")
-        lcValueString = lcValueString.Replace(",", ".")
-        Return lcValueString
+        ' Two decimals, dot separator, no grouping, whatever the machine culture: 0.5 becomes
+        ' "0.50" and 1234.5 becomes "1234.50".
+        Return mod_eracun_ubl_XML_Convert_DOUBLE_TO_STRING(inDouble)
     End Function
 End Module

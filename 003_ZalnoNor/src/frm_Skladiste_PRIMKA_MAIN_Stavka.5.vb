@@ -34,12 +34,7 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Stavka
                 CurrentObject.Ukupno_PDV = mod_public_ROUND_DOUBLE(CurrentObject.Ukupno_OSNOVICA * CurrentObject.PDV_Grupa_Postotak / 100, 2)
                 CurrentObject.Ukupno_BRUTO = CurrentObject.Ukupno_OSNOVICA + CurrentObject.Ukupno_PDV + CurrentObject.Ukupno_POVRATNA_NAKNADA
 
-                ' Turns the net price back into the pre-discount price. Example: net 90.00 with
-                ' 10% discount gives 100 * 90 / 90 = 100.00. At 100% discount the divisor would be
-                ' zero, so the previous base price is kept.
-                If CurrentObject.Rabat_Postotak <> 100 Then
-                    CurrentObject.NabavnaCijena_Osnovno = mod_public_ROUND_DOUBLE(100 * CurrentObject.jed_NabavnaCijena_Netto / (100 - CurrentObject.Rabat_Postotak), 2)
-                End If
+                Set_NabavnaCijena_Osnovno_From_Netto()
                 CurrentObject.jed_PDV_iznos = mod_public_ROUND_DOUBLE(CurrentObject.jed_NabavnaCijena_Netto * CurrentObject.PDV_Grupa_Postotak / 100, 2)
                 ' Unit gross uses the article's own per-unit deposit, while the totals use the
                 ' deposit total typed on the form.
@@ -84,9 +79,7 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Stavka
                 CurrentObject.jed_PDV_iznos = mod_public_ROUND_DOUBLE(CurrentObject.jed_NabavnaCijena_Netto * CurrentObject.PDV_Grupa_Postotak / 100, 2)
                 CurrentObject.jed_NabavnaCijena_Bruto = CurrentObject.jed_NabavnaCijena_Netto + CurrentObject.jed_PDV_iznos + CurrentObject.SirovinaObj.PovratnaNaknada
 
-                If CurrentObject.Rabat_Postotak <> 100 Then
-                    CurrentObject.NabavnaCijena_Osnovno = mod_public_ROUND_DOUBLE(100 * CurrentObject.jed_NabavnaCijena_Netto / (100 - CurrentObject.Rabat_Postotak), 2)
-                End If
+                Set_NabavnaCijena_Osnovno_From_Netto()
                 CurrentObject.Rabat_Iznos = CurrentObject.NabavnaCijena_Osnovno - CurrentObject.jed_NabavnaCijena_Netto
                 CurrentObject.Ukupno_RABAT = mod_public_ROUND_DOUBLE(CurrentObject.Rabat_Iznos * CurrentObject.Kolicina, 2)
 
@@ -110,9 +103,7 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Stavka
                 CurrentObject.jed_PDV_iznos = mod_public_ROUND_DOUBLE(CurrentObject.jed_NabavnaCijena_Netto * CurrentObject.PDV_Grupa_Postotak / 100, 2)
                 CurrentObject.jed_NabavnaCijena_Bruto = CurrentObject.jed_NabavnaCijena_Netto + CurrentObject.jed_PDV_iznos + CurrentObject.SirovinaObj.PovratnaNaknada
 
-                If CurrentObject.Rabat_Postotak <> 100 Then
-                    CurrentObject.NabavnaCijena_Osnovno = mod_public_ROUND_DOUBLE(100 * CurrentObject.jed_NabavnaCijena_Netto / (100 - CurrentObject.Rabat_Postotak), 2)
-                End If
+                Set_NabavnaCijena_Osnovno_From_Netto()
 
                 CurrentObject.Rabat_Iznos = CurrentObject.NabavnaCijena_Osnovno - CurrentObject.jed_NabavnaCijena_Netto
                 CurrentObject.Ukupno_RABAT = mod_public_ROUND_DOUBLE(CurrentObject.Rabat_Iznos * CurrentObject.Kolicina, 2)
@@ -140,9 +131,7 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Stavka
                 CurrentObject.jed_PDV_iznos = mod_public_ROUND_DOUBLE(CurrentObject.jed_NabavnaCijena_Netto * CurrentObject.PDV_Grupa_Postotak / 100, 2)
                 CurrentObject.jed_NabavnaCijena_Bruto = CurrentObject.jed_NabavnaCijena_Netto + CurrentObject.jed_PDV_iznos + CurrentObject.SirovinaObj.PovratnaNaknada
 
-                If CurrentObject.Rabat_Postotak <> 100 Then
-                    CurrentObject.NabavnaCijena_Osnovno = mod_public_ROUND_DOUBLE(100 * CurrentObject.jed_NabavnaCijena_Netto / (100 - CurrentObject.Rabat_Postotak), 2)
-                End If
+                Set_NabavnaCijena_Osnovno_From_Netto()
 
                 CurrentObject.Rabat_Iznos = CurrentObject.NabavnaCijena_Osnovno - CurrentObject.jed_NabavnaCijena_Netto
                 CurrentObject.Ukupno_RABAT = mod_public_ROUND_DOUBLE(CurrentObject.Rabat_Iznos * CurrentObject.Kolicina, 2)
@@ -155,6 +144,17 @@ Partial Public Class frm_Skladiste_PRIMKA_MAIN_Stavka
             ' reloaded.
             mod_log_ErrorFileWrite("744025" + vbNewLine + ex.ToString)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Turns the net price back into the pre-discount price. Example: net 90.00 with 10% discount
+    ''' gives 100 * 90 / 90 = 100.00. At 100% discount the divisor would be zero, so the previous
+    ''' base price is kept.
+    ''' </summary>
+    Private Sub Set_NabavnaCijena_Osnovno_From_Netto()
+        If CurrentObject.Rabat_Postotak <> 100 Then
+            CurrentObject.NabavnaCijena_Osnovno = mod_public_ROUND_DOUBLE(100 * CurrentObject.jed_NabavnaCijena_Netto / (100 - CurrentObject.Rabat_Postotak), 2)
+        End If
     End Sub
 
 End Class

@@ -21,11 +21,12 @@ Public Class frm_Skladiste_OTPIS_Stavka
                 ' price the object carried.
                 Me.lbl_osnovna_cijena.Text = CurrentObject.NabInfo_Cijena_Prosjecna_Po_JMJ.ToString("####,##0.00")
                 Me.txt_osnovna_cijena.Text = CurrentObject.NabInfo_Cijena_Prosjecna_Po_JMJ.ToString("####,##0.00")
-            End If
 
-            ' For a new item this rewrites the object's net, VAT and gross from price × quantity.
-            ' The deposit total is kept as it stands in its box. Existing items keep their totals.
-            If enum_FormMode = Enum_DialogMode.VIEW_NEW Then Call Recalculate_And_Reload_Data(txt_osnovna_cijena)
+                ' For a new item this rewrites the object's net, VAT and gross from price ×
+                ' quantity. The deposit total is kept as it stands in its box. Existing items keep
+                ' their totals.
+                Call Recalculate_And_Reload_Data(txt_osnovna_cijena)
+            End If
 
         Catch ex As Exception
             Call mod_LOG_ERRORS.mod_log_ErrorFileWrite("43902001" + vbNewLine + ex.ToString)

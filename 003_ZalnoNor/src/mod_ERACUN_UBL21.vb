@@ -741,6 +741,8 @@ Module mod_ERACUN_UBL21
         Dim oListInvoice As Xml.XmlNodeList = in_XmlDocument.GetElementsByTagName("Invoice")
         ' If no Invoice element is found, oNODE is Nothing and the first lookup below throws.
         Dim oNODE As Xml.XmlNode = oListInvoice(0)
+        ' Kept for the allowance charges, which are read after oNODE has been reused.
+        Dim oINVOICE As Xml.XmlNode = oNODE
 
         oUBL.var_CustomizationID = mod_eracun_ubl_XML_GetElementValue_Depth_1(oNODE, "cbc:CustomizationID")
         oUBL.var_ProfileID = mod_eracun_ubl_XML_GetElementValue_Depth_1(oNODE, "cbc:ProfileID")
@@ -806,7 +808,7 @@ Module mod_ERACUN_UBL21
 
 
         '--ALLOWANCE_CHARGE
-        oListInvoice = in_XmlDocument.GetElementsByTagName("Invoice")(0).ChildNodes
+        oListInvoice = oINVOICE.ChildNodes
 
         Dim oALLOWANCE_CHARGE_List As New List(Of cls_Eracun_UBL21_Sub_ALLOWANCE_CHARGE)
 

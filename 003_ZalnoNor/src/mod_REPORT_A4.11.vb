@@ -126,8 +126,8 @@ Partial Public Module mod_REPORT_A4
                 ' keep this pairing.
                 listRepParam.Add(New ReportParameter("GRAPH_PLACANJA_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(tmpImg_Details, Imaging.ImageFormat.Jpeg)), True))
                 listRepParam.Add(New ReportParameter("GRAPH_SYS_PLACANJA_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(tmpImg_Sys, Imaging.ImageFormat.Jpeg)), True))
-                If tmpImg_Details IsNot Nothing Then tmpImg_Details.Dispose()
-                If tmpImg_Sys IsNot Nothing Then tmpImg_Sys.Dispose()
+                tmpImg_Details.Dispose()
+                tmpImg_Sys.Dispose()
             Else
                 ' Neither chart image is set when charts are off. The report then uses its own
                 ' defaults for the two image parameters.

@@ -59,7 +59,7 @@ Partial Public Module mod_REPORT_A4
                 RepParameter = New ReportParameter("GRAPH_HIDDEN", False, True)
                 ReportParameters.Add(RepParameter)
                 RepParameter = New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(img_CHART, System.Drawing.Imaging.ImageFormat.Jpeg)), True)
-                If img_CHART IsNot Nothing Then img_CHART.Dispose()
+                img_CHART.Dispose()
                 ReportParameters.Add(RepParameter)
             Else
                 RepParameter = New ReportParameter("GRAPH_HIDDEN", True, True)

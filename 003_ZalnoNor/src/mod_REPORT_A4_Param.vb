@@ -84,7 +84,7 @@ Partial Public Module mod_REPORT_A4
 
 				params.Add(New ReportParameter("GRAPH_HIDDEN", False, True))
 				params.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(img_Chart, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
-				If img_Chart IsNot Nothing Then img_Chart.Dispose()
+				img_Chart.Dispose()
 			Else
 				params.Add(New ReportParameter("GRAPH_HIDDEN", True, True))
 			End If

@@ -52,15 +52,11 @@ Module mod_BACKUP_RESTORE_CSV
         Dim s_zip_file_archive As String = s_absolute_year_backup_folder & "\" & s_zip_filename
 
 
-        Dim f_XML As IO.StreamWriter = Nothing
         ' Opened in append mode with UTF-16 (Encoding.Unicode). The seconds in the name keep
         ' separate runs in separate files.
-        f_XML = New StreamWriter(s_zip_file_backup, True, System.Text.Encoding.Unicode)
-        Try
+        Using f_XML As New StreamWriter(s_zip_file_backup, True, System.Text.Encoding.Unicode)
             f_XML.Write(in_res_CSV)
-        Finally
-            f_XML.Close()
-        End Try
+        End Using
 
         'zip the file
         Using file_zip As New Ionic.Zip.ZipFile

@@ -324,7 +324,6 @@ Public Class frm_Service_Pod_Rada_PRAVA_RADA
                 varConfig_VODITELJSKI_DIO = current_config_obj
                 CurrentObj = varConfig_VODITELJSKI_DIO
             End If
-            Flag_Is_Changed = False
 
         Catch ex_cls As Exception
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("1312008" & vbNewLine & ex_cls.ToString)

@@ -380,7 +380,7 @@ Public Class frm_Pub_LIST_SELECT_MEDIUM
     End Sub
 
     ' Escapes a value for use inside a quoted LIKE pattern of a DataView row filter. The article
-    ' list and the basic stock report call it too.
+    ' list and the basic and detailed stock reports call it too.
     Friend Shared Function EscapeRowFilterLike(ByVal value As String) As String
         ' Wildcards and brackets are wrapped in brackets so they match literally, and a single
         ' quote is doubled because the pattern sits inside '...'. For example, "50%" becomes

@@ -322,7 +322,7 @@ Partial Public Class frm_Skladiste_Report_SKLADISTE_DETALJNO
 
             If var_CurrentObj.Filter_Search_Text <> "" Then
                 ' Wildcards on both sides make this a "contains" match on SirName.
-                srt_RowFilter = srt_RowFilter & "SirName LIKE'%" & EscapeRowFilterLike(var_CurrentObj.Filter_Search_Text) & "%'"
+                srt_RowFilter = srt_RowFilter & "SirName LIKE'%" & frm_Pub_LIST_SELECT_MEDIUM.EscapeRowFilterLike(var_CurrentObj.Filter_Search_Text) & "%'"
             End If
 
             var_CurrentObj.ResultListDView_STANJE_SKLADISTA.RowFilter = srt_RowFilter
@@ -333,26 +333,6 @@ Partial Public Class frm_Skladiste_Report_SKLADISTE_DETALJNO
             mod_LOG_ERRORS.mod_log_ErrorFileWrite("2004500200" & vbNewLine & ex.ToString)
         End Try
     End Sub
-
-    ''' <summary>
-    ''' In a RowFilter LIKE, * and % are wildcards and [ ] are escape brackets, so each of them is
-    ''' wrapped in brackets to match literally. Single quotes are doubled for the string literal.
-    ''' For example, "50%" becomes "50[%]" and "a*b" becomes "a[*]b".
-    ''' </summary>
-    Private Shared Function EscapeRowFilterLike(ByVal value As String) As String
-        Dim sb As New System.Text.StringBuilder()
-        For Each ch As Char In value
-            Select Case ch
-                Case "["c, "]"c, "*"c, "%"c
-                    sb.Append("[").Append(ch).Append("]")
-                Case "'"c
-                    sb.Append("''")
-                Case Else
-                    sb.Append(ch)
-            End Select
-        Next
-        Return sb.ToString()
-    End Function
 
     Private Sub UltraButton_NAVIGATION_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         UltraButton_page_up.Click, UltraButton_page_down.Click, UltraButton_down.Click, UltraButton_up.Click

@@ -92,10 +92,6 @@ Public Module mod_BARCODE
 
             ret_result.Article_Row = mod_KONOBAR.modKonobar_Get_ARTIKAL_ByBarCode_Row(ret_result.CalculatedBarCode)
 
-            ' This runs with precision 3 on every branch, the same precision the weighted value
-            ' was handled with.
-            ret_result.Kolicina = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(ret_result.Kolicina, 3)
-
             Return ret_result
 
         Catch ex As Exception
@@ -137,8 +133,6 @@ Public Module mod_BARCODE
 
             ret_result.Article_Row = mod_KONOBAR.modKonobar_Get_ARTIKAL_ByBarCode_Row(ret_result.CalculatedBarCode)
 
-            ret_result.Kolicina = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(ret_result.Kolicina, 3)
-
             Return ret_result
 
         Catch ex As Exception
@@ -177,8 +171,6 @@ Public Module mod_BARCODE
             End If
 
             ret_result.Article_Row = mod_KONOBAR.modKonobar_Get_ARTIKAL_ByBarCode_Row(ret_result.CalculatedBarCode)
-
-            ret_result.Kolicina = mod_PUBLIC_FUNCTIONS.mod_public_ROUND_DOUBLE(ret_result.Kolicina, 3)
 
             Return ret_result
 

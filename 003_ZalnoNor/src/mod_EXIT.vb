@@ -80,13 +80,13 @@ Module mod_EXIT
                     frmBACKUP_DBase_Zip.v_sql_database = var_Config_DBASE.DBase_DBASE_NAME
                     frmBACKUP_DBase_Zip.v_sql_user = var_Config_DBASE.DBase_USER
                     frmBACKUP_DBase_Zip.v_sql_password = var_Config_DBASE.DBase_PASSWORD
-                    frmBACKUP_DBase_Zip.v_gzip_folder_name = varConfig_MDF_BACKUP.Directory_Destination
-                    If Not frmBACKUP_DBase_Zip.v_gzip_folder_name.EndsWith("\") Then
-                        frmBACKUP_DBase_Zip.v_gzip_folder_name = frmBACKUP_DBase_Zip.v_gzip_folder_name & "\"
+                    ' The destination gets one trailing backslash, shared by the gzip and temp folders,
+                    ' plus the subfolder, e.g. "D:\Backup" becomes "D:\Backup\<subfolder>\".
+                    Dim destFolder As String = varConfig_MDF_BACKUP.Directory_Destination
+                    If Not destFolder.EndsWith("\") Then
+                        destFolder = destFolder & "\"
                     End If
-                    ' The destination gets one trailing backslash plus the subfolder, e.g.
-                    ' "D:\Backup" becomes "D:\Backup\<subfolder>\".
-                    frmBACKUP_DBase_Zip.v_gzip_folder_name = frmBACKUP_DBase_Zip.v_gzip_folder_name & str_CONFIG_GZIP_SubFolder & "\"
+                    frmBACKUP_DBase_Zip.v_gzip_folder_name = destFolder & str_CONFIG_GZIP_SubFolder & "\"
 
                     Dim vFile_bak As String = ""
                     vFile_bak = vFile_bak & var_Config_DBASE.DBase_DBASE_NAME
@@ -102,12 +102,7 @@ Module mod_EXIT
                     vFile_gzip = vFile_gzip & ".gzip"
 
                     frmBACKUP_DBase_Zip.v_bak_file_name = vFile_bak
-                    ' The temp folder takes the same single trailing backslash as the gzip folder.
-                    frmBACKUP_DBase_Zip.v_bak_folder_path = varConfig_MDF_BACKUP.Directory_Destination
-                    If Not frmBACKUP_DBase_Zip.v_bak_folder_path.EndsWith("\") Then
-                        frmBACKUP_DBase_Zip.v_bak_folder_path = frmBACKUP_DBase_Zip.v_bak_folder_path & "\"
-                    End If
-                    frmBACKUP_DBase_Zip.v_bak_folder_path = frmBACKUP_DBase_Zip.v_bak_folder_path & str_CONFIG_TEMP_SubFolder & "\"
+                    frmBACKUP_DBase_Zip.v_bak_folder_path = destFolder & str_CONFIG_TEMP_SubFolder & "\"
                     frmBACKUP_DBase_Zip.v_bak_full_path = frmBACKUP_DBase_Zip.v_bak_folder_path & vFile_bak
 
                     frmBACKUP_DBase_Zip.v_gzip_file_name = vFile_gzip

@@ -835,10 +835,8 @@ Public Class frm_Pub_SPLASHSCREEN_MAIN
                     Dim myMsg1 As New frm_Pub_MESSAGEBOX(msgbox_startup_Certifikat_Posluzitelj_UspjesnoInstaliran, Enum_MessageBox.MSG_INFO)
                     myMsg1.ShowDialog()
                 Else
-
+                    CertStore.Close()
                 End If
-
-                CertStore.Close()
             End If
         Catch ex As Exception
             Dim myMsg As New frm_Pub_MESSAGEBOX(ex.Message, Enum_MessageBox.MSG_ERROR)

@@ -10,8 +10,7 @@ Partial Public Class frm_Service_Pod_Ispis_PRINTER_RACUN_POS
 
         ' Builds a parallel-port configuration. Every Windows-driver field is blanked (empty
         ' names, -1 sizes, no custom dimensions), so no driver setting is carried into an LPT
-        ' config. Any exception is logged and the partly filled object is still returned, never
-        ' Nothing.
+        ' config. Any exception is logged and passed on, so no partly filled object is returned.
         Dim ReturnValue As New cls_settings_printer_pos_racun
         Try
 

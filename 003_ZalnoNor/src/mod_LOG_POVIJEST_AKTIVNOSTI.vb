@@ -3,8 +3,8 @@ Imports System.Data.SqlClient
 
 Module mod_LOG_POVIJEST_AKTIVNOSTI
     ''' <summary>
-    ''' A single shared item is reused for every entry, and any field not set on a call keeps its
-    ''' previous value.
+    ''' A single shared item is reused for every entry; each entry written sets its user, time,
+    ''' name and description.
     ''' </summary>
     Public pub_LogItemObj As New cls_ser_POVIJEST_AKTIVNOSTI_Item
 

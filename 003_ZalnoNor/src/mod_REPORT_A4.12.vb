@@ -78,7 +78,7 @@ Partial Public Module mod_REPORT_A4
                 ' The chart image is sent as Base64 JPEG text, the same way as the logo.
                 parameters.Add(New ReportParameter("GRAPH_HIDDEN", CStr(False), True))
                 parameters.Add(New ReportParameter("GRAPH_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(tImage, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
-                If tImage IsNot Nothing Then tImage.Dispose()
+                tImage.Dispose()
             Else
                 parameters.Add(New ReportParameter("GRAPH_HIDDEN", CStr(True), True))
             End If

@@ -102,7 +102,7 @@ Partial Public Module mod_REPORT_A4
                 Dim qrcode_image As System.Drawing.Image = mod_qrcode_Get_IMAGE_FOR_PRINT_A4(qrcode_link)
                 ReportParameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("QRCODE_HIDDEN", False, True))
                 ReportParameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("QRCODE_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(qrcode_image, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
-                If qrcode_image IsNot Nothing Then qrcode_image.Dispose()
+                qrcode_image.Dispose()
             Else
                 ReportParameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("QRCODE_HIDDEN", True, True))
             End If
@@ -117,7 +117,7 @@ Partial Public Module mod_REPORT_A4
                     Dim BarCodeIMAGE As System.Drawing.Image = BC.Get_BarCode_Image(BarCodeTEXT)
                     ReportParameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("BARCODE_HIDDEN", False, True))
                     ReportParameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("BARCODE_IMAGE", Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(BarCodeIMAGE, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
-                    If BarCodeIMAGE IsNot Nothing Then BarCodeIMAGE.Dispose()
+                    BarCodeIMAGE.Dispose()
                     ReportParameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("STAT_HUB3_PLACANJE", str_frmPrintA4_lbl_HUB3_PLACANJE, True))
                 Else
                     ReportParameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("STAT_HUB3_PLACANJE", "", True))

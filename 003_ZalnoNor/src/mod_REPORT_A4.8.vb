@@ -110,8 +110,8 @@ Partial Public Module mod_REPORT_A4
                     ' and then Base64.
                     tReportParameters.Add(New ReportParameter("GRAPH_KONOBARI_IMAGE", System.Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(tImg_Konobari, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
                     tReportParameters.Add(New ReportParameter("GRAPH_PLACANJA_IMAGE", System.Convert.ToBase64String(mod_public_Convert_Image_To_ByteArray(tImg_Placanja, System.Drawing.Imaging.ImageFormat.Jpeg)), True))
-                    If tImg_Konobari IsNot Nothing Then tImg_Konobari.Dispose()
-                    If tImg_Placanja IsNot Nothing Then tImg_Placanja.Dispose()
+                    tImg_Konobari.Dispose()
+                    tImg_Placanja.Dispose()
                 Else
                     tReportParameters.Add(New ReportParameter("GRAPH_KONOBARI_HIDDEN", CStr(True), True))
                     tReportParameters.Add(New ReportParameter("GRAPH_PLACANJA_HIDDEN", CStr(True), True))

@@ -177,18 +177,27 @@ Public Class ZalnoNorProgram
              End Sub)
         Dim shown = GetType(Form).GetField("shown_raised", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
         Dim deadline = Now.AddSeconds(30)
+        Dim acting As New HashSet(Of Form)
         Dim done As Boolean = False
         While Not done
             Thread.Sleep(100)
             main.Invoke(New Action(Sub()
                                        Dim open = System.Windows.Forms.Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso x IsNot main).ToList()
                                        ' A form is acted on once its Load and Shown have run (a Load that pumps messages,
-                                       ' as the A4 form's does, would let a step in before the form is built).
-                                       For Each f As Form In open.Where(Function(x) shown Is Nothing OrElse CBool(shown.GetValue(x)))
+                                       ' as the A4 form's does, would let a step in before the form is built); a form whose step
+                                       ' still runs (its handlers may pump messages) takes no next step.
+                                       For Each f As Form In open.Where(Function(x) (shown Is Nothing OrElse CBool(shown.GetValue(x))) AndAlso Not acting.Contains(x))
                                            Dim s = pending.FirstOrDefault(Function(x) x(Nothing) Is f.GetType())
                                            If s Is Nothing Then Continue For
                                            pending.Remove(s)
-                                           post(Sub() s(f))
+                                           acting.Add(f)
+                                           post(Sub()
+                                                    Try
+                                                        s(f)
+                                                    Finally
+                                                        acting.Remove(f)
+                                                    End Try
+                                                End Sub)
                                            Return
                                        Next
                                        If (pending.Count = 0 AndAlso running = 0 AndAlso open.Count = 0) Then

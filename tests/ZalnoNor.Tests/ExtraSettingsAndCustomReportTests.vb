@@ -1,8 +1,8 @@
 Imports System.Diagnostics
 Imports Infragistics.Win.UltraWinGrid
 
-''' <summary>The program behind the licence for the Jallero custom reports and the extra settings tools of Servis
-''' (issue 23): SQL answers from data_settings, data_print and data_extra; a PC edition set in memory (the licence stays
+''' <summary>The program behind the licence for the Jallero custom reports and the extra settings tools of Servis:
+''' SQL answers from data_settings, data_print and data_extra; a PC edition set in memory (the licence stays
 ''' unregistered).</summary>
 Public Class ExtraSettingsProgram
     Inherits ZalnoNorProgram

@@ -1,7 +1,7 @@
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' The financial report variants of the admin control (issue 20) not covered by ReportGroupJobTests: by
+''' The financial report variants of the admin control not covered by ReportGroupJobTests: by
 ''' waiters, cash registers, shifts (+ payments, detailed), article categories, payment types (+ taxes), the
 ''' period basic report and turnover with tips, each from its tool (StartOption_* -> DoWork_* -> EndOption_*),
 ''' behind the licence, against the SQL Server stand-in with data/, data_rep/ (basic and tips answers) and

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The admin's master-data jobs (issue 19): each code list and partner list from its tool or button on
+''' The admin's master-data jobs: each code list and partner list from its tool or button on
 ''' UserControl_ADMINISTRATOR, its rows from the SQL Server stand-in's answer (data_master), a record
 ''' entered through its item form and saved by its insert procedure, and one mistake the form refuses.
 ''' Tables, stock and orders are licence features: this class's program has them set in memory, as a

@@ -1,7 +1,7 @@
 Imports System.Drawing
 Imports Infragistics.Win.UltraWinGrid
 
-''' <summary>The program behind the licence for the print settings, touch look and Jallero reports of Servis (issue 23):
+''' <summary>The program behind the licence for the print settings, touch look and Jallero reports of Servis:
 ''' SQL answers from data_settings and data_print (issuing places, turnover by payment types and taxes), this machine's
 ''' printers from the CUPS stand-in (stubs/Cups); a PC edition set in memory (the licence stays unregistered).</summary>
 Public Class PrintSettingsProgram

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The report groups of the admin control (issue 20): each group's tools from the toolbar or button
+''' The report groups of the admin control: each group's tools from the toolbar or button
 ''' (StartOption_* -> DoWork_* -> EndOption_*), behind the licence, against the SQL Server stand-in with
 ''' data/ and data_rep/. A procedure that several tools call with other flags answers from the variant
 ''' folder of data_rep the test puts in place (the stand-in re-reads its files at each request).

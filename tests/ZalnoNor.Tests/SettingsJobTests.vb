@@ -1,6 +1,6 @@
 Imports Infragistics.Win.UltraWinGrid
 
-''' <summary>The program behind the licence for the settings, info and database jobs of Servis (issue 23):
+''' <summary>The program behind the licence for the settings, info and database jobs of Servis:
 ''' SQL answers from data_settings; a PC edition set in memory (the licence stays unregistered).</summary>
 Public Class SettingsProgram
     Inherits ZalnoNorProgram

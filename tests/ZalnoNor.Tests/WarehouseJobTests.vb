@@ -1,5 +1,5 @@
 ''' <summary>
-''' The warehouse jobs of the admin control (issue 21): documents entered on their forms and saved by their
+''' The warehouse jobs of the admin control: documents entered on their forms and saved by their
 ''' procedures (items as a table-valued parameter), against the SQL Server stand-in with data_warehouse. Stock is a
 ''' licence feature: this class's program has it set in memory, as a registered copy has it.
 ''' </summary>

@@ -108,7 +108,7 @@ Partial Public Module mod_CONSTANTS
     End Enum
 
     ' Shift name for the turnover queries (DBase_Izvjesca_Get_FINANCIJSKO_PO_*): an empty name asks for
-    ' the whole day(s), no shift (cls_db_DATABASE.12: If Smjena_Naziv <> "" Then ...).
+    ' the whole day(s), no shift (cls_db_DATABASE.FinancialByPaymentTypes: If Smjena_Naziv <> "" Then ...).
     Public Const str_ALL As String = ""
 
 End Module

@@ -81,13 +81,13 @@ Partial Public Module mod_CONSTANTS
     End Enum
 
     ' cls_settings_print_izvjestaji.Config_FIN_KONOBARI_PLACANJA_INDEX: 0 the detailed payment methods,
-    ' otherwise the system ones (mod_REPORT_A4.7/.15, cls_print_PRINTER_POS.5/.12).
+    ' otherwise the system ones (mod_REPORT_A4.7/.15, cls_print_PRINTER_POS.FinancialWaitersArticleGroups/.TurnoverTipsSummary).
     Public Enum Enum_FIN_KONOBARI_PLACANJA_INDEX
         ENUM_DETAILS = 0
     End Enum
 
     ' cls_settings_print_izgled_narudzbe.var_CONFIG_Print_NARUDZBA_FORMAT_ISPISA: 0 plain, 1 by course,
-    ' 2 linked, 4 linked by course (cls_print_PRINTER_POS.28); 3, the value that print leaves without
+    ' 2 linked, 4 linked by course (cls_print_PRINTER_POS.OrderNormalCourses); 3, the value that print leaves without
     ' item lines, is the item-by-item print frm_Pub_PRINT_NARUDZBA makes itself.
     Public Enum Enum_PrintIntervencije
         StavkaPoStavka = 3

@@ -81,7 +81,7 @@ Partial Public Module mod_CONSTANTS
     End Enum
 
     ' cls_settings_print_izvjestaji.Config_FIN_KONOBARI_PLACANJA_INDEX: 0 the detailed payment methods,
-    ' otherwise the system ones (mod_REPORT_A4.7/.15, cls_print_PRINTER_POS.FinancialWaitersArticleGroups/.TurnoverTipsSummary).
+    ' otherwise the system ones (mod_REPORT_A4.FinancialByWaiterPayment/.TurnoverAndTipsSummary, cls_print_PRINTER_POS.FinancialWaitersArticleGroups/.TurnoverTipsSummary).
     Public Enum Enum_FIN_KONOBARI_PLACANJA_INDEX
         ENUM_DETAILS = 0
     End Enum

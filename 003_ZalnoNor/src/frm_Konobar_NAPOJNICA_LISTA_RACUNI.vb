@@ -3,7 +3,7 @@ Imports Infragistics.Win
 
 ' =====================================================================================================
 ' frm_Konobar_NAPOJNICA_LISTA_RACUNI: issuing tips on bills (issue 10 gap; written from its callers
-' UserControl_ADMINISTRATOR.32 EndOption_MANAGEMENT_NAPOJNICE_IZDAVANJE and mod_KONOBAR
+' UserControl_ADMINISTRATOR.EndWarehouseConsumptions EndOption_MANAGEMENT_NAPOJNICE_IZDAVANJE and mod_KONOBAR
 ' mod_StartOpt_StartOption_NAPOJNICE: SetData(cls_preg_Racuni_NAPOJNICE_List) + ShowDialog).
 ' Its designer is the one of frm_Manag_NAPOJNICA_Dostava_Odabranih, which sends a tip already on a bill late;
 ' here the tip is put on the bill (amount, payment type) and fiscalized at once through the same path

@@ -71,7 +71,7 @@ Partial Public Module mod_CONSTANTS
     End Enum
 
     ' The report a background run of UserControl_ADMINISTRATOR works on (its Current_BWindex, an Integer):
-    ' the numbers its DoWork / EndOption dispatch (UserControl_ADMINISTRATOR.13 / .14) branches on.
+    ' the numbers its DoWork / EndOption dispatch (UserControl_ADMINISTRATOR.WorkerDoWork / .WorkerCompletedBaseData) branches on.
     Public Enum Enum_Reports__Internal_BW_Index
         IZVJESCE_MATERIJALNO_DNEVNO_UTROSAK_SIROVINE = 63
         IZVJESCE_MATERIJALNO_DNEVNO_UTROSAK_SIROVINE__PO_PLACANJU = 64

@@ -69,13 +69,13 @@ Partial Public Module mod_CONSTANTS
     End Enum
 
     ' cls_settings_rad_racuni.varConfig_AKCIJA_UCITAVANJE_POPUSTIH_CIJENA: 1 loads the main price
-    ' (the price before discount; mod_ZAKLJUCAK, UserControl_KONOBAR_TOUCH.18), 0 the discounted one.
+    ' (the price before discount; mod_ZAKLJUCAK, UserControl_KONOBAR_TOUCH.BillActionsWaiterTable), 0 the discounted one.
     Public Enum Enum_AKCIJA_UCITAVANJE_POPUSTIH_CIJENA
         PRIJE_POPUSTA = 1
     End Enum
 
     ' cls_settings_rad_racuni.varConfig_AKCIJA_IZMJENE_CIJENE_ARTIKLA: 0 writes the entered price as the
-    ' discounted price, any other value as the main price (UserControl_KONOBAR_TOUCH.14).
+    ' discounted price, any other value as the main price (UserControl_KONOBAR_TOUCH.ItemOptionsAndReturn).
     Public Enum Enum_CONFIG_RAD_RACUNI_AKCIJA_IZMJENE_CIJENE
         SA_POPUSTOM = 0
     End Enum

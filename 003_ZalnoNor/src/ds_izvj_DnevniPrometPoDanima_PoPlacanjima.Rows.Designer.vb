@@ -2,7 +2,7 @@
 ' ds_izvj_DnevniPrometPoDanima_PoPlacanjima: the members of the typed DataSet (System.Data.Design.TypedDataSetGenerator
 ' pattern) that none of its pieces holds, written as the generator writes them for the other
 ' tables of this dataset and its siblings; the columns are those of each table's own pieces.
-' Pieces: ds_izvj_DnevniPrometPoDanima_PoPlacanjima.2.Designer.vb, ds_izvj_DnevniPrometPoDanima_PoPlacanjima.3.Designer.vb, ds_izvj_DnevniPrometPoDanima_PoPlacanjima.4.Designer.vb, ds_izvj_DnevniPrometPoDanima_PoPlacanjima.5.Designer.vb, ds_izvj_DnevniPrometPoDanima_PoPlacanjima.6.Designer.vb, ds_izvj_DnevniPrometPoDanima_PoPlacanjima.7.Designer.vb, ds_izvj_DnevniPrometPoDanima_PoPlacanjima.8.Designer.vb, ds_izvj_DnevniPrometPoDanima_PoPlacanjima.9.Designer.vb, ds_izvj_DnevniPrometPoDanima_PoPlacanjima.Designer.vb
+' Pieces: ds_izvj_DnevniPrometPoDanima_PoPlacanjima.DailyAndDailyTax.Designer.vb, ds_izvj_DnevniPrometPoDanima_PoPlacanjima.DailyTaxAndPayments.Designer.vb, ds_izvj_DnevniPrometPoDanima_PoPlacanjima.PaymentsAndSysPayments.Designer.vb, ds_izvj_DnevniPrometPoDanima_PoPlacanjima.SysAndDetailPayments.Designer.vb, ds_izvj_DnevniPrometPoDanima_PoPlacanjima.DetailAndMainPayments.Designer.vb, ds_izvj_DnevniPrometPoDanima_PoPlacanjima.MainPaymentsTaxSummary.Designer.vb, ds_izvj_DnevniPrometPoDanima_PoPlacanjima.TaxSummaryDailyRow.Designer.vb, ds_izvj_DnevniPrometPoDanima_PoPlacanjima.PaymentRows.Designer.vb, ds_izvj_DnevniPrometPoDanima_PoPlacanjima.Designer.vb
 '------------------------------------------------------------------------------
 
 Option Strict Off

@@ -2,7 +2,7 @@
 ' ds_izvj_fin_PoGrupamaArtikala: the members of the typed DataSet (System.Data.Design.TypedDataSetGenerator
 ' pattern) that none of its pieces holds, written as the generator writes them for the other
 ' tables of this dataset and its siblings; the columns are those of each table's own pieces.
-' Pieces: ds_izvj_fin_PoGrupamaArtikala.2.Designer.vb, ds_izvj_fin_PoGrupamaArtikala.3.Designer.vb, ds_izvj_fin_PoGrupamaArtikala.Designer.vb
+' Pieces: ds_izvj_fin_PoGrupamaArtikala.TaxTotalAndGroups.Designer.vb, ds_izvj_fin_PoGrupamaArtikala.TaxSummaryDetailRow.Designer.vb, ds_izvj_fin_PoGrupamaArtikala.Designer.vb
 '------------------------------------------------------------------------------
 
 Option Strict Off

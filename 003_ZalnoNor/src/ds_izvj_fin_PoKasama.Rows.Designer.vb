@@ -2,7 +2,7 @@
 ' ds_izvj_fin_PoKasama: the members of the typed DataSet (System.Data.Design.TypedDataSetGenerator
 ' pattern) that none of its pieces holds, written as the generator writes them for the other
 ' tables of this dataset and its siblings; the columns are those of each table's own pieces.
-' Pieces: ds_izvj_fin_PoKasama.2.Designer.vb, ds_izvj_fin_PoKasama.3.Designer.vb, ds_izvj_fin_PoKasama.4.Designer.vb, ds_izvj_fin_PoKasama.Designer.vb
+' Pieces: ds_izvj_fin_PoKasama.TaxDetailAndTill.Designer.vb, ds_izvj_fin_PoKasama.TillAndTaxSummary.Designer.vb, ds_izvj_fin_PoKasama.TaxSummaryTotalRow.Designer.vb, ds_izvj_fin_PoKasama.Designer.vb
 '------------------------------------------------------------------------------
 
 Option Strict Off

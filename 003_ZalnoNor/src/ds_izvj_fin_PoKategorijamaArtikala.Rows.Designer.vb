@@ -2,7 +2,7 @@
 ' ds_izvj_fin_PoKategorijamaArtikala: the members of the typed DataSet (System.Data.Design.TypedDataSetGenerator
 ' pattern) that none of its pieces holds, written as the generator writes them for the other
 ' tables of this dataset and its siblings; the columns are those of each table's own pieces.
-' Pieces: ds_izvj_fin_PoKategorijamaArtikala.2.Designer.vb, ds_izvj_fin_PoKategorijamaArtikala.3.Designer.vb, ds_izvj_fin_PoKategorijamaArtikala.4.Designer.vb, ds_izvj_fin_PoKategorijamaArtikala.Designer.vb
+' Pieces: ds_izvj_fin_PoKategorijamaArtikala.TaxDetailTable.Designer.vb, ds_izvj_fin_PoKategorijamaArtikala.CategoriesAndTaxSummary.Designer.vb, ds_izvj_fin_PoKategorijamaArtikala.TaxSummaryTotalRow.Designer.vb, ds_izvj_fin_PoKategorijamaArtikala.Designer.vb
 '------------------------------------------------------------------------------
 
 Option Strict Off

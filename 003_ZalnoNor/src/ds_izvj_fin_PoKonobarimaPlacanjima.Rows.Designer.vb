@@ -2,7 +2,7 @@
 ' ds_izvj_fin_PoKonobarimaPlacanjima: the members of the typed DataSet (System.Data.Design.TypedDataSetGenerator
 ' pattern) that none of its pieces holds, written as the generator writes them for the other
 ' tables of this dataset and its siblings; the columns are those of each table's own pieces.
-' Pieces: ds_izvj_fin_PoKonobarimaPlacanjima.2.Designer.vb, ds_izvj_fin_PoKonobarimaPlacanjima.3.Designer.vb, ds_izvj_fin_PoKonobarimaPlacanjima.4.Designer.vb, ds_izvj_fin_PoKonobarimaPlacanjima.Designer.vb
+' Pieces: ds_izvj_fin_PoKonobarimaPlacanjima.WaiterPaymentsAndWaiters.Designer.vb, ds_izvj_fin_PoKonobarimaPlacanjima.DetailPaymentsTaxSummary.Designer.vb, ds_izvj_fin_PoKonobarimaPlacanjima.TaxSummaryTotalRow.Designer.vb, ds_izvj_fin_PoKonobarimaPlacanjima.Designer.vb
 '------------------------------------------------------------------------------
 
 Option Strict Off

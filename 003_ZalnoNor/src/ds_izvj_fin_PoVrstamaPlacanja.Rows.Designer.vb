@@ -2,7 +2,7 @@
 ' ds_izvj_fin_PoVrstamaPlacanja: the members of the typed DataSet (System.Data.Design.TypedDataSetGenerator
 ' pattern) that none of its pieces holds, written as the generator writes them for the other
 ' tables of this dataset and its siblings; the columns are those of each table's own pieces.
-' Pieces: ds_izvj_fin_PoVrstamaPlacanja.2.Designer.vb, ds_izvj_fin_PoVrstamaPlacanja.3.Designer.vb, ds_izvj_fin_PoVrstamaPlacanja.4.Designer.vb, ds_izvj_fin_PoVrstamaPlacanja.5.Designer.vb, ds_izvj_fin_PoVrstamaPlacanja.6.Designer.vb, ds_izvj_fin_PoVrstamaPlacanja.7.Designer.vb, ds_izvj_fin_PoVrstamaPlacanja.8.Designer.vb, ds_izvj_fin_PoVrstamaPlacanja.Designer.vb
+' Pieces: ds_izvj_fin_PoVrstamaPlacanja.TaxTotalAndDetail.Designer.vb, ds_izvj_fin_PoVrstamaPlacanja.TaxDetailAndPayments.Designer.vb, ds_izvj_fin_PoVrstamaPlacanja.PaymentsAndSysPayments.Designer.vb, ds_izvj_fin_PoVrstamaPlacanja.SysAndDetailPayments.Designer.vb, ds_izvj_fin_PoVrstamaPlacanja.DetailAndMainPayments.Designer.vb, ds_izvj_fin_PoVrstamaPlacanja.MainPaymentsTaxSummary.Designer.vb, ds_izvj_fin_PoVrstamaPlacanja.TaxSummaryTaxRows.Designer.vb, ds_izvj_fin_PoVrstamaPlacanja.Designer.vb
 '------------------------------------------------------------------------------
 
 Option Strict Off

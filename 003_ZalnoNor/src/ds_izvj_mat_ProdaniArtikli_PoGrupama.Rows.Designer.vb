@@ -2,7 +2,7 @@
 ' ds_izvj_mat_ProdaniArtikli_PoGrupama: the members of the typed DataSet (System.Data.Design.TypedDataSetGenerator
 ' pattern) that none of its pieces holds, written as the generator writes them for the other
 ' tables of this dataset and its siblings; the columns are those of each table's own pieces.
-' Pieces: ds_izvj_mat_ProdaniArtikli_PoGrupama.2.Designer.vb, ds_izvj_mat_ProdaniArtikli_PoGrupama.3.Designer.vb, ds_izvj_mat_ProdaniArtikli_PoGrupama.4.Designer.vb, ds_izvj_mat_ProdaniArtikli_PoGrupama.5.Designer.vb, ds_izvj_mat_ProdaniArtikli_PoGrupama.Designer.vb
+' Pieces: ds_izvj_mat_ProdaniArtikli_PoGrupama.TaxRecapTable.Designer.vb, ds_izvj_mat_ProdaniArtikli_PoGrupama.TaxRecapAndTotal.Designer.vb, ds_izvj_mat_ProdaniArtikli_PoGrupama.RecapTotalTaxSummary.Designer.vb, ds_izvj_mat_ProdaniArtikli_PoGrupama.TaxSummaryArticleRow.Designer.vb, ds_izvj_mat_ProdaniArtikli_PoGrupama.Designer.vb
 '------------------------------------------------------------------------------
 
 Option Strict Off

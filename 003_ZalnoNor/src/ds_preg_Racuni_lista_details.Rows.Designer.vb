@@ -2,7 +2,7 @@
 ' ds_preg_Racuni_lista_details: the members of the typed DataSet (System.Data.Design.TypedDataSetGenerator
 ' pattern) that none of its pieces holds, written as the generator writes them for the other
 ' tables of this dataset and its siblings; the columns are those of each table's own pieces.
-' Pieces: ds_preg_Racuni_lista_details.2.Designer.vb, ds_preg_Racuni_lista_details.3.Designer.vb, ds_preg_Racuni_lista_details.4.Designer.vb, ds_preg_Racuni_lista_details.5.Designer.vb, ds_preg_Racuni_lista_details.6.Designer.vb, ds_preg_Racuni_lista_details.Designer.vb
+' Pieces: ds_preg_Racuni_lista_details.BillListTable.Designer.vb, ds_preg_Racuni_lista_details.ListTableDetailsRow.Designer.vb, ds_preg_Racuni_lista_details.DetailsRowProperties.Designer.vb, ds_preg_Racuni_lista_details.DetailsNullsListRow.Designer.vb, ds_preg_Racuni_lista_details.BillListRow.Designer.vb, ds_preg_Racuni_lista_details.Designer.vb
 '------------------------------------------------------------------------------
 
 Option Strict Off

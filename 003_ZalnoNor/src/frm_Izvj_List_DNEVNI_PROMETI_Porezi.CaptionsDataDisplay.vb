@@ -1,7 +1,7 @@
 ' =====================================================================================================
 ' frm_Izvj_List_DNEVNI_PROMETI_Porezi (daily turnover by taxes): the code piece its other pieces call -
 ' SetAllStaticStrings, SetData (UserControl_ADMINISTRATOR.EndSalesReportsReviews), DisplayGraphAndList, Display_GUI (its New in
-' .2.vb). No file held it; written as its twin frm_Izvj_List_DNEVNI_PROMETI_Placanja has them (same controls),
+' .FormSetup.vb). No file held it; written as its twin frm_Izvj_List_DNEVNI_PROMETI_Placanja has them (same controls),
 ' with this report's object (cls_izvj_List_DNEVNI_PROMETI_Porezi) and title.
 ' =====================================================================================================
 Partial Public Class frm_Izvj_List_DNEVNI_PROMETI_Porezi

@@ -33,7 +33,7 @@ Partial Public Module mod_CONSTANTS
     End Enum
 
     ' cls_osn_ARTIKAL_List / cls_osn_SIROVINA_List.Query_IS_ACTIVE: 1 active, 2 inactive, -1 all
-    ' (frm_Osnovno_ARTIKLI_List.6).
+    ' (frm_Osnovno_ARTIKLI_List.ViewsSearchFilterInsert).
     Public Enum Enum_ActiveQueryType
         ACTIVE = 1
     End Enum

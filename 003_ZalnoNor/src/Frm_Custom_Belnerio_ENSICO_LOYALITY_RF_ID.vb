@@ -1,8 +1,8 @@
 Imports System.Xml
 
 ' =====================================================================================================
-' Frm_Custom_Belnerio_ENSICO_LOYALITY_RF_ID: the loyalty-card dialog of the Belnerio build (issue 10 gap;
-' written from its caller mod_custom_BELNERIO_ENSICO). The card is read (RF ID reader types its code and
+' Frm_Custom_Belnerio_ENSICO_LOYALITY_RF_ID: the loyalty-card dialog of the Belnerio build (written
+' from its caller mod_custom_BELNERIO_ENSICO). The card is read (RF ID reader types its code and
 ' ENTER), the ENSICO casino service is asked about it (SOAP operation InitiateTransaction of the service whose
 ' address the caller hands in from the custom settings, v_Belnerio_Ensico_Uri -> var_CONFIG_ENSICO_URI;
 ' no address of its own), and the bill is paid with one of the two loyalty payment types the caller found.

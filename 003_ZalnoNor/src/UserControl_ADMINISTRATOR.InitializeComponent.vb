@@ -1,5 +1,5 @@
 ' ===== UserControl_ADMINISTRATOR: InitializeComponent =====
-' No piece of the control held its InitializeComponent (issue 10), though its designer pieces declare the
+' No piece of the control held its InitializeComponent, though its designer pieces declare the
 ' controls and its handlers use them. This is its plainest working form, written as the designer writes it:
 ' - panel_back_1 fills the control; PanelTop (logo, title), PanelMain (the six button groups and GroupBox_Main
 '   with the system data and the exit button) and Panel_Bottom (company, clock, please-wait panel) are placed

@@ -2,7 +2,7 @@ Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win
 
 ' =====================================================================================================
-' frm_Konobar_NAPOJNICA_LISTA_RACUNI: issuing tips on bills (issue 10 gap; written from its callers
+' frm_Konobar_NAPOJNICA_LISTA_RACUNI: issuing tips on bills (written from its callers
 ' UserControl_ADMINISTRATOR.EndWarehouseConsumptions EndOption_MANAGEMENT_NAPOJNICE_IZDAVANJE and mod_KONOBAR
 ' mod_StartOpt_StartOption_NAPOJNICE: SetData(cls_preg_Racuni_NAPOJNICE_List) + ShowDialog).
 ' Its designer is the one of frm_Manag_NAPOJNICA_Dostava_Odabranih, which sends a tip already on a bill late;

@@ -2,7 +2,7 @@ Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win
 
 ' =====================================================================================================
-' frm_Manag_RACUN_List: the bill list of the bill-editing options (issue 10 gap; written from its callers:
+' frm_Manag_RACUN_List: the bill list of the bill-editing options (written from its callers:
 ' UserControl_ADMINISTRATOR.EndManagementService STORNIRANJE / IZMJENA_PLACANJA / KARTICNO_PLACANJE, UserControl_KONOBAR_PC.MenusOrderCreateCancel and
 ' UserControl_KONOBAR_TOUCH.MenuOptions STORNIRANJE / IZMJENA_PLACANJA / UCITAVANJE_STORNO_RACUNA, Module1 KARTICNO_PLACANJE).
 ' Its designer is the one of frm_Manag_NAPOJNICA_Dostava_Odabranih; its texts are frmManag_ChPayType_* and

@@ -105,7 +105,7 @@ Partial Public Class frm_Osnovno_ARTIKLI_Item
             Me.lbl_stat22.Text = mod_LANGUAGE.str_PT_POPUSTNA_CIJENA_2
             Me.lbl_stat23.Text = mod_LANGUAGE.str_PT_POPUSTNA_CIJENA_3
             Me.lbl_stat24.Text = str_PT_TIP_ARTIKLA
-            Me.lbl_stat25.Text = Module2.str_PT_KPD_SIFRA
+            Me.lbl_stat25.Text = mod_KPD.str_PT_KPD_SIFRA
             Me.lbl_stat6.Text = mod_LANGUAGE.str_PT_PNP_GRUPA
             Me.lbl_stat7.Text = mod_LANGUAGE.str_PT_PDV_GRUPA
             Me.lbl_stat8.Text = mod_LANGUAGE.str_PT_LOK_ISPORUKE

@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 
 
-Public Module Module2
+Public Module mod_KPD
 
     Public str_PRINT_BR_STAVKI_U_LISTI As String = "Broj stavki u listi:"
     Public str_PT_KPD_SIFRA As String = "KPD šifra:"

@@ -1,4 +1,4 @@
-Module Module6
+Module mod_PRIMKA_EXTERNAL
     '==========================================================================
     Public Function mod_get_datatable_DB_PRIMKA_EXTERNAL_XXXX(ByVal in_DView As DataView)
 

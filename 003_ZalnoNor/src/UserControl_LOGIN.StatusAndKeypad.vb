@@ -82,7 +82,7 @@ Partial Public Class UserControl_LOGIN
         Catch ex As Exception
             ' The error is logged and not rethrown. If an earlier block throws, the labels after
             ' it keep their previous text.
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10100020") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10100020" + vbNewLine + ex.ToString)
         End Try
     End Sub
 
@@ -144,7 +144,7 @@ Partial Public Class UserControl_LOGIN
             lbl_sustav_pdv.Appearance.ForeColor = ObjSkin_UC.Labels_ForeColor_Static
 
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10100021") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10100021" + vbNewLine + ex.ToString)
         End Try
     End Sub
 
@@ -160,7 +160,7 @@ Partial Public Class UserControl_LOGIN
             ' last set.
             lbl_BluePOS_server_activity.Text = str_frmMain_BPOS_Server_StandBy & " - " & inText
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10100022") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10100022" + vbNewLine + ex.ToString)
         End Try
     End Sub
     ''' <summary>
@@ -174,7 +174,7 @@ Partial Public Class UserControl_LOGIN
             ' return to the message loop between calls.
             lbl_BluePOS_server_activity.Refresh()
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10100023") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10100023" + vbNewLine + ex.ToString)
         End Try
     End Sub
     Public Sub SetRemoteOrder_Color_2()
@@ -182,7 +182,7 @@ Partial Public Class UserControl_LOGIN
             lbl_BluePOS_server_activity.Appearance.ForeColor = ObjSkin_UC.lbl_RemoteOrder_Blink_ForeColor2
             lbl_BluePOS_server_activity.Refresh()
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10100024") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10100024" + vbNewLine + ex.ToString)
         End Try
     End Sub
     Public Sub SetRemoteOrder_Standby()
@@ -192,7 +192,7 @@ Partial Public Class UserControl_LOGIN
             lbl_BluePOS_server_activity.Appearance.ForeColor = ObjSkin_UC.Labels_ForeColor_Static
             lbl_BluePOS_server_activity.Refresh()
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10100025") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10100025" + vbNewLine + ex.ToString)
         End Try
     End Sub
     Public Sub SetRemoteOrder_Unvisible()
@@ -202,7 +202,7 @@ Partial Public Class UserControl_LOGIN
             lbl_BluePOS_server_activity.Text = ""
             lbl_BluePOS_server_activity.Visible = False
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10100026") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10100026" + vbNewLine + ex.ToString)
         End Try
     End Sub
 
@@ -222,7 +222,7 @@ Partial Public Class UserControl_LOGIN
                 TimerTyping.Enabled = True
             End If
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10100027") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10100027" + vbNewLine + ex.ToString)
         End Try
     End Sub
 
@@ -233,7 +233,7 @@ Partial Public Class UserControl_LOGIN
             TimerTyping.Enabled = False
             TextBox_password.Text = ""
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10100028") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10100028" + vbNewLine + ex.ToString)
         End Try
     End Sub
 
@@ -270,7 +270,7 @@ Partial Public Class UserControl_LOGIN
             Me.TextBox_password.SelectionStart = SelStart + 1
 
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10100029") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10100029" + vbNewLine + ex.ToString)
         End Try
     End Sub
 
@@ -283,7 +283,7 @@ Partial Public Class UserControl_LOGIN
             Me.TextBox_password.Clear()
             Me.TextBox_password.Focus()
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10100030") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10100030" + vbNewLine + ex.ToString)
         End Try
     End Sub
 
@@ -292,7 +292,7 @@ Partial Public Class UserControl_LOGIN
             ' btn_exit_Click does not use its arguments, so Nothing is enough here.
             btn_exit_Click(Nothing, Nothing)
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10107730") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10107730" + vbNewLine + ex.ToString)
         End Try
     End Sub
 
@@ -327,7 +327,7 @@ Partial Public Class UserControl_LOGIN
             Me.TextBox_password.Focus()
 
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10100031") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10100031" + vbNewLine + ex.ToString)
         End Try
     End Sub
 
@@ -354,7 +354,7 @@ Partial Public Class UserControl_LOGIN
 
             Me.TextBox_password.Focus()
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10100032") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10100032" + vbNewLine + ex.ToString)
         End Try
     End Sub
 
@@ -363,7 +363,7 @@ Partial Public Class UserControl_LOGIN
             'START LOGIN STANDARD MODE
             StartOption_LOGIN()
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10100033") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10100033" + vbNewLine + ex.ToString)
         End Try
     End Sub
 
@@ -383,7 +383,7 @@ Partial Public Class UserControl_LOGIN
             Me.TextBox_password.Focus()
 
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10100034") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10100034" + vbNewLine + ex.ToString)
         End Try
     End Sub
 
@@ -404,7 +404,7 @@ Partial Public Class UserControl_LOGIN
             Me.TextBox_password.Focus()
 
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10100035") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10100035" + vbNewLine + ex.ToString)
         End Try
     End Sub
 #End Region
@@ -425,7 +425,7 @@ Partial Public Class UserControl_LOGIN
 
 
         Catch ex As Exception
-            mod_LOG_ERRORS.mod_log_ErrorFileWrite(CStr("10100036") + vbNewLine + ex.ToString)
+            mod_LOG_ERRORS.mod_log_ErrorFileWrite("10100036" + vbNewLine + ex.ToString)
         End Try
     End Sub
 

@@ -2,7 +2,7 @@
 ' ds_izvj_fin_PoKasamaPlacanjima: the members of the typed DataSet (System.Data.Design.TypedDataSetGenerator
 ' pattern) that none of its pieces holds, written as the generator writes them for the other
 ' tables of this dataset and its siblings; the columns are those of each table's own pieces.
-' Pieces: ds_izvj_fin_PoKasamaPlacanjima.TillPaymentsAndTill.Designer.vb, ds_izvj_fin_PoKasamaPlacanjima.DetailPaymentsTaxSummary.Designer.vb, ds_izvj_fin_PoKasamaPlacanjima.TaxSummaryTotalRow.Designer.vb, ds_izvj_fin_PoKasamaPlacanjima.Designer.vb, ds_izvj_fin_PoKasamaPlacanjima1.Designer.vb
+' Pieces: ds_izvj_fin_PoKasamaPlacanjima.TillPaymentsAndTill.Designer.vb, ds_izvj_fin_PoKasamaPlacanjima.DetailPaymentsTaxSummary.Designer.vb, ds_izvj_fin_PoKasamaPlacanjima.TaxSummaryTotalRow.Designer.vb, ds_izvj_fin_PoKasamaPlacanjima.Designer.vb, ds_izvj_fin_PoKasamaPlacanjima.TillAndDetailPayments.Designer.vb
 '------------------------------------------------------------------------------
 
 Option Strict Off

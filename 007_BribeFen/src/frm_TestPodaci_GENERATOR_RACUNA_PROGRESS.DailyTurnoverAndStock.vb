@@ -277,12 +277,9 @@ Partial Public Class frm_TestPodaci_GENERATOR_RACUNA_PROGRESS
             End If
 
             If iFiskType = Enum_TIP_FISKALIZACIJE.FISKALIZACIJA_1 Then
-                ' Send and processing times exist only with a JIR. Processing is one second after
-                ' sending. Both use Racun_Vrijeme as it stands here, before it is reassigned
-                ' further down.
+                ' Send and processing times exist only with a JIR. They are set further down,
+                ' once Racun_Vrijeme holds the receipt's own time.
                 If oRacun.fis_jir <> "" Then
-                    oRacun.fis_vrijeme_slanja = oRacun.Racun_Vrijeme
-                    oRacun.fis_vrijeme_obrade = oRacun.Racun_Vrijeme.AddSeconds(1)
                     oRacun.fis_naknadna_dostava = Api_Function_RACUN_Is_NaknadnaDostava()
                 Else
                     oRacun.fis_naknadna_dostava = False
@@ -328,6 +325,11 @@ Partial Public Class frm_TestPodaci_GENERATOR_RACUNA_PROGRESS
                 End If
                 ' The tip send time below is built from this value.
                 oRacun.Racun_Vrijeme = Api_Function_RACUN_Get_Racun_Vrijeme(oRes.RACUNI_dnev_count_BrojDana, iSkipRNDPercentageValue)
+                ' With a JIR, sending is at the receipt time and processing one second later.
+                If oRacun.fis_jir <> "" Then
+                    oRacun.fis_vrijeme_slanja = oRacun.Racun_Vrijeme
+                    oRacun.fis_vrijeme_obrade = oRacun.Racun_Vrijeme.AddSeconds(1)
+                End If
 
                 ' Izracun Napojnice
                 If iFiskType = Enum_TIP_FISKALIZACIJE.FISKALIZACIJA_1 Then

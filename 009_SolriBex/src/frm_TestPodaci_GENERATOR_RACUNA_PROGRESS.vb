@@ -750,10 +750,8 @@ Public Class frm_TestPodaci_GENERATOR_RACUNA_PROGRESS
         If tmp = Enum_TIP_FISKALIZACIJE.FISKALIZACIJA_1 Then
 
           ' Send time, processing time and the late-delivery draw are only set for receipts that
-          ' got a JIR. The processing time is one second after the send time.
+          ' got a JIR. The two times are set below, once the receipt time is known.
           If NewRacun.fis_jir <> "" Then
-            NewRacun.fis_vrijeme_slanja = NewRacun.Racun_Vrijeme
-            NewRacun.fis_vrijeme_obrade = NewRacun.Racun_Vrijeme.AddSeconds(1)
             NewRacun.fis_naknadna_dostava = IsnaknadnaDostava()
           Else
             NewRacun.fis_naknadna_dostava = False
@@ -798,6 +796,12 @@ Public Class frm_TestPodaci_GENERATOR_RACUNA_PROGRESS
           End If
 
           NewRacun.Racun_Vrijeme = Get_Racun_Vrijeme(ProgObj.dnev_TrenutniDan, tmpPostot)
+
+          ' A receipt with a JIR was sent at its own time; processing is one second later.
+          If NewRacun.fis_jir <> "" Then
+            NewRacun.fis_vrijeme_slanja = NewRacun.Racun_Vrijeme
+            NewRacun.fis_vrijeme_obrade = NewRacun.Racun_Vrijeme.AddSeconds(1)
+          End If
 
           ' Example: a receipt on the 1st gets delivery on the 11th and is due on the 16th.
           If NewRacun.Racun_Placanje_MainCategory_ID = 3 Then

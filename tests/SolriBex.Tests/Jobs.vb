@@ -491,4 +491,29 @@ Public Class JobTests
         Assert.Equal(Enumerable.Repeat(2, 50), counts)
     End Sub
 
+    ' Invoice generator: a receipt that got a JIR was sent at its own time, not before that time was set.
+    <Fact>
+    Public Sub Invoice_generator_sends_a_receipt_with_a_jir_at_its_own_time()
+        Using sql = SqlStandIn.Start(NewDataFolder()), ans As New Answerer(DialogResult.OK)
+            Current_MAIN_object = New cls_db(Connect(sql)).DBase_MAIN_Get_ALL_WORKING_TABLES()
+            Dim edit As New frm_TestPodaci_GENERATOR_RACUNA_EDIT
+            edit.frm_alati_generator_racuna_edit_Load(Nothing, EventArgs.Empty)
+            edit.DateTimePicker_START.Value = New Date(2025, 3, 1)
+            edit.DateTimePicker_END.Value = New Date(2025, 3, 1)
+            edit.NumericUpDown_Iznos.Value = 100
+            CallPrivate(edit, "btn_OK_Click", Nothing, EventArgs.Empty)
+            Dim frm As New frm_TestPodaci_GENERATOR_RACUNA_PROGRESS With {.Frm_Parent = New frm_pub_M_A_I_N}
+            frm.SetData(edit.CurrentGenerRacSettings_Obj)
+            frm.Show()
+            CallPrivate(frm, "btn_MAIN_Click", Nothing, EventArgs.Empty)
+            WaitFor(frm, 60)
+            Dim param = Function(l As String, n As String) l.Substring(l.IndexOf("@" & n & "=") + n.Length + 2).Split({", @"}, StringSplitOptions.None)(0)
+            Dim sent = sql.LogLines().Where(Function(l) l.StartsWith("EXEC Konobar_Insert_RACUN_ALL") AndAlso param(l, "rz_fis_jir").Contains("X")).ToList()
+            Assert.NotEmpty(sent)
+            For Each l In sent
+                Assert.Equal(param(l, "rz_vrijeme"), param(l, "rz_fis_vrijeme_slanja"))
+            Next
+        End Using
+    End Sub
+
 End Class

@@ -453,8 +453,9 @@ Public Class cls_main_racun_archive
 
     ''' <summary>
     ''' Returns an empty string when every check passes. Otherwise it returns the first failing
-    ''' message, or the exception text if reading the tables throws. It only reads the PDV and PNP
-    ''' tables, so call RekapitulacijaPoreza_RecalculateAll first if items changed.
+    ''' message, or the exception text if reading the tables throws. It reads the PDV and PNP
+    ''' tables, and from the items only those with no PDV rate, so call
+    ''' RekapitulacijaPoreza_RecalculateAll first if items changed.
     ''' </summary>
     Public Function Fiskalizacija_Check_Errors() As String
         Try
@@ -496,9 +497,8 @@ Public Class cls_main_racun_archive
                 mPDV_FORMULA = (mTOTAL_Value * mPostotak) / 100
 
                 mTOTAL_PDV += mPDV_Value
-                ' The base is summed only from PDV rows. An item with no PDV rate has its base in
-                ' no sum, and with an empty PDV table the total check compares only the PNP sum
-                ' with Total_Ukupno.
+                ' PNP bases are not summed, as they repeat the net amounts of these PDV rows. An
+                ' item with no PDV rate is in no PDV row; its base is added before the total check.
                 mTOTAL_OSNOVICA += mTOTAL_Value
 
                 mCheck_Result = IsNumberEqual(mPDV_Value, mPDV_FORMULA)
@@ -534,6 +534,11 @@ PNP_CHECKS:
 
 TOTAL_CHECKS:
             'TOTAL CHECKS
+            For mRow_Index = 0 To StavkeRacunaDTable.Rows.Count - 1
+                If mod_convert_data.mod_convert_data_DB_To_APP_Get_INTEGER(StavkeRacunaDTable.Rows(mRow_Index)("rs_gpdv_id_fk")) = -1 Then
+                    mTOTAL_OSNOVICA += mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(StavkeRacunaDTable.Rows(mRow_Index)("rs_iznos")) - mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(StavkeRacunaDTable.Rows(mRow_Index)("rs_pdv")) - mod_convert_data.mod_convert_data_DB_To_APP_Get_DOUBLE(StavkeRacunaDTable.Rows(mRow_Index)("rs_pnp"))
+                End If
+            Next
 
             mTOTAL_0 = mTOTAL_OSNOVICA + mTOTAL_PDV + mTOTAL_PNP
             mCheck_Result = IsNumberEqual(mTOTAL_0, Total_Ukupno)

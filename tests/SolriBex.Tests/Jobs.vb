@@ -516,4 +516,20 @@ Public Class JobTests
         End Using
     End Sub
 
+    ' Test of invoices: a receipt with an item that has PNP but no PDV rate passes the total check.
+    <Fact>
+    Public Sub Receipt_with_an_item_without_a_pdv_rate_passes_the_tax_checks()
+        Dim dir As String = NewDataFolder()
+        Dim lines = File.ReadAllLines(Path.Combine(dir, "Pregledi_Get_RACUN_BY_ID.txt")).ToList()
+        Dim head As Integer = lines.FindIndex(Function(l) l.StartsWith("ROW "))
+        lines(head) = lines(head).Replace("|12.50|2.50|0.00|12.50|", "|22.80|2.50|0.30|22.80|")
+        lines.Add("ROW 2|2|1.000|10.30|10.30|0.00|0.30|NULL||0.00|1|PNP (3%)|3.00")
+        File.WriteAllLines(Path.Combine(dir, "Pregledi_Get_RACUN_BY_ID@rz_id_pk=5.txt"), lines)
+        Using sql = SqlStandIn.Start(dir)
+            Dim racun = New cls_db(Connect(sql)).DBase_Get_RACUN_BY_ID(5)
+            Assert.Equal(22.8, racun.Total_Ukupno)
+            Assert.Equal("", racun.Fiskalizacija_Check_Errors())
+        End Using
+    End Sub
+
 End Class

@@ -1150,9 +1150,9 @@ Public Class frm_TestPodaci_GENERATOR_RACUNA_PROGRESS
 
     Select Case sysPlacanje
       Case 1
-        RetValue = "K" 'GOTOVINA
+        RetValue = "K" 'KARTICE
       Case 2
-        RetValue = "G"
+        RetValue = "G" 'GOTOVINA
       Case 3
         RetValue = "T"
       Case 4

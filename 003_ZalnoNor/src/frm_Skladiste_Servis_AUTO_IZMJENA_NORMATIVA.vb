@@ -581,14 +581,14 @@ Public Class frm_Skladiste_Servis_AUTO_IZMJENA_NORMATIVA
                     ' The activity is logged once per row written, always with the ingredient
                     ' name.
                     mod_activity_INSERT_ACTIVITY(Enum_Info_AKTIVNOST_KONOBARA.ADMIN_NORMATIV_AUTO_IZMJENA, mod_LANGUAGE_NEW.str_ActLog_AUTO_IZMJENA_NORMATIVA_SIROVINE, CurrentObj.Obj_Sirovina_Info_Full.SirovinaObj.Naziv)
-
-                    ' DialogResult is set inside the loop, but a modal form only closes after this
-                    ' handler returns, so every row is still written. CloseWithoutAsk must be True
-                    ' before that close, or FormClosing would ask about unsaved changes after a
-                    ' save.
-                    CloseWithoutAsk = True
-                    Me.DialogResult = System.Windows.Forms.DialogResult.OK
                 Next
+
+                ' DialogResult is set only once every row is written, so a failed write shows its
+                ' error and leaves the form open with its values. CloseWithoutAsk must be True
+                ' before that close, or FormClosing would ask about unsaved changes after a
+                ' save.
+                CloseWithoutAsk = True
+                Me.DialogResult = System.Windows.Forms.DialogResult.OK
 
             Else
                 '------------

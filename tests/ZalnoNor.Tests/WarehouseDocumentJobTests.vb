@@ -584,6 +584,46 @@ Public Class WarehouseDocumentJobTests
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Osnovno_Update_NORMATIVI @no_id_pk=1, @no_article_id_fk=1, @no_sirovina_id_fk=1, @no_kolicina=0.6"))
     End Sub
 
+    ' The same correction where Pivo točeno is also in a second normative (Pivo 0,3 l) whose write the server refuses
+    ' after the first was written: the error is shown and the form stays open with its values, not closed as saved;
+    ' leaving it then asks about the unsaved changes.
+    <Fact>
+    Public Sub Automatic_correction_of_normatives_failing_on_a_later_row_is_not_closed_as_saved()
+        Dim normatives = Answer("Izvjesca_Get_UDIO_SIROVINA_NORMATIVI"), given = File.ReadAllText(normatives)
+        Dim refused = Answer("Osnovno_Update_NORMATIVI@no_id_pk=2")
+        Dim result = DialogResult.None
+        File.AppendAllText(normatives, "ROW 2|1|2|2|Pivo 0,3 l|kom|Piće|Pića|2.00|0.3000" & vbLf)
+        File.WriteAllText(refused, "REFUSED" & vbLf)
+        Try
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_alati_auto_korekcija_normativa"),
+                   OnForm(Of frm_Pub_LIST_SELECT_MEDIUM)(Sub(f)
+                                                             Dim g = ZalnoNorProgram.Grid(f)
+                                                             g.ActiveRow = g.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("si_ime").Value) = "Pivo točeno")
+                                                             f.UltraButton_OK.PerformClick()
+                                                         End Sub),
+                   PastDay(New Date(2025, 3, 31))(0),
+                   OnForm(Of frm_Skladiste_Servis_AUTO_IZMJENA_NORMATIVA)(Sub(f)
+                                                                              f.UltraButton_IZMJENA_STANJA_SKLADISTA.PerformClick()
+                                                                              f.UltraButton_OK.PerformClick()
+                                                                              result = f.DialogResult
+                                                                              ' The failed write is logged; that log is expected here.
+                                                                              File.Delete(mod_STARTUP.app_directory & "\" & mod_UPDATE.str_CONFIG_FILE_NAME_Errors)
+                                                                              f.UltraButton_Cancel.PerformClick()
+                                                                          End Sub),
+                   OnForm(Of frm_Input_NUMBER_Touch)(Sub(f)
+                                                         f.text_keyboard.Text = "36"
+                                                         f.btn_OK.PerformClick()
+                                                     End Sub))
+        Finally
+            File.WriteAllText(normatives, given)
+            File.Delete(refused)
+        End Try
+        Assert.Equal(DialogResult.None, result)
+        Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Osnovno_Update_NORMATIVI @no_id_pk=2"))
+        Assert.Equal(3, P.Messages.Count)
+        Assert.Equal({frm_AutoNormativ_MsgBox_Ask, str_IZLAZ_BEZ_SNIMANJA_PROMJENA_ASK}, {P.Messages(0), P.Messages(2)})
+    End Sub
+
     ' Raw-material cards to PDF (Skladište > Kartice > više u PDF): a period and the raw materials chosen, then a folder
     ' on the folder dialog; each raw material's card of the period is written there as a PDF file.
     <Fact>

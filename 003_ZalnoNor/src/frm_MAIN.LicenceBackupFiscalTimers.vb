@@ -444,7 +444,6 @@ Partial Public Class frm_MAIN
                 ' unsigned invoice 41 hours old triggers the warning. Below 40, tips are compared
                 ' against PubVar_NEFISK_RACUNI_COUNT_SATI_POPUP instead.
                 If inObj.Nepotpisani_Racuni_TOP_Sati_Razlika < 40 Then
-                    Flag_Nefisk_racuni_WARNING_MsgBox = False
 
                     If inObj.Nepotpisane_Napojnice_COUNT <> 0 Then
 

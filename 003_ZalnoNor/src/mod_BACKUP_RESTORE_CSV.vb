@@ -147,8 +147,9 @@ Module mod_BACKUP_RESTORE_CSV
 
         For Each x_Row As DataRow In in_DTable.Rows
             ' Each data line starts with the table's Namespace, then one field per column in
-            ' header order. Values are not quoted or escaped, so a line is read back by splitting
-            ' it on the separator.
+            ' header order. Values are not quoted, and text holds no separator or line break (see
+            ' mod_convert_data_DB_To_XML_Get_TEXT), so a line is read back by splitting it on the
+            ' separator.
             sb_txt.Append(s_Namespace)
             sb_txt.Append(var_BackRest_CSV_SEPARATOR)
             For idx = 0 To x_cols - 1
@@ -632,7 +633,9 @@ Module mod_BACKUP_RESTORE_CSV
                 Return DBNull.Value
             End If
 
-            Return in_Val
+            ' %25, %7C, %0D and %0A, written for a percent sign, the separator and line breaks, are
+            ' read back as those characters; other text, as older backups hold it, stays as it is.
+            Return System.Text.RegularExpressions.Regex.Replace(in_Val, "%(25|7C|0D|0A)", Function(m) If(m.Value = "%7C", var_BackRest_CSV_SEPARATOR, ChrW(Convert.ToInt32(m.Groups(1).Value, 16))))
 
         Catch ex As Exception
             ' Rethrowing as a plain Exception keeps only the message, so the original exception
@@ -741,6 +744,9 @@ Module mod_BACKUP_RESTORE_CSV
             End If
 
             Dim ret_val As String = CStr(in_Val)
+            ' A percent sign, the separator and line breaks are written as %25, %7C, %0D and %0A, so
+            ' the value stays one field of one line; other text is written as it is.
+            ret_val = ret_val.Replace("%", "%25").Replace(var_BackRest_CSV_SEPARATOR, "%7C").Replace(vbCr, "%0D").Replace(vbLf, "%0A")
 
             Return ret_val
         Catch ex As Exception

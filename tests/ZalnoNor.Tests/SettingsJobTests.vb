@@ -654,6 +654,33 @@ Public Class SettingsJobTests
         Assert.Equal(Not manual, mod_CONFIGURATION.varConfig_SQL_SERVER_SERVICE.USE_MANUAL_START)
     End Sub
 
+    ' Servis > Baza podataka > CSV backup: an order note holding the separator ("Bez leda | s limunom") stays one field of
+    ' its line, and reads back as it was.
+    <Fact>
+    Public Sub Csv_backup_keeps_a_text_with_the_separator_in_one_field()
+        Dim notes = Path.Combine(P.Sql.DataFolder, "NARUDZBE_NAPOMENE.txt"), given = File.ReadAllText(notes)
+        Dim csv As String
+        File.WriteAllText(notes, "COLUMNS nn_id_pk:int|nn_text:nvarchar" & vbLf & "ROW 1|Bez leda \| s limunom" & vbLf)
+        Try
+            RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_ser_dbase_backup_csv"),
+                     ZalnoNorProgram.OnForm(Of frm_Dbase_BACKUP_CSV_SETTINGS)(Sub(f)
+                                                                                 f.UltraButton_IzradiKopiju_CSV.PerformClick()
+                                                                                 f.UltraButton_Cancel.PerformClick()
+                                                                             End Sub))
+            Dim zip = Directory.GetFiles(Path.Combine(P.Dir, "Backup_CSV", CStr(Now.Year)), "*.zip").OrderBy(Function(x) x).Last()
+            Using archive = Ionic.Zip.ZipFile.Read(zip), text As New MemoryStream()
+                archive.Entries.Single().Extract(text)
+                csv = System.Text.Encoding.Unicode.GetString(text.ToArray())
+            End Using
+            File.Delete(zip)
+        Finally
+            File.WriteAllText(notes, given)
+        End Try
+        Dim fields = csv.Split({vbNewLine}, StringSplitOptions.None).Single(Function(l) l.StartsWith("NNP|")).Split("|"c)
+        Assert.Equal(3, fields.Length)
+        Assert.Equal("Bez leda | s limunom", CStr(mod_convert_data_XML_To_DB_Get_TEXT(fields(2))))
+    End Sub
+
     ' Servis > Uredaji > Barkod skener: the scanner's test with the weighted code type 1 reads 281234 0 01 255 as the
     ' article with barcode 281234 (Kroasan) and the quantity 1.255, all three decimals kept.
     <Fact>

@@ -42,32 +42,38 @@ Public Class frm_pub_WAIT
                     ResObj = oDB.DBase_MAIN_Get_LISTA_RACUNA_SVI
                 Case Enum_DB_WAIT.BRISANJE_SVIH_TABLICA
                     Dim oDB As New cls_db(var_Pub_DB_Settings)
-                    ' If any step throws, the later steps are skipped, including the trigger
-                    ' create scripts.
+                    ' Once the triggers are dropped, they are created again (Finally) even when the
+                    ' delete throws; the error then still ends the dialog with Abort.
                     oDB.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_DELETE)
-                    Dim ooDB As New cls_db(var_Pub_DB_Settings)
-                    ResObj = ooDB.DBase_MAIN_Delete_TABLES_ALL
-                    ' Dim with As New gives each of the five names its own cls_db instance.
-                    Dim ooDB1, ooDB2, ooDB3, ooDB4, ooDB5 As New cls_db(var_Pub_DB_Settings)
-                    ooDB1.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_1)
-                    ooDB2.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_2)
-                    ooDB3.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_3)
-                    ooDB4.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_4)
-                    ooDB5.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_5)
+                    Try
+                        Dim ooDB As New cls_db(var_Pub_DB_Settings)
+                        ResObj = ooDB.DBase_MAIN_Delete_TABLES_ALL
+                    Finally
+                        ' Dim with As New gives each of the five names its own cls_db instance.
+                        Dim ooDB1, ooDB2, ooDB3, ooDB4, ooDB5 As New cls_db(var_Pub_DB_Settings)
+                        ooDB1.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_1)
+                        ooDB2.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_2)
+                        ooDB3.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_3)
+                        ooDB4.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_4)
+                        ooDB5.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_5)
+                    End Try
                 Case Enum_DB_WAIT.BRISANJE_ODABRANIH_TABLICA
                     Dim oDB As New cls_db(var_Pub_DB_Settings)
                     oDB.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_DELETE)
-                    Dim ooDB As New cls_db(var_Pub_DB_Settings)
-                    ' ArgumentObj_1 must hold a cls_temp_delete_tables_info here. Any other type
-                    ' throws, and the dialog ends with Abort.
-                    Dim ArgObjCasted As cls_temp_delete_tables_info = ArgumentObj_1
-                    ResObj = ooDB.DBase_MAIN_Delete_TABLES_SELECTED(ArgObjCasted)
-                    Dim ooDB1, ooDB2, ooDB3, ooDB4, ooDB5 As New cls_db(var_Pub_DB_Settings)
-                    ooDB1.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_1)
-                    ooDB2.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_2)
-                    ooDB3.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_3)
-                    ooDB4.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_4)
-                    ooDB5.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_5)
+                    Try
+                        Dim ooDB As New cls_db(var_Pub_DB_Settings)
+                        ' ArgumentObj_1 must hold a cls_temp_delete_tables_info here. Any other type
+                        ' throws, and the dialog ends with Abort, with the triggers created again.
+                        Dim ArgObjCasted As cls_temp_delete_tables_info = ArgumentObj_1
+                        ResObj = ooDB.DBase_MAIN_Delete_TABLES_SELECTED(ArgObjCasted)
+                    Finally
+                        Dim ooDB1, ooDB2, ooDB3, ooDB4, ooDB5 As New cls_db(var_Pub_DB_Settings)
+                        ooDB1.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_1)
+                        ooDB2.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_2)
+                        ooDB3.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_3)
+                        ooDB4.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_4)
+                        ooDB5.DBase_EXECUTE_SQL_SCRIPT(mod_sql_scripts_Get_SQL_For_TRIGGER_CREATE_5)
+                    End Try
                 Case Enum_DB_WAIT.SQL_SCRIPT
                     Dim oDB As New cls_db(var_Pub_DB_Settings)
                     Dim ArgObjCasted As String = ArgumentObj_1

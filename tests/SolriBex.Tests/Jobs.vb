@@ -114,6 +114,39 @@ Public Class JobTests
         End Using
     End Sub
 
+    ' A delete that fails (a table the database lacks) still makes the dropped triggers again.
+    <Fact>
+    Public Sub Failed_delete_of_all_tables_makes_the_triggers_again()
+        Dim dir As String = NewDataFolder()
+        File.Delete(Path.Combine(dir, "ARTIKLI.txt"))
+        Using sql = SqlStandIn.Start(dir)
+            Connect(sql)
+            Dim frm As New frm_pub_WAIT
+            frm.var_Enum_DB_WAIT = Enum_DB_WAIT.BRISANJE_SVIH_TABLICA
+            frm.ShowDialog()
+            Assert.Equal(DialogResult.Abort, frm.DialogResult)
+            Dim log = sql.LogLines()
+            Assert.Equal(5, log.SkipWhile(Function(l) Not l.StartsWith("DELETE FROM")).Count(Function(l) l.ToUpperInvariant().Contains("CREATE TRIGGER")))
+        End Using
+    End Sub
+
+    ' The same for a failed delete of selected tables.
+    <Fact>
+    Public Sub Failed_delete_of_selected_tables_makes_the_triggers_again()
+        Dim dir As String = NewDataFolder()
+        File.Delete(Path.Combine(dir, "PONUDA_STAVKE.txt"))
+        Using sql = SqlStandIn.Start(dir)
+            Connect(sql)
+            Dim frm As New frm_pub_WAIT
+            frm.var_Enum_DB_WAIT = Enum_DB_WAIT.BRISANJE_ODABRANIH_TABLICA
+            frm.ArgumentObj_1 = New cls_temp_delete_tables_info With {.Is_delete_PONUDE = True}
+            frm.ShowDialog()
+            Assert.Equal(DialogResult.Abort, frm.DialogResult)
+            Dim log = sql.LogLines()
+            Assert.Equal(5, log.SkipWhile(Function(l) Not l.StartsWith("DELETE FROM")).Count(Function(l) l.ToUpperInvariant().Contains("CREATE TRIGGER")))
+        End Using
+    End Sub
+
     ' Starting invoice number: a receipt header with that number.
     <Fact>
     Public Sub Starting_invoice_number_is_written_as_a_receipt_header()

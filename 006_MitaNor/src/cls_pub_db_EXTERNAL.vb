@@ -117,6 +117,7 @@ Public Class cls_pub_db_EXTERNAL
 
 
     Public Function DBase_Ugo_Insert_PRIMKA(InObj As cls_ugo_PRIMKA) As Integer
+        Dim DB_tran As SqlClient.SqlTransaction = Nothing
         Try
 
             If PubVar_settings_IS_DEMO = True Then
@@ -136,10 +137,15 @@ Public Class cls_pub_db_EXTERNAL
 
 
             Dim DB_obj As New cls_pub_db_API(InConnString)
+            ' Header and lines go in one transaction on this connection: a rejected line rolls
+            ' the header and the earlier lines back.
+            DB_obj.OpenConnection()
+            DB_tran = DB_obj.Connection.BeginTransaction()
 
             DB_obj.Command = Nothing
             DB_obj.SQL = "_BluePrimkaZag"
             DB_obj.InitializeCommand()
+            DB_obj.Command.Transaction = DB_tran
             DB_obj.Command.CommandTimeout = Me.DB_timeout 'insert timeout
 
             ' Output only, up to 13 characters. It is read after execution and trimmed before
@@ -176,6 +182,7 @@ Public Class cls_pub_db_EXTERNAL
 
             'spremi stavke
             Dim DB_obj_Stavke As New cls_pub_db_API(InConnString)
+            DB_obj_Stavke.Connection = DB_obj.Connection
             Dim DB_retVal_Stavke As Integer
             Dim DB_retMSG_Stavke As String = ""
             ' Rows are sent in DataView order, so the view's sort and filter decide what is
@@ -185,6 +192,7 @@ Public Class cls_pub_db_EXTERNAL
                 DB_obj_Stavke.Command = Nothing
                 DB_obj_Stavke.SQL = "_BluePrimkaStavke"
                 DB_obj_Stavke.InitializeCommand()
+                DB_obj_Stavke.Command.Transaction = DB_tran
 
                 ' Filled by the line procedure. Any non-empty text counts as a rejection of that
                 ' line.
@@ -208,16 +216,16 @@ Public Class cls_pub_db_EXTERNAL
                 Else
                     DB_retMSG_Stavke = ""
                 End If
-                ' Stops at the first rejected line. No transaction is opened here, so the header
-                ' and earlier lines already sent are not rolled back by this code.
+                ' Stops at the first rejected line and rolls back the header and earlier lines.
                 If DB_retMSG_Stavke <> "" Then
+                    DB_tran.Rollback()
                     DB_obj.Dispose()
                     DB_obj_Stavke.Dispose()
                     Throw New Exception(DB_retMSG_Stavke)
                 End If
             Next
 
-
+            DB_tran.Commit()
             DB_obj.Dispose()
             DB_obj_Stavke.Dispose()
 
@@ -227,7 +235,8 @@ Public Class cls_pub_db_EXTERNAL
 
 
         Catch ex As Exception
-
+            ' A failure before Commit that left the transaction open rolls it back here.
+            If DB_tran IsNot Nothing AndAlso DB_tran.Connection IsNot Nothing Then DB_tran.Rollback()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -330,6 +339,7 @@ Public Class cls_pub_db_EXTERNAL
     ''' Same header and line procedures as the raw-material receipt, filled from articles instead.
     ''' </summary>
     Public Function DBase_Mal_Insert_PRIMKA(InObj As cls_mal_PRIMKA) As Integer
+        Dim DB_tran As SqlClient.SqlTransaction = Nothing
         Try
 
             If PubVar_settings_IS_DEMO = True Then
@@ -344,10 +354,15 @@ Public Class cls_pub_db_EXTERNAL
 
 
             Dim DB_obj As New cls_pub_db_API(InConnString)
+            ' Header and lines go in one transaction on this connection: a rejected line rolls
+            ' the header and the earlier lines back.
+            DB_obj.OpenConnection()
+            DB_tran = DB_obj.Connection.BeginTransaction()
 
             DB_obj.Command = Nothing
             DB_obj.SQL = "_BluePrimkaZag"
             DB_obj.InitializeCommand()
+            DB_obj.Command.Transaction = DB_tran
             DB_obj.Command.CommandTimeout = Me.DB_timeout 'insert timeout
 
             DB_obj.AddParameter_Output("@cKljuc", SqlDbType.NVarChar, 13, DBNull.Value)
@@ -379,6 +394,7 @@ Public Class cls_pub_db_EXTERNAL
 
             'spremi stavke
             Dim DB_obj_Stavke As New cls_pub_db_API(InConnString)
+            DB_obj_Stavke.Connection = DB_obj.Connection
             Dim DB_retVal_Stavke As Integer
             Dim DB_retMSG_Stavke As String = ""
             For i = 0 To InObj.ArtikliList_DView.Count - 1
@@ -386,6 +402,7 @@ Public Class cls_pub_db_EXTERNAL
                 DB_obj_Stavke.Command = Nothing
                 DB_obj_Stavke.SQL = "_BluePrimkaStavke"
                 DB_obj_Stavke.InitializeCommand()
+                DB_obj_Stavke.Command.Transaction = DB_tran
 
                 DB_obj_Stavke.AddParameter_Output("@cError", SqlDbType.NVarChar, 100, DBNull.Value)
                 DB_obj_Stavke.AddParameter("@cKljuc", SqlDbType.NVarChar, 13, cKljuc)
@@ -410,13 +427,14 @@ Public Class cls_pub_db_EXTERNAL
                     DB_retMSG_Stavke = ""
                 End If
                 If DB_retMSG_Stavke <> "" Then
+                    DB_tran.Rollback()
                     DB_obj.Dispose()
                     DB_obj_Stavke.Dispose()
                     Throw New Exception(DB_retMSG_Stavke)
                 End If
             Next
 
-
+            DB_tran.Commit()
             DB_obj.Dispose()
             DB_obj_Stavke.Dispose()
 
@@ -425,7 +443,8 @@ Public Class cls_pub_db_EXTERNAL
 
 
         Catch ex As Exception
-
+            ' A failure before Commit that left the transaction open rolls it back here.
+            If DB_tran IsNot Nothing AndAlso DB_tran.Connection IsNot Nothing Then DB_tran.Rollback()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function
@@ -436,6 +455,7 @@ Public Class cls_pub_db_EXTERNAL
     ''' errors and the return value match the receipts.
     ''' </summary>
     Public Function DBase_Mal_Insert_NARUDZBENICA(InObj As cls_mal_NARUDZBENICA) As Integer
+        Dim DB_tran As SqlClient.SqlTransaction = Nothing
         Try
 
             If PubVar_settings_IS_DEMO = True Then
@@ -449,10 +469,15 @@ Public Class cls_pub_db_EXTERNAL
 
 
             Dim DB_obj As New cls_pub_db_API(InConnString)
+            ' Header and lines go in one transaction on this connection: a rejected line rolls
+            ' the header and the earlier lines back.
+            DB_obj.OpenConnection()
+            DB_tran = DB_obj.Connection.BeginTransaction()
 
             DB_obj.Command = Nothing
             DB_obj.SQL = "_BlueNarudzbaZag"
             DB_obj.InitializeCommand()
+            DB_obj.Command.Transaction = DB_tran
             DB_obj.Command.CommandTimeout = Me.DB_timeout 'insert timeout
 
             DB_obj.AddParameter_Output("@cKljuc", SqlDbType.NVarChar, 13, DBNull.Value)
@@ -477,6 +502,7 @@ Public Class cls_pub_db_EXTERNAL
 
             'spremi stavke
             Dim DB_obj_Stavke As New cls_pub_db_API(InConnString)
+            DB_obj_Stavke.Connection = DB_obj.Connection
             Dim DB_retVal_Stavke As Integer
             Dim DB_retMSG_Stavke As String = ""
             For i = 0 To InObj.ArtikliList_DView.Count - 1
@@ -484,6 +510,7 @@ Public Class cls_pub_db_EXTERNAL
                 DB_obj_Stavke.Command = Nothing
                 DB_obj_Stavke.SQL = "_BlueNarudzbaStavke"
                 DB_obj_Stavke.InitializeCommand()
+                DB_obj_Stavke.Command.Transaction = DB_tran
 
                 DB_obj_Stavke.AddParameter_Output("@cError", SqlDbType.NVarChar, 100, DBNull.Value)
                 DB_obj_Stavke.AddParameter("@cKljuc", SqlDbType.NVarChar, 13, cKljuc)
@@ -501,13 +528,14 @@ Public Class cls_pub_db_EXTERNAL
                     DB_retMSG_Stavke = ""
                 End If
                 If DB_retMSG_Stavke <> "" Then
+                    DB_tran.Rollback()
                     DB_obj.Dispose()
                     DB_obj_Stavke.Dispose()
                     Throw New Exception(DB_retMSG_Stavke)
                 End If
             Next
 
-
+            DB_tran.Commit()
             DB_obj.Dispose()
             DB_obj_Stavke.Dispose()
 
@@ -516,7 +544,8 @@ Public Class cls_pub_db_EXTERNAL
 
 
         Catch ex As Exception
-
+            ' A failure before Commit that left the transaction open rolls it back here.
+            If DB_tran IsNot Nothing AndAlso DB_tran.Connection IsNot Nothing Then DB_tran.Rollback()
             Throw New Exception(ex.Message, ex.InnerException)
         End Try
     End Function

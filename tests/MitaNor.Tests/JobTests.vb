@@ -151,6 +151,29 @@ Public Class JobTests
         End Using
     End Sub
 
+    ' Demo off, a receipt whose second line the central database rejects: the header and first line
+    ' go in one transaction that is rolled back, so no part of the receipt stays there.
+    <Fact>
+    Public Sub Goods_receipt_with_a_rejected_line_leaves_nothing_stored()
+        Dim dir As String = DataFolder("ugo")
+        File.AppendAllText(Path.Combine(dir, "Skladiste_Get_PRIMKA_BY_ID.txt"), "ROW S2|1|10.00|25|0|10.00|2.50|12.50|0" & vbLf)
+        File.WriteAllText(Path.Combine(dir, "_BluePrimkaStavke@cPs_si_sifra=S2.txt"), "OUTPUT @cError = Nepoznata sirovina" & vbLf)
+        Using sql = SqlStandIn.Start(dir)
+            Configure(sql, "BLUEPOS_UGO", 0)
+            PubVar_settings_IS_DEMO = False
+            Dim main As New frm_ugo_PRIMKE_MAIN
+            main.SetData(CType(Load(Enum_DB_Wait.PRIMKE_UGO).ResObj, DataTable))
+            Dim frm As New frm_ugo_PRIMKE_WAIT
+            frm.Frm_Parent = main
+            frm.Primke_DTable = main.pub_ListaPrimki_DTable
+            frm.ShowDialog()
+            PubVar_settings_IS_DEMO = True
+            Assert.Equal(1, frm.Cntr_ERR)
+            Dim log = sql.LogLines().Where(Function(l) l.Contains("TRANSACTION") OrElse l.StartsWith("EXEC _BluePrimka")).Select(Function(l) l.Split(" "c)(0) & " " & l.Split(" "c)(1)).ToArray()
+            Assert.Equal({"BEGIN TRANSACTION", "EXEC _BluePrimkaZag", "EXEC _BluePrimkaStavke", "EXEC _BluePrimkaStavke", "ROLLBACK TRANSACTION"}, log)
+        End Using
+    End Sub
+
     ' A cancelling (storno) receipt keeps the link to the receipt it cancels when it is marked sent.
     <Fact>
     Public Sub Storno_goods_receipt_keeps_its_storno_link_when_marked()

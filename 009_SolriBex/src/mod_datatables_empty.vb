@@ -6,8 +6,8 @@ Partial Module mod_datatables_empty
 
     ''' <summary>
     ''' Loads the config table through the shared connection and retypes cfg_account_id_fk to
-    ''' String. On failure nothing is assigned, so it returns Nothing, unlike the factories below,
-    ''' which return an empty DataTable.
+    ''' String. On failure it throws with the cause's message, unlike the factories below, which
+    ''' return an empty DataTable.
     ''' </summary>
     Public Function mod_datatables_empty_Create_TABLE_CONFIG() As DataTable
         Dim tmp_select_command As OleDbCommand
@@ -23,7 +23,7 @@ Partial Module mod_datatables_empty
             Next
             mod_datatables_empty_Create_TABLE_CONFIG = DTable_return
         Catch ex As Exception
-
+            Throw New Exception(ex.Message, ex.InnerException)
 
         End Try
 

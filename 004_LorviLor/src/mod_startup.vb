@@ -8,7 +8,7 @@ Module mod_startup
         Dim server As String = "DEV-PC\MSSQLSERVER2008"
         Dim database As String = "BluePOS_2019"
         Dim userid As String = "sa"
-        Dim supassword As String = "<password>"
+        Dim supassword As String = System.Configuration.ConfigurationManager.AppSettings("DB_SA_PASSWORD")
 
         ' Plain concatenation: a value that contains ';' would split into extra connection-string
         ' keys.
@@ -25,7 +25,7 @@ Module mod_startup
         ' The port must be between 0 and 65535.
         PubVar_TCP_SERVER_PORT = 29600
         PubVar_TCP_SERVER_USER = "103"
-        PubVar_TCP_SERVER_SIFRA = "<password>"
+        PubVar_TCP_SERVER_SIFRA = System.Configuration.ConfigurationManager.AppSettings("LANRERA_SERVER_PASSWORD")
 
         PubVar_varConfig_LICENCE_WORK = New cls_settings_licence
         PubVar_varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM1 = cls_settings_licence.enum_program_types.demo

@@ -400,14 +400,14 @@ Public Class frm_Service_Pod_ExtKnj_KNJIG_IZVJESTAJI_MAIN
                                     email_Sender_Address = "report_sender@mailhost.example"
                                     email_Sender_Server = "mailhost.example"
                                     email_Sender_UserName = "report_sender@mailhost.example"
-                                    email_Sender_Password = "SMTP_PASSWORD_PLACEHOLDER"
+                                    email_Sender_Password = mod_service_Get_SETTING("EMAIL_PREDEFINED_SENDER_PASSWORD")
                                     email_Sender_IsSSL = True
                                     email_Sender_Port = "587"
                                 Case Else
                                     email_Sender_Address = "report_sender@mailhost.example"
                                     email_Sender_Server = "mailhost.example"
                                     email_Sender_UserName = "report_sender@mailhost.example"
-                                    email_Sender_Password = "SMTP_PASSWORD_PLACEHOLDER"
+                                    email_Sender_Password = mod_service_Get_SETTING("EMAIL_PREDEFINED_SENDER_PASSWORD")
                                     email_Sender_IsSSL = True
                                     email_Sender_Port = "587"
                             End Select
@@ -425,14 +425,14 @@ Public Class frm_Service_Pod_ExtKnj_KNJIG_IZVJESTAJI_MAIN
                                     email_Sender_Address = "report_sender@mailhost.example"
                                     email_Sender_Server = "mailhost.example"
                                     email_Sender_UserName = "report_sender@mailhost.example"
-                                    email_Sender_Password = "SMTP_PASSWORD_PLACEHOLDER"
+                                    email_Sender_Password = mod_service_Get_SETTING("EMAIL_PREDEFINED_SENDER_PASSWORD")
                                     email_Sender_IsSSL = True
                                     email_Sender_Port = "587"
                                 Case Else
                                     email_Sender_Address = "report_sender@mailhost.example"
                                     email_Sender_Server = "mailhost.example"
                                     email_Sender_UserName = "report_sender@mailhost.example"
-                                    email_Sender_Password = "SMTP_PASSWORD_PLACEHOLDER"
+                                    email_Sender_Password = mod_service_Get_SETTING("EMAIL_PREDEFINED_SENDER_PASSWORD")
                                     email_Sender_IsSSL = True
                                     email_Sender_Port = "587"
                             End Select

@@ -41,14 +41,14 @@ Public Module mod_PRINT_EMAIL
                             PomSender_Email_Address = "report@mailhost.example"
                             PomSender_SMTP_Server = "mailhost.example"
                             PomSender_UserName = "report@mailhost.example"
-                            PomSender_Password = "<SMTP_PASSWORD>"
+                            PomSender_Password = mod_service_Get_SETTING("EMAIL_PREDEFINED_REPORT_PASSWORD")
                             PomSender_Use_SSL = True
                             PomSender_Port = "587"
                         Case Else
                             PomSender_Email_Address = "report@mailhost.example"
                             PomSender_SMTP_Server = "mailhost.example"
                             PomSender_UserName = "report@mailhost.example"
-                            PomSender_Password = "<SMTP_PASSWORD>"
+                            PomSender_Password = mod_service_Get_SETTING("EMAIL_PREDEFINED_REPORT_PASSWORD")
                             PomSender_Use_SSL = True
                             PomSender_Port = "587"
                     End Select
@@ -65,14 +65,14 @@ Public Module mod_PRINT_EMAIL
                             PomSender_Email_Address = "report@mailhost.example"
                             PomSender_SMTP_Server = "mailhost.example"
                             PomSender_UserName = "report@mailhost.example"
-                            PomSender_Password = "<SMTP_PASSWORD>"
+                            PomSender_Password = mod_service_Get_SETTING("EMAIL_PREDEFINED_REPORT_PASSWORD")
                             PomSender_Use_SSL = True
                             PomSender_Port = "587"
                         Case Else
                             PomSender_Email_Address = "report@mailhost.example"
                             PomSender_SMTP_Server = "mailhost.example"
                             PomSender_UserName = "report@mailhost.example"
-                            PomSender_Password = "<SMTP_PASSWORD>"
+                            PomSender_Password = mod_service_Get_SETTING("EMAIL_PREDEFINED_REPORT_PASSWORD")
                             PomSender_Use_SSL = True
                             PomSender_Port = "587"
                     End Select

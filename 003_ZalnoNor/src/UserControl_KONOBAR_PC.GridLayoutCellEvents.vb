@@ -417,12 +417,13 @@ Partial Public Class UserControl_KONOBAR_PC
                                     ' was already ordered.
                                     Dim var_CONFIG_Konobar_NARUDZBE_KOLICINA_NARUCENIH_STAVKI As Boolean = CBool(mod_convert_data_DB_To_APP_Get_BOOLEAN(cell.Row.Cells.Item("wkss_nar_naruceno").Value))
 
-                                    ' For an already ordered item the error box is shown and the
-                                    ' method returns before the edit-start block below, so the
-                                    ' typed digit never reaches the cell.
+                                    ' For an already ordered item the cell is made read-only, the
+                                    ' key is handled and the error box is shown, so the typed digit
+                                    ' never reaches the cell.
                                     If var_CONFIG_Konobar_NARUDZBE_KOLICINA_NARUCENIH_STAVKI = True Then
 
-                                        cell.Activation = Activation.AllowEdit
+                                        cell.Activation = Activation.NoEdit
+                                        e.Handled = True
 
                                         Dim ShowMain_x As New frm_Pub_MESSAGEBOX_TIMER(str_UC_Konobar_MsgBox_ERROR_KOLICINA_UNORDERED_ARTICLE, Enum_MessageBox.MSG_ERROR)
                                         ShowMain_x.ShowDialog()
@@ -431,7 +432,7 @@ Partial Public Class UserControl_KONOBAR_PC
 
                                     Else
 
-                                        cell.Activation = Activation.NoEdit
+                                        cell.Activation = Activation.AllowEdit
 
                                     End If
 

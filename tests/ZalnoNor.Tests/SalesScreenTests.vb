@@ -209,6 +209,43 @@ Public Class SalesScreenTests
         Assert.Equal(3.6, total)
     End Sub
 
+    ' A digit typed on the quantity of a bill item whose cell is active but out of edit mode (PC, with
+    ' orders in use): an item not yet ordered takes it (5, 1.80 -> 9.00); an ordered one refuses it with
+    ' the message and keeps its quantity.
+    <Fact>
+    Public Sub Digit_typed_on_an_item_quantity_changes_it_unless_ordered()
+        Dim kolicina, iznos, naruceno As Double
+        Dim messages As New List(Of String)
+        P.Do(Sub(m)
+                 Threading.Thread.CurrentThread.CurrentCulture = SalesScreenProgram.Formats()
+                 OpenTableWithArticle(m, "102")
+                 Dim g = ZalnoNorProgram.Grid(m.UC_Konobar)
+                 Dim v = g.Controls.OfType(Of DataGridView)().Single()
+                 Dim type = Sub(c As Char) GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(v, {New KeyPressEventArgs(c)})
+                 mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = True
+                 Try
+                     g.ActiveCell = g.Rows(0).Cells("wkss_kolicina")
+                     g.PerformAction(UltraGridAction.ExitEditMode)
+                     type("5"c)
+                     g.PerformAction(UltraGridAction.ExitEditMode)
+                     kolicina = CDbl(g.Rows(0).Cells("wkss_kolicina").Value)
+                     iznos = CDbl(g.Rows(0).Cells("wkss_iznos").Value)
+                     g.Rows(0).Cells("wkss_nar_naruceno").Value = True
+                     P.Messages.Clear()
+                     type("7"c)
+                     g.PerformAction(UltraGridAction.ExitEditMode)
+                     naruceno = CDbl(g.Rows(0).Cells("wkss_kolicina").Value)
+                     messages.AddRange(P.Messages)
+                 Finally
+                     mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_USE_NARUDZBA = False
+                 End Try
+             End Sub)
+        Assert.Equal(5.0, kolicina)
+        Assert.Equal(9.0, iznos)
+        Assert.Equal(5.0, naruceno)
+        Assert.Equal({mod_LANGUAGE.str_UC_Konobar_MsgBox_ERROR_KOLICINA_UNORDERED_ARTICLE}, messages)
+    End Sub
+
     ' Price change (PC, the waiter's price right): frm_Input_NUMBER shows the price in the program's
     ' formats (1,8) and takes 3,20; the item and the bill total become 3.20.
     <Fact>

@@ -404,12 +404,12 @@ Public Class frm_Skladiste_INVENTURA_Stavka
 
                     End Try
 
-                    memFrm_Touch_Keyboard_NUMBER.SetData(tmp_val, frm_inventura_SirDet_Keyboard_RAZLIKA_POVRATNA_NAKNADA, False)
+                    memFrm_Touch_Keyboard_NUMBER.SetData(tmp_val, frm_inventura_SirDet_Keyboard_RAZLIKA_POVRATNA_NAKNADA, True)
                     memFrm_Touch_Keyboard_NUMBER.ShowDialog()
 
                     If memFrm_Touch_Keyboard_NUMBER.DialogResult = Windows.Forms.DialogResult.OK Then
                         Dim tvv As Double = memFrm_Touch_Keyboard_NUMBER.keyboard_Value
-                        If tvv = -1 Then
+                        If memFrm_Touch_Keyboard_NUMBER.keyboard_Empty = True Then
                             txt_razlika_pov_nak.Text = ""
                         Else
                             txt_razlika_pov_nak.Text = tvv.ToString("####,##0.00")
@@ -429,12 +429,12 @@ Public Class frm_Skladiste_INVENTURA_Stavka
 
                     End Try
 
-                    memFrm_Touch_Keyboard_NUMBER.SetData(tmp_val, frm_inventura_SirDet_Keyboard_KOLICINA_RAZLIKA, False)
+                    memFrm_Touch_Keyboard_NUMBER.SetData(tmp_val, frm_inventura_SirDet_Keyboard_KOLICINA_RAZLIKA, True)
                     memFrm_Touch_Keyboard_NUMBER.ShowDialog()
 
                     If memFrm_Touch_Keyboard_NUMBER.DialogResult = Windows.Forms.DialogResult.OK Then
                         Dim tvv As Double = memFrm_Touch_Keyboard_NUMBER.keyboard_Value
-                        If tvv = -1 Then
+                        If memFrm_Touch_Keyboard_NUMBER.keyboard_Empty = True Then
                             txt_kolicina_razlika.Text = ""
                         Else
                             txt_kolicina_razlika.Text = tvv.ToString("####,##0.0000")
@@ -480,12 +480,12 @@ Public Class frm_Skladiste_INVENTURA_Stavka
 
                     End Try
 
-                    memFrm_Touch_Keyboard_NUMBER.SetData(tmp_val, frm_inventura_SirDet_Keyboard_FIN_STANJE_RAZLIKA, False)
+                    memFrm_Touch_Keyboard_NUMBER.SetData(tmp_val, frm_inventura_SirDet_Keyboard_FIN_STANJE_RAZLIKA, True)
                     memFrm_Touch_Keyboard_NUMBER.ShowDialog()
 
                     If memFrm_Touch_Keyboard_NUMBER.DialogResult = Windows.Forms.DialogResult.OK Then
                         Dim tvv As Double = memFrm_Touch_Keyboard_NUMBER.keyboard_Value
-                        If tvv = -1 Then
+                        If memFrm_Touch_Keyboard_NUMBER.keyboard_Empty = True Then
                             txt_fin_stanje_razlika.Text = ""
                         Else
                             txt_fin_stanje_razlika.Text = tvv.ToString("####,##0.00")

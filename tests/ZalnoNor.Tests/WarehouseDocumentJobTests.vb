@@ -297,6 +297,42 @@ Public Class WarehouseDocumentJobTests
         Assert.Equal("1 -2.40", viewed)
         Assert.Contains(P.Log(), Function(l) l.StartsWith("EXEC Skladiste_Get_INVENTURA_BY_ID @in_id_pk=1"))
     End Sub
+    ' Inventory on a touch install: a shortage of one litre of Pivo typed as the quantity difference on the keypad
+    ' (-1) stays -1 and counts 37 of the register's 38; the inventory is posted with it.
+    <Fact>
+    Public Sub Inventory_shortage_typed_as_difference_on_the_touch_keypad()
+        Dim shown As String = Nothing
+        RunJob(Sub(a) a.UltraToolbarsManager.PerformToolClick("tool_sklad_inventure_upis"),
+                 OnForm(Of frm_Skladiste_INVENTURA_Item)(Sub(f)
+                                                             f.UltraButton_UpisStavke.PerformClick()
+                                                             f.UltraGrid_Main.ActiveRow = f.UltraGrid_Main.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("si_ime").Value) = "Pivo točeno")
+                                                             f.UltraButton_IzmjenaStavke.PerformClick()
+                                                             f.UltraButton_KnjizenjeInventure.PerformClick()
+                                                         End Sub),
+                 OnForm(Of frm_Pub_LIST_SELECT_MULTISELECT)(Sub(f)
+                                                                f.UltraButton_OznaciSve.PerformClick()
+                                                                f.UltraButton_OK.PerformClick()
+                                                            End Sub),
+                 OnForm(Of frm_Skladiste_INVENTURA_Stavka)(Sub(f)
+                                                               Dim edition = mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM
+                                                               mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM = Enum_PROGRAM_TYPE.TOUCH
+                                                               Try
+                                                                   f.txt_kolicina_razlika.Focus()
+                                                                   f.UltraButton_Keyboard.PerformClick()
+                                                               Finally
+                                                                   mod_CONFIGURATION.varConfig_LICENCE_WORK.var_PROGRAM_TYPE_ENUM = edition
+                                                               End Try
+                                                               shown = f.txt_kolicina_razlika.Text & " " & f.txt_zatecena_kolicina.Text
+                                                               f.UltraButton_OK.PerformClick()
+                                                           End Sub),
+                 OnForm(Of frm_Input_NUMBER_Touch)(Sub(f)
+                                                       f.text_keyboard.Text = "-1"
+                                                       f.btn_OK.PerformClick()
+                                                   End Sub))
+        Assert.Equal("-1.0000 37.0000", shown)
+        Assert.Contains("|1|37|38|-1|1.2|44.4|45.6|-1.2|0", P.Log().Last(Function(l) l.StartsWith("EXEC Skladiste_Insert_INVENTURA_ALL")))
+    End Sub
+
     ' Calculation (Skladište > Kalkulacija artikla): the chosen article's normative priced at its raw material's
     ' average purchase price (0.5 l at 1.20) against its price without VAT (2.40); "Kalkulacija artikala"
     ' reckons every article in a list, whose details open the same calculation (this version has no button of its own

@@ -389,10 +389,11 @@ Public Module mod_PUBLIC_FUNCTIONS
     End Function
     Public Function mod_public_Get_Image_From_file(path As String) As Image
         Try
-            Using fs As New FileStream(path, FileMode.Open, FileAccess.Read)
-                Dim myobj As Object = Image.FromStream(fs)
-                Return CType(myobj, Image)
-            End Using
+            ' The file is read at once and closed; the stream of its bytes is not disposed, because
+            ' Image.FromStream needs its stream kept open for as long as the image is used.
+            Dim fs As New MemoryStream(File.ReadAllBytes(path))
+            Dim myobj As Object = Image.FromStream(fs)
+            Return CType(myobj, Image)
         Catch ex As Exception
             Return Nothing
         End Try

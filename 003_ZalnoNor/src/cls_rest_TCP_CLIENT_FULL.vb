@@ -50,7 +50,15 @@ Public Class cls_rest_TCP_CLIENT_FULL
                     Dim read As Integer = s.EndReceive(ar)
                     If read > 0 Then
                         so.sb.Remove(0, so.sb.Length)
-                        so.sb.Append(Encoding.UTF8.GetString(so.buffer, 0, read))
+                        ' A long order comes in more than one piece (over 4096 bytes, or several TCP segments):
+                        ' what the client goes on sending is read into the same message.
+                        Dim utf8 As Decoder = Encoding.UTF8.GetDecoder()
+                        Dim chars(StateObject.BufferSize) As Char
+                        so.sb.Append(chars, 0, utf8.GetChars(so.buffer, 0, read, chars, 0))
+                        While s.Poll(500000, SelectMode.SelectRead) AndAlso s.Available > 0
+                            read = s.Receive(so.buffer, 0, StateObject.BufferSize, SocketFlags.None)
+                            so.sb.Append(chars, 0, utf8.GetChars(so.buffer, 0, read, chars, 0))
+                        End While
                         Dim messageText As String = so.sb.ToString().Trim()
 
                         var_owner_form.DebugWindow_InsertText("RECEIVE - IP: " & in_CL_IP & " - PORT: " & in_CL_PORT & " - THREAD ID: " & Thread.CurrentThread.ManagedThreadId & " - MSG: " & messageText)

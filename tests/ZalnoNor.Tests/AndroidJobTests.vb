@@ -152,6 +152,14 @@ Public Class AndroidJobTests
                 Threading.Thread.Sleep(200)
             End While
             Threading.Thread.Sleep(500)
+            ' The same order arriving in two pieces is one order: its second piece is not lost.
+            Using c As New TcpClient("127.0.0.1", Program.Port)
+                c.GetStream().Write(Text.Encoding.ASCII.GetBytes("ORDER#DEV-1#1234;5=101;"), 0, 23)
+                Threading.Thread.Sleep(100)
+                c.GetStream().Write(Text.Encoding.ASCII.GetBytes("3,00;;"), 0, 6)
+                c.ReceiveTimeout = 60000
+                Assert.Equal("SENT_OK", New StreamReader(c.GetStream(), Text.Encoding.ASCII).ReadLine())
+            End Using
         Finally
             P.Do(Sub(m)
                      mod_CONFIGURATION.varConfig_PRINTER_NARUDZBE = printers

@@ -41,7 +41,7 @@ Module mod_ERACUN_UBL21
 
 
         oUBL.var_CustomizationID = "urn:cen.eu:en16931:2017"
-        oUBL.var_ProfileID = inObj.Racun_Full_Nr
+        oUBL.var_ProfileID = inObj.Fisk2_POSLOVNI_PROCES
         oUBL.var_ID = inObj.Racun_Full_Nr
         oUBL.var_IssueDate = mod_eracun_ubl_XML_Convert_DATE_TO_STRING(inObj.Nadnevak_Vrijeme)
         oUBL.var_IssueTime = mod_eracun_ubl_XML_Convert_TIME_TO_STRING(inObj.Nadnevak_Vrijeme)

@@ -199,7 +199,9 @@ Public Class cls_DB_API
     Public Function ExecuteScalar() As Integer
         Try
             OpenConnection()
-            Return CInt(Command.ExecuteScalar)
+            Dim value As Object = Command.ExecuteScalar
+            If IsDBNull(value) Then Return 0
+            Return CInt(value)
         Catch ex As Exception
             Throw New Exception(ex.Message, ex.InnerException)
         Finally
